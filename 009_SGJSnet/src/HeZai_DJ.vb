@@ -1,0 +1,7 @@
+Imports DevExpress.XtraEditors
+''' <summary>
+''' Its three numeric input editors are Public fields declared in the designer partial.
+''' </summary>
+Public Class HeZai_DJ
+
+End Class

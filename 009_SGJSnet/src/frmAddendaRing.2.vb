@@ -1,0 +1,4 @@
+Partial Public Class frmAddendaRing
+    Inherits DevExpress.XtraEditors.XtraForm
+
+End Class

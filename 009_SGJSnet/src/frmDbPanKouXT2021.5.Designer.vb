@@ -1,0 +1,86 @@
+Partial Class frmDbPanKouXT2021
+    Inherits BaseForm
+
+    Public WithEvents CheckEdit1 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PopupContainerControl2 As DevExpress.XtraEditors.PopupContainerControl
+    Public WithEvents FrmSuportPoleJM1 As SGJSnet.frmSuportPoleJM
+    Friend WithEvents PopupContainerControl1 As DevExpress.XtraEditors.PopupContainerControl
+    Public WithEvents FrmSuportPoleDraw1 As SGJSnet.frmSuportPoleDraw
+
+    Public WithEvents PopupContainerEdit2 As DevExpress.XtraEditors.PopupContainerEdit
+    Public WithEvents PopupContainerEdit1 As DevExpress.XtraEditors.PopupContainerEdit
+    Friend WithEvents Button2 As System.Windows.Forms.Button
+    Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl7 As DevExpress.XtraEditors.GroupControl
+
+    Public WithEvents TextEdit15 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl
+
+    Public WithEvents TextEdit23 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Public WithEvents TextEdit20 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Public WithEvents TextEdit21 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Public WithEvents TextEdit22 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Public WithEvents TextEdit19 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Public WithEvents TextEdit18 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Public WithEvents TextEdit17 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Public WithEvents TextEdit16 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
+    Public WithEvents ComboBoxEdit14 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit13 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents TextEdit31 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit30 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit29 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit28 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit27 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit24 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit25 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit26 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Public WithEvents TextEdit32 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit33 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit34 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit35 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit36 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit37 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit38 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit39 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Public WithEvents CheckEdit3 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents TextEdit40 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Public WithEvents ComboBoxEdit15 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Public WithEvents TextEdit41 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtraTabPage5 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabPage6 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabPage7 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents PictureEdit2 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents PictureEdit3 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents PictureEdit4 As DevExpress.XtraEditors.PictureEdit
+End Class

@@ -1,0 +1,53 @@
+Partial Class frmMainDev
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents iTextStyle As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RepositoryItemFontEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemFontEdit
+    Private WithEvents bgFont As DevExpress.XtraBars.BarButtonGroup
+    Friend WithEvents iFont As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents beiFontSize As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemTextEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Private WithEvents gddFont As DevExpress.XtraBars.Ribbon.GalleryDropDown
+    Private WithEvents gddFontColor As DevExpress.XtraBars.Ribbon.GalleryDropDown
+    Friend WithEvents RepositoryItemSpinEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit
+    Friend WithEvents RepositoryItemTextEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemButtonEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents bbiFontColorPopup1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemTextEdit4 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemPopupContainerEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemPopupContainerEdit
+    Friend WithEvents iFontColor As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup6 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Private WithEvents pmAppMain As DevExpress.XtraBars.Ribbon.ApplicationMenu
+    Private WithEvents pccAppMenu As DevExpress.XtraBars.PopupControlContainer
+    Private WithEvents pcAppMenuFileLabels As DevExpress.XtraEditors.PanelControl
+    Private WithEvents labelControl1 As DevExpress.XtraEditors.LabelControl
+    Private WithEvents panelControl1 As DevExpress.XtraEditors.PanelControl
+    Private WithEvents imageCollection3 As DevExpress.Utils.ImageCollection
+    Private WithEvents iExit As DevExpress.XtraBars.BarButtonItem
+    Private WithEvents popupControlContainer1 As DevExpress.XtraBars.PopupControlContainer
+    Friend WithEvents RepositoryItemComboBox2 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Private WithEvents ribbonStatusBar1 As DevExpress.XtraBars.Ribbon.RibbonStatusBar
+    Friend WithEvents BarEditItem1 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemPictureEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
+    Friend WithEvents iStyleSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents siPosition As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents siModified As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents siDocName As DevExpress.XtraBars.BarStaticItem
+    Friend WithEvents iRef As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iWinProj As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents iWinTool As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents iWinFangan As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents iWinFastcal As DevExpress.XtraBars.BarCheckItem
+    Friend WithEvents iPopAddProj As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iPopEditProj As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iPopRenameProj As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iPopDelProj As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iCal As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iAppendTab As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iRefs As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup7 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents iHelp As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iUpload As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iNote As DevExpress.XtraBars.BarButtonItem
+End Class

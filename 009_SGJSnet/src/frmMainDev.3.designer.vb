@@ -1,0 +1,57 @@
+Partial Class frmMainDev
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents iAbout As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup8 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents biStyle As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents riicStyle As DevExpress.XtraEditors.Repository.RepositoryItemImageComboBox
+    Friend WithEvents beScheme As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents repositoryItemComboBox3 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents BookFast As SGJSnet.BookCon
+    Public WithEvents lstCulcuNote As System.Windows.Forms.ListView
+    Friend WithEvents iCell As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents hyperLinkPKPM As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemPictureEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
+    Friend WithEvents lstPro As DevExpress.XtraTreeList.TreeList
+    Friend WithEvents iConColor1 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemColorEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemColorEdit
+    Friend WithEvents iConColor2 As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemColorEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemColorEdit
+    Friend WithEvents RepositoryItemCheckEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Friend WithEvents RibbonPageGroup9 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents iPopFangAn As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents DockMessg As DevExpress.XtraBars.Docking.DockPanel
+    Public WithEvents MemoEdit1 As DevExpress.XtraEditors.MemoEdit
+    Public WithEvents iCheckTab As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents panelContainer1 As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents RP4 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents DefaultLookAndFeel1 As DevExpress.LookAndFeel.DefaultLookAndFeel
+    Friend WithEvents iPopUpload As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iProjUpload As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents biLogin As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents iDSRef As DevExpress.XtraBars.BarButtonItem
+    Public WithEvents lvNews As System.Windows.Forms.ListView
+    Friend WithEvents ImageList3 As System.Windows.Forms.ImageList
+    Friend WithEvents panelContainer2 As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader7 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents iElec As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iJSJ As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iShop As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iPopCopyProj As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iPopPasteProj As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents TLColID As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents TLColPid As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents TLColType As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents TColFAID As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents TColFAPID As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents TColFAType As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents TLColProjTag As DevExpress.XtraTreeList.Columns.TreeListColumn
+    Friend WithEvents iBookSelect As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemCheckEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+End Class

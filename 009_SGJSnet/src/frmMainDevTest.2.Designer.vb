@@ -1,0 +1,55 @@
+Partial Class frmMainDevTest
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    Friend WithEvents DockManager1 As DevExpress.XtraBars.Docking.DockManager
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents DockFastCal As DevExpress.XtraBars.Docking.DockPanel
+    Friend WithEvents ControlContainer4 As DevExpress.XtraBars.Docking.ControlContainer
+    Friend WithEvents PopupMenu1 As DevExpress.XtraBars.PopupMenu
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents ImageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents XtraTabbedMdiManager1 As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager
+    Friend WithEvents ImageList2 As System.Windows.Forms.ImageList
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents AlertControl1 As DevExpress.XtraBars.Alerter.AlertControl
+    Private WithEvents RP1 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Private WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents iDanger As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup2 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RP2 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents RP3 As DevExpress.XtraBars.Ribbon.RibbonPage
+    Friend WithEvents iOpen As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iGraph As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents BarButtonSaveAs As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iEmerg As DevExpress.XtraBars.BarButtonItem
+    Private WithEvents pmNew As DevExpress.XtraBars.PopupMenu
+    Private WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
+    Private WithEvents imageCollection1 As DevExpress.Utils.ImageCollection
+    Private WithEvents imageCollection2 As DevExpress.Utils.ImageCollection
+    Friend WithEvents RibbonPageGroup3 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents RepositoryItemCheckEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemCheckEdit
+    Private WithEvents idNew As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iImport As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iAdd As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents idSave As DevExpress.XtraBars.BarSubItem
+    Friend WithEvents RibbonPageGroup4 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents iSave As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iSaveAs As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents iInfo As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
+    Friend WithEvents iTextStyle As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
+    Friend WithEvents RepositoryItemFontEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemFontEdit
+    Private WithEvents bgFont As DevExpress.XtraBars.BarButtonGroup
+    Friend WithEvents iFont As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents beiFontSize As DevExpress.XtraBars.BarEditItem
+    Friend WithEvents RepositoryItemTextEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Private WithEvents gddFont As DevExpress.XtraBars.Ribbon.GalleryDropDown
+    Private WithEvents gddFontColor As DevExpress.XtraBars.Ribbon.GalleryDropDown
+    Friend WithEvents RepositoryItemSpinEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemSpinEdit
+    Friend WithEvents RepositoryItemTextEdit3 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+    Friend WithEvents RepositoryItemButtonEdit1 As DevExpress.XtraEditors.Repository.RepositoryItemButtonEdit
+    Friend WithEvents bbiFontColorPopup1 As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents RepositoryItemTextEdit4 As DevExpress.XtraEditors.Repository.RepositoryItemTextEdit
+End Class

@@ -1,0 +1,43 @@
+Partial Public Class frmPanKouZCJ
+    Inherits BaseForm
+
+    ''' <summary>
+    ''' Public controls can be read and set from outside this assembly, so renaming one or changing
+    ''' its type breaks those callers. Friend ones are reachable only within the assembly.
+    ''' </summary>
+    Public WithEvents ComboBoxEdit8 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit7 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit6 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents TCoff As DevExpress.XtraEditors.TextEdit
+    Public WithEvents ComboBoxEdit5 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents TextEdit3 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents PopupContainerEdit6 As DevExpress.XtraEditors.PopupContainerEdit
+    Public WithEvents TextEdit10 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents CheckEdit1 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents ButtonEdit3 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents PopupContainerEdit3 As DevExpress.XtraEditors.PopupContainerEdit
+    Public WithEvents TextEdit13 As DevExpress.XtraEditors.TextEdit
+    ''' <summary>
+    ''' Declaring this field with the Wind_JSJ type exposes that control's own members to code
+    ''' holding the form, not just the base control members.
+    ''' </summary>
+    Public WithEvents Wind_JSJ2 As SGJSnet.Wind_JSJ
+    Public WithEvents ButtonEdit8 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents TextEdit17 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit14 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit15 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit16 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit4 As DevExpress.XtraEditors.TextEdit
+    ''' <summary>
+    ''' This form type is held as a control field, so it has to be instantiated and sized like any
+    ''' other control before its values are read.
+    ''' </summary>
+    Public WithEvents FrmMuFangParam1 As SGJSnet.frmMuFangParam
+    Public WithEvents FrmTopMatterSel1 As SGJSnet.frmTopMatterSel
+    Public WithEvents TextEdit5 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents RadioGroup2 As DevExpress.XtraEditors.RadioGroup
+    Public WithEvents ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit4 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents TextEdit1 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit8 As DevExpress.XtraEditors.TextEdit
+End Class

@@ -1,0 +1,67 @@
+Partial Class frmSuportTemplate
+    Inherits BaseForm
+
+    Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents PopupContainerEdit2 As DevExpress.XtraEditors.PopupContainerEdit
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl4 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents PopupContainerControl2 As DevExpress.XtraEditors.PopupContainerControl
+    Friend WithEvents PopupContainerControl1C As DevExpress.XtraEditors.PopupContainerControl
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents OkCancel_H1 As SGJSnet.OkCancel_H
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PopupContainerEdit4 As DevExpress.XtraEditors.PopupContainerEdit
+    Friend WithEvents PopupContainerControl3 As DevExpress.XtraEditors.PopupContainerControl
+    Friend WithEvents SimpleButton4 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Public WithEvents ButtonEdit6 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents TextEdit17 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit14 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit13 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit12 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Public WithEvents ComboBoxEdit2 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents PopupContainerEdit1 As DevExpress.XtraEditors.PopupContainerEdit
+    Public WithEvents ComboBoxEdit3 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents TextEdit3 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit4 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents ButtonEdit2 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents ButtonEdit5 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents ButtonEdit4 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents TextEdit11 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit10 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit9 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents ButtonEdit1 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents TextEdit2 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit5 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents RadioGroup1 As DevExpress.XtraEditors.RadioGroup
+    Public WithEvents ComboBoxEdit5 As DevExpress.XtraEditors.ComboBoxEdit
+
+End Class

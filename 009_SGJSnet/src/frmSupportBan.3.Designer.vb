@@ -1,0 +1,80 @@
+Imports DevExpress.XtraEditors
+
+Partial Class frmSupportBan
+
+    Inherits BaseForm
+
+    Public WithEvents TextEdit16 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Public WithEvents Wind_JSJ1 As Wind_JSJ
+    Public WithEvents FrmMuFangParam1 As frmMuFangParam
+    Public WithEvents FrmTopMatterSel1 As frmTopMatterSel
+    Public WithEvents RadioGroup2 As DevExpress.XtraEditors.RadioGroup
+    Public WithEvents ComboBoxEdit9 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label33 As System.Windows.Forms.Label
+    Friend WithEvents Label34 As System.Windows.Forms.Label
+    Public WithEvents TextEdit18 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit19 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents ComboBoxEdit7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label35 As System.Windows.Forms.Label
+    Friend WithEvents Label32 As System.Windows.Forms.Label
+    Friend WithEvents btCal As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents Label21 As System.Windows.Forms.Label
+    Public WithEvents ComboBoxEdit10 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents TextEdit20 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Public WithEvents TextEdit21 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Public WithEvents TextEdit22 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents PopupContainerControl1b As DevExpress.XtraEditors.PopupContainerControl
+    Public WithEvents FrmSecondMatterSel1 As frmSecondMatterSel
+    Public WithEvents PopupContainerEdit3 As DevExpress.XtraEditors.PopupContainerEdit
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Public WithEvents TextEdit23 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Public WithEvents ComboBoxEdit8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents XtraTabPage3 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabPage4 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl7 As DevExpress.XtraEditors.GroupControl
+    Public WithEvents CheckEdit1 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents ButtonEdit3 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents PopupContainerEdit5 As DevExpress.XtraEditors.PopupContainerEdit
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Public WithEvents TextEdit24 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
+    Friend WithEvents SimpleButton3 As DevExpress.XtraEditors.SimpleButton
+    Public WithEvents TextEdit25 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit26 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit27 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl8 As DevExpress.XtraEditors.GroupControl
+    Public WithEvents TextEdit28 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit29 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit30 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Public WithEvents TextEdit31 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Public WithEvents TextEdit32 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Public WithEvents TextEdit33 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Public WithEvents TextEdit34 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PopupContainerControl1 As DevExpress.XtraEditors.PopupContainerControl
+    Public WithEvents ComboBoxEdit11 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit12 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents SimpleButton2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents BtnStructCoff As System.Windows.Forms.Button
+    Public WithEvents BeamKua As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents LBeamKua As System.Windows.Forms.Label
+    Public WithEvents CheckFloor As DevExpress.XtraEditors.CheckEdit
+End Class

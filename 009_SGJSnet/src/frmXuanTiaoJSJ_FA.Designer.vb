@@ -1,0 +1,64 @@
+Partial Class frmXuanTiaoJSJ_FA
+    Inherits BaseForm
+
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents XtraTabControl1 As DevExpress.XtraTab.XtraTabControl
+    Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
+    Public WithEvents ComboBoxEdit4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents XtraTabPage2 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents XtraTabPage3 As DevExpress.XtraTab.XtraTabPage
+    Public WithEvents TextEdit5 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Public WithEvents TextEdit4 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit3 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit2 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Public WithEvents TextEdit1 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Public WithEvents ComboBoxEdit2 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents SpinEdit1 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Public WithEvents ComboBoxEdit3 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
+    Public WithEvents ButtonEdit1 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents ComboBoxEdit8 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit7 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit6 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit5 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit9 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents SimpleButton2 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents GroupControl3 As DevExpress.XtraEditors.GroupControl
+    Public WithEvents ComboBoxEdit10 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit11 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit12 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit13 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents SimpleButton3 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton4 As DevExpress.XtraEditors.SimpleButton
+
+    Public WithEvents TextEdit6 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit7 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit8 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents Label23 As System.Windows.Forms.Label
+End Class
