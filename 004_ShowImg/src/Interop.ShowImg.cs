@@ -276,7 +276,7 @@ namespace ShowImg
 	/// list of source interfaces.
 	/// </summary>
 	[ComImport, Guid("1493A80C-824A-44EC-A8D2-7C1BC650CD32"), TypeLibType((short)32), ClassInterface((short)0), ComSourceInterfaces("ShowImg.__ImageShow\0\0")]
-	public class ImageShowClass : _ImageShow, ImageShow, __ImageShow_Event
+	public partial class ImageShowClass : _ImageShow, ImageShow, __ImageShow_Event
 	{
 		[DispId(1610809368)]
 		public virtual extern void ShowImage([In, Out, MarshalAs(UnmanagedType.BStr), Optional, DefaultParameterValue("")] ref string imgName);
