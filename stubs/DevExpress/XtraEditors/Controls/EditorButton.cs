@@ -1,0 +1,66 @@
+// Stand-in for DevExpress DevExpress.XtraEditors.Controls: the buttons of a button editor.
+using System.Collections.ObjectModel;
+using System.Drawing;
+using DevExpress.Utils;
+
+namespace DevExpress.XtraEditors
+{
+    public enum ImageLocation { Default, MiddleCenter, MiddleLeft, MiddleRight, TopCenter, TopLeft, TopRight, BottomCenter, BottomLeft, BottomRight }
+}
+
+namespace DevExpress.XtraEditors.Controls
+{
+    public enum ButtonPredefines { Glyph, Default, Ellipsis, Delete, Close, Right, Left, Up, Down, OK, Plus, Minus, Undo, Redo, Search, Clear, Separator, Combo, SpinUp, SpinDown, SpinLeft, SpinRight, DropDown }
+
+    public partial class EditorButtonImageOptions
+    {
+        public Image Image { get; set; }
+        public bool EnableTransparency { get; set; }
+    }
+
+    public partial class EditorButton
+    {
+        public EditorButton() : this(ButtonPredefines.Ellipsis) { }
+        public EditorButton(ButtonPredefines kind) { Kind = kind; }
+
+        public EditorButton(ButtonPredefines kind, string caption, int width, bool enabled, bool visible, bool isLeft,
+            ImageLocation imageLocation, Image image, KeyShortcut shortcut, AppearanceObject appearance,
+            string toolTip, object tag, SuperToolTip superTip, bool enableImageTransparency)
+            : this(kind, caption, width, enabled, visible, isLeft, shortcut, toolTip, tag)
+        {
+            ImageOptions.Image = image;
+        }
+
+        public EditorButton(ButtonPredefines kind, string caption, int width, bool enabled, bool visible, bool isLeft,
+            EditorButtonImageOptions imageOptions, KeyShortcut shortcut, AppearanceObject appearance,
+            AppearanceObject appearanceHovered, AppearanceObject appearancePressed, AppearanceObject appearanceDisabled,
+            string toolTip, object tag, SuperToolTip superTip, ToolTipAnchor toolTipAnchor)
+            : this(kind, caption, width, enabled, visible, isLeft, shortcut, toolTip, tag)
+        {
+            if (imageOptions != null) ImageOptions = imageOptions;
+        }
+
+        EditorButton(ButtonPredefines kind, string caption, int width, bool enabled, bool visible, bool isLeft,
+            KeyShortcut shortcut, string toolTip, object tag)
+        {
+            Kind = kind; Caption = caption; Width = width; Enabled = enabled; Visible = visible; IsLeft = isLeft;
+            Shortcut = shortcut; ToolTip = toolTip; Tag = tag;
+        }
+
+        public ButtonPredefines Kind { get; set; }
+        public string Caption { get; set; }
+        public int Width { get; set; } = -1;
+        public bool Enabled { get; set; } = true;
+        public bool Visible { get; set; } = true;
+        public bool IsLeft { get; set; }
+        public KeyShortcut Shortcut { get; set; }
+        public string ToolTip { get; set; }
+        public object Tag { get; set; }
+        public EditorButtonImageOptions ImageOptions { get; private set; } = new EditorButtonImageOptions();
+    }
+
+    public partial class EditorButtonCollection : Collection<EditorButton>
+    {
+        public void AddRange(EditorButton[] buttons) { foreach (var b in buttons) Add(b); }
+    }
+}

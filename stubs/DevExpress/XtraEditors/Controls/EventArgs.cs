@@ -1,0 +1,13 @@
+// Stand-in for DevExpress DevExpress.XtraEditors.Controls: event arguments and handlers of the editors.
+using System.ComponentModel;
+
+namespace DevExpress.XtraEditors.Controls
+{
+    public partial class ChangingEventArgs : CancelEventArgs
+    {
+        public ChangingEventArgs(object oldValue, object newValue) { OldValue = oldValue; NewValue = newValue; }
+        public object OldValue { get; }
+        public object NewValue { get; set; }
+    }
+    public delegate void ChangingEventHandler(object sender, ChangingEventArgs e);
+}
