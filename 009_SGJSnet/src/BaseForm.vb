@@ -1,4 +1,4 @@
-Public Class BaseForm
+Partial Public Class BaseForm
 
     Public Sub ShowMe()
         ' MdiMain.frmM must exist first; setting MdiParent before Show opens this inside the main

@@ -1,4 +1,4 @@
-Public Class BookCon
+Partial Public Class BookCon
 
 
     Private mT1Color As System.Drawing.Color

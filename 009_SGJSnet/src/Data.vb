@@ -202,9 +202,9 @@ Partial Module Data
 
         xmlN = dom.CreateNode(Xml.XmlNodeType.Element, "", "PKPMExpand", "")
         xmlE = xmlN
-        ' The expansion state is read from the main form's tree at save time, so the main form
-        ' must exist when this runs. The module-level value is refreshed as a side effect.
-        mProTreeExpaned = MdiMain.frmM.GetNodeExpand()
+        ' The expansion state is read from the main form's tree at save time; without a main form
+        ' the state last loaded is written. The module-level value is refreshed as a side effect.
+        If MdiMain.frmM IsNot Nothing Then mProTreeExpaned = MdiMain.frmM.GetNodeExpand()
         xmlE.SetAttribute(("Value"), mProTreeExpaned)
         root.AppendChild(xmlE)
 

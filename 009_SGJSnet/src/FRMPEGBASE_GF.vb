@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports SGJSnet.mdlPublic
-Public Class FRMPEGBASE_GF
+Partial Public Class FRMPEGBASE_GF
 
     Private Sub FRMPEGBASE_GF_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

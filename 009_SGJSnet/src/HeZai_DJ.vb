@@ -2,6 +2,6 @@ Imports DevExpress.XtraEditors
 ''' <summary>
 ''' Its three numeric input editors are Public fields declared in the designer partial.
 ''' </summary>
-Public Class HeZai_DJ
+Partial Public Class HeZai_DJ
 
 End Class

@@ -4,7 +4,7 @@ Imports DevExpress.XtraEditors
 ''' Each preset combo sits inside a popup editor. Picking an item writes the matching code value
 ''' into that editor, which can still be edited by hand afterwards.
 ''' </summary>
-Public Class HeZhai_JSJ
+Partial Public Class HeZhai_JSJ
     ''' <summary>
     ''' Cases follow the item order in the designer list, so reordering Items changes which value
     ''' each board type gets. An index of -1 matches no case and leaves the value unchanged.

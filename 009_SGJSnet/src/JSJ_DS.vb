@@ -1,5 +1,5 @@
 Imports DevExpress.Utils
-Public Class JSJ_DS
+Partial Public Class JSJ_DS
 
     Private Sub JSJ_DS_ControlAdded(sender As Object, e As System.Windows.Forms.ControlEventArgs) Handles Me.ControlAdded
 

@@ -1,4 +1,4 @@
-Public Class JSJ_DS_SH
+Partial Public Class JSJ_DS_SH
 
     Private Sub JSJ_DS_ControlAdded(ByVal sender As Object, ByVal e As System.Windows.Forms.ControlEventArgs) Handles Me.ControlAdded
 

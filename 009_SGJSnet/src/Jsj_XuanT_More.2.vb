@@ -13,11 +13,6 @@ Partial Public Class Jsj_XuanT_More
 #Region "写扣件式钢管脚手架设计计算书     *跳板荷载重量文件 *CAL_?_?.TXT"
 
 
-    ''' <summary>
-    ''' Every diagram insertion goes through this field, so it must be assigned before either writer
-    ''' runs.
-    ''' </summary>
-    Private PowerBmp As InsertBmp
 
 #Region "*CAL_1_0.TXT 写大横杆设计 *CAL_1_5.TXT 写小横杆设计"
 

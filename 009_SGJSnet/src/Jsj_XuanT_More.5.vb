@@ -3,8 +3,6 @@ Imports VB = Microsoft.VisualBasic
 Partial Public Class Jsj_XuanT_More
     Inherits ClsBK
 
-    Private IndexLian As Integer
-    Private NumBigPole As Integer
 
 
     ''' <summary>

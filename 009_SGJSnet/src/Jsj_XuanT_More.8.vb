@@ -6,8 +6,6 @@ Imports DevExpress.Tutorials.GridSummariesTutorial
 Partial Public Class Jsj_XuanT_More
     Inherits ClsBK
 
-    Dim ff1_strength As Single
-    Dim ff2_strength As Single
 
     ''' <summary>
     ''' Reads the member header from the data file and writes the rope, rod and strut checks. Input

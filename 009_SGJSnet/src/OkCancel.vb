@@ -5,7 +5,7 @@ Imports UniteText
 ''' Button panel for a calculation form. Its parent form must be a BaseForm, because Calc casts
 ''' ParentForm to BaseForm.
 ''' </summary>
-Public Class OkCancel
+Partial Public Class OkCancel
     Public Sub New()
         InitializeComponent()
 

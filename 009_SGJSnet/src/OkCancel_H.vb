@@ -1,4 +1,4 @@
-Public Class OkCancel_H
+Partial Public Class OkCancel_H
     Private Sub SimpleButton5_Click(sender As System.Object, e As System.EventArgs) Handles SimpleButton5.Click
         ' Trial accounts stop here, with no flag changed and no calculation run.
         If gblnTestUser = True Then

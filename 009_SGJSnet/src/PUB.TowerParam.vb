@@ -2,7 +2,7 @@
 ''' Code-behind for the tower crane settings panel. Handlers here fill the inputs from the model
 ''' list, add up the moment pop-ups and switch input groups.
 ''' </summary>
-Public Class TowerParam
+Partial Public Class TowerParam
     Private Sub ComboBoxEdit2_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxEdit2.SelectedIndexChanged
         ' The model is looked up by list position, not by name. Reordering or inserting entries in
         ' ComboBoxEdit2's item list shifts every model onto another model's data.

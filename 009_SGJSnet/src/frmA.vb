@@ -1,6 +1,6 @@
 Option Strict On '强制要求变量的数据类型转换为小类型数据时采用显式调用命令
 Option Explicit On '强制要求所有的变量必须在使用前定义
-Public Class frmA
+Partial Public Class frmA
     Private Sub frmA_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
 
     End Sub

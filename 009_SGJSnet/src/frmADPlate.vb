@@ -1,4 +1,4 @@
-Public Class frmADPlate
+Partial Public Class frmADPlate
 
     Private Sub frmKouJianJSJ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         glngModSign = 1

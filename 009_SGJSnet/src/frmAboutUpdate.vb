@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Notes text is loaded from form resources; only closing lives here.
 ''' </summary>
-Public Class frmAboutUpdate
+Partial Public Class frmAboutUpdate
     Private Sub SimpleButton1_Click(sender As Object, e As EventArgs) Handles SimpleButton1.Click
         Me.Close()
     End Sub

@@ -1,4 +1,4 @@
-Public Class frmBKSet
+Partial Public Class frmBKSet
     Inherits DevExpress.XtraEditors.XtraForm
     '我初始样式设定的时候为标题1为宋体21.75号，标题2为宋体14.25号，标题3为宋体14.25号。
     Private mT1Color As Color    '标题1 文本颜色

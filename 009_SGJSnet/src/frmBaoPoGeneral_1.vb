@@ -1,5 +1,5 @@
 Imports DevExpress.XtraEditors
-Public Class frmBaoPoGeneral_1
+Partial Public Class frmBaoPoGeneral_1
     Inherits SGJSnet.BaseForm
 
     Private Sub frmBaoPoGeneral_1_Load(sender As Object, e As EventArgs) Handles MyBase.Load

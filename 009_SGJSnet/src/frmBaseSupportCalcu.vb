@@ -1,4 +1,4 @@
-Public Class frmBaseSupportCalcu
+Partial Public Class frmBaseSupportCalcu
     Dim mB As Double
     Public Sub ShowMe(ByVal B As Double)
         mB = B

@@ -1,4 +1,4 @@
-Public Class frmBeamZZCalcu_SH
+Partial Public Class frmBeamZZCalcu_SH
     ''' <summary>
     ''' The field starts at 0 and becomes 1.4 or 1.3 only through RadioGroup1.
     ''' </summary>

@@ -3,7 +3,7 @@ Option Explicit On
 Imports VB = Microsoft.VisualBasic
 Imports System.IO
 
-Public Class frmBigMB
+Partial Public Class frmBigMB
     Inherits BaseForm
     Dim strPath As String
 

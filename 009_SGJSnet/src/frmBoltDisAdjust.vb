@@ -1,5 +1,5 @@
 Imports UniteText
-Public Class frmBoltDisAdjust
+Partial Public Class frmBoltDisAdjust
     Dim mdblSumDis As Double
     Dim mblnWK As Boolean
     Dim mstrDis As String

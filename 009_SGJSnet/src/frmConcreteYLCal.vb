@@ -1,4 +1,4 @@
-Public Class frmConcreteYLCal
+Partial Public Class frmConcreteYLCal
     Dim mVal As Integer
 
     Private Sub loadpic()

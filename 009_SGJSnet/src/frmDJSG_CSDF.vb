@@ -5,7 +5,7 @@ Imports DevExpress.XtraEditors
 ''' after pouring. cmdCal fits f = a·exp(−b/x) and evaluates it at the equivalent age (days) or at
 ''' the maturity (°C·h).
 ''' </summary>
-Public Class frmDJSG_CSDF
+Partial Public Class frmDJSG_CSDF
     Private m_a As Double
     Private m_b As Double
     Private m_d As Double

@@ -3,7 +3,6 @@ Partial Public Class frmDJSG_CSWD
 
     Public WithEvents SpinEdit1 As DevExpress.XtraEditors.SpinEdit
 
-    Dim alf As Single
 
     Private Sub gj_c_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gj_c.SelectedIndexChanged
         Select Case gj_c.SelectedIndex

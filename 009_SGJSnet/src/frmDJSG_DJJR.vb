@@ -1,6 +1,6 @@
 Imports System.IO
 
-Public Class frmDJSG_DJJR
+Partial Public Class frmDJSG_DJJR
 
     Private Sub cmdCal_Click(sender As Object, e As EventArgs) Handles cmdCal.Click
         ' Val turns empty or non-numeric text into 0, and Double division by zero gives Infinity

@@ -4,7 +4,7 @@ Imports DevExpress.XtraEditors
 ''' Four steps, one per tab, run in order: each Calc button enables only the next tab. The fields t,
 ''' tw, q1, qh and qs carry results from one step to the next.
 ''' </summary>
-Public Class frmDJSG_DRQF
+Partial Public Class frmDJSG_DRQF
     Dim t, tw, q1, q2, qh, qs As Single
     Dim strTmpTxtNm As String
     Dim intFileNum As Integer

@@ -1,4 +1,4 @@
-Public Class frmDJSG_HWXF
+Partial Public Class frmDJSG_HWXF
 
     Private Sub cmdCal_Click(sender As Object, e As EventArgs) Handles cmdCal.Click
         Dim lx As String = ""

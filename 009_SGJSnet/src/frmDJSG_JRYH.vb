@@ -1,4 +1,4 @@
-Public Class frmDJSG_JRYH
+Partial Public Class frmDJSG_JRYH
     Dim strTmpTxtNm As String
     Dim intFileNum As Integer
     Dim strResiType As String

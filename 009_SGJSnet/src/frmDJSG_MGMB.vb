@@ -1,4 +1,4 @@
-Public Class frmDJSG_MGMB
+Partial Public Class frmDJSG_MGMB
 
     Private Sub frmDJSG_MGMB_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         zKilltmpFile()

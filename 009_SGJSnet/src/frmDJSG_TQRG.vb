@@ -1,4 +1,4 @@
-Public Class frmDJSG_TQRG
+Partial Public Class frmDJSG_TQRG
 
     Private Sub frmDJSG_TQRG_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         zKilltmpFile()

@@ -1,4 +1,4 @@
-Public Class frmDJSG_yWSYR
+Partial Public Class frmDJSG_yWSYR
     Inherits BaseForm
     Private Sub frmDJSG_yWSYR_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Call zKilltmpFile()

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 
-Public Class frmDKouJianJSJ
+Partial Public Class frmDKouJianJSJ
     Public mLouChen As String
     Public mbii As String
     Public mhii As String

@@ -1,4 +1,4 @@
-Public Class frmDefault
+Partial Public Class frmDefault
 
     Dim btWidth As Double
     Dim btHeight As Double

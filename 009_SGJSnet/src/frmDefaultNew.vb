@@ -1,4 +1,4 @@
-Public Class frmDefaultNew
+Partial Public Class frmDefaultNew
     Private Sub Form1_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         ' Reparented onto the tile control so their transparent backgrounds show its background
         ' image.

@@ -1,4 +1,4 @@
-Public Class frmGGXuanTiaoJSJ
+Partial Public Class frmGGXuanTiaoJSJ
     Private m_clsDraw As ClsDrawer
     Private m_glngSign As Integer
     Private Sub DrawPic(ByVal e As PaintEventArgs)

@@ -1,4 +1,4 @@
-Public Class frmGangGuan
+Partial Public Class frmGangGuan
 
     Public Sub ShowMe()
         Me.ShowDialog(MdiMain.frmM)

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraEditors
 
-Public Class frmHangjiaPole
+Partial Public Class frmHangjiaPole
     Inherits BaseForm
 
     ''' <summary>加载截面图片</summary>

@@ -1,4 +1,4 @@
-Public Class frmHengXiangTip
+Partial Public Class frmHengXiangTip
     Private mblnS As Integer
     Private lngTemp As Long
 

@@ -1,4 +1,4 @@
-Public Class frmKouJianJSJM_SH
+Partial Public Class frmKouJianJSJM_SH
     Private Sub frmKouJianJSJM_SH_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         glngModSign = 1
         loadpic()

@@ -1,4 +1,4 @@
-Public Class frmKouJianJSJ_SH
+Partial Public Class frmKouJianJSJ_SH
     Private Sub frmKouJianJSJ_SH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         glngModSign = 1
         Call loadpic()

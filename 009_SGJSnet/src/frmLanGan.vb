@@ -1,6 +1,6 @@
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
-Public Class frmLanGan
+Partial Public Class frmLanGan
     Inherits BaseForm
 
     Private Sub frmKouJianJSJ_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

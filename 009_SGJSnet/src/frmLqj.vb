@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Input fields are declared Public in the designer part, so callers read them directly.
 ''' </summary>
-Public Class frmLqj
+Partial Public Class frmLqj
 
 End Class

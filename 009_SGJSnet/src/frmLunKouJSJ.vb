@@ -1,5 +1,5 @@
 Imports GarlaVik
-Public Class frmLunKouJSJ
+Partial Public Class frmLunKouJSJ
 
     Private Sub frmLunKouJSJ_Load(sender As Object, e As EventArgs) Handles Me.Load
         glngModSign = 103

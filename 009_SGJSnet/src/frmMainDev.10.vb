@@ -5,10 +5,6 @@ Imports DevExpress.XtraBars
 Partial Public Class frmMainDev
     Inherits DevExpress.XtraEditors.XtraForm
 
-    ''' <summary>
-    ''' 连续检测鼠标移动
-    ''' </summary>
-    Private Declare Function GetCursorPos Lib "user32.dll" (ByRef lpPoint As Point) As Boolean
 
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         Dim UserPoint As Point = New Point

@@ -32,11 +32,7 @@ Partial Public Class frmMainDev
     Private WithEvents RibbonPageGroup1 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
     Private WithEvents pmNew As DevExpress.XtraBars.PopupMenu
     Private WithEvents RibbonControl1 As DevExpress.XtraBars.Ribbon.RibbonControl
-    ''' <summary>
-    ''' This one statement declares both imageCollection1 and imageCollection2 with the same type
-    ''' and WithEvents. If the line is split, both fields must keep these modifiers.
-    ''' </summary>
-    Private WithEvents imageCollection1, imageCollection2 As DevExpress.Utils.ImageCollection
+    Private WithEvents imageCollection1 As DevExpress.Utils.ImageCollection
     Private WithEvents idNew As DevExpress.XtraBars.BarButtonItem
 #End Region
 End Class

@@ -16,11 +16,7 @@ Imports DevExpress.XtraGrid.Views.Layout
 Partial Public Class frmMainDev
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private m_CurTab As String
 
-    <DllImport("user32.dll", EntryPoint:="GetCursorPos")>
-    Private Shared Function GetCursorPos(ByRef lpPoint As Point) As Boolean
-    End Function
 
     Private Sub InitSchemeCombo()
         For Each objScheme As Object In System.Enum.GetValues(GetType(RibbonControlColorScheme))

@@ -1,4 +1,4 @@
-Public Class frmMainMatterSel
+Partial Public Class frmMainMatterSel
     Dim nType As Integer
     Dim strType As String
     Dim nGongZiGang, nCaoGang, nGangjin As Integer

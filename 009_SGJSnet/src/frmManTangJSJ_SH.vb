@@ -1,5 +1,5 @@
 Imports DevExpress.XtraEditors.Controls
-Public Class frmManTangJSJ_SH
+Partial Public Class frmManTangJSJ_SH
 
     Private Sub frmManTangJSJ_SH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The wind control's check box is hidden and held checked, so it cannot be changed from

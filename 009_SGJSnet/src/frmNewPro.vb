@@ -1,6 +1,6 @@
 Imports DevExpress.XtraEditors.Controls
 
-Public Class frmNewPro
+Partial Public Class frmNewPro
     Private mParma As String
     Private strReturnVal As String
     Private mblnNew As Boolean

@@ -1,4 +1,4 @@
-Public Class frmOneBase_GF
+Partial Public Class frmOneBase_GF
 
 
     Private Sub CheckEdit1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckEdit1.CheckedChanged

@@ -1,4 +1,4 @@
-Public Class frmPajia
+Partial Public Class frmPajia
 
 	Private Sub frmPajia_Load(sender As Object, e As EventArgs) Handles Me.Load
 		' This box is forced on and hidden, so the user can never clear it on this form.

@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 
 Imports DevExpress.XtraEditors
-Public Class frmPankouBeam_FA
+Partial Public Class frmPankouBeam_FA
     Public mstrParam As String
     Public mstrDis As String
     Public mlngDrawType As Integer

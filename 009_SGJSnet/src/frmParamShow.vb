@@ -1,7 +1,7 @@
 Imports System.Data.SQLite
 Imports AxCELL50Lib
 
-Public Class frmParamShow
+Partial Public Class frmParamShow
 
     Private SN As String
     Private mblnSelect As Boolean

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Table image loads from this form's resx by type name; renaming the class breaks it.
 ''' </summary>
-Public Class frmParamTable001
+Partial Public Class frmParamTable001
 
 End Class

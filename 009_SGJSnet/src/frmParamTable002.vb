@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Image is unscaled and sized to its picture box; replacements need matching dimensions.
 ''' </summary>
-Public Class frmParamTable002
+Partial Public Class frmParamTable002
 
 End Class

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Image comes from shared project resources and is zoomed to fit, not from the form's resx.
 ''' </summary>
-Public Class frmParamTable003
+Partial Public Class frmParamTable003
 
 End Class

@@ -1,4 +1,4 @@
-Public Class frmParamTip
+Partial Public Class frmParamTip
     Public Sub ShowMe()
         Me.ShowDialog(frmM)
     End Sub

@@ -10,7 +10,7 @@ Imports System.Drawing
 ''' Form for the pile tipping check. It holds the load, soil and support tables, writes the solver
 ''' input, runs the solver and builds the report.
 ''' </summary>
-Public Class frmPegSteady
+Partial Public Class frmPegSteady
     Public dt As DataTable
     Public dt_tu As DataTable
     Public dt_zc As DataTable

@@ -1,6 +1,6 @@
 Imports System.Threading
 
-Public Class frmPengJSJ_SH
+Partial Public Class frmPengJSJ_SH
     Private Sub frmPengJSJ_SH_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         glngModSign = 1
     End Sub

@@ -1,7 +1,7 @@
 Imports SGJSnet.mdlPublic
 Imports DevExpress.XtraEditors.Controls
 
-Public Class frmPoleDicCalcu
+Partial Public Class frmPoleDicCalcu
     Private Sub ButtonEdit1_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles ButtonEdit1.ButtonClick
         frmWaterSpeed.ShowDialog()
     End Sub

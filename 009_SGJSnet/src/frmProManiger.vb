@@ -1,5 +1,5 @@
 Imports System.IO
-Public Class frmProManiger
+Partial Public Class frmProManiger
 
 
     Private mProName As String = ""

@@ -1,4 +1,4 @@
-Public Class frmQianYinRope
+Partial Public Class frmQianYinRope
     ''' <summary>
     ''' The case numbers follow the order of the six items in ComboBoxEdit1. If that list is
     ''' reordered or extended, these cases must change with it, or the size list will not match the

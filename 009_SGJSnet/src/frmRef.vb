@@ -1,5 +1,5 @@
 Imports System.Data.SQLite
-Public Class frmRef
+Partial Public Class frmRef
     Dim BlnChange As Boolean
     Dim cataCode As String
     Public Sub ShowMe(ByVal pcataCode As String)

@@ -3,7 +3,7 @@ Imports DevExpress.XtraGrid.Views.Base
 Imports DevExpress.XtraGrid.Columns
 Imports DevExpress.XtraGrid.Views.BandedGrid
 
-Public Class frmSWF_JSJ
+Partial Public Class frmSWF_JSJ
     Dim mstrFileName As String
     Public Sub ShowMe(ByVal strFileName As String)
         mstrFileName = strFileName

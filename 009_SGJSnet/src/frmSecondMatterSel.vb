@@ -1,4 +1,4 @@
-Public Class frmSecondMatterSel
+Partial Public Class frmSecondMatterSel
     ''' <summary>
     ''' Clears every size input and then enables only those for the chosen type. The Case numbers
     ''' follow the item order of RadioGroup1, so reordering its items means changing this method and

@@ -6,7 +6,7 @@ Imports DevExpress.XtraBars.Ribbon.ViewInfo
 ''' Modal picker for joint detail drawings. Each gallery item's Tag holds the drawing id, which is
 ''' also the file stem for the bitmap, template .wmf, work .wmf and .T files.
 ''' </summary>
-Public Class frmSelT
+Partial Public Class frmSelT
     '---------------------------------------------------------------------------------------
     ' Procedure : ShowMe 显示本窗体
     ' DateTime  : 2008-9-20 13:04

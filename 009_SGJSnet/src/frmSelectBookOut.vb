@@ -1,6 +1,6 @@
 Imports System.Xml
 
-Public Class frmSelectBookOut
+Partial Public Class frmSelectBookOut
     Private lngTemplateID As Long
     Private strSelectResult As String
     Private mBookItem() As String

@@ -1,4 +1,4 @@
-Public Class frmShrinkTemXS
+Partial Public Class frmShrinkTemXS
 
     Private mstrSelectValue As String
 

@@ -2,7 +2,7 @@ Imports DevExpress.XtraGrid
 Imports DevExpress.Tutorials
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraGrid.Views.Grid
-Public Class frmSingleBanPeg
+Partial Public Class frmSingleBanPeg
 
     Public dt1, dt2, dt3 As DataTable
     Dim blnFirst As Boolean

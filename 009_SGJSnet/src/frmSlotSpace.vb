@@ -1,4 +1,4 @@
-Public Class frmSlotSpace
+Partial Public Class frmSlotSpace
 
     Private Sub frmSlotSpace_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         glngSign = 6

@@ -1,4 +1,4 @@
-Public Class frmSmallLargeJSJ_SH
+Partial Public Class frmSmallLargeJSJ_SH
 
     Private Sub frmSmallLargeJSJ_SH_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         glngModSign = 1

@@ -4,7 +4,7 @@ Option Explicit On
 ''' Strut options dialog. ComboBoxEdit2 has no designer items; its list is filled only when the
 ''' strut type in ComboBoxEdit1 changes.
 ''' </summary>
-Public Class frmSteelSupper
+Partial Public Class frmSteelSupper
     Private Sub ComboBoxEdit1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxEdit1.SelectedIndexChanged
         ' Any other index, such as -1 for no selection, leaves the section list as it was.
         Select Case Me.ComboBoxEdit1.SelectedIndex

@@ -2,7 +2,7 @@
 ''' Dialog for the pole spacing under a beam. One of the ShowMe functions sets the fields before the
 ''' modal show, and Load fills the editors from them.
 ''' </summary>
-Public Class frmSuportDisAdjust
+Partial Public Class frmSuportDisAdjust
     Dim mdblSumDis As Double
     Dim mblnWK As Boolean '梁是否为外扣的
     ''' <summary>

@@ -2,7 +2,7 @@ Imports TAPE = System.Drawing
 Imports System.Math
 Imports System.Drawing.Color
 Imports GarlaVik
-Public Class frmSuportDisAdjustNew
+Partial Public Class frmSuportDisAdjustNew
 
     Dim mdblSumDis As Double  'MM
     Dim mblnWK As Boolean '未知墙

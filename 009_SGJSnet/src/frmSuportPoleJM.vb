@@ -1,4 +1,4 @@
-Public Class frmSuportPoleJM
+Partial Public Class frmSuportPoleJM
     '当选中索引发生变化时。
     Private Sub setControl()
         ' Everything is disabled first, so only the selected option's inputs end up enabled.

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Imports System.Data.SQLite
-Friend Class frmTable
+Partial Friend Class frmTable
 
     Private Sub ShowRef(ByVal SN As String)
         Dim rs As DataTable

@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports System.IO
 Imports System.Threading
 
-Public Class frmTempWater
+Partial Public Class frmTempWater
     Inherits BaseForm
 
 

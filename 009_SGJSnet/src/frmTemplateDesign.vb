@@ -1,4 +1,4 @@
-Public Class frmTemplateDesign
+Partial Public Class frmTemplateDesign
     Inherits BaseForm
     Public m_fLiveL_XiShu As Double
 

@@ -1,4 +1,4 @@
-Public Class frmTiaoDiaoJSJ_SH
+Partial Public Class frmTiaoDiaoJSJ_SH
     Private Sub frmTiaoDiaoJSJ_SH_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         glngModSign = 1
         Call LoadControl()

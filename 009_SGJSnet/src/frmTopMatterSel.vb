@@ -2,7 +2,7 @@
 ''' Panel for choosing the beam cross-section. Every change is published through the mdlPublic
 ''' globals.
 ''' </summary>
-Public Class frmTopMatterSel
+Partial Public Class frmTopMatterSel
 
 
     Private Sub RadioGroup1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _

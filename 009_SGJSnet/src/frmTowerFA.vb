@@ -1,6 +1,6 @@
 Imports System.IO
 Imports DevExpress
-Public Class frmTowerFA
+Partial Public Class frmTowerFA
 
     Public Sub ShowMe()
         ' The plan preview is loaded before the form is shown, so the drawing tab opens with any

@@ -3,7 +3,7 @@
 ''' drawings, each kept as files in the work folder under a base name ending in gCurFileName: the
 ''' tie plan (kind 1), the tie elevation (kind 2) and the foundation (kind 4).
 ''' </summary>
-Public Class frmTowerFA_Sa
+Partial Public Class frmTowerFA_Sa
     ''' <summary>
     ''' Loads the tie-plan picture before the form is shown, so the drawing tab is not blank on
     ''' first open.

@@ -1,6 +1,6 @@
 Imports GarlaVik
 
-Public Class frmTriangleJSJ_SH
+Partial Public Class frmTriangleJSJ_SH
 
     Private Sub frmTriangleJSJ_SH_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         glngModSign = 1

@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors.Repository
 Imports DevExpress.XtraEditors.Controls
 
-Public Class frmUnloadMatterL
+Partial Public Class frmUnloadMatterL
     ''' <summary>
     ''' Values other than 1 or 2 leave glngSign and the title unchanged.
     ''' </summary>

@@ -2,7 +2,7 @@ Imports AxCELL50Lib
 Imports System.IO
 Imports System.Data.SQLite
 
-Public Class frmViewSafe
+Partial Public Class frmViewSafe
     Dim aqSysConn As SQLiteConnection
     Dim aqConn As SQLiteConnection
     Dim dt As DataTable

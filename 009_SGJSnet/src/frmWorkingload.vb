@@ -1,4 +1,4 @@
-Public Class frmWorkingload
+Partial Public Class frmWorkingload
 
     Private Sub cmdCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCal.Click
         ' UpdateData(True, Me) finishes before this form is handed to WriteBook.

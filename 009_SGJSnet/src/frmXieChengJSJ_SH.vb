@@ -1,4 +1,4 @@
-Public Class frmXieChengJSJ_SH
+Partial Public Class frmXieChengJSJ_SH
 
     Private Sub frmXieChengJSJ_SH_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
         glngModSign = 1

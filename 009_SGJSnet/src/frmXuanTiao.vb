@@ -1,4 +1,4 @@
-Public Class frmXuanTiao
+Partial Public Class frmXuanTiao
     ''' <summary>
     ''' Reset from getWorkPath() on every DealTu and LoadOnePic call. SimpleButton1_Click and
     ''' WriteProFile declare their own local strPath, which hides this field.

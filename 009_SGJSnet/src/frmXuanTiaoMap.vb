@@ -3,7 +3,7 @@ Imports DevExpress.XtraTab
 ''' <summary>
 ''' Shows the cantilever beam reference drawing; the picture comes from a compiled resource.
 ''' </summary>
-Public Class frmXuanTiaoMap
+Partial Public Class frmXuanTiaoMap
 
     Private Sub frmXuanTiaoMap_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         '加载图片

@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Reference drawing form; its picture and note are set in the designer.
 ''' </summary>
-Public Class frmXuanTiaoMap1
+Partial Public Class frmXuanTiaoMap1
 
 End Class

@@ -1,6 +1,6 @@
 Imports DevExpress.XtraEditors.Controls
 
-Public Class frmXuanTiaoXinGang
+Partial Public Class frmXuanTiaoXinGang
     Private Sub Combo2Click(ByVal Index As Integer)
         ' Every caller passes 3, and any other value does nothing.
         If Index = 3 Then

@@ -5,7 +5,7 @@ Imports DevExpress.XtraEditors.Controls
 ''' Inflow input screen; the enabled fields and diagrams follow ComboBoxEdit1.SelectedIndex, so
 ''' items 0-4 and the Select Case blocks below must stay aligned.
 ''' </summary>
-Public Class frmYongWater
+Partial Public Class frmYongWater
 
     Private Sub frmYongWater_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         glngSign = 11
