@@ -46,6 +46,16 @@ namespace ZalvaNo.Core
         {
         }
 
+        /// <summary>
+        /// A column edited through a grid editor of the given kind (e.g. a drop-down list).
+        /// </summary>
+        public SerachGridType GridType = SerachGridType.None;
+        public PropertyBindAttribute(string columnName, int width, bool visible, SerachGridType gridType)
+            : this(columnName, width, visible, 0, true)
+        {
+            this.GridType = gridType;
+        }
+
         public PropertyBindAttribute(string columnName, int width, bool visible, int index, bool editable)
         {
             this.ColumnName = columnName;
@@ -72,5 +82,12 @@ namespace ZalvaNo.Core
         {
             this.Index = pIndex;
         }
+    }
+
+    /// <summary>Kind of grid editor a bound column uses.</summary>
+    public enum SerachGridType
+    {
+        None = 0,
+        Combox1 = 1
     }
 }

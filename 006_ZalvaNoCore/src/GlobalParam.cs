@@ -41,7 +41,7 @@ namespace ZalvaNo.Core
 
         protected override void DataPortal_Create()
         {
-            Database db = DatabaseFactory.CreateDatabase("DBConnect");
+            Microsoft.Practices.EnterpriseLibrary.Data.Database db = DatabaseFactory.CreateDatabase("DBConnect");
             SafeDataReader objSafeReader;
             StringBuilder str = new StringBuilder();
             str.AppendFormat("SELECT  E_SN, E_LogLevel, E_RegNum,E_Global,E_Version,E_VersionSub FROM T_E_Sys_GlobalParam WHERE E_SN=1");
