@@ -1,0 +1,293 @@
+// Stand-in for DevExpress DevExpress.XtraBars: the bar manager, its bars (MenuStrip/ToolStrip), dock controls, popup menus (ContextMenuStrip) and popup containers.
+using System;
+using System.Collections.Generic;
+using System.Collections.ObjectModel;
+using System.ComponentModel;
+using System.Drawing;
+using System.Windows.Forms;
+
+namespace DevExpress.XtraBars
+{
+    public enum BarDockStyle { None, Left, Top, Right, Bottom, Standalone }
+    [Flags] public enum BarCanDockStyle { Floating = 1, Left = 2, Top = 4, Right = 8, Bottom = 16, Standalone = 32, All = 63 }
+
+    public partial class BarManager : Component, ISupportInitialize, IBarItemOwner
+    {
+        int updating;
+        bool initializing;
+        Control form;
+        Bar mainMenu, statusBar;
+
+        public BarManager() { Items.Owner = this; Bars.Manager = this; }
+        public BarManager(IContainer container) : this() { container?.Add(this); }
+
+        public event ItemClickEventHandler ItemClick;
+
+        public BarItems Items { get; } = new BarItems();
+        public Bars Bars { get; } = new Bars();
+        public BarDockControls DockControls { get; } = new BarDockControls();
+        public Collection<BarManagerCategory> Categories { get; } = new BarManagerCategoryCollection();
+        public int MaxItemId { get; set; }
+        public object Images { get; set; }
+        public object LargeImages { get; set; }
+        public bool AllowCustomization { get; set; } = true;
+        public bool AllowQuickCustomization { get; set; } = true;
+        public bool AllowShowToolbarsPopup { get; set; } = true;
+        public bool ShowFullMenus { get; set; }
+        public bool ShowScreenTipsInToolbars { get; set; } = true;
+        public Utils.ToolTipController ToolTipController { get; set; }
+        public Bar MainMenu { get => mainMenu; set { mainMenu = value; Refresh(); } }
+        public Bar StatusBar { get => statusBar; set { statusBar = value; Refresh(); } }
+
+        /// <summary>The control the bars are laid out on (a form, a panel or a tab page).</summary>
+        public Control Form
+        {
+            get => form;
+            set
+            {
+                if (form is Form f0) f0.KeyDown -= FormKeyDown;
+                form = value;
+                if (form is Form f) { f.KeyPreview = true; f.KeyDown += FormKeyDown; }
+                Refresh();
+            }
+        }
+
+        void FormKeyDown(object sender, KeyEventArgs e)
+        {
+            foreach (var i in Items) if (i != null && i.ProcessShortcut(e.KeyData)) { e.Handled = true; return; }
+        }
+
+        void IBarItemOwner.RaiseItemClick(ItemClickEventArgs e) => ItemClick?.Invoke(this, e);
+
+        public void BeginInit() => initializing = true;
+        public void EndInit() { initializing = false; Refresh(); }
+        public void BeginUpdate() => updating++;
+        public void EndUpdate() { if (updating > 0 && --updating == 0) Refresh(); }
+        public void ForceInitialize() => Refresh();
+
+        /// <summary>Builds every bar's strip on the dock control of its side (or straight on the form).</summary>
+        internal void Refresh()
+        {
+            if (initializing || updating > 0 || form == null) return;
+            foreach (var bar in Bars) bar.Build(this);
+        }
+
+        internal Control DockTarget(BarDockStyle style)
+        {
+            foreach (var d in DockControls)
+                if (d.Dock == ToDock(style) && (d.Manager == null || d.Manager == this)) return d;
+            return form;
+        }
+
+        internal static DockStyle ToDock(BarDockStyle s) =>
+            s == BarDockStyle.Left ? DockStyle.Left : s == BarDockStyle.Right ? DockStyle.Right : s == BarDockStyle.Bottom ? DockStyle.Bottom : DockStyle.Top;
+    }
+
+    public partial class BarManagerCategoryCollection : Collection<BarManagerCategory>
+    {
+        public void AddRange(BarManagerCategory[] items) { foreach (var i in items) Add(i); }
+    }
+
+    public partial class Bars : Collection<Bar>
+    {
+        internal BarManager Manager;
+        public void AddRange(Bar[] bars) { foreach (var b in bars) Add(b); }
+        protected override void InsertItem(int index, Bar item)
+        {
+            base.InsertItem(index, item);
+            if (Manager == null) return;
+            item.Manager = Manager;
+            Manager.Refresh();
+        }
+        public Bar this[string name] { get { foreach (var b in this) if (b.BarName == name) return b; return null; } }
+    }
+
+    public partial class BarDockControls : Collection<BarDockControl>
+    {
+        public void AddRange(BarDockControl[] items) { foreach (var i in items) Add(i); }
+    }
+
+    public partial class BarOptions
+    {
+        public bool AllowQuickCustomization { get; set; } = true;
+        public bool DrawDragBorder { get; set; } = true;
+        public bool UseWholeRow { get; set; }
+        public bool MultiLine { get; set; }
+        public bool DrawSizeGrip { get; set; }
+        public bool AllowDelete { get; set; }
+        public bool DisableClose { get; set; }
+        public bool DisableCustomization { get; set; }
+        public bool RotateWhenVertical { get; set; } = true;
+    }
+
+    /// <summary>A bar: a ToolStrip (a MenuStrip for the main menu or a whole-row bar) holding the bar's links.</summary>
+    public partial class Bar : IDisposable
+    {
+        ToolStrip strip;
+        bool visible = true;
+        BarDockStyle dockStyle = BarDockStyle.Top;
+        internal BarManager Manager;
+
+        public Bar() { LinksPersistInfo = new LinksInfo(ItemLinks); ItemLinks.Changed += (s, e) => Manager?.Refresh(); }
+        public Bar(BarManager manager) : this() { manager?.Bars.Add(this); }
+        public Bar(BarManager manager, string name) : this() { BarName = name; Text = name; manager?.Bars.Add(this); }
+
+        public string BarName { get; set; }
+        public string Text { get; set; }
+        public BarCanDockStyle CanDockStyle { get; set; } = BarCanDockStyle.All;
+        public int DockCol { get; set; }
+        public int DockRow { get; set; }
+        public Point FloatLocation { get; set; }
+        public Size FloatSize { get; set; }
+        public int Offset { get; set; }
+        public BarOptions OptionsBar { get; } = new BarOptions();
+        public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
+        public LinksInfo LinksPersistInfo { get; }
+        public BarDockStyle DockStyle { get => dockStyle; set { dockStyle = value; Manager?.Refresh(); } }
+        public bool Visible { get => visible; set { visible = value; if (strip != null) strip.Visible = value; } }
+
+        public BarItemLink AddItem(BarItem item) => ItemLinks.Add(item);
+        public void AddItems(BarItem[] items) => ItemLinks.AddRange(items);
+
+        internal void Build(BarManager m)
+        {
+            var target = m.DockTarget(dockStyle);
+            bool menu = m.MainMenu == this || OptionsBar.MultiLine || OptionsBar.UseWholeRow;
+            bool status = m.StatusBar == this;
+            if (strip == null || strip.IsDisposed)
+            {
+                strip = status ? new StatusStrip() : menu ? new MenuStrip() : new ToolStrip();
+                strip.Text = Text;
+                strip.ShowItemToolTips = true;
+            }
+            strip.SuspendLayout();
+            BarLayout.Fill(strip.Items, ItemLinks, false);
+            strip.Dock = BarManager.ToDock(dockStyle);
+            if (strip.Dock == System.Windows.Forms.DockStyle.Left || strip.Dock == System.Windows.Forms.DockStyle.Right)
+                strip.LayoutStyle = ToolStripLayoutStyle.VerticalStackWithOverflow;
+            strip.Visible = visible;
+            strip.ResumeLayout();
+            if (strip.Parent != target)
+            {
+                strip.Parent?.Controls.Remove(strip);
+                target.Controls.Add(strip);
+                if (target is Form f && menu && f.MainMenuStrip == null && strip is MenuStrip ms) f.MainMenuStrip = ms;
+            }
+            if (target is BarDockControl d) d.FitTo(strip);
+        }
+
+        public void Dispose() { strip?.Dispose(); strip = null; }
+    }
+
+    /// <summary>The strip along one side of the manager's form that its bars are put on.</summary>
+    public partial class BarDockControl : Panel
+    {
+        public BarDockControl() { CausesValidation = false; }
+        public BarManager Manager { get; set; }
+
+        internal void FitTo(ToolStrip strip)
+        {
+            int total = 0;
+            foreach (Control c in Controls) if (c.Visible) total += Dock == DockStyle.Left || Dock == DockStyle.Right ? c.PreferredSize.Width : c.PreferredSize.Height;
+            if (Dock == DockStyle.Left || Dock == DockStyle.Right) Width = total; else Height = total;
+        }
+    }
+
+    /// <summary>A context menu of bar item links, shown as a ContextMenuStrip filled each time it opens.</summary>
+    public partial class PopupMenu : Component, ISupportInitialize
+    {
+        ContextMenuStrip menu;
+        internal IBarItemOwner owner;
+
+        public PopupMenu() { LinksPersistInfo = new LinksInfo(ItemLinks); }
+        public PopupMenu(IContainer container) : this() { container?.Add(this); }
+        public PopupMenu(BarManager manager) : this() { Manager = manager; }
+
+        public event EventHandler Popup;
+        public event EventHandler CloseUp;
+        public event CancelEventHandler BeforePopup;
+
+        public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
+        public LinksInfo LinksPersistInfo { get; }
+        public BarManager Manager { get => owner as BarManager; set => owner = value; }
+        public Ribbon.RibbonControl Ribbon { get => owner as Ribbon.RibbonControl; set => owner = value; }
+        public string MenuCaption { get; set; }
+        public bool ShowCaption { get; set; }
+        public MenuDrawing MenuDrawing { get; set; }
+        public bool Visible => menu != null && menu.Visible;
+
+        public BarItemLink AddItem(BarItem item) => ItemLinks.Add(item);
+        public void AddItems(BarItem[] items) => ItemLinks.AddRange(items);
+        public void ClearLinks() => ItemLinks.Clear();
+        public void BeginUpdate() { }
+        public void EndUpdate() { }
+        public void BeginInit() { }
+        public void EndInit() { }
+
+        internal ContextMenuStrip Menu
+        {
+            get
+            {
+                if (menu == null)
+                {
+                    menu = new ContextMenuStrip { ShowItemToolTips = true };
+                    menu.Closed += (s, e) => CloseUp?.Invoke(this, EventArgs.Empty);
+                }
+                FillMenu(menu.Items);
+                return menu;
+            }
+        }
+
+        internal virtual void FillMenu(ToolStripItemCollection items)
+        {
+            foreach (var l in ItemLinks) if (l.Item.Owner == null) l.Item.Owner = owner;
+            BarLayout.Fill(items, ItemLinks, true);
+        }
+
+        /// <summary>Shows the menu at a screen point.</summary>
+        public void ShowPopup(Point screenPoint)
+        {
+            var c = new CancelEventArgs();
+            BeforePopup?.Invoke(this, c);
+            if (c.Cancel) return;
+            var m = Menu;
+            Popup?.Invoke(this, EventArgs.Empty);
+            m.Show(screenPoint);
+        }
+
+        public void ShowPopup(BarManager manager, Point screenPoint) { if (owner == null) owner = manager; ShowPopup(screenPoint); }
+        public void HidePopup() => menu?.Close();
+
+        protected override void Dispose(bool disposing) { if (disposing) menu?.Dispose(); base.Dispose(disposing); }
+    }
+
+    /// <summary>A panel that an item drops down; here it shows in a ToolStripDropDown.</summary>
+    public partial class PopupControlContainer : Panel
+    {
+        ToolStripDropDown dropDown;
+        internal IBarItemOwner owner;
+        public PopupControlContainer() { Visible = false; }
+        public PopupControlContainer(IContainer container) : this() { container?.Add(this); }
+        public new XtraEditors.Controls.BorderStyles BorderStyle { get; set; }
+        public BarManager Manager { get => owner as BarManager; set => owner = value; }
+        public Ribbon.RibbonControl Ribbon { get => owner as Ribbon.RibbonControl; set => owner = value; }
+        public bool CloseOnOuterMouseClick { get; set; } = true;
+        public bool ShowCloseButton { get; set; }
+        public bool ShowSizeGrip { get; set; }
+
+        public void ShowPopup(Point screenPoint)
+        {
+            if (dropDown == null)
+            {
+                Parent?.Controls.Remove(this);
+                Visible = true;
+                dropDown = new ToolStripDropDown { Padding = Padding.Empty };
+                dropDown.Items.Add(new ToolStripControlHost(this) { Margin = Padding.Empty, Padding = Padding.Empty, AutoSize = false, Size = Size });
+            }
+            dropDown.Show(screenPoint);
+        }
+
+        public void ShowPopup(BarManager manager, Point screenPoint) => ShowPopup(screenPoint);
+        public void HidePopup() => dropDown?.Close();
+    }
+}
