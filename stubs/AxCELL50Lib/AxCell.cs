@@ -282,6 +282,105 @@ namespace AxCELL50Lib
 
         public int GetColor(int index) { return index >= 0 && index < book.Colors.Count ? book.Colors[index] : 0; }
 
+        public string GetSheetLabel(int sheet) { return book.Sheet(sheet).Name; }
+
+        public void InsertSheet(int index, int count)
+        {
+            index = Math.Max(0, Math.Min(index, book.Sheets.Count));
+            for (int i = 0; i < count; i++) book.Sheets.Insert(index, new Sheet { Name = "Sheet" + (book.Sheets.Count + 1) });
+            modified = true;
+            Fill();
+        }
+
+        public void DeleteSheet(int index, int count)
+        {
+            for (int i = 0; i < count && book.Sheets.Count > 1 && index < book.Sheets.Count; i++) book.Sheets.RemoveAt(index);
+            curSheet = Math.Min(curSheet, book.Sheets.Count - 1);
+            modified = true;
+            Fill();
+        }
+
+        /// <summary>Sheet dest takes a copy of sheet src's size and cells (its label stays).</summary>
+        public void CopySheet(int dest, int src)
+        {
+            Sheet from = book.Sheet(src), to = book.Sheet(dest);
+            if (from == to) return;
+            to.Cols = from.Cols; to.Rows = from.Rows;
+            to.ShowTop = from.ShowTop; to.ShowSide = from.ShowSide; to.ShowGrid = from.ShowGrid; to.Scale = from.Scale;
+            to.Cells.Clear();
+            foreach (KeyValuePair<long, CellData> kv in from.Cells) to.Cells[kv.Key] = kv.Value.Copy();
+            modified = true;
+            if (dest == curSheet) Fill();
+        }
+
+        public void ShowHScroll(int show, int sheet) { Scroll(ScrollBars.Horizontal, show != 0); }
+        public void ShowVScroll(int show, int sheet) { Scroll(ScrollBars.Vertical, show != 0); }
+        public void SetShowFormula(int show) { }
+        public bool AllowSizeColInGrid { get { return AllowUserToResizeColumns; } set { AllowUserToResizeColumns = value; } }
+        public bool AllowSizeRowInGrid { get { return AllowUserToResizeRows; } set { AllowUserToResizeRows = value; } }
+
+        private void Scroll(ScrollBars bar, bool on)
+        {
+            ScrollBars = on ? ScrollBars | bar : ScrollBars & ~bar;
+        }
+
+        // ---- pictures: cells refer to the workbook's picture list by index ----
+
+        public void SetCellImage(int col, int row, int sheet, int index, int mode, int scale, int align)
+        {
+            CellData c = book.Sheet(sheet).Get(col, row);
+            c.ImageIndex = index; c.ImageMode = mode; c.ImageScale = scale; c.ImageAlign = align;
+            modified = true;
+        }
+
+        public void GetCellImage(int col, int row, int sheet, ref int index, ref int mode, ref int scale, ref int align)
+        {
+            CellData c = book.Sheet(sheet).Find(col, row) ?? new CellData();
+            index = c.ImageIndex; mode = c.ImageMode; scale = c.ImageScale; align = c.ImageAlign;
+        }
+
+        /// <summary>No picture list is kept here (SetCellImageDlg adds none), so there is none to remove.</summary>
+        public void DeleteImage(int index) { }
+
+        // ---- clipboard and the grid's own dialogs ----
+
+        public void CopyRange(int col1, int row1, int col2, int row2) { Clipboard.SetText(RangeText(col1, row1, col2, row2)); }
+
+        public void CutRange(int col1, int row1, int col2, int row2)
+        {
+            CopyRange(col1, row1, col2, row2);
+            for (int r = row1; r <= row2; r++)
+                for (int c = col1; c <= col2; c++) SetCellString(c, r, curSheet, "");
+        }
+
+        /// <summary>Pastes tab-separated clipboard text from the given cell on.</summary>
+        public void Paste(int col, int row, int a, int b, int c)
+        {
+            if (!Clipboard.ContainsText()) return;
+            string[] lines = Clipboard.GetText().Replace("\r\n", "\n").TrimEnd('\n').Split('\n');
+            for (int r = 0; r < lines.Length; r++)
+            {
+                string[] cells = lines[r].Split('\t');
+                for (int k = 0; k < cells.Length; k++) SetCellString(col + k, row + r, curSheet, cells[k]);
+            }
+        }
+
+        /// <summary>The grid's formula wizard, format painter and cell property dialog are not to be had here.</summary>
+        public void FormulaWizard(int col, int row) { }
+        public void FormatPainter() { }
+        public void CellPropertyDlg() { }
+
+        private string RangeText(int col1, int row1, int col2, int row2)
+        {
+            var sb = new System.Text.StringBuilder();
+            for (int r = row1; r <= row2; r++)
+            {
+                for (int c = col1; c <= col2; c++) sb.Append(c > col1 ? "\t" : "").Append(GetCellString(c, r, curSheet));
+                sb.Append("\r\n");
+            }
+            return sb.ToString();
+        }
+
         // ---- editing and selection ----
 
         public void StartEdit(int col, int row)

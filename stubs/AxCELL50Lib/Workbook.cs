@@ -16,7 +16,10 @@ namespace AxCELL50Lib
         public double? Number;
         public int Input, Align, TextStyle, Font, FontStyle, TextColor, BackColor = -1, ImageIndex = -1, NumType, DateStyle;
         public float FontSize = 9;
+        public int ImageMode, ImageScale, ImageAlign;
         public bool AutoZoom, PrintHide;
+
+        public CellData Copy() { return (CellData)MemberwiseClone(); }
     }
 
     internal class Sheet
