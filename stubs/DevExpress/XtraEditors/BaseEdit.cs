@@ -11,12 +11,28 @@ namespace DevExpress.XtraEditors
     {
         object editValue;
         bool inSync;
+        string toolTip;
+        SuperToolTip superTip;
+
+        protected BaseEdit(RepositoryItemTextEdit properties)
+        {
+            Item = properties;
+            properties.Attach(this);
+            properties.PropertiesChanged += (s, e) => OnPropertiesChanged();
+        }
+
+        internal RepositoryItemTextEdit Item { get; }
 
         public event EventHandler EditValueChanged;
         public event ChangingEventHandler EditValueChanging;
 
-        public SuperToolTip SuperTip { get; set; }
+        public string ToolTip { get => toolTip; set { toolTip = value; Tips.Show(this, toolTip, superTip); } }
+        public SuperToolTip SuperTip { get => superTip; set { superTip = value; Tips.Show(this, toolTip, superTip); } }
         public ToolTipController ToolTipController { get; set; }
+        public ToolTipIconType ToolTipIconType { get; set; }
+
+        /// <summary>Enter moves the focus on to the next control.</summary>
+        public bool EnterMoveNextControl { get; set; }
 
         /// <summary>The value of the editor; setting it shows it as text, and editing the text changes it.</summary>
         public object EditValue { get => editValue; set => ChangeEditValue(value, true); }
@@ -24,24 +40,10 @@ namespace DevExpress.XtraEditors
         protected virtual string FormatEditValue(object value) => value == null || value is DBNull ? "" : Convert.ToString(value);
         protected virtual object ParseEditValue(string text) => text;
 
-        protected bool ChangeEditValue(object value, bool updateText)
+        protected void ChangeEditValue(object value, bool showText)
         {
-            if (!Equals(value, editValue))
-            {
-                var args = new ChangingEventArgs(editValue, value);
-                EditValueChanging?.Invoke(this, args);
-                if (args.Cancel) value = editValue;
-                else
-                {
-                    editValue = args.NewValue;
-                    if (updateText) SetTextOnly(FormatEditValue(editValue));
-                    EditValueChanged?.Invoke(this, EventArgs.Empty);
-                    return true;
-                }
-                updateText = true;
-            }
-            if (updateText) SetTextOnly(FormatEditValue(value));
-            return false;
+            if (!Item.ChangeValue(this, ref editValue, value, EditValueChanging, EditValueChanged, v => { if (showText) SetTextOnly(FormatEditValue(v)); }) && showText)
+                SetTextOnly(FormatEditValue(editValue));
         }
 
         void SetTextOnly(string text)
@@ -57,13 +59,21 @@ namespace DevExpress.XtraEditors
             base.OnTextChanged(e);
         }
 
-        /// <summary>Joins the Properties to this editor so that what they show follows them.</summary>
-        protected void Attach(RepositoryItem properties)
+        protected bool TextEditorDisabled => Item is RepositoryItemButtonEdit b && b.TextEditStyle != TextEditStyles.Standard;
+
+        protected override void OnKeyDown(KeyEventArgs e)
         {
-            properties.OwnerEdit = this;
-            properties.PropertiesChanged += (s, e) => OnPropertiesChanged();
+            if (e.KeyCode == Keys.Enter && EnterMoveNextControl) { Parent?.SelectNextControl(this, true, true, true, true); e.SuppressKeyPress = true; }
+            else if (TextEditorDisabled && (e.KeyCode == Keys.Delete || e.KeyCode == Keys.Back || e.Control && e.KeyCode == Keys.V)) e.SuppressKeyPress = true;
+            base.OnKeyDown(e);
         }
 
-        protected virtual void OnPropertiesChanged() { }
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            if (TextEditorDisabled && !char.IsControl(e.KeyChar) || !Item.Mask.Accepts(e.KeyChar)) e.Handled = true;
+            base.OnKeyPress(e);
+        }
+
+        protected virtual void OnPropertiesChanged() { ReadOnly = Item.ReadOnly; }
     }
 }

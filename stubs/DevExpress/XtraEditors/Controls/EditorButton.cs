@@ -1,4 +1,5 @@
 // Stand-in for DevExpress DevExpress.XtraEditors.Controls: the buttons of a button editor.
+using System;
 using System.Collections.ObjectModel;
 using System.Drawing;
 using DevExpress.Utils;
@@ -47,11 +48,16 @@ namespace DevExpress.XtraEditors.Controls
             Shortcut = shortcut; ToolTip = toolTip; Tag = tag;
         }
 
+        string caption;
+        bool enabled = true, visible = true;
+        internal event EventHandler Changed;
+        void Change() => Changed?.Invoke(this, EventArgs.Empty);
+
         public ButtonPredefines Kind { get; set; }
-        public string Caption { get; set; }
+        public string Caption { get => caption; set { caption = value; Change(); } }
         public int Width { get; set; } = -1;
-        public bool Enabled { get; set; } = true;
-        public bool Visible { get; set; } = true;
+        public bool Enabled { get => enabled; set { enabled = value; Change(); } }
+        public bool Visible { get => visible; set { visible = value; Change(); } }
         public bool IsLeft { get; set; }
         public KeyShortcut Shortcut { get; set; }
         public string ToolTip { get; set; }
@@ -61,6 +67,13 @@ namespace DevExpress.XtraEditors.Controls
 
     public partial class EditorButtonCollection : Collection<EditorButton>
     {
+        internal event EventHandler Changed;
+        void Raise(object s, EventArgs e) => Changed?.Invoke(this, EventArgs.Empty);
+
         public void AddRange(EditorButton[] buttons) { foreach (var b in buttons) Add(b); }
+        protected override void InsertItem(int index, EditorButton item) { base.InsertItem(index, item); item.Changed += Raise; Raise(this, null); }
+        protected override void SetItem(int index, EditorButton item) { this[index].Changed -= Raise; base.SetItem(index, item); item.Changed += Raise; Raise(this, null); }
+        protected override void RemoveItem(int index) { this[index].Changed -= Raise; base.RemoveItem(index); Raise(this, null); }
+        protected override void ClearItems() { foreach (var b in this) b.Changed -= Raise; base.ClearItems(); Raise(this, null); }
     }
 }

@@ -1,0 +1,108 @@
+// Stand-in for DevExpress DevExpress.XtraEditors: ComboBoxEdit on a Windows Forms ComboBox.
+using System;
+using System.Windows.Forms;
+using DevExpress.Utils;
+using DevExpress.XtraEditors.Controls;
+using DevExpress.XtraEditors.Repository;
+
+namespace DevExpress.XtraEditors
+{
+    /// <summary>A drop-down list editor. EditValue is the chosen item or, for a value not in the list, shows as text.
+    /// TextEditStyle other than Standard keeps the text from being typed (a click drops the list down).</summary>
+    public partial class ComboBoxEdit : ComboBox
+    {
+        object editValue;
+        bool inSync;
+        string toolTip;
+        SuperToolTip superTip;
+
+        public ComboBoxEdit()
+        {
+            DropDownStyle = ComboBoxStyle.DropDown;
+            Properties.Attach(this);
+            Properties.Items.MirrorTo(Items);
+            Properties.PropertiesChanged += (s, e) => MaxDropDownItems = Math.Max(1, Math.Min(100, Properties.DropDownRows));
+            var strip = new ButtonStrip(this, Properties.Buttons, b => b.Kind != ButtonPredefines.Combo && b.Kind != ButtonPredefines.DropDown, SystemInformation.VerticalScrollBarWidth);
+            strip.Click += (s, e) => { ButtonClick?.Invoke(this, e); Properties.RaiseButtonClick(this, e); };
+        }
+
+        public RepositoryItemComboBox Properties { get; } = new RepositoryItemComboBox();
+
+        public event EventHandler EditValueChanged;
+        public event ChangingEventHandler EditValueChanging;
+        public event ButtonPressedEventHandler ButtonClick;
+        public event ClosedEventHandler Closed;
+
+        public string ToolTip { get => toolTip; set { toolTip = value; Tips.Show(this, toolTip, superTip); } }
+        public SuperToolTip SuperTip { get => superTip; set { superTip = value; Tips.Show(this, toolTip, superTip); } }
+
+        public object EditValue
+        {
+            get => editValue;
+            set { if (!Properties.ChangeValue(this, ref editValue, value, EditValueChanging, EditValueChanged, Show)) Show(editValue); }
+        }
+
+        /// <summary>Shows a value: selects the item equal to it (or with its text), else shows its text.</summary>
+        void Show(object value)
+        {
+            int index = -1;
+            if (value != null && !(value is DBNull))
+            {
+                index = Properties.Items.IndexOf(value);
+                if (index < 0) index = FindStringExact(Convert.ToString(value));
+            }
+            inSync = true;
+            try
+            {
+                if (SelectedIndex != index) SelectedIndex = index;
+                if (index < 0) Text = value == null || value is DBNull ? "" : Convert.ToString(value);
+            }
+            finally { inSync = false; }
+        }
+
+        bool TextEditorDisabled => Properties.TextEditStyle != TextEditStyles.Standard || Properties.ReadOnly;
+
+        protected override void OnSelectedIndexChanged(EventArgs e)
+        {
+            if (!inSync) EditValue = SelectedIndex >= 0 ? Items[SelectedIndex] : null;
+            base.OnSelectedIndexChanged(e);
+            Properties.RaiseSelectedIndexChanged(this, e);
+        }
+
+        protected override void OnTextChanged(EventArgs e)
+        {
+            if (!inSync && !(SelectedIndex >= 0 && Convert.ToString(Items[SelectedIndex]) == Text)) EditValue = Text;
+            base.OnTextChanged(e);
+        }
+
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            if (TextEditorDisabled && (e.KeyCode == Keys.Delete || e.KeyCode == Keys.Back || e.Control && e.KeyCode == Keys.V)) e.SuppressKeyPress = true;
+            base.OnKeyDown(e);
+        }
+
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            if (TextEditorDisabled && !char.IsControl(e.KeyChar)) e.Handled = true;
+            base.OnKeyPress(e);
+        }
+
+        protected override void OnMouseClick(MouseEventArgs e)
+        {
+            if (TextEditorDisabled && !Properties.ReadOnly) DroppedDown = true;
+            base.OnMouseClick(e);
+        }
+
+        protected override void OnDropDown(EventArgs e)
+        {
+            if (Properties.ReadOnly) BeginInvoke((Action)(() => DroppedDown = false));
+            base.OnDropDown(e);
+        }
+
+        protected override void OnDropDownClosed(EventArgs e)
+        {
+            base.OnDropDownClosed(e);
+            Closed?.Invoke(this, new ClosedEventArgs(PopupCloseMode.Normal));
+        }
+    }
+}

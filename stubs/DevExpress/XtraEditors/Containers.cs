@@ -1,0 +1,81 @@
+// Stand-in for DevExpress DevExpress.XtraEditors: GroupControl (GroupBox), PanelControl and PopupContainerControl
+// (Panel), SplitContainerControl (SplitContainer), XtraForm, XtraUserControl.
+using System.ComponentModel;
+using System.Windows.Forms;
+using DevExpress.Utils;
+using DevExpress.XtraEditors.Controls;
+
+namespace DevExpress.XtraEditors
+{
+    public partial class GroupControl : GroupBox, ISupportInitialize
+    {
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public BorderStyles BorderStyle { get; set; }
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    /// <summary>A panel with a border unless BorderStyle is NoBorder.</summary>
+    public partial class PanelControl : Panel, ISupportInitialize
+    {
+        BorderStyles borderStyle;
+        public PanelControl() { base.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle; }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+
+        public new BorderStyles BorderStyle
+        {
+            get => borderStyle;
+            set
+            {
+                borderStyle = value;
+                base.BorderStyle = value == BorderStyles.NoBorder ? System.Windows.Forms.BorderStyle.None
+                    : value == BorderStyles.Style3D ? System.Windows.Forms.BorderStyle.Fixed3D : System.Windows.Forms.BorderStyle.FixedSingle;
+            }
+        }
+
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
+
+    /// <summary>The content of a PopupContainerEdit's drop-down; hidden until it drops down.</summary>
+    public partial class PopupContainerControl : PanelControl
+    {
+        public PopupContainerControl() { Visible = false; }
+    }
+
+    /// <summary>One side of a SplitContainerControl: a panel filling the split container's own panel.</summary>
+    public partial class SplitGroupPanel : Panel
+    {
+        readonly SplitContainer owner;
+        readonly bool first;
+        internal SplitGroupPanel(SplitContainer owner, SplitterPanel panel, bool first)
+        {
+            this.owner = owner; this.first = first;
+            Dock = DockStyle.Fill;
+            panel.Controls.Add(this);
+        }
+
+        public int MinSize
+        {
+            get => first ? owner.Panel1MinSize : owner.Panel2MinSize;
+            set { if (first) owner.Panel1MinSize = value; else owner.Panel2MinSize = value; }
+        }
+    }
+
+    public partial class SplitContainerControl : SplitContainer
+    {
+        public SplitContainerControl()
+        {
+            Panel1 = new SplitGroupPanel(this, base.Panel1, true);
+            Panel2 = new SplitGroupPanel(this, base.Panel2, false);
+        }
+
+        public new SplitGroupPanel Panel1 { get; }
+        public new SplitGroupPanel Panel2 { get; }
+        public int SplitterPosition { get => SplitterDistance; set => SplitterDistance = value; }
+    }
+
+    public partial class XtraForm : Form { }
+
+    public partial class XtraUserControl : UserControl { }
+}
