@@ -11,6 +11,20 @@ namespace ZalvaNo.Core
     [Serializable]
     public class ConChildBizList<T, C> : BusinessListBase<T, C> where T : ConChildBizList<T, C>
     {
+        /// <summary>Id of the parent (master) object whose children the list holds.</summary>
+        public string MID { get; set; }
+
+        /// <summary>The item with this id, or null.</summary>
+        public C GetRcdItem(string id)
+        {
+            foreach (C item in this)
+            {
+                Interface.IId i = item as Interface.IId;
+                if (i != null && i.Id == id) return item;
+            }
+            return default(C);
+        }
+
         /// <summary>Fetches the list; the criteria goes to its DataPortal_Fetch.</summary>
         public static T GetChildList(object criteria)
         {
@@ -37,6 +51,12 @@ namespace ZalvaNo.Core
     [Serializable]
     public class EditTreeChildItem<T> : ModifyTreeInfo<T> where T : EditTreeChildItem<T>
     {
+        /// <summary>A new node under the parent whose WBS is the criteria.</summary>
+        protected virtual void DataPortal_Create(SingleCriteria<T, string> criteria)
+        {
+            Id = Guid.NewGuid().ToString();
+        }
+
         protected virtual void DataPortal_Fetch(string criteria)
         {
             throw new NotSupportedException("DataPortal_Fetch is not implemented");
@@ -80,13 +100,13 @@ namespace ZalvaNo.Core
     public static class PubTools
     {
         /// <summary>
-        /// True when two comma-separated lists hold the same items, in any order
+        /// True when two lists separated by ';' or ',' hold the same items, in any order
         /// ("a,b" and "b,a"); empty items are ignored.
         /// </summary>
         public static bool CompareSpliteString(string first, string second)
         {
-            HashSet<string> a = new HashSet<string>((first ?? string.Empty).Split(new[] { ',' }, StringSplitOptions.RemoveEmptyEntries));
-            HashSet<string> b = new HashSet<string>((second ?? string.Empty).Split(new[] { ',' }, StringSplitOptions.RemoveEmptyEntries));
+            HashSet<string> a = new HashSet<string>((first ?? string.Empty).Split(new[] { ';', ',' }, StringSplitOptions.RemoveEmptyEntries));
+            HashSet<string> b = new HashSet<string>((second ?? string.Empty).Split(new[] { ';', ',' }, StringSplitOptions.RemoveEmptyEntries));
             return a.SetEquals(b);
         }
     }

@@ -46,23 +46,27 @@ namespace ZalvaNo.Core
     }
 }
 
-namespace ZalvaNo.Core.EnumClass
+namespace ZalvaNo.Core
 {
-    /// <summary>性别, stored as 0 (女) and 1 (男).</summary>
-    public enum HSex
+    /// <summary>Enums of the platform's coded columns.</summary>
+    public static class EnumClass
     {
-        [EnumInfo("女")]
-        Female = 0,
-        [EnumInfo("男")]
-        Male = 1
-    }
+        /// <summary>性别, stored as 0 (女) and 1 (男).</summary>
+        public enum HSex
+        {
+            [EnumInfo("女")]
+            Female = 0,
+            [EnumInfo("男")]
+            Male = 1
+        }
 
-    /// <summary>角色状态 (T_E_Sys_Role.RoleState).</summary>
-    public enum RoleState
-    {
-        [EnumInfo("正常")]
-        Normal = 0,
-        [EnumInfo("停用")]
-        Disabled = 1
+        /// <summary>角色状态 (T_E_Sys_Role.RoleState).</summary>
+        public enum RoleState
+        {
+            [EnumInfo("正常")]
+            Normal = 0,
+            [EnumInfo("停用")]
+            Disabled = 1
+        }
     }
 }

@@ -6,7 +6,6 @@ using System.Data.Odbc;
 using System.Text;
 using WCFNet;
 using WCFNet.Data;
-using WCFNet.Interface;
 using Microsoft.Practices.EnterpriseLibrary.Data;
 using Microsoft.Practices.EnterpriseLibrary.Data.Sql;
 using ZalvaNo.Core;

@@ -1,6 +1,7 @@
 using System;
 using System.Text;
 using Microsoft.Practices.EnterpriseLibrary.Data;
+using Database = Microsoft.Practices.EnterpriseLibrary.Data.Database;
 using System.Data;
 using System.Data.Common;
 

@@ -74,6 +74,18 @@ namespace WCFNet
 
         protected virtual object GetIdValue() { return null; }
 
+        /// <summary>A deep copy, made by serializing the object.</summary>
+        public virtual T Clone()
+        {
+            System.Runtime.Serialization.Formatters.Binary.BinaryFormatter f = new System.Runtime.Serialization.Formatters.Binary.BinaryFormatter();
+            using (System.IO.MemoryStream ms = new System.IO.MemoryStream())
+            {
+                f.Serialize(ms, this);
+                ms.Position = 0;
+                return (T)f.Deserialize(ms);
+            }
+        }
+
         public virtual void Delete()
         {
             if (IsChild) throw new NotSupportedException("A child object is deleted through its parent list");

@@ -60,6 +60,7 @@ namespace WCFNet.Data
     public enum DataBaseType
     {
         Sql,
+        Sql2008,
         Oracle,
         Access,
         SQLite

@@ -40,7 +40,7 @@ namespace ZalvaNo.Core.Interface
     /// <summary>An item that can be ticked in a choice list.</summary>
     public interface IChecked
     {
-        bool IsChecked { get; set; }
+        bool Checked { get; set; }
     }
 
     /// <summary>A tree item that is either a catalog (folder) or a leaf.</summary>

@@ -8,7 +8,6 @@ using ZalvaNo.Core;
 using WCFNet;
 using WCFNet.Data;
 using Microsoft.Practices.EnterpriseLibrary.Data;
-using WCFNet.Validation;
 using Database = Microsoft.Practices.EnterpriseLibrary.Data.Database;
 
 namespace ZalvaNo.Platform.FENBEVO

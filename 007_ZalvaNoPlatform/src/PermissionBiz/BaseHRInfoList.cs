@@ -3,7 +3,7 @@ using System.Data;
 using System.Data.Common;
 using Microsoft.Practices.EnterpriseLibrary.Data;
 using ZalvaNo.Core;
-using ZalvaNo.Core.EnumClass;
+using static ZalvaNo.Core.EnumClass;
 using ZalvaNo.Core.PubTool;
 using ZalvaNo.Platform.Security;
 using WCFNet;

@@ -8,7 +8,6 @@ using ZalvaNo.Core.Interface;
 using ZalvaNo.Platform;
 using Microsoft.Practices.EnterpriseLibrary.Data;
 using System.Xml.Serialization;
-using WCFNet.Interface;
 using System.ComponentModel.DataAnnotations;
 using ZalvaNo.Platform.PermissionBiz;
 

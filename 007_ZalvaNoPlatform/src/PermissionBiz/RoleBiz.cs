@@ -6,6 +6,7 @@ using WCFNet.Data;
 using System.Data;
 using System.Data.Common;
 using Microsoft.Practices.EnterpriseLibrary.Data;
+using Database = Microsoft.Practices.EnterpriseLibrary.Data.Database;
 using ZalvaNo.Core;
 
 namespace ZalvaNo.Platform.PermissionBiz {
@@ -65,11 +66,11 @@ namespace ZalvaNo.Platform.PermissionBiz {
             if (ExistRecord) {
                 // The key is passed as values[0] as string, so an Id that is not a string reaches
                 // the update as null.
-                strSql = Database.GetUpdateSQLString("[T_E_Sys_Role]", columnNames, columnNames[0], values[0] as string);
+                strSql = ZalvaNo.Core.Database.GetUpdateSQLString("[T_E_Sys_Role]", columnNames, columnNames[0], values[0] as string);
             } else {
-                strSql = Database.GetInsertSQLString("[T_E_Sys_Role]", columnNames);
+                strSql = ZalvaNo.Core.Database.GetInsertSQLString("[T_E_Sys_Role]", columnNames);
             }
-            Database.ExecuteNonQuery("DBConnect", strSql, columnNames, values);
+            ZalvaNo.Core.Database.ExecuteNonQuery("DBConnect", strSql, columnNames, values);
             // This is reached only after the write returns, so a failed statement leaves the
             // object's state as it was.
             MarkOld();

@@ -3,6 +3,7 @@ using System.Text;
 using System.Xml.Serialization;
 using WCFNet;
 using Microsoft.Practices.EnterpriseLibrary.Data;
+using Database = Microsoft.Practices.EnterpriseLibrary.Data.Database;
 using System.Data.Common;
 using System.Data;
 using WCFNet.Data;
@@ -86,11 +87,11 @@ namespace ZalvaNo.Platform.PermissionBiz {
             object[] values = { this.Id, this.Name, this.RoleState, this.Remark, 0, 0, DateTime.Now,User,this.PID };
             string strSql = string.Empty;
             if (Exist) {
-                strSql = Database.GetUpdateSQLString("[T_E_Sys_Role]", columnNames, columnNames[0], values[0] as string);
+                strSql = ZalvaNo.Core.Database.GetUpdateSQLString("[T_E_Sys_Role]", columnNames, columnNames[0], values[0] as string);
             } else {
-                strSql = Database.GetInsertSQLString("[T_E_Sys_Role]", columnNames);
+                strSql = ZalvaNo.Core.Database.GetInsertSQLString("[T_E_Sys_Role]", columnNames);
             }
-            Database.ExecuteNonQuery("DBConnect", strSql, columnNames, values);
+            ZalvaNo.Core.Database.ExecuteNonQuery("DBConnect", strSql, columnNames, values);
             MarkOld();
         }
 

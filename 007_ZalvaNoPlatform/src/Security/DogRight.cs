@@ -10,7 +10,6 @@ using System.Timers;
 using ZalvaNo.Core;
 using WCFNet;
 using WCFNet.Data;
-using WCFNet.Interface;
 using Microsoft.Practices.EnterpriseLibrary.Data;
 using Database = Microsoft.Practices.EnterpriseLibrary.Data.Database;
 

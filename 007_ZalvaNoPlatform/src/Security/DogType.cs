@@ -16,6 +16,14 @@ namespace ZalvaNo.Platform.Security
         /// <summary>
         /// 网络锁（互联网）
         /// </summary>
-        InternetDog = 100
+        InternetDog = 100,
+        /// <summary>
+        /// 无锁
+        /// </summary>
+        None = 0,
+        /// <summary>
+        /// 网络授权（云授权登录，同InternetDog）
+        /// </summary>
+        NETWORKMODE = 100
     }
 }

@@ -6,7 +6,6 @@ using ZalvaNo.Platform.PermissionBiz;
 using Microsoft.Practices.EnterpriseLibrary.Data;
 using WCFNet;
 using WCFNet.Data;
-using WCFNet.Interface;
 
 namespace ZalvaNo.Platform.SuperPower
 {

@@ -1,6 +1,7 @@
 namespace ZalvaNo.Platform.User
 {
     using Microsoft.Practices.EnterpriseLibrary.Data;
+    using Database = Microsoft.Practices.EnterpriseLibrary.Data.Database;
     using ZalvaNo.Core;
     using ZalvaNo.Core.Interface;
     using ZalvaNo.Platform.Security;
