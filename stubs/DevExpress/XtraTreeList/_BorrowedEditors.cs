@@ -1,0 +1,16 @@
+// Stand-in for DevExpress DevExpress.XtraEditors.Controls: the editor validation arguments a tree list raises (borrowed for DX1's namespace).
+using System;
+
+namespace DevExpress.XtraEditors.Controls
+{
+    /// <summary>Raised while an in-cell editor's value is checked; Valid = False keeps the editor open.</summary>
+    public partial class BaseContainerValidateEditorEventArgs : EventArgs
+    {
+        public BaseContainerValidateEditorEventArgs(object value) { Value = value; }
+        public object Value { get; set; }
+        public bool Valid { get; set; } = true;
+        public string ErrorText { get; set; }
+    }
+
+    public delegate void BaseContainerValidateEditorEventHandler(object sender, BaseContainerValidateEditorEventArgs e);
+}
