@@ -112,23 +112,6 @@ namespace Xceed.Document.NET
 
         // ----- writing -----
 
-        /// <summary>Adds a paragraph at the end of the document.</summary>
-        public Paragraph InsertParagraph() => new Paragraph(this, AppendParagraphXml());
-
-        public Paragraph InsertParagraph(string text)
-        {
-            var p = InsertParagraph();
-            if (!string.IsNullOrEmpty(text)) p.Append(text);
-            return p;
-        }
-
-        public Paragraph InsertParagraph(string text, bool trackChanges, Formatting formatting)
-        {
-            var p = InsertParagraph();
-            p.Append(text ?? "", formatting);
-            return p;
-        }
-
         /// <summary>Adds the picture file to the package.</summary>
         public Image AddImage(string fileName)
         {
@@ -163,8 +146,6 @@ namespace Xceed.Document.NET
             AppendBlock(t.Xml);
             return t;
         }
-
-        public Table InsertTable(int rowCount, int columnCount) => InsertTable(AddTable(rowCount, columnCount));
 
         /// <summary>Inserts a table after the paragraph that holds the character at index (counted over
         /// the body's paragraphs); at the end when index lies past the text.</summary>
@@ -221,39 +202,6 @@ namespace Xceed.Document.NET
                 .Where(e => !(e is W.Paragraph p && !p.HasChildren)).ToList();
             Open(data, FileName);
             foreach (var e in old) AppendBlock(e);
-        }
-
-        /// <summary>Replaces text within each paragraph; the replacement takes the format of the
-        /// run where the match starts.</summary>
-        public void ReplaceText(string searchValue, string newValue, bool trackChanges = false)
-        {
-            if (string.IsNullOrEmpty(searchValue)) return;
-            foreach (var p in Body.Descendants<W.Paragraph>().ToList())
-            {
-                var texts = p.Descendants<W.Text>().ToList();
-                string all = string.Concat(texts.Select(t => t.Text));
-                if (!all.Contains(searchValue)) continue;
-                string replaced = all.Replace(searchValue, newValue ?? "");
-                texts[0].Text = replaced;
-                texts[0].Space = SpaceProcessingModeValues.Preserve;
-                for (int i = 1; i < texts.Count; i++) texts[i].Text = "";
-            }
-        }
-
-        /// <summary>Ends the section here; what follows starts on a new page.</summary>
-        public void InsertSectionPageBreak(bool trackChanges = false)
-        {
-            var sect = (W.SectionProperties)LastSection.CloneNode(true);
-            sect.RemoveAllChildren<W.SectionType>();
-            AppendBlock(new W.Paragraph(new W.ParagraphProperties(sect)));
-        }
-
-        public void InsertSection(bool trackChanges = false)
-        {
-            var sect = (W.SectionProperties)LastSection.CloneNode(true);
-            sect.RemoveAllChildren<W.SectionType>();
-            sect.PrependChild(new W.SectionType { Val = W.SectionMarkValues.Continuous });
-            AppendBlock(new W.Paragraph(new W.ParagraphProperties(sect)));
         }
 
         /// <summary>Puts a table of contents field before the paragraph; Word and LibreOffice fill
@@ -342,11 +290,6 @@ namespace Xceed.Words.NET
             var d = new DocX();
             d.Open(File.ReadAllBytes(filename), filename);
             return d;
-        }
-
-        public static DocX Load(Stream stream)
-        {
-            using (var ms = new MemoryStream()) { stream.CopyTo(ms); var d = new DocX(); d.Open(ms.ToArray(), null); return d; }
         }
 
         private static string WithExtension(string name) =>

@@ -18,9 +18,6 @@ namespace Xceed.Document.NET
 
         internal Paragraph(Document doc, W.Paragraph xml) { Doc = doc; Xml = xml; }
 
-        /// <summary>The paragraph's text.</summary>
-        public string Text => string.Concat(Xml.Descendants<W.Text>().Select(t => t.Text));
-
         private W.ParagraphProperties PProps()
         {
             var p = Xml.GetFirstChild<W.ParagraphProperties>();
@@ -33,26 +30,6 @@ namespace Xceed.Document.NET
         {
             get => Xml.ParagraphProperties?.ParagraphStyleId?.Val?.Value ?? "Normal";
             set => PProps().ParagraphStyleId = new W.ParagraphStyleId { Val = value };
-        }
-
-        public Alignment Alignment
-        {
-            get
-            {
-                var v = Xml.ParagraphProperties?.Justification?.Val?.Value;
-                if (v == W.JustificationValues.Center) return Alignment.center;
-                if (v == W.JustificationValues.Right) return Alignment.right;
-                if (v == W.JustificationValues.Both) return Alignment.both;
-                return Alignment.left;
-            }
-            set
-            {
-                PProps().Justification = new W.Justification
-                {
-                    Val = value == Alignment.center ? W.JustificationValues.Center : value == Alignment.right ? W.JustificationValues.Right
-                        : value == Alignment.both ? W.JustificationValues.Both : W.JustificationValues.Left
-                };
-            }
         }
 
         /// <summary>Adds text at the end; line breaks become breaks, tabs tabs.</summary>
@@ -76,24 +53,12 @@ namespace Xceed.Document.NET
             return this;
         }
 
-        public Paragraph Append(string text, Formatting formatting)
-        {
-            Append(text);
-            if (formatting != null) foreach (var r in _last) formatting.ApplyTo(r);
-            return this;
-        }
-
         /// <summary>Runs the formatting calls apply to: the last Append's, or all runs when nothing
         /// was appended through this object.</summary>
         private IEnumerable<W.Run> Target => _last.Count > 0 ? _last : Xml.Elements<W.Run>().ToList();
 
         public Paragraph FontSize(double fontSize) { foreach (var r in Target) Run.SetSize(r, fontSize); return this; }
-        public Paragraph Bold(bool isBold = true) { foreach (var r in Target) Run.SetBold(r, isBold); return this; }
-        public Paragraph Italic(bool isItalic = true) { foreach (var r in Target) Run.SetItalic(r, isItalic); return this; }
-        public Paragraph Color(Color c) { foreach (var r in Target) Run.SetColor(r, c); return this; }
         public Paragraph Script(Script script) { foreach (var r in Target) Run.SetScript(r, script); return this; }
-        public Paragraph Font(string fontName) { foreach (var r in Target) Run.SetFont(r, fontName); return this; }
-        public Paragraph Font(Font font) => Font(font.Name);
 
         /// <summary>Adds the picture as an inline drawing at the end.</summary>
         public Paragraph AppendPicture(Picture picture)
@@ -114,26 +79,6 @@ namespace Xceed.Document.NET
             return para;
         }
 
-        public Paragraph InsertParagraphBeforeSelf(string text)
-        {
-            var p = new W.Paragraph();
-            Xml.InsertBeforeSelf(p);
-            var para = new Paragraph(Doc, p);
-            if (!string.IsNullOrEmpty(text)) para.Append(text);
-            return para;
-        }
-
-        public Table InsertTableAfterSelf(Table t)
-        {
-            Xml.InsertAfterSelf(t.Xml);
-            return t;
-        }
-
-        /// <summary>Adds a page break after this paragraph.</summary>
-        public void InsertPageBreakAfterSelf()
-        {
-            Xml.InsertAfterSelf(new W.Paragraph(new W.Run(new W.Break { Type = W.BreakValues.Page })));
-        }
     }
 
     public class Cell
@@ -170,7 +115,7 @@ namespace Xceed.Document.NET
         }
 
         /// <summary>Width in points.</summary>
-        public double Width
+        internal double Width
         {
             get => double.TryParse(Xml.TableCellProperties?.TableCellWidth?.Width?.Value, out double w) ? w / 20 : 0;
             set => Props().TableCellWidth = new W.TableCellWidth { Width = ((int)Math.Round(value * 20)).ToString(), Type = W.TableWidthUnitValues.Dxa };
@@ -219,10 +164,7 @@ namespace Xceed.Document.NET
         }
 
         public List<Row> Rows => Xml.Elements<W.TableRow>().Select(r => new Row(_doc, r)).ToList();
-        public int RowCount => Xml.Elements<W.TableRow>().Count();
         public int ColumnCount => Xml.GetFirstChild<W.TableGrid>()?.Elements<W.GridColumn>().Count() ?? 0;
-        public List<Paragraph> Paragraphs => Xml.Descendants<W.Paragraph>().Select(p => new Paragraph(_doc, p)).ToList();
-
         private W.TableProperties Props()
         {
             var p = Xml.GetFirstChild<W.TableProperties>();

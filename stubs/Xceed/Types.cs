@@ -22,33 +22,15 @@ namespace Xceed.Document.NET
     [Flags]
     public enum TableOfContentsSwitches { None = 0, A = 1, B = 2, C = 4, D = 8, F = 16, H = 32, L = 64, N = 128, O = 256, P = 512, S = 1024, T = 2048, U = 4096, W = 8192, X = 16384, Z = 32768 }
 
-    public class Font
-    {
-        public Font(string name) { Name = name; }
-        public string Name { get; }
-        public override string ToString() => Name;
-    }
-
-    /// <summary>Run formatting given to Append(text, formatting). Unset members leave the run as it is.</summary>
+    /// <summary>Run formatting values (size in points) that the program keeps between writes.</summary>
     public class Formatting
     {
         public double? Size { get; set; }
         public bool? Bold { get; set; }
-        public bool? Italic { get; set; }
         public Color? FontColor { get; set; }
         public Script? Script { get; set; }
-        public Font FontFamily { get; set; }
         public string StyleName { get; set; }
 
-        internal void ApplyTo(W.Run run)
-        {
-            if (Size.HasValue) Run.SetSize(run, Size.Value);
-            if (Bold.HasValue) Run.SetBold(run, Bold.Value);
-            if (Italic.HasValue) Run.SetItalic(run, Italic.Value);
-            if (FontColor.HasValue) Run.SetColor(run, FontColor.Value);
-            if (Script.HasValue) Run.SetScript(run, Script.Value);
-            if (FontFamily != null) Run.SetFont(run, FontFamily.Name);
-        }
     }
 
     /// <summary>Run properties helpers.</summary>
@@ -67,9 +49,6 @@ namespace Xceed.Document.NET
             p.FontSize = new W.FontSize { Val = half };
             p.FontSizeComplexScript = new W.FontSizeComplexScript { Val = half };
         }
-        internal static void SetBold(W.Run r, bool on) { var p = Props(r); p.Bold = on ? new W.Bold() : new W.Bold { Val = false }; }
-        internal static void SetItalic(W.Run r, bool on) { var p = Props(r); p.Italic = on ? new W.Italic() : new W.Italic { Val = false }; }
-        internal static void SetColor(W.Run r, Color c) { Props(r).Color = new W.Color { Val = (c.R.ToString("X2") + c.G.ToString("X2") + c.B.ToString("X2")) }; }
         internal static void SetScript(W.Run r, Script s)
         {
             Props(r).VerticalTextAlignment = new W.VerticalTextAlignment
@@ -77,14 +56,6 @@ namespace Xceed.Document.NET
                 Val = s == Script.superscript ? W.VerticalPositionValues.Superscript
                     : s == Script.subscript ? W.VerticalPositionValues.Subscript : W.VerticalPositionValues.Baseline
             };
-        }
-        internal static void SetFont(W.Run r, string name)
-        {
-            Props(r).RunFonts = new W.RunFonts { Ascii = name, HighAnsi = name, EastAsia = name, ComplexScript = name };
-        }
-        internal static void SetUnderline(W.Run r, bool on)
-        {
-            Props(r).Underline = new W.Underline { Val = on ? W.UnderlineValues.Single : W.UnderlineValues.None };
         }
     }
 
@@ -97,8 +68,6 @@ namespace Xceed.Document.NET
 
         /// <summary>A picture of the image at its size (96 dpi), to append to a paragraph.</summary>
         public Picture CreatePicture() => new Picture(Id, Pixels.Width * 0.75, Pixels.Height * 0.75);
-
-        public Picture CreatePicture(float height, float width) => new Picture(Id, width, height);
     }
 
     /// <summary>A picture placed in the text; Width and Height in points.</summary>
