@@ -17,15 +17,15 @@ Partial Public Class Num_JSJ
     ''' <param name="L">scaffold length (m)</param>
     ''' <param name="la">pole spacing along the scaffold (m)</param>
     ''' <param name="lb">row spacing (m)</param>
-    ''' <param name="h">step (m)</param>
-    ''' <param name="H">height (m)</param>
-    Public Shared Function Estimate(ByVal L As Double, ByVal la As Double, ByVal lb As Double, ByVal h As Double, ByVal H As Double) As QtyResult
+    ''' <param name="dStep">step (m)</param>
+    ''' <param name="dHeight">height (m)</param>
+    Public Shared Function Estimate(ByVal L As Double, ByVal la As Double, ByVal lb As Double, ByVal dStep As Double, ByVal dHeight As Double) As QtyResult
         Dim r As New QtyResult
-        If L <= 0 Or la <= 0 Or h <= 0 Or H <= 0 Then Return r
+        If L <= 0 Or la <= 0 Or dStep <= 0 Or dHeight <= 0 Then Return r
         Dim nNode As Integer = CInt(Math.Ceiling(L / la - 0.000001)) + 1
-        Dim nStep As Integer = CInt(Math.Ceiling(H / h - 0.000001)) + 1
+        Dim nStep As Integer = CInt(Math.Ceiling(dHeight / dStep - 0.000001)) + 1
         r.PoleCount = nNode * 2
-        r.PoleLength = r.PoleCount * H
+        r.PoleLength = r.PoleCount * dHeight
         r.LongLength = 2 * L * nStep
         r.CrossLength = nNode * nStep * (lb + 0.3)
         Return r
