@@ -1,7 +1,7 @@
 using System;
 using System.EnterpriseServices;
 using System.Runtime.InteropServices;
-using PKPM.EDMBiz;
+using FENBEVO.EDMBiz;
 
 namespace GarlaVik
 {

@@ -3,7 +3,7 @@ using System.EnterpriseServices;
 using System.Runtime.InteropServices;
 using System.Xml;
 using ZalvaNo.Core;
-using PKPM.ConstructionBiz;
+using ZalvaNo.Platform;
 using WCFNet;
 
 namespace GarlaVik
