@@ -50,6 +50,14 @@ namespace DevExpress.XtraBars
         public int LargeImageIndex { get => largeImageIndex; set { largeImageIndex = value; Owner?.UpdateViews(); } }
     }
 
+    public partial class BarItemAppearances
+    {
+        public AppearanceObject Normal { get; } = new AppearanceObject();
+        public AppearanceObject Hovered { get; } = new AppearanceObject();
+        public AppearanceObject Pressed { get; } = new AppearanceObject();
+        public AppearanceObject Disabled { get; } = new AppearanceObject();
+    }
+
     /// <summary>One place where an item shows: in a bar, a sub menu, a ribbon group or a popup menu.</summary>
     public partial class BarItemLink
     {
@@ -156,6 +164,7 @@ namespace DevExpress.XtraBars
         public BarItemLinkAlignment Alignment { get; set; }
         public XtraEditors.Controls.BorderStyles Border { get; set; }
         public SuperToolTip SuperTip { get; set; }
+        public BarItemAppearances ItemAppearance { get; } = new BarItemAppearances();
         public BarItemImageOptions ImageOptions { get; }
         public IList<BarItemLink> Links => links.AsReadOnly();
         public BarManager Manager { get => Owner as BarManager; set => Owner = value; }
@@ -220,6 +229,9 @@ namespace DevExpress.XtraBars
             v.Image = large ? BigImage : SmallImage;
             if (v is ToolStripMenuItem m && shortcut != null) m.ShortcutKeyDisplayString = shortcut.ToString();
             if (Alignment == BarItemLinkAlignment.Right) v.Alignment = ToolStripItemAlignment.Right;
+            var look = ItemAppearance.Normal;
+            if (look.Options.UseFont) v.Font = look.Font;
+            if (look.Options.UseForeColor) v.ForeColor = look.ForeColor;
             v.DisplayStyle = PaintStyle == BarItemPaintStyle.Caption || v.Image == null ? ToolStripItemDisplayStyle.Text
                 : (!inMenuOf(v) && !large && PaintStyle == BarItemPaintStyle.Standard && !(this is BarSubItem) ? ToolStripItemDisplayStyle.Image : ToolStripItemDisplayStyle.ImageAndText);
         }
@@ -331,6 +343,7 @@ namespace DevExpress.XtraBars
         public BarStaticItemSize AutoSize { get; set; } = BarStaticItemSize.Content;
         public StringAlignment TextAlignment { get; set; }
         public int Width { get; set; }
+        public System.Drawing.Size Size { get; set; }
         public int LeftIndent { get; set; }
         public int RightIndent { get; set; }
 
@@ -412,6 +425,7 @@ namespace DevExpress.XtraBars
         public event EventHandler EditValueChanged;
         public XtraEditors.Repository.RepositoryItem Edit { get => edit; set { edit = value; UpdateViews(); } }
         public int EditWidth { get; set; } = 100;
+        public int Width { get => EditWidth; set => EditWidth = value; }
         public int EditHeight { get; set; }
         public bool AutoHideEdit { get; set; } = true;
         public bool CanOpenEdit { get; set; } = true;

@@ -26,7 +26,7 @@ namespace DevExpress.XtraBars
         public BarItems Items { get; } = new BarItems();
         public Bars Bars { get; } = new Bars();
         public BarDockControls DockControls { get; } = new BarDockControls();
-        public Collection<BarManagerCategory> Categories { get; } = new BarManagerCategoryCollection();
+        public BarManagerCategoryCollection Categories { get; } = new BarManagerCategoryCollection();
         public int MaxItemId { get; set; }
         public object Images { get; set; }
         public object LargeImages { get; set; }
@@ -144,7 +144,7 @@ namespace DevExpress.XtraBars
         public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public LinksInfo LinksPersistInfo { get; }
         public BarDockStyle DockStyle { get => dockStyle; set { dockStyle = value; Manager?.Refresh(); } }
-        public bool Visible { get => visible; set { visible = value; if (strip != null) strip.Visible = value; } }
+        public bool Visible { get => visible; set { visible = value; if (strip != null) { strip.Visible = value; (strip.Parent as BarDockControl)?.FitTo(strip); } } }
 
         public BarItemLink AddItem(BarItem item) => ItemLinks.Add(item);
         public void AddItems(BarItem[] items) => ItemLinks.AddRange(items);
@@ -158,6 +158,7 @@ namespace DevExpress.XtraBars
             {
                 strip = status ? new StatusStrip() : menu ? new MenuStrip() : new ToolStrip();
                 strip.Text = Text;
+                strip.Tag = this;
                 strip.ShowItemToolTips = true;
             }
             strip.SuspendLayout();
@@ -188,7 +189,8 @@ namespace DevExpress.XtraBars
         internal void FitTo(ToolStrip strip)
         {
             int total = 0;
-            foreach (Control c in Controls) if (c.Visible) total += Dock == DockStyle.Left || Dock == DockStyle.Right ? c.PreferredSize.Width : c.PreferredSize.Height;
+            foreach (Control c in Controls)
+                if (!(c.Tag is Bar b) || b.Visible) total += Dock == DockStyle.Left || Dock == DockStyle.Right ? c.PreferredSize.Width : c.PreferredSize.Height;
             if (Dock == DockStyle.Left || Dock == DockStyle.Right) Width = total; else Height = total;
         }
     }
@@ -209,6 +211,7 @@ namespace DevExpress.XtraBars
 
         public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public LinksInfo LinksPersistInfo { get; }
+        public string Name { get; set; }
         public BarManager Manager { get => owner as BarManager; set => owner = value; }
         public Ribbon.RibbonControl Ribbon { get => owner as Ribbon.RibbonControl; set => owner = value; }
         public string MenuCaption { get; set; }
@@ -269,6 +272,7 @@ namespace DevExpress.XtraBars
         public PopupControlContainer() { Visible = false; }
         public PopupControlContainer(IContainer container) : this() { container?.Add(this); }
         public new XtraEditors.Controls.BorderStyles BorderStyle { get; set; }
+        public Utils.AppearanceObject Appearance { get; } = new Utils.AppearanceObject();
         public BarManager Manager { get => owner as BarManager; set => owner = value; }
         public Ribbon.RibbonControl Ribbon { get => owner as Ribbon.RibbonControl; set => owner = value; }
         public bool CloseOnOuterMouseClick { get; set; } = true;

@@ -73,7 +73,7 @@ namespace DevExpress.XtraTab
         bool syncing;
         XtraTabPage selectedBefore;
         DefaultBoolean showTabHeader = DefaultBoolean.Default;
-        readonly ToolStrip headerButtons = new ToolStrip { GripStyle = ToolStripGripStyle.Hidden, Dock = DockStyle.None, AutoSize = true, BackColor = Color.Transparent, RenderMode = ToolStripRenderMode.System };
+        readonly ToolStrip headerButtons = new ToolStrip { GripStyle = ToolStripGripStyle.Hidden, Dock = DockStyle.None, AutoSize = true, RenderMode = ToolStripRenderMode.System };
 
         public XtraTabControl()
         {

@@ -102,17 +102,11 @@ namespace DevExpress.XtraTabbedMdi
 
         void ParentControlAdded(object sender, ControlEventArgs e) => PlaceStrip();
 
-        /// <summary>The strip sits just above the MDI client, below the form's other docked bars.</summary>
+        /// <summary>The strip sits just above the MDI client, inside the form's other docked bars and panels.</summary>
         void PlaceStrip()
         {
-            if (parent == null) return;
-            int clientIndex = -1;
-            for (int i = 0; i < parent.Controls.Count; i++) if (parent.Controls[i] is MdiClient) clientIndex = i;
-            strip.BringToFront();
-            if (clientIndex >= 0) parent.Controls.SetChildIndex(strip, Math.Max(0, parent.Controls.GetChildIndex(parent.Controls.Count > 0 ? FindClient() : strip) - 1));
+            if (parent != null && strip.Parent == parent) strip.BringToFront();
         }
-
-        Control FindClient() { foreach (Control c in parent.Controls) if (c is MdiClient) return c; return strip; }
 
         void ChildActivated(object sender, EventArgs e)
         {

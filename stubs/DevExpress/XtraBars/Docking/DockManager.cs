@@ -90,6 +90,7 @@ namespace DevExpress.XtraBars.Docking
         public Point FloatLocation { get; set; }
         public bool FloatVertical { get; set; }
         public DockPanelOptions Options { get; } = new DockPanelOptions();
+        public Utils.AppearanceObject Appearance { get; } = new Utils.AppearanceObject();
         public int Index { get; set; }
         public string TabText { get; set; }
         public ControlContainer ControlContainer { get { foreach (Control c in Controls) if (c is ControlContainer cc) return cc; return null; } }
@@ -117,11 +118,17 @@ namespace DevExpress.XtraBars.Docking
         {
             var l = new List<DockPanel>();
             foreach (Control c in Controls) if (c is DockPanel p) l.Add(p);
-            l.Reverse();
             return l;
         }
 
         bool IsContainer => ChildPanels().Count > 0;
+
+        protected override void OnCreateControl()
+        {
+            base.OnCreateControl();
+            if (Appearance.Options.UseBackColor) BackColor = Appearance.BackColor;
+            if (Appearance.Options.UseFont) Font = Appearance.Font;
+        }
 
         protected override void OnParentChanged(EventArgs e) { base.OnParentChanged(e); Dock = dock; }
 

@@ -45,6 +45,7 @@ namespace DevExpress.XtraBars.Ribbon
         public int ImageIndex { get; set; } = -1;
         public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public RibbonPage Owner => Page;
+        internal bool HasCaptionButtonHandler => CaptionButtonClick != null;
         /// <summary>Runs the group's caption button (the "..." after the group's name).</summary>
         public void PerformCaptionButtonClick() => CaptionButtonClick?.Invoke(this, new RibbonPageGroupEventArgs(this));
     }
@@ -125,7 +126,7 @@ namespace DevExpress.XtraBars.Ribbon
         public BarItemLinkCollection PageHeaderItemLinks { get; } = new BarItemLinkCollection();
         public RibbonQuickAccessToolbar Toolbar { get; } = new RibbonQuickAccessToolbar();
         public RepositoryItemCollection RepositoryItems { get; } = new RepositoryItemCollection();
-        public Collection<BarManagerCategory> Categories { get; } = new BarManagerCategoryCollection();
+        public BarManagerCategoryCollection Categories { get; } = new BarManagerCategoryCollection();
         public BarButtonItem ExpandCollapseItem { get; }
         public object Images { get; set; }
         public object LargeImages { get; set; }
@@ -197,6 +198,7 @@ namespace DevExpress.XtraBars.Ribbon
                 if (!p.Visible || !showHeaders) continue;
                 var page = p;
                 var h = new ToolStripMenuItem(p.Text) { Checked = p == selected, Image = p.Image };
+                if (p == selected) h.Font = new Font(headers.Font, FontStyle.Bold | FontStyle.Underline);
                 h.Click += (s, e) => SelectedPage = page;
                 headers.Items.Add(h);
             }
@@ -230,7 +232,7 @@ namespace DevExpress.XtraBars.Ribbon
                         if ((l.Item.RibbonStyle & RibbonItemStyles.Large) != 0 && l.Item.RibbonStyle != RibbonItemStyles.All || l.Item is BarLargeButtonItem) large.Add(link);
                         firstInGroup = false; first = false;
                     }
-                    if (g.ShowCaptionButton && !firstInGroup)
+                    if (g.ShowCaptionButton && g.HasCaptionButtonHandler && !firstInGroup)
                     {
                         var grp = g;
                         var more = new BarButtonItem { Caption = "\u2026", Hint = g.Text };
@@ -332,13 +334,16 @@ namespace DevExpress.XtraBars.Ribbon
         public event EventHandler LabelClick;
         public string Caption { get => caption; set { caption = value; Invalidate(); } }
         public bool Checked { get => isChecked; set { isChecked = value; Invalidate(); } }
+        /// <summary>The pin image shown while the file is pinned (Image is shown otherwise).</summary>
+        public Image SelectedImage { get; set; }
+        Image Shown => isChecked && SelectedImage != null ? SelectedImage : Image;
         public bool AutoHeight { get => AutoSize; set { AutoSize = false; if (value) Height = Math.Max(20, Font.Height + 8); } }
 
         protected override void OnClick(EventArgs e)
         {
             base.OnClick(e);
             var p = PointToClient(MousePosition);
-            if (Image != null && p.X >= Width - Image.Width - 4) { Checked = !Checked; return; }
+            if (Shown != null && p.X >= Width - Shown.Width - 4) { Checked = !Checked; return; }
             LabelClick?.Invoke(this, EventArgs.Empty);
         }
 
@@ -346,7 +351,8 @@ namespace DevExpress.XtraBars.Ribbon
         {
             e.Graphics.Clear(BackColor);
             int right = Width;
-            if (Image != null) { right -= Image.Width + 4; e.Graphics.DrawImage(Image, right, (Height - Image.Height) / 2); }
+            var img = Shown;
+            if (img != null) { right -= img.Width + 4; e.Graphics.DrawImage(img, right, (Height - img.Height) / 2); }
             string text = (string.IsNullOrEmpty(caption) ? "" : caption.Replace("&", "") + "  ") + Text;
             TextRenderer.DrawText(e.Graphics, text, Font, new Rectangle(4, 0, Math.Max(0, right - 4), Height), ForeColor, TextFormatFlags.VerticalCenter | TextFormatFlags.EndEllipsis);
         }
@@ -355,7 +361,20 @@ namespace DevExpress.XtraBars.Ribbon
     /// <summary>A form that carries a ribbon.</summary>
     public partial class RibbonForm : Form
     {
+        bool allowDisplayRibbon = true;
         public RibbonControl Ribbon { get; set; }
         public RibbonStatusBar StatusBar { get; set; }
+
+        /// <summary>False hides the form's ribbon (while another window borrows its room).</summary>
+        public bool AllowDisplayRibbon
+        {
+            get => allowDisplayRibbon;
+            set
+            {
+                allowDisplayRibbon = value;
+                foreach (Control c in Controls) if (c is RibbonControl r) r.Visible = value;
+                if (Ribbon != null) Ribbon.Visible = value;
+            }
+        }
     }
 }
