@@ -1,0 +1,142 @@
+Partial Module Data
+
+    ' The handlers below are the ones Data.2.vb routes to that no piece holds. The code gives no
+    ' table of which control carries which named value for these forms, so each form's input
+    ' controls are stored under "<form name>.<control name>" for the current item and put back
+    ' from there; the panels SetOtherParam knows (materials, struts, ties, wind) keep their named
+    ' values.
+
+    ''' <summary>
+    ''' Moves the value of every input control inside ctlParent (text boxes and editors, lists,
+    ''' check boxes, option buttons and option groups) to or from the stored values. Only names
+    ''' accepted by blnTake are moved. A control with no stored value keeps what it shows.
+    ''' </summary>
+    Private Sub TransferControls(ByVal blnToData As Boolean, ByVal ctlParent As Control, ByVal strPrefix As String, ByVal blnTake As Func(Of String, Boolean))
+        For Each ctl As Control In ctlParent.Controls
+            If ctl.Name <> "" AndAlso blnTake(ctl.Name) Then
+                Dim strName As String = strPrefix & ctl.Name
+                Dim pSelected As Reflection.PropertyInfo = ctl.GetType().GetProperty("SelectedIndex", GetType(Integer))
+                Dim pEditValue As Reflection.PropertyInfo = ctl.GetType().GetProperty("EditValue")
+                Dim lngItem As Integer = -1
+                If Not blnToData Then lngItem = FindValue(strName, "")
+                If TypeOf ctl Is CheckBox Then
+                    If blnToData Then
+                        SetValue(strName, IIf(CType(ctl, CheckBox).Checked, 1, 0), "")
+                    ElseIf lngItem <> -1 Then
+                        CType(ctl, CheckBox).Checked = (Val(getdata(lngItem)) <> 0)
+                    End If
+                ElseIf TypeOf ctl Is RadioButton Then
+                    If blnToData Then
+                        SetValue(strName, IIf(CType(ctl, RadioButton).Checked, 1, 0), "")
+                    ElseIf lngItem <> -1 Then
+                        CType(ctl, RadioButton).Checked = (Val(getdata(lngItem)) <> 0)
+                    End If
+                ElseIf pSelected IsNot Nothing AndAlso pSelected.CanWrite Then
+                    If blnToData Then
+                        SetValue(strName, pSelected.GetValue(ctl, Nothing), "")
+                    ElseIf lngItem <> -1 Then
+                        Try
+                            pSelected.SetValue(ctl, CInt(Val(getdata(lngItem))), Nothing)
+                        Catch ex As Exception
+                            ' An index the list no longer holds leaves the control as it is.
+                        End Try
+                    End If
+                ElseIf TypeOf ctl Is TextBoxBase OrElse pEditValue IsNot Nothing Then
+                    If blnToData Then
+                        SetValue(strName, ctl.Text, "")
+                    ElseIf lngItem <> -1 Then
+                        ctl.Text = getdata(lngItem)
+                    End If
+                End If
+            End If
+            If ctl.HasChildren Then TransferControls(blnToData, ctl, strPrefix, blnTake)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The transfer of a routed form: its own input controls, then its known panels.
+    ''' </summary>
+    Private Sub UpdateFormControls(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        If TypeOf clsForm Is Control Then
+            TransferControls(blnToData, CType(clsForm, Control), UCase(clsForm.Name) & ".", Function(s As String) True)
+        End If
+        SetOtherParam(blnToData, clsForm)
+        gblnFilishData = True
+    End Sub
+
+    ''' <summary>
+    ''' The wall-tie panel of the scaffold forms: its controls are the ones named L + editor type
+    ''' (LTextEdit5, LComboBoxEdit1 ...).
+    ''' </summary>
+    Private Sub SetLianQiangJian(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        If TypeOf clsForm Is Control Then
+            TransferControls(blnToData, CType(clsForm, Control), "连墙件.",
+                             Function(s As String) s.Length > 1 AndAlso s.StartsWith("L") AndAlso Char.IsUpper(s(1)))
+        End If
+    End Sub
+
+    Private Sub UpdateDataGeneralMJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataSavage(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataSavage1(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataTemplate(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataSupport(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataLunKouJSJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataWanKouJSJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataPanKouJSJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataPanKouJSJ2021(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdataDataUnLoadMatter2023(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataJsJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataSuspendLoad(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateData_FA(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateData_FA1(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateData_FA2(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+    Private Sub UpdateDataSH(ByVal blnToData As Boolean, ByVal clsForm As Object)
+        UpdateFormControls(blnToData, clsForm)
+    End Sub
+
+End Module
