@@ -27,6 +27,7 @@ namespace DevExpress.Utils
         Font font;
         public Font Font { get => font ?? DefaultFont; set => font = value; }
         public Color BackColor { get; set; }
+        public Color BackColor2 { get; set; }
         public Color ForeColor { get; set; }
         public Color BorderColor { get; set; }
         public Image Image { get; set; }

@@ -15,5 +15,6 @@ namespace DevExpress.Utils
         public ImageCollectionStreamer ImageStream { get; set; }
         public Size ImageSize { get => list.ImageSize; set => list.ImageSize = value; }
         public ImageList.ImageCollection Images => list.Images;
+        internal ImageList List => list;
     }
 }

@@ -33,9 +33,17 @@ namespace DevExpress.Utils
             string.Join("\n", Items.Where(i => !string.IsNullOrEmpty(i.Text)).Select(i => i.Text));
     }
 
+    /// <summary>Shows the tips of the editors given to it through its own Windows Forms tool tip.</summary>
     public partial class ToolTipController : Component
     {
         public ToolTipController() { }
         public ToolTipController(IContainer container) { container?.Add(this); }
+        internal System.Windows.Forms.ToolTip Tip { get; } = new System.Windows.Forms.ToolTip();
+        public int InitialDelay { get => Tip.InitialDelay; set => Tip.InitialDelay = value; }
+        public int AutoPopDelay { get => Tip.AutoPopDelay; set => Tip.AutoPopDelay = value; }
+        public bool ShowBeak { get => Tip.IsBalloon; set => Tip.IsBalloon = value; }
+        public bool Rounded { get; set; }
+        public ToolTipIconSize IconSize { get; set; }
+        protected override void Dispose(bool disposing) { if (disposing) Tip.Dispose(); base.Dispose(disposing); }
     }
 }

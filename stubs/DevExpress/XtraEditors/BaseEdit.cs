@@ -13,6 +13,7 @@ namespace DevExpress.XtraEditors
         bool inSync;
         string toolTip;
         SuperToolTip superTip;
+        ToolTipController toolTipController;
 
         protected BaseEdit(RepositoryItemTextEdit properties)
         {
@@ -26,9 +27,14 @@ namespace DevExpress.XtraEditors
         public event EventHandler EditValueChanged;
         public event ChangingEventHandler EditValueChanging;
 
-        public string ToolTip { get => toolTip; set { toolTip = value; Tips.Show(this, toolTip, superTip); } }
-        public SuperToolTip SuperTip { get => superTip; set { superTip = value; Tips.Show(this, toolTip, superTip); } }
-        public ToolTipController ToolTipController { get; set; }
+        public string ToolTip { get => toolTip; set { toolTip = value; ShowTip(); } }
+        public SuperToolTip SuperTip { get => superTip; set { superTip = value; ShowTip(); } }
+        public ToolTipController ToolTipController
+        {
+            get => toolTipController;
+            set { Tips.Show(this, null, null, toolTipController); toolTipController = value; ShowTip(); }
+        }
+        void ShowTip() => Tips.Show(this, toolTip, superTip, toolTipController);
         public ToolTipIconType ToolTipIconType { get; set; }
 
         /// <summary>Enter moves the focus on to the next control.</summary>

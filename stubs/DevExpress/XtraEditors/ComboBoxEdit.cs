@@ -75,9 +75,13 @@ namespace DevExpress.XtraEditors
             base.OnTextChanged(e);
         }
 
+        /// <summary>Enter moves the focus on to the next control.</summary>
+        public bool EnterMoveNextControl { get; set; }
+
         protected override void OnKeyDown(KeyEventArgs e)
         {
-            if (TextEditorDisabled && (e.KeyCode == Keys.Delete || e.KeyCode == Keys.Back || e.Control && e.KeyCode == Keys.V)) e.SuppressKeyPress = true;
+            if (e.KeyCode == Keys.Enter && EnterMoveNextControl && !DroppedDown) { Parent?.SelectNextControl(this, true, true, true, true); e.SuppressKeyPress = true; }
+            else if (TextEditorDisabled && (e.KeyCode == Keys.Delete || e.KeyCode == Keys.Back || e.Control && e.KeyCode == Keys.V)) e.SuppressKeyPress = true;
             base.OnKeyDown(e);
         }
 

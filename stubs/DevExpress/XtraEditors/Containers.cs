@@ -2,6 +2,7 @@
 // (Panel), SplitContainerControl (SplitContainer), XtraForm, XtraUserControl.
 using System.ComponentModel;
 using System.Windows.Forms;
+using DevExpress.LookAndFeel;
 using DevExpress.Utils;
 using DevExpress.XtraEditors.Controls;
 
@@ -9,6 +10,7 @@ namespace DevExpress.XtraEditors
 {
     public partial class GroupControl : GroupBox, ISupportInitialize
     {
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public BorderStyles BorderStyle { get; set; }
         public void BeginInit() { }
@@ -20,6 +22,7 @@ namespace DevExpress.XtraEditors
     {
         BorderStyles borderStyle;
         public PanelControl() { base.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle; }
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public AppearanceObject Appearance { get; } = new AppearanceObject();
 
         public new BorderStyles BorderStyle
@@ -75,7 +78,12 @@ namespace DevExpress.XtraEditors
         public int SplitterPosition { get => SplitterDistance; set => SplitterDistance = value; }
     }
 
-    public partial class XtraForm : Form { }
+    public enum FormBorderEffect { Default, None, Shadow, Glow }
+
+    public partial class XtraForm : Form
+    {
+        public FormBorderEffect FormBorderEffect { get; set; }
+    }
 
     public partial class XtraUserControl : UserControl { }
 }

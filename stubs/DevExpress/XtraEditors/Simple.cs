@@ -121,7 +121,15 @@ namespace DevExpress.XtraEditors
     public partial class SimpleButton : Button
     {
         ImageLocation imageLocation;
+        object imageList;
         public AppearanceObject Appearance { get; } = new AppearanceObject();
+
+        /// <summary>The images ImageIndex picks from: an ImageList or an ImageCollection.</summary>
+        public new object ImageList
+        {
+            get => imageList;
+            set { imageList = value; base.ImageList = value is ImageCollection c ? c.List : value as ImageList; }
+        }
 
         public bool AllowFocus { get => GetStyle(ControlStyles.Selectable); set => SetStyle(ControlStyles.Selectable, value); }
 

@@ -53,6 +53,8 @@ namespace DevExpress.XtraEditors.Controls
         internal event EventHandler Changed;
         void Change() => Changed?.Invoke(this, EventArgs.Empty);
 
+        internal EditorButtonCollection Owner { get; set; }
+        public int Index => Owner?.IndexOf(this) ?? -1;
         public ButtonPredefines Kind { get; set; }
         public string Caption { get => caption; set { caption = value; Change(); } }
         public int Width { get; set; } = -1;
@@ -71,8 +73,8 @@ namespace DevExpress.XtraEditors.Controls
         void Raise(object s, EventArgs e) => Changed?.Invoke(this, EventArgs.Empty);
 
         public void AddRange(EditorButton[] buttons) { foreach (var b in buttons) Add(b); }
-        protected override void InsertItem(int index, EditorButton item) { base.InsertItem(index, item); item.Changed += Raise; Raise(this, null); }
-        protected override void SetItem(int index, EditorButton item) { this[index].Changed -= Raise; base.SetItem(index, item); item.Changed += Raise; Raise(this, null); }
+        protected override void InsertItem(int index, EditorButton item) { base.InsertItem(index, item); item.Owner = this; item.Changed += Raise; Raise(this, null); }
+        protected override void SetItem(int index, EditorButton item) { this[index].Changed -= Raise; base.SetItem(index, item); item.Owner = this; item.Changed += Raise; Raise(this, null); }
         protected override void RemoveItem(int index) { this[index].Changed -= Raise; base.RemoveItem(index); Raise(this, null); }
         protected override void ClearItems() { foreach (var b in this) b.Changed -= Raise; base.ClearItems(); Raise(this, null); }
     }

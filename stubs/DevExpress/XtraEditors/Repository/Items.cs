@@ -86,6 +86,13 @@ namespace DevExpress.XtraEditors.Repository
         public object ValueUnchecked { get; set; } = false;
         public HorzAlignment GlyphAlignment { get; set; }
         public bool AutoWidth { get; set; }
+        public object Images { get; set; }
+        public CheckEditImageOptions ImageOptions { get; } = new CheckEditImageOptions();
+    }
+
+    public partial class CheckEditImageOptions
+    {
+        public object Images { get; set; }
     }
 
     public partial class RepositoryItemRadioGroup : RepositoryItem
@@ -110,6 +117,8 @@ namespace DevExpress.XtraEditors.Repository
         public string NullText { get; set; }
         public bool ShowMenu { get; set; } = true;
         public Image ErrorImage { get; set; }
+        public bool AllowFocused { get; set; } = true;
+        public ContentAlignment PictureAlignment { get; set; } = ContentAlignment.MiddleCenter;
     }
 
     public partial class RepositoryItemTrackBar : RepositoryItem
