@@ -195,8 +195,16 @@ namespace ZalvaNo.Core
             string cpuInfo = string.Empty;
             // Processor IDs of all processors are joined with no separator; the result is empty
             // when none are listed.
-            ManagementClass cimobject = new ManagementClass("win32_processor");
-            ManagementObjectCollection moc = cimobject.GetInstances();
+            ManagementObjectCollection moc;
+            try
+            {
+                ManagementClass cimobject = new ManagementClass("win32_processor");
+                moc = cimobject.GetInstances();
+            }
+            catch (NotImplementedException)
+            {
+                return PubTool.HardwareWithoutWmi.GetCpuID();
+            }
             foreach (ManagementObject mo in moc)
             {
                 cpuInfo += mo["processorid"].ToString();
@@ -265,8 +273,16 @@ namespace ZalvaNo.Core
         /// <returns></returns>
         public static string GetFirstNetworkMac()
         {
-            ManagementClass mc = new ManagementClass("Win32_NetworkAdapterConfiguration");
-            ManagementObjectCollection moc = mc.GetInstances();
+            ManagementObjectCollection moc;
+            try
+            {
+                ManagementClass mc = new ManagementClass("Win32_NetworkAdapterConfiguration");
+                moc = mc.GetInstances();
+            }
+            catch (NotImplementedException)
+            {
+                return PubTool.HardwareWithoutWmi.GetFirstNetworkMac();
+            }
             // Returns the first IP-enabled adapter's MAC in enumeration order, or an empty string
             // when none is enabled.
             foreach (ManagementObject mo in moc)
