@@ -41,6 +41,7 @@ namespace DevExpress.XtraTreeList
             AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill;
             OptionsView.Changed += ApplyOptions;
             OptionsBehavior.Changed += ApplyOptions;
+            OptionsFind.Changed += ApplyFindBox;
         }
 
         #region properties
@@ -358,6 +359,7 @@ namespace DevExpress.XtraTreeList
                 int col = CurrentCell?.ColumnIndex ?? -1;
                 if (IsCurrentCellInEditMode) EndEdit();
                 shown.Clear();
+                found = FindMatches();
                 AddShown(Nodes);
                 if (base.Columns.Count == 0) { Rows.Clear(); return; }
                 RowCount = shown.Count;
@@ -375,11 +377,82 @@ namespace DevExpress.XtraTreeList
 
         internal void RefreshAll() { if (dataSource != null) BuildBoundNodes(); else Invalidate(); }
 
+        #region find box
+        TextBox findBox;
+        Timer findTimer;
+        string findText = "";
+        HashSet<TreeListNode> found;
+
+        protected override void OnParentChanged(EventArgs e)
+        {
+            base.OnParentChanged(e);
+            ApplyFindBox();
+        }
+
+        void ApplyFindBox()
+        {
+            if (!OptionsFind.AlwaysVisible || Parent == null)
+            {
+                if (findBox != null) findBox.Visible = false;
+                return;
+            }
+            if (findBox == null)
+            {
+                findBox = new TextBox { Dock = DockStyle.Top };
+                findTimer = new Timer();
+                findTimer.Tick += (s, e) => { findTimer.Stop(); ApplyFindFilter(findBox.Text); };
+                findBox.TextChanged += (s, e) => { findTimer.Stop(); findTimer.Interval = Math.Max(1, OptionsFind.FindDelay); findTimer.Start(); };
+            }
+            if (findBox.Parent != Parent)
+            {
+                findBox.Parent?.Controls.Remove(findBox);
+                Parent.Controls.Add(findBox);
+                if (Dock == DockStyle.Fill) findBox.SendToBack();
+            }
+            findBox.Visible = true;
+        }
+
+        /// <summary>The text of the find box.</summary>
+        public string FindFilterText => findText;
+
+        /// <summary>Shows only the nodes whose shown text holds the text given, with their parents; an empty text shows all.</summary>
+        public void ApplyFindFilter(string text)
+        {
+            findText = (text ?? "").Trim();
+            if (findBox != null && findBox.Text.Trim() != findText) findBox.Text = findText;
+            found = FindMatches();
+            if (found != null && OptionsFind.ExpandNodesOnIncrementalSearch)
+                foreach (var n in found) if (n.HasChildren) n.SetExpandedQuiet(true);
+            RefreshRows();
+            ColumnFilterChanged?.Invoke(this, EventArgs.Empty);
+        }
+
+        /// <summary>The nodes whose text holds the find text, with their parents; null when there is no find text.</summary>
+        HashSet<TreeListNode> FindMatches()
+        {
+            if (findText.Length == 0) return null;
+            var set = new HashSet<TreeListNode>();
+            var columns = Columns.Where(c => c.Visible).ToList();
+            foreach (var n in AllNodes())
+            {
+                if (!columns.Any(c => Convert.ToString(n.GetValue(c)).IndexOf(findText, StringComparison.CurrentCultureIgnoreCase) >= 0)) continue;
+                for (var p = n; p != null && set.Add(p); p = p.ParentNode) { }
+            }
+            return set;
+        }
+        #endregion
+
         void AddShown(TreeListNodes nodes)
         {
-            foreach (var n in nodes)
+            var sortColumn = Columns.FirstOrDefault(c => c.SortOrder != SortOrder.None);
+            IEnumerable<TreeListNode> ordered = nodes;
+            if (sortColumn != null)
+                ordered = sortColumn.SortOrder == SortOrder.Ascending
+                    ? nodes.OrderBy(n => n.GetValue(sortColumn), NodeValueComparer.Instance)
+                    : nodes.OrderByDescending(n => n.GetValue(sortColumn), NodeValueComparer.Instance);
+            foreach (var n in ordered)
             {
-                if (!n.Visible) continue;
+                if (!n.Visible || found != null && !found.Contains(n)) continue;
                 shown.Add(n);
                 if (n.Expanded) AddShown(n.Nodes);
             }
@@ -528,7 +601,8 @@ namespace DevExpress.XtraTreeList
             var node = shown[e.RowIndex];
             TreeCellBounds(e.RowIndex, out int textLeft, out var glyph, out var imageBox);
             bool selected = (e.State & DataGridViewElementStates.Selected) != 0;
-            e.PaintBackground(e.ClipBounds, selected);
+            using (var back = new SolidBrush(selected ? e.CellStyle.SelectionBackColor : e.CellStyle.BackColor))
+                e.Graphics.FillRectangle(back, e.CellBounds);
             var lineColor = Appearance.TreeLine.Options.UseBackColor && !Appearance.TreeLine.BackColor.IsEmpty ? Appearance.TreeLine.BackColor : SystemColors.GrayText;
             if (!glyph.IsEmpty && node.HasChildren)
             {
@@ -635,9 +709,21 @@ namespace DevExpress.XtraTreeList
         public void ShowEditor() => BeginEdit(true);
         public void HideEditor() => CancelEdit();
 
-        /// <summary>Raised when the text of the find box changes the shown nodes.</summary>
-        protected virtual void OnColumnFilterChanged() => ColumnFilterChanged?.Invoke(this, EventArgs.Empty);
         #endregion
+    }
+
+    /// <summary>Orders cell values: numbers by size, other values as text, empty values first.</summary>
+    internal sealed class NodeValueComparer : IComparer<object>
+    {
+        internal static readonly NodeValueComparer Instance = new NodeValueComparer();
+        public int Compare(object a, object b)
+        {
+            if (a is DBNull) a = null;
+            if (b is DBNull) b = null;
+            if (a == null || b == null) return a == null ? (b == null ? 0 : -1) : 1;
+            if (double.TryParse(Convert.ToString(a), out var x) && double.TryParse(Convert.ToString(b), out var y)) return x.CompareTo(y);
+            return string.Compare(Convert.ToString(a), Convert.ToString(b), StringComparison.CurrentCulture);
+        }
     }
 
     /// <summary>The DataGridView column that shows a tree list column.</summary>

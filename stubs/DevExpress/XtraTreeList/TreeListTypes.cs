@@ -90,9 +90,12 @@ namespace DevExpress.XtraTreeList
         public bool PopulateServiceColumns { get; set; }
     }
 
+    /// <summary>The find box: when AlwaysVisible, a text box above the tree shows only the nodes whose text holds what is typed.</summary>
     public partial class TreeListOptionsFind
     {
-        public bool AlwaysVisible { get; set; }
+        bool alwaysVisible;
+        internal event Action Changed;
+        public bool AlwaysVisible { get => alwaysVisible; set { alwaysVisible = value; Changed?.Invoke(); } }
         public bool ExpandNodesOnIncrementalSearch { get; set; }
         public int FindDelay { get; set; } = 1000;
         public FindMode FindMode { get; set; }

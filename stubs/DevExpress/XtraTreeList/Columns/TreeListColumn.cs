@@ -47,6 +47,10 @@ namespace DevExpress.XtraTreeList.Columns
         public int AbsoluteIndex => TreeList == null ? -1 : TreeList.Columns.IndexOf(this);
         public int ColumnHandle => AbsoluteIndex;
         public RepositoryItem ColumnEdit { get; set; }
+
+        System.Windows.Forms.SortOrder sortOrder;
+        /// <summary>Sorts sibling nodes by this column's values.</summary>
+        public System.Windows.Forms.SortOrder SortOrder { get => sortOrder; set { sortOrder = value; TreeList?.RefreshRows(); } }
         public AppearanceObject AppearanceCell { get; } = new AppearanceObject();
         public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
         public TreeListOptionsColumn OptionsColumn { get; } = new TreeListOptionsColumn();
