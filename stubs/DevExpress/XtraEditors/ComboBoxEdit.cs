@@ -1,5 +1,6 @@
 // Stand-in for DevExpress DevExpress.XtraEditors: ComboBoxEdit on a Windows Forms ComboBox.
 using System;
+using System.ComponentModel;
 using System.Windows.Forms;
 using DevExpress.Utils;
 using DevExpress.XtraEditors.Controls;
@@ -99,7 +100,9 @@ namespace DevExpress.XtraEditors
 
         protected override void OnDropDown(EventArgs e)
         {
-            if (Properties.ReadOnly) BeginInvoke((Action)(() => DroppedDown = false));
+            var query = new CancelEventArgs();
+            Properties.RaiseQueryPopUp(this, query);
+            if (Properties.ReadOnly || query.Cancel) BeginInvoke((Action)(() => DroppedDown = false));
             base.OnDropDown(e);
         }
 

@@ -1,6 +1,7 @@
 // Stand-in for DevExpress DevExpress.XtraEditors: GroupControl (GroupBox), PanelControl and PopupContainerControl
-// (Panel), SplitContainerControl (SplitContainer), XtraForm, XtraUserControl.
+// (Panel), SplitContainerControl (SplitContainer), XtraForm, XtraUserControl, XtraFontDialog (FontDialog).
 using System.ComponentModel;
+using System.Drawing;
 using System.Windows.Forms;
 using DevExpress.LookAndFeel;
 using DevExpress.Utils;
@@ -80,9 +81,36 @@ namespace DevExpress.XtraEditors
 
     public enum FormBorderEffect { Default, None, Shadow, Glow }
 
+    /// <summary>A form; the colours its Appearance uses become its own when it loads.</summary>
     public partial class XtraForm : Form
     {
         public FormBorderEffect FormBorderEffect { get; set; }
+        public AppearanceObject Appearance { get; } = new AppearanceObject();
+
+        protected override void OnLoad(System.EventArgs e)
+        {
+            if (Appearance.Options.UseBackColor) BackColor = Appearance.BackColor;
+            if (Appearance.Options.UseForeColor) ForeColor = Appearance.ForeColor;
+            base.OnLoad(e);
+        }
+    }
+
+    /// <summary>A font dialog that starts from a font and hands back the chosen one.</summary>
+    public partial class XtraFontDialog
+    {
+        readonly Font font;
+        public XtraFontDialog(Font font) { this.font = font; }
+        public Font ResultFont { get; private set; }
+
+        public DialogResult ShowDialog()
+        {
+            using (var d = new FontDialog { Font = font })
+            {
+                var r = d.ShowDialog();
+                if (r == DialogResult.OK) ResultFont = d.Font;
+                return r;
+            }
+        }
     }
 
     public partial class XtraUserControl : UserControl { }

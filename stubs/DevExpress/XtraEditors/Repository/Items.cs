@@ -1,5 +1,6 @@
 // Stand-in for DevExpress DevExpress.XtraEditors.Repository: the Properties of each editor (RepositoryItem*).
 using System;
+using System.ComponentModel;
 using System.Drawing;
 using System.Drawing.Drawing2D;
 using System.Drawing.Text;
@@ -41,6 +42,10 @@ namespace DevExpress.XtraEditors.Repository
         int dropDownRows = 7;
         public event EventHandler SelectedIndexChanged;
         internal void RaiseSelectedIndexChanged(object editor, EventArgs e) => SelectedIndexChanged?.Invoke(editor, e);
+
+        /// <summary>Raised before the list drops down; Cancel keeps it closed.</summary>
+        public event CancelEventHandler QueryPopUp;
+        internal void RaiseQueryPopUp(object editor, CancelEventArgs e) => QueryPopUp?.Invoke(editor, e);
 
         public ComboBoxItemCollection Items { get; } = new ComboBoxItemCollection();
         public int DropDownRows { get => dropDownRows; set { dropDownRows = value; OnPropertiesChanged(); } }
