@@ -8,11 +8,12 @@ namespace System.Data.SQLite
     public class SQLiteCommand : DbCommand
     {
         private readonly SqliteCommand inner = new SqliteCommand();
+        private readonly SQLiteParameterCollection parameters;
         private SQLiteConnection connection;
 
-        public SQLiteCommand() { }
+        public SQLiteCommand() { parameters = new SQLiteParameterCollection(inner.Parameters); }
 
-        public SQLiteCommand(string commandText, SQLiteConnection connection)
+        public SQLiteCommand(string commandText, SQLiteConnection connection) : this()
         {
             CommandText = commandText;
             Connection = connection;
@@ -34,8 +35,7 @@ namespace System.Data.SQLite
             set { Connection = (SQLiteConnection)value; }
         }
 
-        /// <summary>Mono's parameter collection: Add(name, DbType).Value as the code calls it.</summary>
-        public new SqliteParameterCollection Parameters { get { return inner.Parameters; } }
+        public new SQLiteParameterCollection Parameters { get { return parameters; } }
         protected override DbParameterCollection DbParameterCollection { get { return inner.Parameters; } }
 
         protected override DbTransaction DbTransaction
