@@ -65,7 +65,7 @@ Partial Public Class frmProM
             If Not HasName(Data.mDirData, Data.mDirDataD(j).strName) Then AddEntry(Data.mDirData, Data.mDirDataD(j))
         Next
         For j = 1 To UBound(Data.mSubProDataD)
-            If Right(Data.mSubProDataD(j).strName, Len(pKey)) = pKey AndAlso Not HasName(Data.mSubProData, Data.mSubProDataD(j).strName) Then
+            If Data.mSubProDataD(j).strName.EndsWith(pKey) AndAlso Not HasName(Data.mSubProData, Data.mSubProDataD(j).strName) Then
                 AddEntry(Data.mSubProData, Data.mSubProDataD(j))
             End If
         Next

@@ -22,7 +22,7 @@ Partial Public Class frmSel
     ''' The tool box query of frmMainDev.loadTreeNodNew for the current gVersion.
     ''' </summary>
     Public Shared Function MenuSQL() As String
-        Select Case gVersion
+        Select Case CInt(gVersion)
             Case 0
                 Return "Select * From MenuTable Where IsVisible=1 And IsJS=1 And Not(mVersion=3) Order By pMenuid,mOrder"
             Case 1, 2
