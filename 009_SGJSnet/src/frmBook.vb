@@ -150,7 +150,7 @@ Public Class frmBook
             Dim dlg As New SaveFileDialog
             Dim strName As String = Me.Text
             Dim ch As Char
-            For Each ch In Path.GetInvalidFileNameChars()
+            For Each ch In System.IO.Path.GetInvalidFileNameChars()
                 strName = strName.Replace(ch, "_"c)
             Next
             dlg.Filter = "计算书(*.rtf)|*.rtf"

@@ -145,7 +145,11 @@ namespace TXTextControl
             set
             {
                 string v = TextControl.Normalize(value).Replace('\n', ' ').Replace('\t', ' ');
-                _t.Tx.InsertAt(_t.CellStart(_r, _c), Length, v, _t.Tx.Pending);
+                // the caret stays where it was (after the table while a writer fills it)
+                int caret = _t.Tx.SelectionStart, start = _t.CellStart(_r, _c), old = Length;
+                _t.Tx.InsertAt(start, old, v, _t.Tx.Pending);
+                if (caret >= start + old) caret += v.Length - old;
+                _t.Tx.Select(Math.Min(caret, _t.Tx.Doc.Length), 0);
             }
         }
     }

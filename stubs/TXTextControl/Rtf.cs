@@ -163,6 +163,7 @@ namespace TXTextControl
             {
                 if (ch == '\\' || ch == '{' || ch == '}') sb.Append('\\').Append(ch);
                 else if (ch == '\t' && tabs) sb.Append("\\tab ");
+                else if (ch == '\n') sb.Append("\\line ");
                 else if (ch < 0x20) continue;
                 else if (ch < 0x80) sb.Append(ch);
                 else sb.Append("\\u").Append((short)ch).Append('?');
