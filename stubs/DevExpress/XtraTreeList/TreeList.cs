@@ -224,7 +224,6 @@ namespace DevExpress.XtraTreeList
         public void DeleteNode(TreeListNode node)
         {
             if (node == null) return;
-            bool hadFocus = FocusedNode != null && (FocusedNode == node || IsAncestor(node, FocusedNode));
             (node.ParentNode?.Nodes ?? Nodes).RemoveNode(node);
             if (node.DataItem is DataRowView drv)
             {
@@ -232,7 +231,6 @@ namespace DevExpress.XtraTreeList
                 try { foreach (var n in Walk(node.Nodes).Reverse()) (n.DataItem as DataRowView)?.Row.Delete(); drv.Row.Delete(); }
                 finally { writingData--; }
             }
-            if (hadFocus) lastFocused = null;
             RefreshRows();
         }
 
@@ -363,12 +361,15 @@ namespace DevExpress.XtraTreeList
                 AddShown(Nodes);
                 if (base.Columns.Count == 0) { Rows.Clear(); return; }
                 RowCount = shown.Count;
+                // A focused node hidden by a collapse hands the focus to its nearest shown parent.
+                while (keep != null && !shown.Contains(keep)) keep = keep.ParentNode;
                 int row = keep == null ? -1 : shown.IndexOf(keep);
                 if (row >= 0)
                 {
                     if (col < 0 || !base.Columns[col].Visible) col = TreeColumn?.GridViewColumn.Index ?? -1;
                     if (col >= 0) CurrentCell = Rows[row].Cells[col];
                 }
+                else if (CurrentCell != null) CurrentCell = null; // a new layout never moves the focus onto a node by itself
                 Invalidate();
             }
             finally { inRefresh--; }

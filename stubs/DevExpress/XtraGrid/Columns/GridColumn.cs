@@ -65,6 +65,10 @@ namespace DevExpress.XtraGrid.Columns
         public int GroupIndex { get; set; } = -1;
         public DevExpress.Data.ColumnSortOrder SortOrder { get; set; }
 
+        public GridColumn() { OptionsColumn.Changed += () => { if (GridViewColumn != null) GridViewColumn.SortMode = SortMode; }; }
+
+        internal DataGridViewColumnSortMode SortMode => OptionsColumn.AllowSort == DefaultBoolean.False ? DataGridViewColumnSortMode.NotSortable : DataGridViewColumnSortMode.Automatic;
+
         public string GetCaption() => string.IsNullOrEmpty(caption) ? fieldName : caption;
 
         void Changed(bool layout)
@@ -84,7 +88,10 @@ namespace DevExpress.XtraGrid.Columns
     {
         public bool AllowEdit { get; set; } = true;
         public bool AllowMove { get; set; } = true;
-        public bool AllowSort { get; set; } = true;
+        DefaultBoolean allowSort = DefaultBoolean.Default;
+        internal event System.Action Changed;
+        /// <summary>False stops the rows being sorted by a click on this column's header.</summary>
+        public DefaultBoolean AllowSort { get => allowSort; set { allowSort = value; Changed?.Invoke(); } }
         public bool AllowFocus { get; set; } = true;
         public bool ReadOnly { get; set; }
         public bool AllowSize { get; set; } = true;

@@ -86,7 +86,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                         DataPropertyName = c.FieldName,
                         HeaderText = c.GetCaption(),
                         Visible = c.Visible,
-                        SortMode = DataGridViewColumnSortMode.Automatic,
+                        SortMode = c.SortMode,
                     };
                     if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
                     if (c.MinWidth > 2) dc.MinimumWidth = c.MinWidth;
