@@ -58,10 +58,26 @@ namespace ADODB
             if (tableName != null)
                 sql = Regex.Replace(sql, @"^\s*select\s+\*", "SELECT *, rowid AS " + RowIdColumn, RegexOptions.IgnoreCase);
 
+            // Values are kept as the file holds them (columns of type Object), as Jet's own
+            // column types are not known here.
             var t = new DataTable();
             using (var cmd = new SqliteCommand(sql, connection.OpenDb()))
-            using (var adapter = new SqliteDataAdapter(cmd))
-                adapter.Fill(t);
+            using (var reader = cmd.ExecuteReader())
+            {
+                for (int i = 0; i < reader.FieldCount; i++)
+                {
+                    string name = reader.GetName(i);
+                    while (t.Columns.Contains(name)) name += "_";
+                    t.Columns.Add(name, typeof(object));
+                }
+                var values = new object[reader.FieldCount];
+                while (reader.Read())
+                {
+                    reader.GetValues(values);
+                    t.Rows.Add(values);
+                }
+            }
+            t.AcceptChanges();
             table = t;
             position = 0;
             pendingNew = null;
@@ -239,11 +255,7 @@ namespace ADODB
             get { return recordset.Current()[column]; }
             set
             {
-                DataRow row = recordset.Current();
-                object v = value ?? DBNull.Value;
-                if (column.DataType != typeof(object) && v != DBNull.Value && !column.DataType.IsInstanceOfType(v))
-                    v = Convert.ChangeType(v, column.DataType);
-                row[column] = v;
+                recordset.Current()[column] = value ?? DBNull.Value;
                 recordset.Changed();
             }
         }
