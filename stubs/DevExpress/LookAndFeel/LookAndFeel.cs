@@ -4,21 +4,16 @@ using System.ComponentModel;
 
 namespace DevExpress.LookAndFeel
 {
-    public enum LookAndFeelStyle { Flat, UltraFlat, Style3D, Office2003, Skin }
 
     public partial class UserLookAndFeel
     {
         static readonly UserLookAndFeel defaultLookAndFeel = new UserLookAndFeel { skinName = "DevExpress Style" };
         string skinName;
         public static UserLookAndFeel Default => defaultLookAndFeel;
-        public event EventHandler StyleChanged;
-        public string SkinName { get => skinName ?? (UseDefaultLookAndFeel && this != Default ? Default.SkinName : null); set { skinName = value; StyleChanged?.Invoke(this, EventArgs.Empty); } }
+        public string SkinName { get => skinName ?? (UseDefaultLookAndFeel && this != Default ? Default.SkinName : null); set => skinName = value; }
         public bool UseDefaultLookAndFeel { get; set; } = true;
-        public bool UseWindowsXPTheme { get; set; }
-        public LookAndFeelStyle Style { get; set; } = LookAndFeelStyle.Skin;
         public string ActiveSkinName => SkinName ?? "";
-        public void SetSkinStyle(string skinName) { Style = LookAndFeelStyle.Skin; SkinName = skinName; }
-        public void SetDefaultStyle() { skinName = null; UseDefaultLookAndFeel = true; }
+        public void SetSkinStyle(string skinName) => SkinName = skinName;
     }
 
     public partial class DefaultLookAndFeel : Component

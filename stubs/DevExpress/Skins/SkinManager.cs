@@ -6,10 +6,8 @@ namespace DevExpress.Skins
     public partial class SkinManager
     {
         public static SkinManager Default { get; } = new SkinManager();
-        public static bool FormSkinsEnabled { get; private set; }
+        internal static bool FormSkinsEnabled { get; private set; }
         public static void EnableFormSkins() => FormSkinsEnabled = true;
-        public static void DisableFormSkins() => FormSkinsEnabled = false;
-        public static void EnableMdiFormSkins() { }
         internal readonly List<string> Names = new List<string> { "DevExpress Style" };
         internal void Register(params string[] names) { foreach (var n in names) if (!Names.Contains(n)) Names.Add(n); }
     }

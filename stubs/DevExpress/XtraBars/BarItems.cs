@@ -126,8 +126,6 @@ namespace DevExpress.XtraBars
             base.InsertItem(index, item);
             if (item != null && Owner != null) item.Owner = Owner;
         }
-        public BarItem FindById(int id) { foreach (var i in this) if (i != null && i.Id == id) return i; return null; }
-        public BarItem this[string name] { get { foreach (var i in this) if (i != null && i.Name == name) return i; return null; } }
     }
 
     /// <summary>What owns items: a BarManager or a RibbonControl (images and the manager-wide ItemClick).</summary>
@@ -143,6 +141,8 @@ namespace DevExpress.XtraBars
         internal readonly List<BarItemLink> links = new List<BarItemLink>();
         internal readonly List<ToolStripItem> views = new List<ToolStripItem>();
         internal IBarItemOwner Owner;
+        /// <summary>Views shown in a disabled ribbon group.</summary>
+        internal static readonly HashSet<ToolStripItem> GroupDisabled = new HashSet<ToolStripItem>();
         string caption = "", hint;
         bool enabled = true;
         BarItemVisibility visibility = BarItemVisibility.Always;
@@ -212,7 +212,7 @@ namespace DevExpress.XtraBars
             v.Tag = this;
             if (large) { v.TextImageRelation = TextImageRelation.ImageAboveText; v.ImageScaling = ToolStripItemImageScaling.None; }
             views.Add(v);
-            v.Disposed += (s, e) => views.Remove(v);
+            v.Disposed += (s, e) => { views.Remove(v); GroupDisabled.Remove(v); };
             UpdateView(v);
             return v;
         }
@@ -223,7 +223,7 @@ namespace DevExpress.XtraBars
         {
             if (!(v is ToolStripControlHost)) v.Text = caption;
             v.ToolTipText = string.IsNullOrEmpty(hint) ? caption : hint;
-            v.Enabled = enabled;
+            v.Enabled = enabled && !GroupDisabled.Contains(v);
             v.Visible = IsVisible;
             bool large = v.TextImageRelation == TextImageRelation.ImageAboveText;
             v.Image = large ? BigImage : SmallImage;
@@ -261,10 +261,8 @@ namespace DevExpress.XtraBars
         public event ItemClickEventHandler DownChanged;
         public BarButtonStyle ButtonStyle { get; set; }
         public bool ActAsDropDown { get; set; }
-        public bool AllowAllUp { get; set; }
         public int GroupIndex { get; set; }
         public Component DropDownControl { get; set; }
-        public bool DropDownEnabled { get; set; } = true;
         public bool Down
         {
             get => down;
@@ -278,7 +276,7 @@ namespace DevExpress.XtraBars
 
         protected override void OnClick(ItemClickEventArgs e)
         {
-            if (ButtonStyle == BarButtonStyle.Check || ButtonStyle == BarButtonStyle.CheckDropDown) Down = AllowAllUp || GroupIndex == 0 ? !Down : true;
+            if (ButtonStyle == BarButtonStyle.Check || ButtonStyle == BarButtonStyle.CheckDropDown) Down = GroupIndex == 0 ? !Down : true;
         }
 
         internal override ToolStripItem CreateView(BarItemLink link, bool inMenu, bool large)
@@ -345,7 +343,6 @@ namespace DevExpress.XtraBars
         public int Width { get; set; }
         public System.Drawing.Size Size { get; set; }
         public int LeftIndent { get; set; }
-        public int RightIndent { get; set; }
 
         internal override ToolStripItem CreateView(BarItemLink link, bool inMenu, bool large)
         {
@@ -363,10 +360,7 @@ namespace DevExpress.XtraBars
         public BarSubItem(BarManager manager, string caption) : this() { Caption = caption; manager?.Items.Add(this); }
         public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public LinksInfo LinksPersistInfo { get; }
-        public MenuDrawing MenuDrawing { get; set; }
         public event EventHandler Popup;
-        public BarItemLink AddItem(BarItem item) => ItemLinks.Add(item);
-        public void AddItems(BarItem[] items) => ItemLinks.AddRange(items);
 
         internal override ToolStripItem CreateView(BarItemLink link, bool inMenu, bool large)
         {
@@ -383,7 +377,6 @@ namespace DevExpress.XtraBars
         internal override void PerformClick(BarItemLink link) { }
     }
 
-    public enum MenuDrawing { Default, Office2000, Office2003 }
 
     /// <summary>Buttons kept together in a ribbon group; shown as its links side by side.</summary>
     public partial class BarButtonGroup : BarItem
@@ -391,7 +384,6 @@ namespace DevExpress.XtraBars
         public BarButtonGroup() { LinksPersistInfo = new LinksInfo(ItemLinks); }
         public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public LinksInfo LinksPersistInfo { get; }
-        public void AddItem(BarItem item) => ItemLinks.Add(item);
     }
 
     /// <summary>The list of a manager's bars, each of which can be shown or hidden.</summary>
@@ -426,7 +418,6 @@ namespace DevExpress.XtraBars
         public XtraEditors.Repository.RepositoryItem Edit { get => edit; set { edit = value; UpdateViews(); } }
         public int EditWidth { get; set; } = 100;
         public int Width { get => EditWidth; set => EditWidth = value; }
-        public int EditHeight { get; set; }
         public bool AutoHideEdit { get; set; } = true;
         public bool CanOpenEdit { get; set; } = true;
         public HorzAlignment CaptionAlignment { get; set; }

@@ -16,7 +16,7 @@ namespace DevExpress.XtraBars
         int updating;
         bool initializing;
         Control form;
-        Bar mainMenu, statusBar;
+        Bar statusBar;
 
         public BarManager() { Items.Owner = this; Bars.Manager = this; }
         public BarManager(IContainer container) : this() { container?.Add(this); }
@@ -32,11 +32,7 @@ namespace DevExpress.XtraBars
         public object LargeImages { get; set; }
         public bool AllowCustomization { get; set; } = true;
         public bool AllowQuickCustomization { get; set; } = true;
-        public bool AllowShowToolbarsPopup { get; set; } = true;
-        public bool ShowFullMenus { get; set; }
-        public bool ShowScreenTipsInToolbars { get; set; } = true;
         public Utils.ToolTipController ToolTipController { get; set; }
-        public Bar MainMenu { get => mainMenu; set { mainMenu = value; Refresh(); } }
         public Bar StatusBar { get => statusBar; set { statusBar = value; Refresh(); } }
 
         /// <summary>The control the bars are laid out on (a form, a panel or a tab page).</summary>
@@ -114,10 +110,6 @@ namespace DevExpress.XtraBars
         public bool UseWholeRow { get; set; }
         public bool MultiLine { get; set; }
         public bool DrawSizeGrip { get; set; }
-        public bool AllowDelete { get; set; }
-        public bool DisableClose { get; set; }
-        public bool DisableCustomization { get; set; }
-        public bool RotateWhenVertical { get; set; } = true;
     }
 
     /// <summary>A bar: a ToolStrip (a MenuStrip for the main menu or a whole-row bar) holding the bar's links.</summary>
@@ -146,13 +138,11 @@ namespace DevExpress.XtraBars
         public BarDockStyle DockStyle { get => dockStyle; set { dockStyle = value; Manager?.Refresh(); } }
         public bool Visible { get => visible; set { visible = value; if (strip != null) { strip.Visible = value; (strip.Parent as BarDockControl)?.FitTo(strip); } } }
 
-        public BarItemLink AddItem(BarItem item) => ItemLinks.Add(item);
-        public void AddItems(BarItem[] items) => ItemLinks.AddRange(items);
 
         internal void Build(BarManager m)
         {
             var target = m.DockTarget(dockStyle);
-            bool menu = m.MainMenu == this || OptionsBar.MultiLine || OptionsBar.UseWholeRow;
+            bool menu = OptionsBar.MultiLine || OptionsBar.UseWholeRow;
             bool status = m.StatusBar == this;
             if (strip == null || strip.IsDisposed)
             {
@@ -206,22 +196,14 @@ namespace DevExpress.XtraBars
         public PopupMenu(BarManager manager) : this() { Manager = manager; }
 
         public event EventHandler Popup;
-        public event EventHandler CloseUp;
-        public event CancelEventHandler BeforePopup;
 
         public BarItemLinkCollection ItemLinks { get; } = new BarItemLinkCollection();
         public LinksInfo LinksPersistInfo { get; }
         public string Name { get; set; }
         public BarManager Manager { get => owner as BarManager; set => owner = value; }
         public Ribbon.RibbonControl Ribbon { get => owner as Ribbon.RibbonControl; set => owner = value; }
-        public string MenuCaption { get; set; }
-        public bool ShowCaption { get; set; }
-        public MenuDrawing MenuDrawing { get; set; }
         public bool Visible => menu != null && menu.Visible;
 
-        public BarItemLink AddItem(BarItem item) => ItemLinks.Add(item);
-        public void AddItems(BarItem[] items) => ItemLinks.AddRange(items);
-        public void ClearLinks() => ItemLinks.Clear();
         public void BeginUpdate() { }
         public void EndUpdate() { }
         public void BeginInit() { }
@@ -234,7 +216,6 @@ namespace DevExpress.XtraBars
                 if (menu == null)
                 {
                     menu = new ContextMenuStrip { ShowItemToolTips = true };
-                    menu.Closed += (s, e) => CloseUp?.Invoke(this, EventArgs.Empty);
                 }
                 FillMenu(menu.Items);
                 return menu;
@@ -250,9 +231,6 @@ namespace DevExpress.XtraBars
         /// <summary>Shows the menu at a screen point.</summary>
         public void ShowPopup(Point screenPoint)
         {
-            var c = new CancelEventArgs();
-            BeforePopup?.Invoke(this, c);
-            if (c.Cancel) return;
             var m = Menu;
             Popup?.Invoke(this, EventArgs.Empty);
             m.Show(screenPoint);
@@ -277,7 +255,6 @@ namespace DevExpress.XtraBars
         public Ribbon.RibbonControl Ribbon { get => owner as Ribbon.RibbonControl; set => owner = value; }
         public bool CloseOnOuterMouseClick { get; set; } = true;
         public bool ShowCloseButton { get; set; }
-        public bool ShowSizeGrip { get; set; }
 
         public void ShowPopup(Point screenPoint)
         {

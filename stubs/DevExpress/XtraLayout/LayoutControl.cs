@@ -9,12 +9,9 @@ namespace DevExpress.XtraLayout
     public partial class BaseLayoutItem : Component
     {
         public string Name { get; set; }
-        public string Text { get; set; }
         public string CustomizationFormText { get; set; }
         public bool TextVisible { get; set; } = true;
         public Size Size { get; set; }
-        public Point Location { get; set; }
-        public Utils.LayoutVisibility Visibility { get; set; }
     }
 
     public partial class LayoutControlGroup : BaseLayoutItem
@@ -33,7 +30,3 @@ namespace DevExpress.XtraLayout
     }
 }
 
-namespace DevExpress.XtraLayout.Utils
-{
-    public enum LayoutVisibility { Always, Never, OnlyInCustomization, OnlyInRuntime }
-}

@@ -11,32 +11,21 @@ namespace DevExpress.XtraTab
 {
     public enum ClosePageButtonShowMode { Default, InActiveTabPageHeader, InActiveTabPageHeaderAndOnMouseHover, InAllTabPageHeaders, InAllTabPagesAndTabControlHeader, InTabControlHeader, InAllTabPagesAndOnMouseHover, InActiveTabPageAndTabControlHeader }
     [Flags] public enum TabButtons { None = 0, Prev = 1, Next = 2, Close = 4, Default = 8 }
-    public enum TabHeaderLocation { Top, Left, Right, Bottom }
-    public enum TabOrientation { Default, Horizontal, Vertical }
-    public enum TabPageImagePosition { None, Near, Far, Center }
 
     public partial class PageAppearance
     {
         public AppearanceObject Header { get; } = new AppearanceObject();
         public AppearanceObject HeaderActive { get; } = new AppearanceObject();
-        public AppearanceObject HeaderDisabled { get; } = new AppearanceObject();
         public AppearanceObject HeaderHotTracked { get; } = new AppearanceObject();
         public AppearanceObject PageClient { get; } = new AppearanceObject();
     }
 
     public delegate void TabPageChangedEventHandler(object sender, TabPageChangedEventArgs e);
-    public delegate void TabPageCancelEventHandler(object sender, TabPageCancelEventArgs e);
 
     public partial class TabPageChangedEventArgs : EventArgs
     {
         public TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; }
         public XtraTabPage PrevPage { get; }
-        public XtraTabPage Page { get; }
-    }
-
-    public partial class TabPageCancelEventArgs : CancelEventArgs
-    {
-        public TabPageCancelEventArgs(XtraTabPage page, bool cancel) : base(cancel) { Page = page; }
         public XtraTabPage Page { get; }
     }
 
@@ -82,8 +71,6 @@ namespace DevExpress.XtraTab
         }
 
         public event TabPageChangedEventHandler SelectedPageChanged;
-        public event TabPageCancelEventHandler SelectedPageChanging;
-        public event EventHandler CloseButtonClick;
         public event ViewInfo.CustomHeaderButtonEventHandler CustomHeaderButtonClick;
 
         public new XtraTabPageCollection TabPages { get; }
@@ -93,11 +80,7 @@ namespace DevExpress.XtraTab
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new LookAndFeel.UserLookAndFeel();
         public ClosePageButtonShowMode ClosePageButtonShowMode { get; set; }
         public TabButtons HeaderButtons { get; set; } = TabButtons.Default;
-        public TabHeaderLocation HeaderLocation { get; set; }
-        public TabOrientation HeaderOrientation { get; set; }
-        public TabPageImagePosition PageImagePosition { get; set; }
         public DefaultBoolean ShowHeaderFocus { get; set; }
-        public DefaultBoolean ShowToolTips { get; set; }
         public DefaultBoolean MultiLine { get => base.Multiline ? DefaultBoolean.True : DefaultBoolean.Default; set => base.Multiline = value == DefaultBoolean.True; }
         public object Images { get; set; }
 
@@ -152,15 +135,6 @@ namespace DevExpress.XtraTab
             FireSelected();
         }
 
-        protected override void OnSelecting(TabControlCancelEventArgs e)
-        {
-            base.OnSelecting(e);
-            if (syncing) return;
-            var a = new TabPageCancelEventArgs(e.TabPage as XtraTabPage, false);
-            SelectedPageChanging?.Invoke(this, a);
-            e.Cancel = a.Cancel;
-        }
-
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
             base.OnSelectedIndexChanged(e);
@@ -174,25 +148,6 @@ namespace DevExpress.XtraTab
             var prev = selectedBefore;
             selectedBefore = now;
             SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(prev, now));
-        }
-
-        protected override void OnMouseDown(MouseEventArgs e)
-        {
-            base.OnMouseDown(e);
-            if (e.Button == MouseButtons.Middle && ClosePageButtonShowMode != ClosePageButtonShowMode.Default) ClosePage(PageAt(e.Location));
-        }
-
-        XtraTabPage PageAt(Point p)
-        {
-            for (int i = 0; i < base.TabPages.Count; i++) if (GetTabRect(i).Contains(p)) return base.TabPages[i] as XtraTabPage;
-            return null;
-        }
-
-        /// <summary>Raises CloseButtonClick for a page as its header's close button does.</summary>
-        public void ClosePage(XtraTabPage page)
-        {
-            if (page == null) return;
-            CloseButtonClick?.Invoke(this, new ViewInfo.ClosePageButtonEventArgs(page, page));
         }
 
         internal void HeaderButtonsChanged()
@@ -234,12 +189,6 @@ namespace DevExpress.XtraTab.ViewInfo
         public XtraTabPage ActivePage { get; }
     }
 
-    public partial class ClosePageButtonEventArgs : EventArgs
-    {
-        public ClosePageButtonEventArgs(object prevPage, object page) { PrevPage = prevPage; Page = page; }
-        public object PrevPage { get; }
-        public object Page { get; }
-    }
 }
 
 namespace DevExpress.XtraTab.Buttons

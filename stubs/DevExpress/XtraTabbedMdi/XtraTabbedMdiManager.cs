@@ -72,7 +72,6 @@ namespace DevExpress.XtraTabbedMdi
         public ClosePageButtonShowMode ClosePageButtonShowMode { get; set; }
         public DefaultBoolean FloatOnDoubleClick { get; set; }
         public DefaultBoolean FloatOnDrag { get; set; }
-        public TabHeaderLocation HeaderLocation { get; set; }
         public object Images { get; set; }
         public LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new LookAndFeel.UserLookAndFeel();
 

@@ -13,7 +13,7 @@ namespace DevExpress.XtraBars.Alerter
         public int FormMaxCount { get; set; }
         public object Images { get; set; }
         public bool ShowToolTips { get; set; } = true;
-        public int AutoFormDelay { get; set; } = 7000;
+        const int AutoFormDelay = 7000;
         internal Form Current;
 
         /// <summary>Shows caption, text and image in a borderless window over the owner's lower right corner.</summary>

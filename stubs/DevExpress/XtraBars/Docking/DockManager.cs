@@ -39,19 +39,18 @@ namespace DevExpress.XtraBars.Docking
         public ContainerControl Form { get; set; }
         public DockPanelCollection RootPanels { get; } = new DockPanelCollection();
         public DockPanelCollection Panels { get; } = new DockPanelCollection();
-        public Collection<string> TopZIndexControls { get; } = new StringCollection2();
+        public DockZIndexNames TopZIndexControls { get; } = new DockZIndexNames();
         public object Images { get; set; }
         public event DockPanelCancelEventHandler ClosingPanel;
-        public event DockPanelEventHandler ClosedPanel;
         public void BeginInit() { }
         public void EndInit() { }
         public void BeginUpdate() { }
         public void EndUpdate() { }
         internal void OnClosing(DockPanelCancelEventArgs e) => ClosingPanel?.Invoke(this, e);
-        internal void OnClosed(DockPanel p) => ClosedPanel?.Invoke(this, new DockPanelEventArgs(p));
     }
 
-    public partial class StringCollection2 : Collection<string>
+    /// <summary>Names of the control types that stay over the dock panels.</summary>
+    public partial class DockZIndexNames : Collection<string>
     {
         public void AddRange(string[] items) { foreach (var i in items) Add(i); }
     }
@@ -60,10 +59,6 @@ namespace DevExpress.XtraBars.Docking
     {
         public bool ShowMaximizeButton { get; set; } = true;
         public bool ShowCloseButton { get; set; } = true;
-        public bool ShowAutoHideButton { get; set; } = true;
-        public bool AllowFloating { get; set; } = true;
-        public bool AllowDockFill { get; set; } = true;
-        public bool FloatOnDblClick { get; set; } = true;
     }
 
     /// <summary>A panel docked to a side with its caption and a close button; panels inside a panel share its room one below the other.</summary>
@@ -81,7 +76,6 @@ namespace DevExpress.XtraBars.Docking
         }
 
         public event DockPanelCancelEventHandler ClosingPanel;
-        public event DockPanelEventHandler ClosedPanel;
 
         public Guid ID { get; set; }
         public Size OriginalSize { get; set; }
@@ -92,9 +86,8 @@ namespace DevExpress.XtraBars.Docking
         public DockPanelOptions Options { get; } = new DockPanelOptions();
         public Utils.AppearanceObject Appearance { get; } = new Utils.AppearanceObject();
         public int Index { get; set; }
-        public string TabText { get; set; }
         public ControlContainer ControlContainer { get { foreach (Control c in Controls) if (c is ControlContainer cc) return cc; return null; } }
-        public DockPanel ParentPanel => Parent as DockPanel;
+        internal DockPanel ParentPanel => Parent as DockPanel;
         public DockManager DockManager { get => manager ?? ParentPanel?.DockManager; set => manager = value; }
 
         public new DockingStyle Dock
@@ -195,13 +188,9 @@ namespace DevExpress.XtraBars.Docking
             DockManager?.OnClosing(a);
             if (a.Cancel) return;
             Visible = false;
-            ClosedPanel?.Invoke(this, new DockPanelEventArgs(this));
-            DockManager?.OnClosed(this);
         }
 
         public void Restore() => Visible = true;
-        public void HideImmediately() => Visible = false;
-        public void ShowSliding() => Visible = true;
     }
 
     /// <summary>The client area of a dock panel.</summary>

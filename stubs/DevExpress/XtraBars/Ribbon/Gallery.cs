@@ -114,10 +114,9 @@ namespace DevExpress.XtraBars.Ribbon
         public string FilterCaption { get; set; }
         public bool AllowHoverImages { get; set; }
         public bool AllowFilter { get; set; } = true;
-        public bool ItemCheckMode { get; set; }
         public GalleryAppearance Appearance { get; } = new GalleryAppearance();
-        public event GalleryItemClickEventHandler ItemClick;
-        public event GalleryItemCustomDrawEventHandler CustomDrawItemImage;
+        internal event GalleryItemClickEventHandler ItemClick;
+        internal event GalleryItemCustomDrawEventHandler CustomDrawItemImage;
 
         public void BeginUpdate() => updating++;
         public void EndUpdate() { if (updating > 0) updating--; Changed(); }
@@ -222,13 +221,11 @@ namespace DevExpress.XtraBars
 
 namespace DevExpress.XtraBars.Ribbon
 {
-    public enum RibbonHitTest { None, GalleryItem }
 
     public partial class RibbonHitInfo
     {
         public GalleryItem GalleryItem { get; internal set; }
         public bool InGalleryItem => GalleryItem != null;
-        public RibbonHitTest HitTest => GalleryItem != null ? RibbonHitTest.GalleryItem : RibbonHitTest.None;
     }
 
     /// <summary>A scrolling panel that paints a gallery's items in rows (image above caption).</summary>

@@ -28,7 +28,7 @@ namespace DevExpress.XtraBars.Ribbon
 
     public partial class RibbonPageGroup : Component
     {
-        string text; bool visible = true;
+        string text; bool visible = true, enabled = true;
         internal RibbonPage Page;
         public RibbonPageGroup() { ItemLinks.Changed += (s, e) => Page?.Changed(); }
         public RibbonPageGroup(string text) : this() { this.text = text; }
@@ -37,6 +37,9 @@ namespace DevExpress.XtraBars.Ribbon
         public object Tag { get; set; }
         public string Text { get => text; set { text = value; Page?.Changed(); } }
         public bool Visible { get => visible; set { visible = value; Page?.Changed(); } }
+        /// <summary>False disables every item shown in the group.</summary>
+        public bool Enabled { get => enabled; set { enabled = value; Page?.Changed(); } }
+        public SuperToolTip SuperTip { get; set; }
         public bool ShowCaptionButton { get; set; } = true;
         public bool AllowMinimize { get; set; } = true;
         public bool AllowTextClipping { get; set; } = true;
@@ -47,7 +50,7 @@ namespace DevExpress.XtraBars.Ribbon
         public RibbonPage Owner => Page;
         internal bool HasCaptionButtonHandler => CaptionButtonClick != null;
         /// <summary>Runs the group's caption button (the "..." after the group's name).</summary>
-        public void PerformCaptionButtonClick() => CaptionButtonClick?.Invoke(this, new RibbonPageGroupEventArgs(this));
+        internal void PerformCaptionButtonClick() => CaptionButtonClick?.Invoke(this, new RibbonPageGroupEventArgs(this));
     }
 
     public partial class RibbonPageGroupCollection : Collection<RibbonPageGroup>
@@ -119,7 +122,6 @@ namespace DevExpress.XtraBars.Ribbon
 
         public event ItemClickEventHandler ItemClick;
         public event EventHandler SelectedPageChanged;
-        public event EventHandler ApplicationButtonClick;
 
         public BarItems Items { get; } = new BarItems();
         public RibbonPageCollection Pages { get; } = new RibbonPageCollection();
@@ -132,7 +134,6 @@ namespace DevExpress.XtraBars.Ribbon
         public object LargeImages { get; set; }
         public int MaxItemId { get; set; }
         public string ApplicationButtonText { get; set; }
-        public Image ApplicationIcon { get; set; }
         public Component ApplicationButtonDropDownControl { get; set; }
         public RibbonControlStyle RibbonStyle { get; set; }
         public RibbonQuickAccessToolbarLocation ToolbarLocation { get; set; }
@@ -141,9 +142,6 @@ namespace DevExpress.XtraBars.Ribbon
         public DefaultBoolean TransparentEditorsMode { get; set; }
         public bool TransparentEditors { get; set; }
         public bool AllowCustomization { get; set; }
-        public bool ShowApplicationButton { get; set; } = true;
-        public bool ShowExpandCollapseButton { get; set; } = true;
-        public bool ShowToolbarCustomizeItem { get; set; } = true;
         public bool Minimized { get => !groups.Visible; set { groups.Visible = !value; Height = PreferredHeight(); } }
         public Utils.ToolTipController ToolTipController { get; set; }
         public RibbonStatusBar StatusBar { get => statusBar; set { statusBar = value; if (value != null) value.Ribbon = this; } }
@@ -184,11 +182,10 @@ namespace DevExpress.XtraBars.Ribbon
             foreach (ToolStripItem i in headers.Items) olds.Add(i);
             headers.Items.Clear();
             foreach (var o in olds) if (o.Tag is BarItem) o.Dispose();
-            if (ApplicationButtonDropDownControl is PopupMenu app && ShowApplicationButton)
+            if (ApplicationButtonDropDownControl is PopupMenu app)
             {
-                var appButton = new ToolStripMenuItem(string.IsNullOrEmpty(ApplicationButtonText) ? "\u2261" : ApplicationButtonText) { Image = ApplicationIcon, Font = new Font(headers.Font, FontStyle.Bold) };
+                var appButton = new ToolStripMenuItem(string.IsNullOrEmpty(ApplicationButtonText) ? "\u2261" : ApplicationButtonText) { Font = new Font(headers.Font, FontStyle.Bold) };
                 appButton.DropDownItems.Add(new ToolStripSeparator());
-                appButton.DropDownOpening += (s, e) => { ApplicationButtonClick?.Invoke(this, EventArgs.Empty); app.owner = app.owner ?? this; app.FillMenu(appButton.DropDownItems); };
                 if (app is ApplicationMenu am) am.Opened = appButton;
                 headers.Items.Add(appButton);
             }
@@ -217,6 +214,7 @@ namespace DevExpress.XtraBars.Ribbon
             groups.SuspendLayout();
             var links = new List<BarItemLink>();
             var large = new HashSet<BarItemLink>();
+            var disabled = new HashSet<BarItemLink>();
             if (selected != null)
             {
                 bool first = true;
@@ -227,8 +225,9 @@ namespace DevExpress.XtraBars.Ribbon
                     foreach (var l in g.ItemLinks)
                     {
                         var link = l;
-                        if ((firstInGroup && !first) && !l.BeginGroup) { link = new BarItemLink(l.Item, true); l.Item.links.Add(link); }
+                        if ((firstInGroup && !first) && !l.BeginGroup) link = new BarItemLink(l.Item, true);
                         links.Add(link);
+                        if (!g.Enabled) disabled.Add(link);
                         if ((l.Item.RibbonStyle & RibbonItemStyles.Large) != 0 && l.Item.RibbonStyle != RibbonItemStyles.All || l.Item is BarLargeButtonItem) large.Add(link);
                         firstInGroup = false; first = false;
                     }
@@ -249,7 +248,9 @@ namespace DevExpress.XtraBars.Ribbon
             {
                 if (l.BeginGroup && groups.Items.Count > 0) groups.Items.Add(new ToolStripSeparator());
                 if (l.Item is BarButtonGroup bg) { foreach (var sub in bg.ItemLinks) groups.Items.Add(sub.Item.CreateView(sub, false, false)); continue; }
-                groups.Items.Add(l.Item.CreateView(l, false, large.Contains(l)));
+                var v = l.Item.CreateView(l, false, large.Contains(l));
+                if (disabled.Contains(l)) { BarItem.GroupDisabled.Add(v); v.Enabled = false; }
+                groups.Items.Add(v);
             }
             groups.ResumeLayout();
             groups.Visible = selected != null && groups.Items.Count > 0 && ShowPageHeadersMode != ShowPageHeadersMode.Hide || (selected != null && headersMode == ShowPageHeadersMode.Hide && groups.Items.Count > 0);
@@ -302,7 +303,6 @@ namespace DevExpress.XtraBars.Ribbon
         public PopupControlContainer RightPaneControlContainer { get; set; }
         public PopupControlContainer BottomPaneControlContainer { get; set; }
         public bool ShowRightPane { get; set; }
-        public int RightPaneWidth { get; set; } = 300;
 
         internal override void FillMenu(ToolStripItemCollection items)
         {
