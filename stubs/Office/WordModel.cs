@@ -373,11 +373,11 @@ namespace WordAutomation
         {
             var border = t.BorderStyle == 0 ? W.BorderValues.None : W.BorderValues.Single;
             var table = new W.Table(new W.TableProperties(
+                new W.TableJustification { Val = t.RowAlignment == 1 ? W.TableRowAlignmentValues.Center : W.TableRowAlignmentValues.Left },
                 new W.TableBorders(
-                    new W.TopBorder { Val = border, Size = 4 }, new W.BottomBorder { Val = border, Size = 4 },
-                    new W.LeftBorder { Val = border, Size = 4 }, new W.RightBorder { Val = border, Size = 4 },
-                    new W.InsideHorizontalBorder { Val = border, Size = 4 }, new W.InsideVerticalBorder { Val = border, Size = 4 }),
-                new W.TableJustification { Val = t.RowAlignment == 1 ? W.TableRowAlignmentValues.Center : W.TableRowAlignmentValues.Left }));
+                    new W.TopBorder { Val = border, Size = 4 }, new W.LeftBorder { Val = border, Size = 4 },
+                    new W.BottomBorder { Val = border, Size = 4 }, new W.RightBorder { Val = border, Size = 4 },
+                    new W.InsideHorizontalBorder { Val = border, Size = 4 }, new W.InsideVerticalBorder { Val = border, Size = 4 })));
             var grid = new W.TableGrid();
             foreach (float w in t.Widths) grid.Append(new W.GridColumn { Width = Twips(w).ToString(CultureInfo.InvariantCulture) });
             table.Append(grid);
