@@ -2,6 +2,7 @@
 using System;
 using System.Collections.ObjectModel;
 using System.ComponentModel;
+using System.Data;
 using System.Windows.Forms;
 using DevExpress.XtraEditors;
 using DevExpress.XtraEditors.Repository;
@@ -24,6 +25,9 @@ namespace DevExpress.XtraGrid
             SelectionMode = DataGridViewSelectionMode.CellSelect;
             BackgroundColor = System.Drawing.SystemColors.Window;
         }
+
+        /// <summary>The grid's own view of a bound DataTable or DataView.</summary>
+        internal DataView BoundView { get; private set; }
 
         /// <summary>Raised for each key typed into a cell editor.</summary>
         public event KeyPressEventHandler EditorKeyPress;
@@ -53,8 +57,12 @@ namespace DevExpress.XtraGrid
             {
                 dataSource = value;
                 var view = mainView as GridView;
+                // Tables are shown through a view of the grid's own, so sorting the grid leaves the
+                // caller's DataTable and DataView (and so the row handles) in their order.
+                BoundView = value is DataTable t ? new DataView(t)
+                    : value is DataView dv ? new DataView(dv.Table, dv.RowFilter, dv.Sort, dv.RowStateFilter) : null;
                 view?.BeforeDataSourceChange(value);
-                base.DataSource = value;
+                base.DataSource = (object)BoundView ?? value;
                 view?.AfterDataSourceChange();
             }
         }

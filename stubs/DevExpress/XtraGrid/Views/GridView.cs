@@ -136,26 +136,15 @@ namespace DevExpress.XtraGrid.Views.Grid
             lastFocusedRow = FocusedRowHandle;
         }
 
-        /// <summary>Sorts a bound DataTable or DataView by the view's SortInfo.</summary>
+        /// <summary>Sorts the rows shown by the view's SortInfo (the data source keeps its own order).</summary>
         internal void ApplySort()
         {
-            var view = BoundDataView;
+            var view = Grid?.BoundView;
             if (view == null) return;
             var parts = SortInfo.Where(s => s.Column != null && view.Table.Columns.Contains(s.Column.FieldName) && s.SortOrder != DevExpress.Data.ColumnSortOrder.None)
                 .Select(s => "[" + s.Column.FieldName + "]" + (s.SortOrder == DevExpress.Data.ColumnSortOrder.Descending ? " DESC" : " ASC"));
             var sort = string.Join(", ", parts);
             if (sort.Length > 0 && view.Sort != sort) view.Sort = sort;
-        }
-
-        DataView BoundDataView
-        {
-            get
-            {
-                var src = GridControl?.DataSource;
-                if (src is DataView dv) return dv;
-                if (src is DataTable dt) return dt.DefaultView;
-                return null;
-            }
         }
 
         GridColumn ColumnOf(int dataGridViewColumnIndex)
@@ -189,24 +178,73 @@ namespace DevExpress.XtraGrid.Views.Grid
         #endregion
 
         #region rows and cells
+        // A row handle is the index of the record in the data source (the DataTable's rows, the
+        // DataView or the list as given), whatever order the grid shows the rows in; without a
+        // data source it is the grid row index.
+
+        IList SourceList => GridControl?.DataSource == null ? null : ListBindingHelper.GetList(GridControl.DataSource) as IList;
+
+        /// <summary>The handle of the record shown in a grid row.</summary>
+        int HandleOfRow(int gridRow)
+        {
+            var g = Grid;
+            if (g == null || gridRow < 0 || gridRow >= g.Rows.Count) return InvalidRowHandle;
+            var item = g.Rows[gridRow].DataBoundItem;
+            var list = SourceList;
+            if (item == null || list == null) return gridRow;
+            if (item is DataRowView drv && list is DataView dv)
+            {
+                for (int i = 0; i < dv.Count; i++) if (dv[i].Row == drv.Row) return i;
+                return InvalidRowHandle;
+            }
+            return list.IndexOf(item);
+        }
+
+        /// <summary>The grid row that shows the record of a handle, or -1.</summary>
+        int RowOfHandle(int rowHandle)
+        {
+            var g = Grid;
+            if (g == null || !IsValidRowHandle(rowHandle)) return -1;
+            var list = SourceList;
+            if (list == null) return rowHandle;
+            var item = list[rowHandle];
+            var row = (item as DataRowView)?.Row;
+            for (int r = 0; r < g.Rows.Count; r++)
+            {
+                var bound = g.Rows[r].DataBoundItem;
+                if (row != null ? (bound as DataRowView)?.Row == row : Equals(bound, item)) return r;
+            }
+            return -1;
+        }
+
         public int RowCount => Grid?.Rows.Count ?? 0;
 
-        public bool IsValidRowHandle(int rowHandle) => rowHandle >= 0 && rowHandle < RowCount;
+        public bool IsValidRowHandle(int rowHandle)
+        {
+            if (Grid == null || rowHandle < 0) return false;
+            var list = SourceList;
+            return rowHandle < (list?.Count ?? Grid.Rows.Count);
+        }
+
+        /// <summary>The handle of the record shown at a position on screen (0 = top row).</summary>
+        public int GetRowHandle(int visibleIndex) => HandleOfRow(visibleIndex);
+        public int GetVisibleIndex(int rowHandle) => RowOfHandle(rowHandle);
 
         public int FocusedRowHandle
         {
             get
             {
                 var g = Grid;
-                if (g?.CurrentCell != null) return g.CurrentCell.RowIndex;
-                return g?.CurrentRow?.Index ?? InvalidRowHandle;
+                int row = g?.CurrentCell?.RowIndex ?? g?.CurrentRow?.Index ?? -1;
+                return HandleOfRow(row);
             }
             set
             {
                 var g = Grid;
-                if (g == null || !IsValidRowHandle(value)) return;
+                int row = RowOfHandle(value);
+                if (g == null || row < 0) return;
                 int col = g.CurrentCell?.ColumnIndex ?? FirstShownColumnIndex(g);
-                if (col >= 0) g.CurrentCell = g.Rows[value].Cells[col];
+                if (col >= 0) g.CurrentCell = g.Rows[row].Cells[col];
             }
         }
 
@@ -228,20 +266,25 @@ namespace DevExpress.XtraGrid.Views.Grid
             }
         }
 
-        /// <summary>Handles of the selected rows; without a selection, the focused row.</summary>
+        /// <summary>Handles of the selected rows, top first; without a selection, the focused row.</summary>
         public int[] GetSelectedRows()
         {
             var g = Grid;
             if (g == null) return new int[0];
             var rows = g.SelectedCells.Cast<DataGridViewCell>().Select(c => c.RowIndex)
                 .Concat(g.SelectedRows.Cast<DataGridViewRow>().Select(r => r.Index))
-                .Where(i => i >= 0).Distinct().OrderBy(i => i).ToArray();
+                .Where(i => i >= 0).Distinct().OrderBy(i => i).Select(HandleOfRow).Where(h => h >= 0).ToArray();
             if (rows.Length == 0 && IsValidRowHandle(FocusedRowHandle)) rows = new[] { FocusedRowHandle };
             return rows;
         }
 
-        /// <summary>The bound object of the row: a DataRowView for tables.</summary>
-        public object GetRow(int rowHandle) => IsValidRowHandle(rowHandle) ? Grid.Rows[rowHandle].DataBoundItem : null;
+        /// <summary>The record of the row: a DataRowView for tables.</summary>
+        public object GetRow(int rowHandle)
+        {
+            if (!IsValidRowHandle(rowHandle)) return null;
+            var list = SourceList;
+            return list != null ? list[rowHandle] : Grid.Rows[rowHandle].DataBoundItem;
+        }
 
         public DataRow GetDataRow(int rowHandle) => (GetRow(rowHandle) as DataRowView)?.Row;
 
@@ -257,15 +300,16 @@ namespace DevExpress.XtraGrid.Views.Grid
             var item = GetRow(rowHandle);
             if (item is DataRowView drv)
             {
-                if (drv.Row.Table.Columns.Contains(fieldName)) return drv.Row.RowState == DataRowState.Deleted ? null : drv[fieldName];
+                if (drv.Row.Table.Columns.Contains(fieldName)) return drv.Row.RowState == DataRowState.Deleted ? null : drv.Row[fieldName];
             }
             else if (item != null)
             {
                 var p = TypeDescriptor.GetProperties(item).Find(fieldName, true);
                 if (p != null) return p.GetValue(item);
             }
-            if (column?.GridViewColumn == null) return null;
-            return Grid.Rows[rowHandle].Cells[column.GridViewColumn.Index].Value;
+            int row = RowOfHandle(rowHandle);
+            if (column?.GridViewColumn == null || row < 0) return null;
+            return Grid.Rows[row].Cells[column.GridViewColumn.Index].Value;
         }
 
         public string GetRowCellDisplayText(int rowHandle, GridColumn column)
@@ -285,7 +329,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             var g = Grid;
             if (g?.CurrentCell == null) return null;
             if (g.IsCurrentCellInEditMode && g.EditingControl != null) return g.EditingControl.Text;
-            return GetRowCellValue(g.CurrentCell.RowIndex, ColumnOf(g.CurrentCell.ColumnIndex));
+            return GetRowCellValue(FocusedRowHandle, ColumnOf(g.CurrentCell.ColumnIndex));
         }
 
         public void SetRowCellValue(int rowHandle, GridColumn column, object value)
@@ -299,6 +343,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         {
             if (!IsValidRowHandle(rowHandle)) return;
             var item = GetRow(rowHandle);
+            int row = RowOfHandle(rowHandle);
             settingValue = true;
             try
             {
@@ -306,10 +351,10 @@ namespace DevExpress.XtraGrid.Views.Grid
                     drv.Row[fieldName] = value ?? DBNull.Value;
                 else if (item != null && TypeDescriptor.GetProperties(item).Find(fieldName, true) is PropertyDescriptor p)
                     p.SetValue(item, value);
-                else if (column?.GridViewColumn != null)
-                    Grid.Rows[rowHandle].Cells[column.GridViewColumn.Index].Value = value;
+                else if (column?.GridViewColumn != null && row >= 0)
+                    Grid.Rows[row].Cells[column.GridViewColumn.Index].Value = value;
                 else return;
-                Grid.InvalidateRow(rowHandle);
+                if (row >= 0) Grid.InvalidateRow(row);
             }
             finally { settingValue = false; }
             CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(rowHandle, column, value));
@@ -319,14 +364,14 @@ namespace DevExpress.XtraGrid.Views.Grid
         public void SetFocusedRowCellValue(string fieldName, object value) => SetRowCellValue(FocusedRowHandle, fieldName, value);
         public void SetFocusedValue(object value) => SetRowCellValue(FocusedRowHandle, FocusedColumn, value);
 
-        /// <summary>Adds a row to the data source (or to the grid when unbound) and focuses it.</summary>
+        /// <summary>Adds a record to the data source (or a row to the grid when unbound) and focuses it.</summary>
         public void AddNewRow()
         {
             var g = Grid;
             if (g == null) return;
             CloseEditor();
             var src = g.DataSource;
-            var view = BoundDataView;
+            var view = g.BoundView;
             if (src == null) g.Rows.Add();
             else if (view != null) view.Table.Rows.Add(view.Table.NewRow());
             else
@@ -336,7 +381,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                 var item = list.AddNew();
                 (item as IEditableObject)?.EndEdit();
             }
-            FocusedRowHandle = g.Rows.Count - 1;
+            FocusedRowHandle = (SourceList?.Count ?? g.Rows.Count) - 1;
         }
 
         public void DeleteRow(int rowHandle)
@@ -345,8 +390,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (g == null || !IsValidRowHandle(rowHandle)) return;
             g.CancelEdit();
             var item = GetRow(rowHandle);
-            if (item is DataRowView drv) drv.Delete();
-            else if (item != null && ListBindingHelper.GetList(g.DataSource) is IList list) list.Remove(item);
+            if (item is DataRowView drv) drv.Row.Delete();
+            else if (item != null && SourceList is IList list) list.Remove(item);
             else g.Rows.RemoveAt(rowHandle);
         }
 
@@ -392,8 +437,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             info.Column = ColumnOf(ht.ColumnIndex);
             switch (ht.Type)
             {
-                case DataGridViewHitTestType.Cell: info.RowHandle = ht.RowIndex; info.HitTest = GridHitTest.RowCell; break;
-                case DataGridViewHitTestType.RowHeader: info.RowHandle = ht.RowIndex; info.HitTest = GridHitTest.RowIndicator; break;
+                case DataGridViewHitTestType.Cell: info.RowHandle = HandleOfRow(ht.RowIndex); info.HitTest = GridHitTest.RowCell; break;
+                case DataGridViewHitTestType.RowHeader: info.RowHandle = HandleOfRow(ht.RowIndex); info.HitTest = GridHitTest.RowIndicator; break;
                 case DataGridViewHitTestType.ColumnHeader: info.HitTest = GridHitTest.Column; break;
                 default: info.HitTest = GridHitTest.EmptyRow; break;
             }
@@ -440,7 +485,8 @@ namespace DevExpress.XtraGrid.Views.Grid
         {
             if (!IsMine(sender) || settingValue || building || e.RowIndex < 0 || e.ColumnIndex < 0) return;
             var column = ColumnOf(e.ColumnIndex);
-            CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(e.RowIndex, column, GetRowCellValue(e.RowIndex, column)));
+            int handle = HandleOfRow(e.RowIndex);
+            CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(handle, column, GetRowCellValue(handle, column)));
         }
 
         void Grid_CurrentCellChanged(object sender, EventArgs e)
@@ -470,7 +516,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             foreach (var fc in FormatConditions)
             {
                 if (fc.Column != null && fc.Column != column && !fc.ApplyToRow) continue;
-                var value = fc.Column == null ? e.Value : GetRowCellValue(e.RowIndex, fc.Column);
+                var value = fc.Column == null || fc.Column == column ? e.Value : GetRowCellValue(HandleOfRow(e.RowIndex), fc.Column);
                 if (!fc.Matches(value)) continue;
                 if (!fc.Appearance.BackColor.IsEmpty) e.CellStyle.BackColor = fc.Appearance.BackColor;
                 if (!fc.Appearance.ForeColor.IsEmpty) e.CellStyle.ForeColor = fc.Appearance.ForeColor;
