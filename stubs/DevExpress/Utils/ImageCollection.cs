@@ -7,8 +7,10 @@ namespace DevExpress.Utils
 {
     public partial class ImageCollectionStreamer { }
 
-    public partial class ImageCollection : Component
+    public partial class ImageCollection : Component, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         readonly ImageList list = new ImageList();
         public ImageCollection() { }
         public ImageCollection(IContainer container) { container?.Add(this); }

@@ -77,7 +77,11 @@ namespace DevExpress.XtraEditors
         public object EditValue { get => Value; set => Value = Convert.ToInt32(value); }
     }
 
-    public partial class ListBoxControl : ListBox { }
+    public partial class ListBoxControl : ListBox, System.ComponentModel.ISupportInitialize
+    {
+        public void BeginInit() { }
+        public void EndInit() { }
+    }
 
     /// <summary>A label that sizes to its text; with AllowHtmlString its &lt;href=link&gt;text&lt;/href&gt; tags show
     /// as plain text and a click raises HyperlinkClick with the link.</summary>
