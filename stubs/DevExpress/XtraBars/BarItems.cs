@@ -446,8 +446,9 @@ namespace DevExpress.XtraBars
             else if (items != null)
             {
                 var cb = new ToolStripComboBox { DropDownStyle = ComboBoxStyle.DropDownList, AutoSize = false, Width = EditWidth };
-                foreach (var i in items) cb.Items.Add(i);
-                cb.SelectedIndexChanged += (s, e) => { if (cb.SelectedItem != null) EditValue = cb.SelectedItem; };
+                FillCombo(cb);
+                cb.DropDown += (s, e) => FillCombo(cb);
+                cb.SelectedIndexChanged += (s, e) => { if (cb.SelectedItem is ComboEntry c && !Equals(c.Value, editValue)) EditValue = c.Value; };
                 v = cb;
             }
             else
@@ -471,16 +472,39 @@ namespace DevExpress.XtraBars
             }
             else if (v is ToolStripComboBox cb)
             {
-                if (editValue != null && !cb.Items.Contains(editValue)) cb.Items.Add(editValue);
-                if (!Equals(cb.SelectedItem, editValue)) cb.SelectedItem = editValue;
+                FillCombo(cb);
+                foreach (ComboEntry c in cb.Items) if (Equals(c.Value, editValue)) { if (cb.SelectedItem != c) cb.SelectedItem = c; return; }
+                if (editValue != null) { var c = new ComboEntry(editValue, editValue.ToString()); cb.Items.Add(c); cb.SelectedItem = c; }
             }
             else if (v is ToolStripTextBox tb) tb.Text = editValue?.ToString() ?? "";
         }
 
-        internal override void PerformClick(BarItemLink link)
+        /// <summary>Puts the editor's list into the combo box: image-combo items give their value and description.</summary>
+        void FillCombo(ToolStripComboBox cb)
         {
-            if (!Enabled) return;
-            base.PerformClick(link);
+            var items = BarImages.ListItems(edit);
+            if (items == null) return;
+            var want = new List<ComboEntry>();
+            foreach (var i in items)
+            {
+                var value = BarImages.Prop(i, "Value");
+                var text = BarImages.Prop(i, "Description") as string;
+                want.Add(value != null || text != null ? new ComboEntry(value ?? text, text ?? value.ToString()) : new ComboEntry(i, i?.ToString() ?? ""));
+            }
+            bool same = want.Count == cb.Items.Count;
+            for (int k = 0; same && k < want.Count; k++) same = Equals(((ComboEntry)cb.Items[k]).Value, want[k].Value);
+            if (same) return;
+            var sel = (cb.SelectedItem as ComboEntry)?.Value;
+            cb.Items.Clear();
+            foreach (var c in want) { cb.Items.Add(c); if (Equals(c.Value, sel)) cb.SelectedItem = c; }
+        }
+
+        sealed class ComboEntry
+        {
+            public ComboEntry(object value, string text) { Value = value; Text = text; }
+            public object Value { get; }
+            public string Text { get; }
+            public override string ToString() => Text;
         }
     }
 
@@ -502,6 +526,25 @@ namespace DevExpress.XtraBars
         {
             if (repositoryItem == null || !repositoryItem.GetType().Name.Contains("ComboBox")) return null;
             return Prop(repositoryItem, "Items") as System.Collections.IEnumerable;
+        }
+    }
+
+    /// <summary>Runs items' shortcuts from the keys the form sees first (only on forms whose items have shortcuts).</summary>
+    internal static class BarShortcuts
+    {
+        static readonly Dictionary<BarItems, KeyValuePair<Form, KeyEventHandler>> hooked = new Dictionary<BarItems, KeyValuePair<Form, KeyEventHandler>>();
+
+        internal static void Hook(Form f, BarItems items)
+        {
+            bool any = false;
+            foreach (var i in items) if (i?.ItemShortcut != null && i.ItemShortcut.Key != Keys.None) any = true;
+            if (!any) return;
+            if (hooked.TryGetValue(items, out var old)) { if (old.Key == f) return; old.Key.KeyDown -= old.Value; }
+            KeyEventHandler h = (s, e) => { foreach (var i in items) if (i != null && i.ProcessShortcut(e.KeyData)) { e.Handled = true; return; } };
+            hooked[items] = new KeyValuePair<Form, KeyEventHandler>(f, h);
+            f.KeyPreview = true;
+            f.KeyDown += h;
+            f.Disposed += (s, e) => hooked.Remove(items);
         }
     }
 

@@ -41,17 +41,11 @@ namespace DevExpress.XtraBars
             get => form;
             set
             {
-                if (form is Form f0) f0.KeyDown -= FormKeyDown;
                 form = value;
-                if (form is Form f) { f.KeyPreview = true; f.KeyDown += FormKeyDown; }
                 Refresh();
             }
         }
 
-        void FormKeyDown(object sender, KeyEventArgs e)
-        {
-            foreach (var i in Items) if (i != null && i.ProcessShortcut(e.KeyData)) { e.Handled = true; return; }
-        }
 
         void IBarItemOwner.RaiseItemClick(ItemClickEventArgs e) => ItemClick?.Invoke(this, e);
 
@@ -66,6 +60,7 @@ namespace DevExpress.XtraBars
         {
             if (initializing || updating > 0 || form == null) return;
             foreach (var bar in Bars) bar.Build(this);
+            if (form is Form f) BarShortcuts.Hook(f, Items);
         }
 
         internal Control DockTarget(BarDockStyle style)

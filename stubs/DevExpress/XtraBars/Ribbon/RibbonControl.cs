@@ -260,20 +260,11 @@ namespace DevExpress.XtraBars.Ribbon
 
         protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); Rebuild(); }
 
-        /// <summary>Runs the shortcut of any of the ribbon's items.</summary>
-        internal bool ProcessShortcut(Keys keyData)
-        {
-            foreach (var i in Items) if (i != null && i.ProcessShortcut(keyData)) return true;
-            return false;
-        }
-
         protected override void OnParentChanged(EventArgs e)
         {
             base.OnParentChanged(e);
-            if (FindForm() is Form f) { f.KeyPreview = true; f.KeyDown -= FormKeyDown; f.KeyDown += FormKeyDown; }
+            if (Parent is Form f) BarShortcuts.Hook(f, Items);
         }
-
-        void FormKeyDown(object sender, KeyEventArgs e) { if (ProcessShortcut(e.KeyData)) e.Handled = true; }
     }
 
     /// <summary>The ribbon's status bar: a StatusStrip with its links.</summary>
