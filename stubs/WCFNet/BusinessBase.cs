@@ -38,7 +38,6 @@ namespace WCFNet
         public bool IsDeleted { get { return _isDeleted; } }
         public bool IsChild { get { return _isChild; } }
         public virtual bool IsValid { get { return true; } }
-        public virtual bool IsSavable { get { return IsDirty && IsValid; } }
 
         protected void MarkNew() { _isNew = true; _isDeleted = false; MarkDirty(); }
         protected void MarkOld() { _isNew = false; MarkClean(); }
@@ -86,11 +85,6 @@ namespace WCFNet
             }
         }
 
-        public virtual void Delete()
-        {
-            if (IsChild) throw new NotSupportedException("A child object is deleted through its parent list");
-            MarkDeleted();
-        }
 
         public virtual T Save()
         {
@@ -200,27 +194,5 @@ namespace WCFNet
         protected virtual void DataPortal_Fetch(object criteria) { throw new NotSupportedException("DataPortal_Fetch is not implemented"); }
         protected virtual void DataPortal_Update() { throw new NotSupportedException("DataPortal_Update is not implemented"); }
         protected virtual void DataPortal_Delete(object criteria) { throw new NotSupportedException("DataPortal_Delete is not implemented"); }
-    }
-
-    /// <summary>A list that callers read only; the fetch fills it.</summary>
-    [Serializable]
-    public abstract class ReadOnlyListBase<T, C> : BindingList<C> where T : ReadOnlyListBase<T, C>
-    {
-        private bool _isReadOnly = true;
-        public bool IsReadOnly { get { return _isReadOnly; } protected set { _isReadOnly = value; } }
-
-        protected override void InsertItem(int index, C item)
-        {
-            if (_isReadOnly) throw new NotSupportedException("The list is read-only");
-            base.InsertItem(index, item);
-        }
-
-        protected override void RemoveItem(int index)
-        {
-            if (_isReadOnly) throw new NotSupportedException("The list is read-only");
-            base.RemoveItem(index);
-        }
-
-        protected virtual void DataPortal_Fetch(object criteria) { throw new NotSupportedException("DataPortal_Fetch is not implemented"); }
     }
 }

@@ -27,11 +27,6 @@ namespace WCFNet
         {
             Trace.WriteLine(string.Format("{0:yyyy-MM-dd HH:mm:ss} {1} {2} [{3}] {4}", DateTime.Now, source, type, eventId, message));
         }
-
-        public static void WriteEntry(string source, string message, EventLogEntryType type)
-        {
-            WriteEntry(source, message, type, 0);
-        }
     }
 
     /// <summary>Supplies the channel an object is sent through.</summary>

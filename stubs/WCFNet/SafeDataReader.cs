@@ -22,9 +22,6 @@ namespace WCFNet.Data
         public virtual DateTime GetDateTime(int i) { return _reader.IsDBNull(i) ? DateTime.MinValue : Convert.ToDateTime(_reader.GetValue(i)); }
         public SmartDate GetSmartDate(string name) { return GetSmartDate(_reader.GetOrdinal(name)); }
         public virtual SmartDate GetSmartDate(int i) { return _reader.IsDBNull(i) ? new SmartDate() : new SmartDate(Convert.ToDateTime(_reader.GetValue(i))); }
-        public double GetDouble(string name) { return GetDouble(_reader.GetOrdinal(name)); }
-        public virtual double GetDouble(int i) { return _reader.IsDBNull(i) ? 0 : Convert.ToDouble(_reader.GetValue(i)); }
-        public object GetValue(string name) { return GetValue(_reader.GetOrdinal(name)); }
         public virtual object GetValue(int i) { return _reader.IsDBNull(i) ? null : _reader.GetValue(i); }
 
         public bool Read() { return _reader.Read(); }
@@ -36,7 +33,7 @@ namespace WCFNet.Data
         public int RecordsAffected { get { return _reader.RecordsAffected; } }
         public int FieldCount { get { return _reader.FieldCount; } }
         public object this[int i] { get { return GetValue(i); } }
-        public object this[string name] { get { return GetValue(name); } }
+        public object this[string name] { get { return GetValue(_reader.GetOrdinal(name)); } }
         public DataTable GetSchemaTable() { return _reader.GetSchemaTable(); }
         public byte GetByte(int i) { return _reader.IsDBNull(i) ? (byte)0 : _reader.GetByte(i); }
         public long GetBytes(int i, long o, byte[] b, int bo, int l) { return _reader.IsDBNull(i) ? 0 : _reader.GetBytes(i, o, b, bo, l); }
@@ -44,6 +41,7 @@ namespace WCFNet.Data
         public long GetChars(int i, long o, char[] b, int bo, int l) { return _reader.IsDBNull(i) ? 0 : _reader.GetChars(i, o, b, bo, l); }
         public IDataReader GetData(int i) { return _reader.GetData(i); }
         public string GetDataTypeName(int i) { return _reader.GetDataTypeName(i); }
+        public double GetDouble(int i) { return _reader.IsDBNull(i) ? 0 : Convert.ToDouble(_reader.GetValue(i)); }
         public decimal GetDecimal(int i) { return _reader.IsDBNull(i) ? 0 : Convert.ToDecimal(_reader.GetValue(i)); }
         public Type GetFieldType(int i) { return _reader.GetFieldType(i); }
         public float GetFloat(int i) { return _reader.IsDBNull(i) ? 0 : Convert.ToSingle(_reader.GetValue(i)); }
