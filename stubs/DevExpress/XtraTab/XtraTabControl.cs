@@ -60,7 +60,7 @@ namespace DevExpress.XtraTab
     public partial class XtraTabControl : TabControl, ISupportInitialize
     {
         bool syncing;
-        XtraTabPage selectedBefore;
+        XtraTabPage selectedBefore, pending;
         DefaultBoolean showTabHeader = DefaultBoolean.Default;
         readonly ToolStrip headerButtons = new ToolStrip { GripStyle = ToolStripGripStyle.Hidden, Dock = DockStyle.None, AutoSize = true, RenderMode = ToolStripRenderMode.System };
 
@@ -99,7 +99,11 @@ namespace DevExpress.XtraTab
         public XtraTabPage SelectedTabPage
         {
             get => base.SelectedTab as XtraTabPage;
-            set { if (value != null && base.TabPages.Contains(value)) base.SelectedTab = value; }
+            set
+            {
+                pending = value;
+                if (value != null && base.TabPages.Contains(value)) { base.SelectedTab = value; pending = null; }
+            }
         }
 
         /// <summary>The index in TabPages (hidden pages count too).</summary>
@@ -128,6 +132,7 @@ namespace DevExpress.XtraTab
                 SuspendLayout();
                 base.TabPages.Clear();
                 foreach (var p in want) base.TabPages.Add(p);
+                if (pending != null && want.Contains(pending)) { sel = pending; pending = null; }
                 if (sel != null && want.Contains(sel)) base.SelectedTab = sel;
                 ResumeLayout();
             }

@@ -129,7 +129,6 @@ namespace DevExpress.XtraBars.Docking
         {
             base.OnControlAdded(e);
             if (e.Control is DockPanel) Padding = Padding.Empty;
-            e.Control.VisibleChanged += (s, a) => PerformLayout();
         }
 
         /// <summary>Child panels share the room one below the other (side by side for a top or bottom container).</summary>
@@ -147,15 +146,15 @@ namespace DevExpress.XtraBars.Docking
             }
         }
 
-        protected override void OnVisibleChanged(EventArgs e)
+        /// <summary>Showing a panel shows its container; hiding the last shown panel of a container hides the container.</summary>
+        protected override void SetVisibleCore(bool value)
         {
-            base.OnVisibleChanged(e);
-            if (ParentPanel is DockPanel parent)
-            {
-                bool any = false;
-                foreach (var c in parent.ChildPanels()) if (c.Visible) any = true;
-                if (any != parent.Visible && (any || !Visible)) parent.Visible = any;
-            }
+            var parent = ParentPanel;
+            if (value && parent != null && !parent.Visible) parent.Visible = true;
+            base.SetVisibleCore(value);
+            if (parent == null) return;
+            if (!value && parent.Visible && !parent.ChildPanels().Exists(c => c != this && c.Visible)) parent.Visible = false;
+            parent.PerformLayout();
         }
 
         Rectangle CloseBox => new Rectangle(Width - CaptionHeight, 2, CaptionHeight - 4, CaptionHeight - 4);
