@@ -36,6 +36,4 @@ namespace DevExpress.Utils
     }
 
     public partial class SerializableAppearanceObject : AppearanceObject { }
-
-    public partial class AppearanceDefault : AppearanceObject { }
 }

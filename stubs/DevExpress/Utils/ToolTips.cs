@@ -22,8 +22,6 @@ namespace DevExpress.Utils
 
     public partial class ToolTipTitleItem : ToolTipItem { }
 
-    public partial class ToolTipSeparatorItem : ToolTipItem { }
-
     public partial class SuperToolTip
     {
         public List<ToolTipItem> Items { get; } = new List<ToolTipItem>();

@@ -1,5 +1,5 @@
 // Stand-in for DevExpress DevExpress.XtraEditors: GroupControl (GroupBox), PanelControl and PopupContainerControl
-// (Panel), SplitContainerControl (SplitContainer), XtraForm, XtraUserControl, XtraFontDialog (FontDialog).
+// (Panel), SplitContainerControl (SplitContainer), XtraForm, XtraFontDialog (FontDialog).
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -112,6 +112,4 @@ namespace DevExpress.XtraEditors
             }
         }
     }
-
-    public partial class XtraUserControl : UserControl { }
 }

@@ -27,7 +27,7 @@ namespace DevExpress.XtraEditors.Controls
         public EditorButton(ButtonPredefines kind, string caption, int width, bool enabled, bool visible, bool isLeft,
             ImageLocation imageLocation, Image image, KeyShortcut shortcut, AppearanceObject appearance,
             string toolTip, object tag, SuperToolTip superTip, bool enableImageTransparency)
-            : this(kind, caption, width, enabled, visible, isLeft, shortcut, toolTip, tag)
+            : this(kind, caption, width, enabled, visible, isLeft, toolTip, tag)
         {
             ImageOptions.Image = image;
         }
@@ -36,16 +36,16 @@ namespace DevExpress.XtraEditors.Controls
             EditorButtonImageOptions imageOptions, KeyShortcut shortcut, AppearanceObject appearance,
             AppearanceObject appearanceHovered, AppearanceObject appearancePressed, AppearanceObject appearanceDisabled,
             string toolTip, object tag, SuperToolTip superTip, ToolTipAnchor toolTipAnchor)
-            : this(kind, caption, width, enabled, visible, isLeft, shortcut, toolTip, tag)
+            : this(kind, caption, width, enabled, visible, isLeft, toolTip, tag)
         {
             if (imageOptions != null) ImageOptions = imageOptions;
         }
 
         EditorButton(ButtonPredefines kind, string caption, int width, bool enabled, bool visible, bool isLeft,
-            KeyShortcut shortcut, string toolTip, object tag)
+            string toolTip, object tag)
         {
             Kind = kind; Caption = caption; Width = width; Enabled = enabled; Visible = visible; IsLeft = isLeft;
-            Shortcut = shortcut; ToolTip = toolTip; Tag = tag;
+            ToolTip = toolTip; Tag = tag;
         }
 
         string caption;
@@ -61,7 +61,6 @@ namespace DevExpress.XtraEditors.Controls
         public bool Enabled { get => enabled; set { enabled = value; Change(); } }
         public bool Visible { get => visible; set { visible = value; Change(); } }
         public bool IsLeft { get; set; }
-        public KeyShortcut Shortcut { get; set; }
         public string ToolTip { get; set; }
         public object Tag { get; set; }
         public EditorButtonImageOptions ImageOptions { get; private set; } = new EditorButtonImageOptions();

@@ -1,4 +1,4 @@
-// Stand-in for DevExpress DevExpress.XtraEditors.Repository: the base of every editor's Properties and the repository collections.
+// Stand-in for DevExpress DevExpress.XtraEditors.Repository: the base of every editor's Properties and the repository item collection.
 using System;
 using System.Collections.ObjectModel;
 using System.ComponentModel;
@@ -14,9 +14,6 @@ namespace DevExpress.XtraEditors.Repository
     {
         bool readOnly;
 
-        /// <summary>The editor whose Properties this is (null for a repository item of a grid or a bar).</summary>
-        public Control OwnerEdit { get; private set; }
-
         /// <summary>Raised when a setting that the owner editor shows has changed.</summary>
         internal event EventHandler PropertiesChanged;
         protected void OnPropertiesChanged() => PropertiesChanged?.Invoke(this, EventArgs.Empty);
@@ -29,7 +26,6 @@ namespace DevExpress.XtraEditors.Repository
         /// <summary>Joins these settings to the editor that shows them.</summary>
         internal void Attach(Control editor)
         {
-            OwnerEdit = editor;
             editor.Leave += (s, e) => Leave?.Invoke(s, e);
             editor.Validating += (s, e) => Validating?.Invoke(s, e);
         }
@@ -60,20 +56,10 @@ namespace DevExpress.XtraEditors.Repository
         public BorderStyles BorderStyle { get; set; }
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceDisabled { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceFocused { get; } = new AppearanceObject();
-        public AppearanceObject AppearanceReadOnly { get; } = new AppearanceObject();
     }
 
     public partial class RepositoryItemCollection : Collection<RepositoryItem>
     {
         public void AddRange(RepositoryItem[] items) { foreach (var i in items) Add(i); }
-    }
-
-    public partial class PersistentRepository : Component
-    {
-        public PersistentRepository() { }
-        public PersistentRepository(IContainer container) { container?.Add(this); }
-        public RepositoryItemCollection Items { get; } = new RepositoryItemCollection();
     }
 }
