@@ -86,6 +86,7 @@ namespace DevExpress.XtraEditors
     {
         public FormBorderEffect FormBorderEffect { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
+        public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
 
         protected override void OnLoad(System.EventArgs e)
         {
