@@ -23,6 +23,7 @@ namespace DevExpress.XtraBars
 
         public event ItemClickEventHandler ItemClick;
 
+        public string Name { get; set; }
         public BarItems Items { get; } = new BarItems();
         public Bars Bars { get; } = new Bars();
         public BarDockControls DockControls { get; } = new BarDockControls();
@@ -119,6 +120,7 @@ namespace DevExpress.XtraBars
         public Bar(BarManager manager) : this() { manager?.Bars.Add(this); }
         public Bar(BarManager manager, string name) : this() { BarName = name; Text = name; manager?.Bars.Add(this); }
 
+        public string Name { get; set; }
         public string BarName { get; set; }
         public string Text { get; set; }
         public BarCanDockStyle CanDockStyle { get; set; } = BarCanDockStyle.All;
