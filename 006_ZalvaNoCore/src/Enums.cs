@@ -8,11 +8,7 @@ namespace ZalvaNo.Core
     public enum SummaryType
     {
         None = 0,
-        Sum,
-        Min,
-        Max,
-        Count,
-        Average
+        Count
     }
 
     /// <summary>

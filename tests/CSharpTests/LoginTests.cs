@@ -79,6 +79,21 @@ namespace SGJS.CSharpTests
         }
 
         [Fact]
+        public void OfflineTicketIsKeptEncrypted()
+        {
+            // The ticket that allows offline login after an online one.
+            string file = Path.Combine(_dir, "Login.bin");
+            GarlaVik.LoginBiz ticket = new GarlaVik.LoginBiz { LoginName = "zhang", PassWord = "pw1", CpuID = "CPU1", LoginTime = new SmartDate(new DateTime(2026, 1, 2)) };
+            GarlaVik.LoginBiz.CreateLoginBizFile(ticket, file);
+            Assert.DoesNotContain("zhang", File.ReadAllText(file, System.Text.Encoding.ASCII));
+
+            GarlaVik.LoginBiz read = GarlaVik.LoginBiz.GetLoginBiz(file);
+            Assert.Equal("pw1", read.PassWord);
+            Assert.Equal("CPU1", read.CpuID);
+            Assert.Equal(new DateTime(2026, 1, 2), read.LoginTime.Date);
+        }
+
+        [Fact]
         public void UnreachableServerIsCommunicationFailure()
         {
             // The login dialogs fall back to offline login only on this exception.
