@@ -210,7 +210,8 @@ namespace DevExpress.XtraBars
         internal ToolStripItem Register(ToolStripItem v, bool large)
         {
             v.Tag = this;
-            if (large) { v.TextImageRelation = TextImageRelation.ImageAboveText; v.ImageScaling = ToolStripItemImageScaling.None; }
+            v.ImageScaling = ToolStripItemImageScaling.None;
+            if (large) v.TextImageRelation = TextImageRelation.ImageAboveText;
             views.Add(v);
             v.Disposed += (s, e) => { views.Remove(v); GroupDisabled.Remove(v); };
             UpdateView(v);
@@ -433,6 +434,7 @@ namespace DevExpress.XtraBars
         }
 
         internal bool IsCheck => edit != null && edit.GetType().Name.Contains("CheckEdit");
+        bool IsPicture => edit != null && edit.GetType().Name.Contains("PictureEdit");
 
         internal override ToolStripItem CreateView(BarItemLink link, bool inMenu, bool large)
         {
@@ -442,6 +444,11 @@ namespace DevExpress.XtraBars
             {
                 v = inMenu ? new ToolStripMenuItem() : (ToolStripItem)new ToolStripButton();
                 v.Click += (s, e) => { EditValue = !(editValue is bool b && b); PerformClick(link); };
+            }
+            else if (IsPicture)
+            {
+                v = new ToolStripLabel { ImageScaling = ToolStripItemImageScaling.None, TextImageRelation = TextImageRelation.TextBeforeImage };
+                v.Click += (s, e) => PerformClick(link);
             }
             else if (items != null)
             {
@@ -476,6 +483,7 @@ namespace DevExpress.XtraBars
                 foreach (ComboEntry c in cb.Items) if (Equals(c.Value, editValue)) { if (cb.SelectedItem != c) cb.SelectedItem = c; return; }
                 if (editValue != null) { var c = new ComboEntry(editValue, editValue.ToString()); cb.Items.Add(c); cb.SelectedItem = c; }
             }
+            else if (IsPicture) { v.Image = editValue as Image; v.DisplayStyle = v.Image == null ? ToolStripItemDisplayStyle.Text : ToolStripItemDisplayStyle.ImageAndText; }
             else if (v is ToolStripTextBox tb) tb.Text = editValue?.ToString() ?? "";
         }
 
