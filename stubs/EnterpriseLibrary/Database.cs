@@ -2,11 +2,13 @@
 // DatabaseFactory, handing on to ADO.NET (DbProviderFactory) for the connection string named in
 // the application configuration.
 using System;
+using System.Collections.Generic;
 using System.Configuration;
 using System.Data;
 using System.Data.Common;
 using System.Linq;
 using System.Reflection;
+using System.Transactions;
 
 namespace Microsoft.Practices.EnterpriseLibrary.Data
 {
@@ -52,25 +54,63 @@ namespace Microsoft.Practices.EnterpriseLibrary.Data
             command.Parameters.Add(p);
         }
 
-        private DbConnection OpenFor(DbCommand command)
+        /// <summary>
+        /// Connections opened inside a TransactionScope: one per transaction and connection
+        /// string, kept open until the transaction completes so that it can commit.
+        /// </summary>
+        private static readonly Dictionary<Transaction, Dictionary<string, DbConnection>> TransactionConnections = new Dictionary<Transaction, Dictionary<string, DbConnection>>();
+
+        /// <summary>An open connection for the command; owned when the caller must close it.</summary>
+        private DbConnection OpenFor(DbCommand command, out bool owned)
         {
-            DbConnection c = CreateConnection();
-            c.Open();
+            Transaction tx = Transaction.Current;
+            DbConnection c;
+            if (tx == null)
+            {
+                c = CreateConnection();
+                c.Open();
+                owned = true;
+            }
+            else
+            {
+                lock (TransactionConnections)
+                {
+                    Dictionary<string, DbConnection> map;
+                    if (!TransactionConnections.TryGetValue(tx, out map))
+                    {
+                        map = new Dictionary<string, DbConnection>();
+                        TransactionConnections[tx] = map;
+                        tx.TransactionCompleted += (s, e) =>
+                        {
+                            lock (TransactionConnections) TransactionConnections.Remove(tx);
+                            foreach (DbConnection open in map.Values) open.Dispose();
+                        };
+                    }
+                    if (!map.TryGetValue(_connectionString, out c))
+                    {
+                        c = CreateConnection();
+                        c.Open();
+                        map[_connectionString] = c;
+                    }
+                }
+                owned = false;
+            }
             command.Connection = c;
             return c;
         }
 
-        /// <summary>The reader closes its connection when it is closed.</summary>
+        /// <summary>The reader closes its own connection when it is closed (outside a transaction).</summary>
         public virtual IDataReader ExecuteReader(DbCommand command)
         {
-            DbConnection c = OpenFor(command);
+            bool owned;
+            DbConnection c = OpenFor(command, out owned);
             try
             {
-                return command.ExecuteReader(CommandBehavior.CloseConnection);
+                return command.ExecuteReader(owned ? CommandBehavior.CloseConnection : CommandBehavior.Default);
             }
             catch
             {
-                c.Close();
+                if (owned) c.Close();
                 throw;
             }
         }
@@ -84,8 +124,16 @@ namespace Microsoft.Practices.EnterpriseLibrary.Data
 
         public virtual int ExecuteNonQuery(DbCommand command)
         {
-            using (DbConnection c = OpenFor(command))
+            bool owned;
+            DbConnection c = OpenFor(command, out owned);
+            try
+            {
                 return command.ExecuteNonQuery();
+            }
+            finally
+            {
+                if (owned) c.Dispose();
+            }
         }
 
         public int ExecuteNonQuery(CommandType commandType, string commandText)
@@ -97,8 +145,16 @@ namespace Microsoft.Practices.EnterpriseLibrary.Data
 
         public virtual object ExecuteScalar(DbCommand command)
         {
-            using (DbConnection c = OpenFor(command))
+            bool owned;
+            DbConnection c = OpenFor(command, out owned);
+            try
+            {
                 return command.ExecuteScalar();
+            }
+            finally
+            {
+                if (owned) c.Dispose();
+            }
         }
 
         public object ExecuteScalar(CommandType commandType, string commandText)
