@@ -350,7 +350,7 @@ namespace DevExpress.XtraBars.Ribbon
     }
 
     /// <summary>A form that carries a ribbon.</summary>
-    public partial class RibbonForm : Form
+    public partial class RibbonForm : XtraEditors.XtraForm
     {
         bool allowDisplayRibbon = true;
         public RibbonControl Ribbon { get; set; }
