@@ -84,7 +84,7 @@ namespace DevExpress.XtraEditors
             get => selectedIndex;
             set
             {
-                if (value < -1 || value >= Properties.Items.Count) value = -1;
+                value = value < 0 ? -1 : Math.Min(value, Properties.Items.Count - 1);
                 if (!Properties.ChangeValue(this, ref editValue, value >= 0 ? Properties.Items[value].Value : null, EditValueChanging, EditValueChanged, v => Select(value)))
                     Select(value);
             }
@@ -107,6 +107,7 @@ namespace DevExpress.XtraEditors
 
         void Rebuild()
         {
+            if (selectedIndex >= Properties.Items.Count || selectedIndex < 0 && editValue != null) selectedIndex = IndexOfValue(editValue);
             SuspendLayout();
             while (Controls.Count > 0) Controls[0].Dispose();
             for (int i = 0; i < Properties.Items.Count; i++)

@@ -21,7 +21,13 @@ namespace DevExpress.XtraEditors
         {
             DropDownStyle = ComboBoxStyle.DropDown;
             Properties.Attach(this);
-            Properties.Items.MirrorTo(Items);
+            // A change of the list keeps EditValue and shows it again (its item may have come or gone).
+            Properties.Items.MirrorTo(Items, change =>
+            {
+                inSync = true;
+                try { change(); } finally { inSync = false; }
+                Show(editValue);
+            });
             Properties.PropertiesChanged += (s, e) => MaxDropDownItems = Math.Max(1, Math.Min(100, Properties.DropDownRows));
             var strip = new ButtonStrip(this, Properties.Buttons, b => b.Kind != ButtonPredefines.Combo && b.Kind != ButtonPredefines.DropDown, SystemInformation.VerticalScrollBarWidth);
             strip.Click += (s, e) => { ButtonClick?.Invoke(this, e); Properties.RaiseButtonClick(this, e); };

@@ -9,23 +9,31 @@ namespace DevExpress.XtraEditors.Controls
     public partial class MirroredItemCollection<T> : Collection<T>
     {
         IList target;
+        Action<Action> guard;
         internal event EventHandler Changed;
 
-        internal void MirrorTo(IList list)
+        /// <summary>Keeps list the same as this collection; each change of list goes through guard.</summary>
+        internal void MirrorTo(IList list, Action<Action> guard)
         {
             target = list;
-            list.Clear();
-            foreach (var i in this) list.Add(i);
+            this.guard = guard;
+            Mirror(() => { list.Clear(); foreach (var i in this) list.Add(i); });
+        }
+
+        void Mirror(Action change)
+        {
+            if (target == null) return;
+            if (guard != null) guard(change); else change();
         }
 
         public void AddRange(T[] items) { foreach (var i in items) Add(i); }
         public void BeginUpdate() { }
         public void EndUpdate() { }
 
-        protected override void InsertItem(int index, T item) { base.InsertItem(index, item); target?.Insert(index, item); Changed?.Invoke(this, EventArgs.Empty); }
-        protected override void SetItem(int index, T item) { base.SetItem(index, item); if (target != null) target[index] = item; Changed?.Invoke(this, EventArgs.Empty); }
-        protected override void RemoveItem(int index) { base.RemoveItem(index); target?.RemoveAt(index); Changed?.Invoke(this, EventArgs.Empty); }
-        protected override void ClearItems() { base.ClearItems(); target?.Clear(); Changed?.Invoke(this, EventArgs.Empty); }
+        protected override void InsertItem(int index, T item) { base.InsertItem(index, item); Mirror(() => target.Insert(index, item)); Changed?.Invoke(this, EventArgs.Empty); }
+        protected override void SetItem(int index, T item) { base.SetItem(index, item); Mirror(() => target[index] = item); Changed?.Invoke(this, EventArgs.Empty); }
+        protected override void RemoveItem(int index) { base.RemoveItem(index); Mirror(() => target.RemoveAt(index)); Changed?.Invoke(this, EventArgs.Empty); }
+        protected override void ClearItems() { base.ClearItems(); Mirror(() => target.Clear()); Changed?.Invoke(this, EventArgs.Empty); }
     }
 
     public partial class ComboBoxItemCollection : MirroredItemCollection<object> { }
