@@ -134,7 +134,8 @@ namespace DevExpress.XtraBars.Ribbon
         public object LargeImages { get; set; }
         public int MaxItemId { get; set; }
         public string ApplicationButtonText { get; set; }
-        public Component ApplicationButtonDropDownControl { get; set; }
+        Component appMenu;
+        public Component ApplicationButtonDropDownControl { get => appMenu; set { appMenu = value; Rebuild(); } }
         public RibbonControlStyle RibbonStyle { get; set; }
         public RibbonQuickAccessToolbarLocation ToolbarLocation { get; set; }
         public RibbonPageCategoryAlignment PageCategoryAlignment { get; set; }
