@@ -4,7 +4,7 @@ using WCFNet;
 
 namespace ZalvaNo.Core
 {
-    /// <summary>The server channels a business object can be sent through.</summary>
+    /// <summary>The server channels a business object can be sent through (named as DogRight.cs and Platform.cs call them).</summary>
     public enum ChannelType
     {
         MainChannel,

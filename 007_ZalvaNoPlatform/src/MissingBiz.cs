@@ -38,7 +38,7 @@ namespace ZalvaNo.Platform
         public string Remark { get; set; }
     }
 
-    /// <summary>序列号: a serial number for a software (PKPM_SerialNum table).</summary>
+    /// <summary>序列号: a serial number for a software, with its time limit.</summary>
     [Serializable]
     public class SerialNumBiz : BaseInfoBiz<SerialNumBiz>
     {
