@@ -233,11 +233,11 @@ namespace DevExpress.XtraBars
             var look = ItemAppearance.Normal;
             if (look.Options.UseFont) v.Font = look.Font;
             if (look.Options.UseForeColor) v.ForeColor = look.ForeColor;
+            bool imageOnly = Owner is Ribbon.RibbonControl ? RibbonStyle == Ribbon.RibbonItemStyles.SmallWithoutText
+                : !(v is ToolStripMenuItem) && PaintStyle == BarItemPaintStyle.Standard && !(this is BarSubItem);
             v.DisplayStyle = PaintStyle == BarItemPaintStyle.Caption || v.Image == null ? ToolStripItemDisplayStyle.Text
-                : (!inMenuOf(v) && !large && PaintStyle == BarItemPaintStyle.Standard && !(this is BarSubItem) ? ToolStripItemDisplayStyle.Image : ToolStripItemDisplayStyle.ImageAndText);
+                : !large && imageOnly ? ToolStripItemDisplayStyle.Image : ToolStripItemDisplayStyle.ImageAndText;
         }
-
-        static bool inMenuOf(ToolStripItem v) => v is ToolStripMenuItem;
 
         /// <summary>Runs the item's shortcut: true when the key was this item's.</summary>
         internal bool ProcessShortcut(Keys keyData)

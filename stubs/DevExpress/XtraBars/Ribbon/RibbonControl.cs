@@ -229,7 +229,7 @@ namespace DevExpress.XtraBars.Ribbon
                         if ((firstInGroup && !first) && !l.BeginGroup) link = new BarItemLink(l.Item, true);
                         links.Add(link);
                         if (!g.Enabled) disabled.Add(link);
-                        if ((l.Item.RibbonStyle & RibbonItemStyles.Large) != 0 && l.Item.RibbonStyle != RibbonItemStyles.All || l.Item is BarLargeButtonItem) large.Add(link);
+                        if (ShowsLarge(l.Item)) large.Add(link);
                         firstInGroup = false; first = false;
                     }
                     if (g.ShowCaptionButton && g.HasCaptionButtonHandler && !firstInGroup)
@@ -258,6 +258,11 @@ namespace DevExpress.XtraBars.Ribbon
             Height = PreferredHeight();
             statusBar?.Rebuild();
         }
+
+        /// <summary>Large (image above caption) when the item's style allows it and it has a large image, or asks for large only.</summary>
+        static bool ShowsLarge(BarItem i) =>
+            i is BarLargeButtonItem || (i.RibbonStyle & RibbonItemStyles.Large) != 0 &&
+            (i.RibbonStyle != RibbonItemStyles.All || i.ImageOptions.LargeImage != null || i.ImageOptions.LargeImageIndex >= 0);
 
         protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); Rebuild(); }
 
