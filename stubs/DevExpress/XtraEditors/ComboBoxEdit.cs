@@ -9,7 +9,7 @@ using DevExpress.XtraEditors.Repository;
 namespace DevExpress.XtraEditors
 {
     /// <summary>A drop-down list editor. EditValue is the chosen item or, for a value not in the list, shows as text.
-    /// TextEditStyle other than Standard keeps the text from being typed (a click drops the list down).</summary>
+    /// TextEditStyle other than Standard (or ReadOnly) keeps the text from being typed.</summary>
     public partial class ComboBoxEdit : ComboBox
     {
         object editValue;
@@ -76,9 +76,21 @@ namespace DevExpress.XtraEditors
             Properties.RaiseSelectedIndexChanged(this, e);
         }
 
+        /// <summary>Text set by code becomes the EditValue.</summary>
+        public override string Text
+        {
+            get => base.Text;
+            set { if (inSync) base.Text = value; else EditValue = value; }
+        }
+
+        /// <summary>Typed text becomes the EditValue, or, where the text editor is disabled, is undone.</summary>
         protected override void OnTextChanged(EventArgs e)
         {
-            if (!inSync && !(SelectedIndex >= 0 && Convert.ToString(Items[SelectedIndex]) == Text)) EditValue = Text;
+            if (!inSync && !(SelectedIndex >= 0 && Convert.ToString(Items[SelectedIndex]) == Text))
+            {
+                if (TextEditorDisabled) { Show(editValue); return; }
+                EditValue = Text;
+            }
             base.OnTextChanged(e);
         }
 
