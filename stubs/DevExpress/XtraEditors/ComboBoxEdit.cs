@@ -124,6 +124,13 @@ namespace DevExpress.XtraEditors
             base.OnDropDown(e);
         }
 
+        /// <summary>Typed text that names an item selects that item once the focus leaves.</summary>
+        protected override void OnLeave(EventArgs e)
+        {
+            if (SelectedIndex < 0) Show(editValue);
+            base.OnLeave(e);
+        }
+
         protected override void OnDropDownClosed(EventArgs e)
         {
             base.OnDropDownClosed(e);
