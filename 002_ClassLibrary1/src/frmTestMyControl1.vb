@@ -1,11 +1,5 @@
 Imports TXTextControl
 Imports ClassLibrary1.BookOut
-Public Class frmTestMyControl1
-    Public MyRechTxt1 As MyRechTxt2
-    Sub New()
-        MyRechTxt1 = New MyRechTxt2
-    End Sub
-End Class
 Public Class InsertBmp
     Sub Pow_InsertBmpFile(ByVal strPath As String, Optional ByVal ScaleX As Double = 100, Optional ByVal ScaleY As Double = 100, Optional ByVal blnLine As Boolean = True, Optional ByVal blnSigle As Boolean = False)
         Dim buffer As Object = New Object()

@@ -128,7 +128,7 @@ Public Class ClsBK
     ''' <summary>
     ''' Always writes with a line break; InsertStringEx below is the same call without one.
     ''' </summary>
-    Public Sub InsertLineStringEx(ByVal strT As String, Optional ByVal blnSigle As Boolean = False)
+    Public Sub InsertLineStringEx(Optional ByVal strT As String = "", Optional ByVal blnSigle As Boolean = False)
         If gblnSigleCalc = False Then
             frmBk.WriteZW(strT, True)
         Else
@@ -174,7 +174,7 @@ Public Class ClsBK
     ''' writes 7. A negative count writes nothing. blnSigle is not passed on, so in single-item mode
     ''' only the font reset from WSpace reaches the preview book.
     ''' </summary>
-    Public Sub WriteSpace(ByVal n As Integer, Optional ByVal blnSigle As Boolean = False)
+    Public Sub WriteSpace(Optional ByVal n As Integer = 0, Optional ByVal blnSigle As Boolean = False)
         If n >= 8 Then
             n = n - 8
         End If

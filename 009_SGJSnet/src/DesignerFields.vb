@@ -88,7 +88,14 @@ Partial Class frmMainDev
     Friend WithEvents hyperLinkFENBEVO As DevExpress.XtraBars.BarEditItem
 End Class
 
-Partial Class frmParamTable11
-    ' Controls the designer makes in InitializeComponent that no piece declares.
-    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+Partial Class frmClingJSJ
+    ' Controls its handlers name that no piece declares.
+    Friend WithEvents SpinEdit1 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents TextEdit5 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TextEdit8 As DevExpress.XtraEditors.TextEdit
+End Class
+
+Partial Class frmArea
+    ' The button its handler names; no piece declares it.
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
 End Class

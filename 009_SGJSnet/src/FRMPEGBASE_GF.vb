@@ -114,7 +114,7 @@ Partial Public Class FRMPEGBASE_GF
     Private Sub loadpic()
         Dim strPath As String = app.path()
         ' This avoids a doubled backslash when the path already ends with one.
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
             strPath += "bmp\"
         Else
             strPath += "\bmp\"

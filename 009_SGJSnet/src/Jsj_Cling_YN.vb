@@ -8,7 +8,7 @@ Partial Public Class Jsj_Cling_YN
     ''' is written. strWork is joined directly to file names, so it must already end with a path
     ''' separator.
     ''' </summary>
-    Private Sub WriteClingJSJ_YN_bak(ByVal strWork As String)
+    Private Sub WriteClingJSJ_YN(ByVal strWork As String)
         Dim cellStrength As Double, cellPhi As Double
         Dim areaRail As Single, areaBar As Single, areaPole As Single
         Dim cellLambda As Double
@@ -324,7 +324,7 @@ Partial Public Class Jsj_Cling_YN
         secNo = 1
         WriteT2(Change2Num(secNo) & "、 架体基本信息", False)
         WriteZW("         ", False, False)
-        Pow_InsertBmpFile(strBmpPath & "爬架平面图01.wmf", 50, 50, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "爬架平面图01.wmf", 50, 50, True, False)
         WriteZWL(String.Format("    本爬升架体采用特制型钢与螺栓连接，架体宽度为{0:f}m，步距为{1:f}m；架体总高度为{2:f}m，最大提升跨距为{3:f}m；建筑物层高为{4:f}m，建筑物高度为{5:f}m。",
                                frameWidth, stepHeight, frameHeight, maxSpan, storyHeight, bldHeight), True, False)
         WriteZWL(String.Format("    计算单元选择，所选取的计算单元必须满足两个条件：架体高度与支架跨度的乘积不大于110m2，架体计算跨度不大于5.6m。"), True, False)
@@ -362,7 +362,7 @@ Partial Public Class Jsj_Cling_YN
         secNo += 1
         WriteT2(Change2Num(secNo) & "、架体水平桁架计算", False)
         WriteT3("1、构造参数", False)
-        Pow_InsertBmpFile(strBmpPath & "爬架平面图02.wmf", 90, 60, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "爬架平面图02.wmf", 90, 60, True, False)
         ' The main truss is printed as two spans of maxSpan / 2, and the small truss as four spans
         ' of maxSpan / 4.
         WriteZWL(String.Format("水平支承桁架跨距为{0:f}m，跨数为2跨，宽度为{1:f}m。", maxSpan / 2, trussWidth), True, False)
@@ -387,8 +387,8 @@ Partial Public Class Jsj_Cling_YN
 
         WriteT3("3、水平支承桁架内力计算", False)
         WriteZWL("(1) 水平支承桁架杆件编号，内力计算得各杆件轴力大小如下：", True, False)
-        Pow_InsertBmpFile(strWork & "CA_LBEAM.WMF", 150, 150, True, False)
-        Pow_InsertBmpFile(strWork & "FN_LBEAM.WMF", 150, 150, True, False)
+        PowerBmp.Pow_InsertBmpFile(strWork & "CA_LBEAM.WMF", 150, 150, True, False)
+        PowerBmp.Pow_InsertBmpFile(strWork & "FN_LBEAM.WMF", 150, 150, True, False)
 
         ' These values are kept as text from the file. The {0:f} format does not apply to strings,
         ' so they are printed exactly as read.
@@ -399,7 +399,7 @@ Partial Public Class Jsj_Cling_YN
         WriteZWL_U_D(String.Format("桁架杆件轴力最大压力为  N&max压& = {0:f}kN.", str1), True, False)
         WriteZWL("(3) 轴心受力杆件强度的计算", True, False)
         WriteZW("         ", False, False)
-        Pow_InsertBmpFile(strBmpPath & "35.0.5.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "35.0.5.bmp", 100, 100, True, False)
         WriteZWL("式中  N —— 杆件轴心压力大小；", True, False)
         WriteZWL_U_D("     A&n&—— 轴心受力杆件的净截面面积。", True, False)
 
@@ -419,7 +419,7 @@ Partial Public Class Jsj_Cling_YN
         End If
         WriteZWL("(4) 轴心受力杆件稳定性的验算", True, False)
 
-        Pow_InsertBmpFile(strBmpPath & "CAL_YA.BMP", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "CAL_YA.BMP", 100, 100, True, False)
         WriteZWL(" 式中  N —— 杆件轴心压力大小；", True, False)
         WriteZWL("       A —— 杆件的净截面面积；", True, False)
         WriteZWL("       φ—— 受压杆件的稳定性系数。", True, False)
@@ -473,8 +473,8 @@ Partial Public Class Jsj_Cling_YN
         WriteW(" 注：杆件计算强度大于205.00N/mm#2#为不满足要求，小于205.00N/mm#2#为满足要求,当杆件受拉时，不用计算稳定性，所以用'——'表示", True, True, False)
         WriteT3("4、水平支承小桁架内力计算", False)
         WriteZWL("(1) 水平支承桁架杆件编号，内力计算得各杆件轴力大小如下：", True, False)
-        Pow_InsertBmpFile(strWork & "CA_LBEAM_M.WMF", 150, 150, True, False)
-        Pow_InsertBmpFile(strWork & "FN_LBEAM_M.WMF", 150, 150, True, False)
+        PowerBmp.Pow_InsertBmpFile(strWork & "CA_LBEAM_M.WMF", 150, 150, True, False)
+        PowerBmp.Pow_InsertBmpFile(strWork & "FN_LBEAM_M.WMF", 150, 150, True, False)
 
         Input(fileNo2, str1)
         WriteZWL_U_D(String.Format("桁架杆件轴力最大拉力为  N&max拉& = {0:f}kN.", str1), True, False)
@@ -483,7 +483,7 @@ Partial Public Class Jsj_Cling_YN
         WriteZWL("(3) 轴心受力杆件强度的计算", True, False)
 
         WriteZW("         ", False, False)
-        Pow_InsertBmpFile(strBmpPath & "35.0.5.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "35.0.5.bmp", 100, 100, True, False)
         WriteZWL("式中  N —— 杆件轴心压力大小；", True, False)
         WriteZWL_U_D("     A&n&—— 轴心受力杆件的净截面面积。", True, False)
         Input(fileNo2, str1)
@@ -500,7 +500,7 @@ Partial Public Class Jsj_Cling_YN
         End If
         WriteZWL("(4) 轴心受力杆件稳定性的验算", True, False)
 
-        Pow_InsertBmpFile(strBmpPath & "CAL_YA.BMP", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "CAL_YA.BMP", 100, 100, True, False)
         WriteZWL(" 式中  N —— 杆件轴心压力大小；", True, False)
         WriteZWL("       A —— 杆件的净截面面积；", True, False)
         WriteZWL("       φ—— 受压杆件的稳定性系数。", True, False)
@@ -552,7 +552,7 @@ Partial Public Class Jsj_Cling_YN
         WriteT2(Change2Num(secNo) & "、导轨及导轨支架(主框架)受力计算", False)
         WriteT3("1、构造参数", False)
         WriteZW("         ", False, False)
-        Pow_InsertBmpFile(strBmpPath & "yn2014main.jpg", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "yn2014main.jpg", 100, 100, True, False)
         WriteZW("  导轨制作为成型框架，主要承受竖向荷载，该竖向荷载又分为里、外两个力作用导轨上，且导轨外侧由三个导轨支架承载。", False, False)
         WriteZWL("具体受力见计算简图，按容许应力设计法进行计算。", True, False)
         WriteZWL("", True, False)
@@ -627,7 +627,7 @@ Partial Public Class Jsj_Cling_YN
         WriteZWL("螺栓在使用时承受剪力和向外的拉力，由规范GB50017-2017或JGJ202-2010可知", True, False)
         WriteZWL("需满足如下公式：", True, False)
         WriteZW("         ", False, False)
-        Pow_InsertBmpFile(strBmpPath & "35.0.9.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "35.0.9.bmp", 100, 100, True, False)
         WriteZWL("螺栓的许用应力值为：fbt＝170N/mm²  ，fbv＝140N/mm² ", True, False)
         WriteZWL_U_D(String.Format("承受剪力为：NV=FA = {0:f}kN", seatShear), True, False)
         WriteZWL_U_D(String.Format("承受拉力为(按最不利情况，偏心G=0.8m)：FA'=-FB' = 0.8×{0:f}/{1:f}={2:f}kN", railMax, storyHeight, seatTension), True, False)
@@ -664,7 +664,7 @@ Partial Public Class Jsj_Cling_YN
         WriteZWL("需满足如下公式：", True, False)
         WriteZW("         ", False, False)
 
-        Pow_InsertBmpFile(strBmpPath & "35.0.9.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "35.0.9.bmp", 100, 100, True, False)
         WriteZWL_U_D(String.Format("剪力：Nv = P升 = {0:f}kN", hangBoltNv), True, False)
         WriteZWL_U_D(String.Format("拉力：Nt = {0:f}×1.55/6.3 = {1:f}kN", railLift, hangBoltNt), True, False)
         WriteZWL_U_D(String.Format("((Nv/N#b#v)²+(Nt/N#b#t)²)#0.5#=(({0:f}/{1:f})²+({2:f}/{3:f})²)#0.5#={4:f}",
@@ -817,7 +817,7 @@ Partial Public Class Jsj_Cling_YN
         WriteZWL("附墙固定导向座侧板采用Q235-A钢板，其[f]＝205N/mm²，[fv]＝120N/mm² ，", True, False)
         WriteZWL("计算简图如下图：", True, False)
         WriteZW("         ", False, False)
-        Pow_InsertBmpFile(strBmpPath & "yn2014fuqiang.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "yn2014fuqiang.bmp", 100, 100, True, False)
 
         WriteZWL("按容许应力设计法进行计算，即 f≤[f]、fv≤[fv] ", True, False)
         WriteZWL_U_D(String.Format("AB部分受拉：拉力N1＝{0:f}×{1:f}/{2:f}＝{3:f} kN", railFall, lenAB, lenCD - lenAD, sideN1), True, False)
@@ -889,10 +889,10 @@ Partial Public Class Jsj_Cling_YN
         WriteZWL_U_D(String.Format("        F=F坠/3×1.2={0:f}/3×1.2 = {1:f} N", railFall * 1000, fallForce), True, False)
         WriteZWL("2).转轮式防坠器工作状况如下图所示", True, False)
         WriteZW("         ", False, False)
-        Pow_InsertBmpFile(strBmpPath & "ynfangzhui01.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "ynfangzhui01.bmp", 100, 100, True, False)
         WriteZWL("3). 转轮式防坠器轮体计算简图如下图示", True, False)
         WriteZW("         ", False, False)
-        Pow_InsertBmpFile(strBmpPath & "ynfangzhui02.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "ynfangzhui02.bmp", 100, 100, True, False)
 
         WriteT3("2、防坠转轮、滑键及转轮轴的强度计算", False)
         WriteZWL("(1). 冲击荷载系数确认和荷载计算", True, False)
@@ -980,9 +980,9 @@ Partial Public Class Jsj_Cling_YN
 
         secNo += 1
         WriteT2(Change2Num(secNo) & "、爬架平台架体图", False)
-        Pow_InsertBmpFile(strBmpPath & "yn2014001.JPG", 80, 80, True, False)
-        Pow_InsertBmpFile(strBmpPath & "yn2014002.JPG", 80, 80, True, False)
-        Pow_InsertBmpFile(strBmpPath & "yn2014003.JPG", 80, 80, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "yn2014001.JPG", 80, 80, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "yn2014002.JPG", 80, 80, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "yn2014003.JPG", 80, 80, True, False)
 
     End Sub
 #End Region

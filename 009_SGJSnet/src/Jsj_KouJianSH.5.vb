@@ -42,7 +42,7 @@ Partial Public Class Jsj_KouJianSH
 
         If sss <> "Pole_Result:" Then
             WriteSpace(16, False)
-            Pow_InsertBmpFile(strPath & "BMP\" & "CalLiGan.BMP", 100, 100, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath & "BMP\" & "CalLiGan.BMP", 100, 100, True, False)
             SetDefault(False)
         End If
 
@@ -67,7 +67,7 @@ Partial Public Class Jsj_KouJianSH
             MYRECH5.InsertLineString("", False)
 
             WriteSpace(16, False)
-            Pow_InsertBmpFile(strPath & "BMP\" & "CAL_XiH1.BMP", 100, 100, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath & "BMP\" & "CAL_XiH1.BMP", 100, 100, True, False)
             SetDefault(False)
 
             MYRECH5.InsertString("经过计算得到", False)
@@ -77,7 +77,7 @@ Partial Public Class Jsj_KouJianSH
             Input(nFileNum, ff2)
             Input(nFileNum, ff3)
             Input(nFileNum, ff4)
-            InsertLaDing(strPath, 1, False)
+            PowerBmp.InsertLaDing(strPath, 1, False)
             WriteDownNote("1", False)
             MYRECH5.InsertString("=arctg[" & Format(ff1, "###0.00"), False)
             MYRECH5.InsertString("/(" & Format(ff2, "###0.00"), False)
@@ -88,7 +88,7 @@ Partial Public Class Jsj_KouJianSH
             Input(nFileNum, ff1)
             Input(nFileNum, ff2)
             Input(nFileNum, ff3)
-            InsertLaDing(strPath, 1, False)
+            PowerBmp.InsertLaDing(strPath, 1, False)
             WriteDownNote("2", False)
             MYRECH5.InsertString("=arctg[" & Format(ff1, "###0.00"), False)
             MYRECH5.InsertString("/" & Format(ff2, "###0.00"), False)
@@ -176,7 +176,7 @@ Partial Public Class Jsj_KouJianSH
 
             SetDefault(False)
             MYRECH5.InsertString("吊环强度计算公式为    ", False)
-            InsertLaDing(strPath, 1, False)
+            PowerBmp.InsertLaDing(strPath, 1, False)
             MYRECH5.InsertString(" = N / A < [f]", False)
             MYRECH5.InsertLineString("", False)
 
@@ -214,7 +214,7 @@ Partial Public Class Jsj_KouJianSH
             MYRECH5.InsertLineString("", False)
 
             WriteSpace(16, False)
-            Pow_InsertBmpFile(strPath & "BMP\" & "CAL_XiH2.BMP", 100, 100, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath & "BMP\" & "CAL_XiH2.BMP", 100, 100, True, False)
             SetDefault(False)
 
             MYRECH5.InsertLineString("", False)
@@ -229,7 +229,7 @@ Partial Public Class Jsj_KouJianSH
             Input(nFileNum, ff3)
             Input(nFileNum, ff4)
 
-            InsertLaDing(strPath, 1, False)
+            PowerBmp.InsertLaDing(strPath, 1, False)
             WriteDownNote("1", False)
             MYRECH5.InsertString("=arctg[" & Format(ff1, "###0.00"), False)
             MYRECH5.InsertString("/(" & Format(ff2, "###0.00"), False)
@@ -241,7 +241,7 @@ Partial Public Class Jsj_KouJianSH
             Input(nFileNum, ff2)
             Input(nFileNum, ff3)
 
-            InsertLaDing(strPath, 1, False)
+            PowerBmp.InsertLaDing(strPath, 1, False)
             WriteDownNote("2", False)
             MYRECH5.InsertString("=arctg[" & Format(ff1, "###0.00"), False)
             MYRECH5.InsertString("/" & Format(ff2, "###0.00"), False)
@@ -303,7 +303,7 @@ Partial Public Class Jsj_KouJianSH
 
             SetDefault(False)
             MYRECH5.InsertString("吊环强度计算公式为     ", False)
-            InsertLaDing(strPath, 1, False)
+            PowerBmp.InsertLaDing(strPath, 1, False)
             MYRECH5.InsertString(" = T / A < [f]", False)
             MYRECH5.InsertLineString("", False)
 
@@ -346,7 +346,7 @@ Partial Public Class Jsj_KouJianSH
 
         WriteT3("1.不考虑风荷载时,立杆的稳定性计算", False)
         WriteSpace(4, False)
-        Pow_InsertBmpFile(strPath & "BMP\" & "CAL_POL2.BMP", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strPath & "BMP\" & "CAL_POL2.BMP", 100, 100, True, False)
         SetDefault(False)
 
         ' ff12 is N at the bottom and ff13 is N at the junction. ff13 is read even for single
@@ -411,7 +411,7 @@ Partial Public Class Jsj_KouJianSH
         Input(nFileNum, ff14)
 
         MYRECH5.InsertString("     ", False)
-        InsertLaDing(strPath, 7, False)
+        PowerBmp.InsertLaDing(strPath, 7, False)
         MYRECH5.InsertString(" —— 长细比，为", False)
         ' Converts l0 in metres and i in centimetres to millimetres so that λ is dimensionless.
         ' Both are rounded to whole numbers for display, so the printed division can differ
@@ -427,7 +427,7 @@ Partial Public Class Jsj_KouJianSH
         ' 210. Exactly 210 falls into the failing branch.
         ff1 = ff11 / 1.155 * 1000 / (ff9 * 10)
         MYRECH5.InsertString("     ", False)
-        InsertLaDing(strPath, 7, False)
+        PowerBmp.InsertLaDing(strPath, 7, False)
         WriteDownNote("0", False)
         MYRECH5.InsertString(" —— 允许长细比(k取1)，为", False)
         MYRECH5.InsertString(Format((ff11 / 1.155 * 1000), "###0") & "/", False)
@@ -446,7 +446,7 @@ Partial Public Class Jsj_KouJianSH
 
         Input(nFileNum, ff10)
         MYRECH5.InsertString("     ", False)
-        InsertLaDing(strPath, 5, False)
+        PowerBmp.InsertLaDing(strPath, 5, False)
         MYRECH5.InsertString(" —— 轴心受压立杆的稳定系数,由长细比 l", False)
         WriteDownNote("0", False)
         MYRECH5.InsertString("/i 的结果查表得到", False)
@@ -459,7 +459,7 @@ Partial Public Class Jsj_KouJianSH
         ff3_1 = ff17
 
         MYRECH5.InsertString("　　 ", False)
-        InsertLaDing(strPath, 6, False)
+        PowerBmp.InsertLaDing(strPath, 6, False)
         MYRECH5.InsertString(" —— 钢管立杆受压强度计算值 (N/mm", False)
         WriteUpNote("2", False)
         MYRECH5.InsertLineString(")；", False)
@@ -529,7 +529,7 @@ Partial Public Class Jsj_KouJianSH
 
             Input(nFileNum, ff17)
             MYRECH5.InsertString("　　 经计算得到单双立杆交接位置", False)
-            InsertLaDing(strPath, 6, False)
+            PowerBmp.InsertLaDing(strPath, 6, False)
             MYRECH5.InsertString("=" & Format(ff13 * 1000, "###0"), False)
             MYRECH5.InsertString("/(" & Format(ff10, "###0.00"), False)
             MYRECH5.InsertString("×" & Format(ff8 * 100, "###0"), False)
@@ -556,7 +556,7 @@ Partial Public Class Jsj_KouJianSH
         If ii2 = 1 Then
             WriteT3("2.考虑风荷载时,立杆的稳定性计算", False)
             WriteSpace(16, False)
-            Pow_InsertBmpFile(strPath & "BMP\" & "CAL_POL1.BMP", 100, 100, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath & "BMP\" & "CAL_POL1.BMP", 100, 100, True, False)
             SetDefault(False)
 
             Input(nFileNum, ff12)
@@ -613,7 +613,7 @@ Partial Public Class Jsj_KouJianSH
             Input(nFileNum, ff14)
 
             MYRECH5.InsertString("     ", False)
-            InsertLaDing(strPath, 7, False)
+            PowerBmp.InsertLaDing(strPath, 7, False)
             MYRECH5.InsertString(" —— 长细比，为", False)
             MYRECH5.InsertString(Format(ff11 * 1000, "###0") & "/", False)
 
@@ -623,7 +623,7 @@ Partial Public Class Jsj_KouJianSH
 
             ff1 = ff11 / 1.155 * 1000 / (ff9 * 10)
             MYRECH5.InsertString("     ", False)
-            InsertLaDing(strPath, 7, False)
+            PowerBmp.InsertLaDing(strPath, 7, False)
             WriteDownNote("0", False)
             MYRECH5.InsertString(" —— 允许长细比(k取1)，为", False)
             MYRECH5.InsertString(Format((ff11 / 1.155 * 1000), "###0") & "/", False)
@@ -641,7 +641,7 @@ Partial Public Class Jsj_KouJianSH
 
             Input(nFileNum, ff10)
             MYRECH5.InsertString("     ", False)
-            InsertLaDing(strPath, 5, False)
+            PowerBmp.InsertLaDing(strPath, 5, False)
             MYRECH5.InsertString(" —— 轴心受压立杆的稳定系数,由长细比 l", False)
             WriteDownNote("0", False)
             MYRECH5.InsertString("/i 的结果查表得到", False)
@@ -663,7 +663,7 @@ Partial Public Class Jsj_KouJianSH
 
 
             MYRECH5.InsertString("　　 ", False)
-            InsertLaDing(strPath, 6, False)
+            PowerBmp.InsertLaDing(strPath, 6, False)
             MYRECH5.InsertString(" —— 钢管立杆受压强度计算值 (N/mm", False)
             WriteUpNote("2", False)
             MYRECH5.InsertLineString(")；", False)
@@ -723,7 +723,7 @@ Partial Public Class Jsj_KouJianSH
 
                 Input(nFileNum, ff17)
                 MYRECH5.InsertString("　　 经计算得到单双立杆交接位置", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 MYRECH5.InsertString("=" & Format(ff13 * 1000, "###0"), False)
                 MYRECH5.InsertString("/(" & Format(ff10, "###0.00"), False)
                 MYRECH5.InsertString("×" & Format(ff8 * 100, "###0"), False)

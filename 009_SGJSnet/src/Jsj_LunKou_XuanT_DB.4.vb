@@ -33,7 +33,7 @@ Partial Public Class Jsj_LunKou_XuanT_DB
         Dim A7 As Single
 
         strInput = ""
-        Input(nFileNum, strInput)
+        FileSystem.Input(nFileNum, strInput)
         If 0 And strInput <> "Lian_Result:" Then
             MsgBox("连墙件计算结果参数传输出错！")
             Return
@@ -42,7 +42,7 @@ Partial Public Class Jsj_LunKou_XuanT_DB
         AA = frmTestMyControl.MyRechTxt1
         ' Flag 0 prints the formulas with w_k fixed at 0.0 and reads nothing more for this
         ' section. Any other value reads the full set of results.
-        Input(nFileNum, i)
+        FileSystem.Input(nFileNum, i)
         If i = 0 Then
             AA.InsertString("连墙件的轴向力计算值应按照下式计算：", False)
             AA.InsertLineString("", False)
@@ -112,7 +112,7 @@ Partial Public Class Jsj_LunKou_XuanT_DB
             WriteDownNote("w", False)
             AA.InsertLineString("", False)
             ' A7 is reused for each displayed result, so it only holds the value just read.
-            Input(nFileNum, A7)
+            FileSystem.Input(nFileNum, A7)
             AA.InsertString("      w", False)
             WriteDownNote("k", False)
             AA.InsertString(" —— 风荷载标准值，w", False)
@@ -123,9 +123,9 @@ Partial Public Class Jsj_LunKou_XuanT_DB
             AA.InsertLineString("", False)
             ' A1 and A2 are the two factors of the windward area and A7 is their product as
             ' stored, e.g. 1.50 × 3.00 = 4.500 m².
-            Input(nFileNum, A1)
-            Input(nFileNum, A2)
-            Input(nFileNum, A7)
+            FileSystem.Input(nFileNum, A1)
+            FileSystem.Input(nFileNum, A2)
+            FileSystem.Input(nFileNum, A7)
             AA.InsertString("      A", False)
             WriteDownNote("w", False)
             AA.InsertLineString(" —— 每个连墙件的覆盖面积内脚手架外侧的迎风面积:", False)
@@ -138,19 +138,19 @@ Partial Public Class Jsj_LunKou_XuanT_DB
             WriteUpNote("2", False)
             AA.InsertString("；", False)
             AA.InsertLineString("", False)
-            Input(nFileNum, A7)
+            FileSystem.Input(nFileNum, A7)
             AA.InsertString("      N", False)
             WriteDownNote("o", False)
             AA.InsertString(" —— 连墙件约束脚手架平面外变形所产生的轴向力(kN)；N", False)
             WriteDownNote("o", False)
             AA.InsertString(" = " & Format(A7, "###0.000"), False)
             AA.InsertLineString("", False)
-            Input(nFileNum, A7)
+            FileSystem.Input(nFileNum, A7)
             AA.InsertString("经计算得到 N", False)
             WriteDownNote("lw", False)
             AA.InsertString(" = " & Format(A7, "###0.000") & "kN，", False)
 
-            Input(nFileNum, A7)
+            FileSystem.Input(nFileNum, A7)
             AA.InsertString("连墙件轴向力计算值 N", False)
             WriteDownNote("l", False)
             AA.InsertString(" = " & Format(A7, "###0.000") & "kN", False)
@@ -167,9 +167,9 @@ Partial Public Class Jsj_LunKou_XuanT_DB
             End If
             ' A1/A2 is the slenderness ratio l0/i and A7 is the stability factor φ from the table,
             ' all printed to two decimals.
-            Input(nFileNum, A1)
-            Input(nFileNum, A2)
-            Input(nFileNum, A7)
+            FileSystem.Input(nFileNum, A1)
+            FileSystem.Input(nFileNum, A2)
+            FileSystem.Input(nFileNum, A7)
 
             AA.InsertString("其中 ", False)
             PowerBmp.InsertLaDing(strPath, 5, False)
@@ -183,9 +183,9 @@ Partial Public Class Jsj_LunKou_XuanT_DB
 
             ' The file order is net area, gross area, [f], which differs from the A1, A2 naming.
             ' A1 = Ac, A7 = A, A2 = [f].
-            Input(nFileNum, A1)
-            Input(nFileNum, A7)
-            Input(nFileNum, A2)
+            FileSystem.Input(nFileNum, A1)
+            FileSystem.Input(nFileNum, A7)
+            FileSystem.Input(nFileNum, A2)
             WriteSpace(8)
             AA.InsertString("     净截面面积Ac = " & Format(A1, "###0.00") & "cm", False)
             WriteUpNote("2", False)
@@ -196,7 +196,7 @@ Partial Public Class Jsj_LunKou_XuanT_DB
             AA.InsertString("。", False)
             AA.InsertLineString("", False)
 
-            Input(nFileNum, A7)
+            FileSystem.Input(nFileNum, A7)
             AA.InsertString("经过计算得到 N", False)
             WriteDownNote("f1", False)
             AA.InsertString(" = " & Format(A7, "###0.000") & "kN", False)
@@ -204,7 +204,7 @@ Partial Public Class Jsj_LunKou_XuanT_DB
             AA.InsertLineString("", False)
             ' Only flag 1 passes. Any other value prints the failure and clears gblnOpt, which
             ' this method never sets back to True.
-            Input(nFileNum, i)
+            FileSystem.Input(nFileNum, i)
             If i = 1 Then
                 WriteW("N&f1&>N&l&，连墙件的设计计算满足强度设计要求!", True, True, False)
             Else
@@ -214,13 +214,13 @@ Partial Public Class Jsj_LunKou_XuanT_DB
 
             AA.InsertLineString("", False)
             SetDefault(False)
-            Input(nFileNum, A7)
+            FileSystem.Input(nFileNum, A7)
             AA.InsertString("经过计算得到 N", False)
             WriteDownNote("f2", False)
             AA.InsertString(" = " & Format(A7, "###0.000") & "kN", False)
 
             AA.InsertLineString("", False)
-            Input(nFileNum, i)
+            FileSystem.Input(nFileNum, i)
             If i = 1 Then
                 WriteW("N&f2&>N&l&，连墙件的设计计算满足稳定性设计要求!", True, True, False)
             Else
@@ -233,7 +233,7 @@ Partial Public Class Jsj_LunKou_XuanT_DB
             SetDefault(False)
 
             '继续
-            Input(nFileNum, i)
+            FileSystem.Input(nFileNum, i)
             ' Connection code: 0 = single coupler, 1 = double coupler, 2 = welded. Any other value
             ' writes no connection part and reads nothing further.
             If i = 0 Then
@@ -242,8 +242,8 @@ Partial Public Class Jsj_LunKou_XuanT_DB
                 ' The flag is read before the force. 1 means below 8.0 kN, 0 means between 8.0 and
                 ' 12.0 kN, and anything else means above 12.0 kN. The thresholds here are only
                 ' text. The verdict comes from the flag, not from a comparison with A7.
-                Input(nFileNum, i)
-                Input(nFileNum, A7)
+                FileSystem.Input(nFileNum, i)
+                FileSystem.Input(nFileNum, A7)
                 If i = 1 Then
                     WriteW("经过计算得到 N&1&=" & Format(A7, "###0.000") & "kN，小于扣件的抗滑力8.0kN，", True, False, False)
                     WriteW("连墙件单扣件满足要求!", True, True, False)
@@ -273,8 +273,8 @@ Partial Public Class Jsj_LunKou_XuanT_DB
                     AA.InsertLineString("", False)
                     ' Flag 1 passes against the 12.0 kN double-coupler capacity; any other value
                     ' fails.
-                    Input(nFileNum, i)
-                    Input(nFileNum, A7)
+                    FileSystem.Input(nFileNum, i)
+                    FileSystem.Input(nFileNum, A7)
                     If i = 1 Then
                         WriteW("经过计算得到 N&1&=" & Format(A7, "###0.000") & "kN 小于扣件的抗滑力12.0kN，满足要求！", True, True, False)
                     Else
@@ -298,12 +298,12 @@ Partial Public Class Jsj_LunKou_XuanT_DB
                         SetDefault(False)
                         ' The read order is force in N, diameter, perimeter, weld thickness,
                         ' stress, then strength. A6 is read last but printed first.
-                        Input(nFileNum, A1)
-                        Input(nFileNum, A2)
-                        Input(nFileNum, A3)
-                        Input(nFileNum, A4)
-                        Input(nFileNum, A5)
-                        Input(nFileNum, A6)
+                        FileSystem.Input(nFileNum, A1)
+                        FileSystem.Input(nFileNum, A2)
+                        FileSystem.Input(nFileNum, A3)
+                        FileSystem.Input(nFileNum, A4)
+                        FileSystem.Input(nFileNum, A5)
+                        FileSystem.Input(nFileNum, A6)
                         ' The force is stored in N and divided by 1000 for kN, e.g. 5000 → 5.000
                         ' kN.
                         AA.InsertString("其中 N为连墙件的轴向拉力，N=" & Format(A1 / 1000, "###0.000") & "kN；", False)
@@ -340,7 +340,7 @@ Partial Public Class Jsj_LunKou_XuanT_DB
 
                         ' Only flag 1 passes the weld check; any other value fails and clears
                         ' gblnOpt.
-                        Input(nFileNum, i)
+                        FileSystem.Input(nFileNum, i)
                         If i = 1 Then
                             WriteW("对接焊缝的抗拉或抗压强度计算满足要求!", True, True, False)
                         Else

@@ -17,7 +17,7 @@ Partial Public Class Jsj_PanKouBeamGZNew2021
             MsgBox("整体抗倾覆2计算结果参数传输出错！")
             Exit Sub
         End If
-        With frmTestMyControl.MyRechTxt1() '输出网格
+        With frmTestMyControl.MyRechTxt1 '输出网格
             ' Only blnWind = 1 prints the check; any other value takes the silent branch.
             If blnWind = 1 Then
                 .InsertLineString("依据盘扣式规范JGJ/T231-2021 和混凝土施工规范GB50666-2011：", False)
@@ -203,7 +203,7 @@ Partial Public Class Jsj_PanKouBeamGZNew2021
         ' The tag word is read to move past it; its text is not compared.
         INPUT(nFileNum, buf) '盘扣
 
-        With frmTestMyControl.MyRechTxt1() '输出网格
+        With frmTestMyControl.MyRechTxt1 '输出网格
             If blnWind = 1 Then
                 .InsertLineString("依据规范GB51210,盘扣式模板支架应进行整体抗倾覆验算。", False)
                 .InsertLineString("支架的抗倾覆验算应满足下式要求：", False)
@@ -271,7 +271,7 @@ Partial Public Class Jsj_PanKouBeamGZNew2021
 
         ' The tag word is read to move past it; its text is not checked.
         INPUT(nFileNum, buf) '立杆基础承载力
-        With frmTestMyControl.MyRechTxt1() '输出网格
+        With frmTestMyControl.MyRechTxt1 '输出网格
             ' Read only to move past it; the next read overwrites it before any use.
             INPUT(nFileNum, ss)
             .InsertString("立杆基础底面的平均压力应满足下式的要求", False)

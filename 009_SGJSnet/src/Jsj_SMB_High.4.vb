@@ -50,7 +50,7 @@ Partial Public Class Jsj_SMB_High
 
             ' strPath is joined directly to "BMP\...", so it must end with a path separator, and
             ' the bitmap must exist under that folder.
-            Pow_InsertBmpFile(strPath + "BMP\CAL_POL2.BMP", 100, 100, True)
+            PowerBmp.Pow_InsertBmpFile(strPath + "BMP\CAL_POL2.BMP", 100, 100, True)
             SetDefault()
 
             .InsertLineString("")
@@ -136,7 +136,7 @@ Partial Public Class Jsj_SMB_High
             End If
 
             .InsertString("     ")
-            InsertLaDing(strPath, 5)
+            PowerBmp.InsertLaDing(strPath, 5)
             .InsertString(" —— 轴心受压立杆的稳定系数,由长细比 l")
 
             WriteDownNote("0")
@@ -167,7 +167,7 @@ Partial Public Class Jsj_SMB_High
             .InsertLineString("")
 
             .InsertString("     ")
-            InsertLaDing(strPath, 6)
+            PowerBmp.InsertLaDing(strPath, 6)
             .InsertString(" —— 钢管立杆抗压强度计算值 (N/mm")
             WriteUpNote("2")
             .InsertString(")；")
@@ -239,7 +239,7 @@ Partial Public Class Jsj_SMB_High
                 .InsertString("=" + Format(b, "###0.000") + "m" + "    ")
 
 
-                InsertLaDing(strPath, 7)
+                PowerBmp.InsertLaDing(strPath, 7)
                 ' The slenderness line converts l0 from m to mm (×1000) and i from cm to mm (×10).
                 ' Example: l0 = 3.000 m, i = 1.58 cm prints 3000/15.8. The λ shown after it (a_)
                 ' is read from the file, not computed from these numbers.
@@ -269,14 +269,14 @@ Partial Public Class Jsj_SMB_High
                     ' check in this call it stays False.
                     gblnOpt = False
                 End If
-                InsertLaDing(strPath, 5)
+                PowerBmp.InsertLaDing(strPath, 5)
                 .InsertString("=" + Format(lo, "###0.000"))
 
                 .InsertLineString("")
 
                 Input(nFileNum, f)
 
-                InsertLaDing(strPath, 6)
+                PowerBmp.InsertLaDing(strPath, 6)
                 ' σ = N/(φA) with unit conversions. N in kN ×1000 gives N, and A in cm² ×100 gives
                 ' mm². Example: N = 10 kN, φ = 0.600, A = 4.89 cm² gives 10000/(0.600×489) =
                 ' 34.083 N/mm². f is the value read from the file, not this quotient, so the
@@ -353,7 +353,7 @@ Partial Public Class Jsj_SMB_High
 
                     .InsertLineString("")
                     WriteSpace(16)
-                    Pow_InsertBmpFile(strPath + "BMP\CAL_POL3.BMP", 100, 100, True)
+                    PowerBmp.Pow_InsertBmpFile(strPath + "BMP\CAL_POL3.BMP", 100, 100, True)
                     SetDefault()
 
                     WriteSpace(8)
@@ -483,17 +483,17 @@ Partial Public Class Jsj_SMB_High
                     WriteS_U_D("立杆：u&2&=" + CStr(u) + ",l&0&=" + CStr(a_) + "m；")
 
 
-                    InsertLaDing(strPath, 7)
+                    PowerBmp.InsertLaDing(strPath, 7)
                     WriteS_U_D("=" + Format(a_ * 1000, "###0") + "/" + Format(i_ * 10, "###0.0") + "=" + Format(b, "###0.000") + ",    ")
 
-                    InsertLaDing(strPath, 5)
+                    PowerBmp.InsertLaDing(strPath, 5)
                     .InsertString("=" + Format(lo, "###0.000"))
 
                     .InsertLineString("")
 
                     WriteSpace(8)
                     .InsertString("     ")
-                    InsertLaDing(strPath, 6)
+                    PowerBmp.InsertLaDing(strPath, 6)
                     ' With wind, σ = N/(φA) + M/W. M in kN·m ×10⁶ gives N·mm, and W in cm³ ×1000
                     ' gives mm³. Example: M = 0.120 kN·m and W = 5.08 cm³ add 120000/5080 = 23.622
                     ' N/mm² to the axial term.
@@ -564,7 +564,7 @@ Partial Public Class Jsj_SMB_High
 
                 WriteS_U_D("顶部立杆段：a=0.2m时，u&1&=" + Format(ustatic, "###0.000") + ",l&0&=" + Format(a_, "###0.000") + "m；", True)
                 .InsertString("     ")
-                InsertLaDing(strPath, 7)
+                PowerBmp.InsertLaDing(strPath, 7)
                 WriteS_U_D("=" + Format(a_ * 1000, "###0") + "/" + Format(i_ * 10, "###0.0") + "=" + Format(b, "###0.000"), True)
                 lo_i_value = b / k
 
@@ -579,11 +579,11 @@ Partial Public Class Jsj_SMB_High
 
 
                 .InsertString("     ")
-                InsertLaDing(strPath, 5)
+                PowerBmp.InsertLaDing(strPath, 5)
                 .InsertLineString("=" + Format(lo, "###0.000"))
 
                 .InsertString("     ")
-                InsertLaDing(strPath, 6)
+                PowerBmp.InsertLaDing(strPath, 6)
                 WriteS_U_D("=" + Format(fai * 1000, "###0") + "/" + "(" + Format(lo, "###0.000") + "×" + CStr(A_net * 100) + ")=" + Format(f, "###0.000") + "N/mm#2#", True)
 
                 .InsertLineString("")
@@ -598,7 +598,7 @@ Partial Public Class Jsj_SMB_High
                 WriteS_U_D("a=0.5m时，u&1&=" + Format(ustatic, "###0.000") + ",l&0&=" + Format(a_, "###0.000") + "m；", True)
 
                 .InsertString("     ")
-                InsertLaDing(strPath, 7)
+                PowerBmp.InsertLaDing(strPath, 7)
                 WriteS_U_D("=" + Format(a_ * 1000, "###0") + "/" + Format(i_ * 10, "###0.0") + "=" + Format(b, "###0.000"), True)
 
                 lo_i_value = b / k
@@ -614,12 +614,12 @@ Partial Public Class Jsj_SMB_High
 
 
                 .InsertString("     ")
-                InsertLaDing(strPath, 5)
+                PowerBmp.InsertLaDing(strPath, 5)
                 .InsertString("=" + Format(lo, "###0.000"))
                 .InsertLineString("")
 
                 .InsertString("     ")
-                InsertLaDing(strPath, 6)
+                PowerBmp.InsertLaDing(strPath, 6)
                 WriteS_U_D("=" + Format(fai * 1000, "###0") + "/" + "(" + Format(lo, "###0.000") + "×" + CStr(A_net * 100) + ")=" + Format(f, "###0.000") + "N/mm#2#", True)
 
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
@@ -629,7 +629,7 @@ Partial Public Class Jsj_SMB_High
                 ' pass/fail flag refers to it. The two end cases carry no flag of their own.
                 Input(nFileNum, f)
                 .InsertString("依据规范做承载力插值计算 a=" + Format(a_, "###0.000") + "时，")
-                InsertLaDing(strPath, 6)
+                PowerBmp.InsertLaDing(strPath, 6)
                 WriteS_U_D("=" + Format(f, "###0.000") + "N/mm#2#,")
                 '''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
                 Dim NifNOfk As Integer
@@ -655,7 +655,7 @@ Partial Public Class Jsj_SMB_High
 
                 WriteS_U_D("非顶部立杆段：u&2&=" + Format(u, "###0.000") + ",l&0&=" + Format(a_, "###0.000") + "m；", True)
                 .InsertString("     ")
-                InsertLaDing(strPath, 7)
+                PowerBmp.InsertLaDing(strPath, 7)
                 WriteS_U_D("=" + Format(a_ * 1000, "###0") + "/" + Format(i_ * 10, "###0.0") + "=" + Format(b, "###0.000"), True)
 
                 lo_i_value = b / k
@@ -669,13 +669,13 @@ Partial Public Class Jsj_SMB_High
                     gblnOpt = False
                 End If
                 .InsertString("     ")
-                InsertLaDing(strPath, 5)
+                PowerBmp.InsertLaDing(strPath, 5)
                 .InsertString("=" + Format(lo, "###0.000"))
                 .InsertLineString("")
 
 
                 .InsertString("     ")
-                InsertLaDing(strPath, 6)
+                PowerBmp.InsertLaDing(strPath, 6)
 
                 WriteS_U_D("=" + Format(N * 1000, "###0") + "/" + "(" + Format(lo, "###0.000") + "×" + CStr(A_net * 100) + ")=" + Format(f, "###0.000") + "N/mm#2#,")
 
@@ -698,7 +698,7 @@ Partial Public Class Jsj_SMB_High
                     .InsertString("考虑风荷载时,立杆的稳定性计算公式为：")
                     .InsertLineString("")
                     WriteSpace(16)
-                    Pow_InsertBmpFile(strPath + "BMP\CAL_POL3.BMP", 100, 100, True)
+                    PowerBmp.Pow_InsertBmpFile(strPath + "BMP\CAL_POL3.BMP", 100, 100, True)
                     SetDefault()
 
                     .InsertString("风荷载设计值产生的立杆段弯矩 M")
@@ -843,7 +843,7 @@ Partial Public Class Jsj_SMB_High
                     WriteS_U_D("顶部立杆段：a=0.2m时，u&1&=" + Format(ustatic, "###0.000") + ",l&0&=" + Format(a_, "###0.000") + "m；", True)
 
                     .InsertString("     ")
-                    InsertLaDing(strPath, 7)
+                    PowerBmp.InsertLaDing(strPath, 7)
                     WriteS_U_D("=" + Format(a_ * 1000, "###0") + "/" + Format(i_ * 10, "###0.0") + "=" + Format(b, "###0.000"), True)
                     lo_i_value = b / k
 
@@ -857,12 +857,12 @@ Partial Public Class Jsj_SMB_High
                     End If
 
                     .InsertString("     ")
-                    InsertLaDing(strPath, 5)
+                    PowerBmp.InsertLaDing(strPath, 5)
                     .InsertString("=" + Format(lo, "###0.000"))
                     .InsertLineString("")
 
                     .InsertString("     ")
-                    InsertLaDing(strPath, 6)
+                    PowerBmp.InsertLaDing(strPath, 6)
 
                     WriteS_U_D("=" + Format(fai * 1000, "###0") + "/" + "(" + Format(lo, "###0.000") + "×" + CStr(A_net * 100) + ")+" + Format(M * 1000 * 1000, "###0") + "/" + Format(Wn * 1000, "###0") + "=" + Format(f, "###0.000") + "N/mm#2#", True)
 
@@ -877,7 +877,7 @@ Partial Public Class Jsj_SMB_High
 
                     WriteS_U_D("a=0.5m时，u&1&=" + Format(ustatic, "###0.000") + ",l&0&=" + Format(a_, "###0.000") + "m；", True)
                     .InsertString("     ")
-                    InsertLaDing(strPath, 7)
+                    PowerBmp.InsertLaDing(strPath, 7)
                     WriteS_U_D("=" + Format(a_ * 1000, "###0") + "/" + Format(i_ * 10, "###0.0") + "=" + Format(b, "###0.000"), True)
                     lo_i_value = b / k
 
@@ -891,12 +891,12 @@ Partial Public Class Jsj_SMB_High
                     End If
 
                     .InsertString("     ")
-                    InsertLaDing(strPath, 5)
+                    PowerBmp.InsertLaDing(strPath, 5)
                     .InsertString("=" + Format(lo, "###0.000"))
                     .InsertLineString("")
 
                     .InsertString("     ")
-                    InsertLaDing(strPath, 6)
+                    PowerBmp.InsertLaDing(strPath, 6)
 
                     WriteS_U_D("=" + Format(fai * 1000, "###0") + "/" + "(" + Format(lo, "###0.000") + "×" + CStr(A_net * 100) + ")+" + Format(M * 1000 * 1000, "###0") + "/" + Format(Wn * 1000, "###0") + "=" + Format(f, "###0.000") + "N/mm#2#", True)
 
@@ -904,7 +904,7 @@ Partial Public Class Jsj_SMB_High
                     Input(nFileNum, a_)
                     Input(nFileNum, f)
                     .InsertString("依据规范做承载力插值计算 a=" + Format(a_, "###0.000") + "时，")
-                    InsertLaDing(strPath, 6)
+                    PowerBmp.InsertLaDing(strPath, 6)
                     WriteS_U_D("=" + Format(f, "###0.000") + "N/mm#2#,")
                     '   ***********************
                     Dim nFMark_busan As Integer
@@ -930,7 +930,7 @@ Partial Public Class Jsj_SMB_High
 
                     WriteS_U_D("非顶部立杆段：u&2&=" + CStr(u) + ",l&0&=" + CStr(a_) + "m；", True)
                     .InsertString("     ")
-                    InsertLaDing(strPath, 7)
+                    PowerBmp.InsertLaDing(strPath, 7)
                     WriteS_U_D("=" + Format(a_ * 1000, "###0") + "/" + Format(i_ * 10, "###0.0") + "=" + Format(b, "###0.000"), True)
                     lo_i_value = b / k
 
@@ -943,12 +943,12 @@ Partial Public Class Jsj_SMB_High
                         gblnOpt = False
                     End If
                     .InsertString("     ")
-                    InsertLaDing(strPath, 5)
+                    PowerBmp.InsertLaDing(strPath, 5)
                     .InsertString("=" + Format(lo, "###0.000"))
                     .InsertLineString("")
 
                     .InsertString("     ")
-                    InsertLaDing(strPath, 6)
+                    PowerBmp.InsertLaDing(strPath, 6)
                     WriteS_U_D("=" + Format(N * 1000, "###0") + "/" + "(" + Format(lo, "###0.000") + "×" + CStr(A_net * 100) + ")+" + Format(M * 1000 * 1000, "###0") + "/" + Format(Wn * 1000, "###0") + "=" + Format(f, "###0.000") + "N/mm#2#,")
 
                     Dim ifzyn As Integer

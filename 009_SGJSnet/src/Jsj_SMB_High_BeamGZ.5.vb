@@ -30,7 +30,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
         m_RecTxt2.InsertLineString("", False)
         m_RecTxt2.InsertLineString("", False)
         WriteSpace(16, False)
-        Pow_InsertBmpFile(strPath & "BMP\CAL_POL2.BMP", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strPath & "BMP\CAL_POL2.BMP", 100, 100, True, False)
         SetDefault(False)
         m_RecTxt2.InsertLineString("", False)
 
@@ -102,7 +102,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
         ' InsertLaDing indexes 5, 6 and 7 appear where the stability coefficient, the computed
         ' stress and the slenderness are labelled, as the texts at 88 and 113 and the λ lines
         ' show.
-        InsertLaDing(strPath, 5, False)
+        PowerBmp.InsertLaDing(strPath, 5, False)
         m_RecTxt2.InsertString(" —— 轴心受压立杆的稳定系数,由长细比 l", False)
         WriteDownNote("0", False)
         m_RecTxt2.InsertString("/i 查表得到；", False)
@@ -127,7 +127,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
         m_RecTxt2.InsertLineString("", False)
 
         m_RecTxt2.InsertString("     ", False)
-        InsertLaDing(strPath, 6, False)
+        PowerBmp.InsertLaDing(strPath, 6, False)
         m_RecTxt2.InsertString(" —— 钢管立杆抗压强度计算值 (N/mm", False)
         WriteUpNote("2", False)
         m_RecTxt2.InsertString(")；", False)
@@ -186,7 +186,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
             m_RecTxt2.InsertString("计算结果：l", False)
             WriteDownNote("0", False)
             m_RecTxt2.InsertString("=" & Format(fTemp2, "###0.000") & "m    ", False)
-            InsertLaDing(strPath, 7, False)
+            PowerBmp.InsertLaDing(strPath, 7, False)
             ' Units are converted only for display. Metres times 1000 gives mm, and i in cm times
             ' 10 gives mm. Example: l0 = 2.5 m and i = 1.59 cm print as 2500/15.9, which is 157.2.
             m_RecTxt2.InsertString("=" & Format(fTemp2 * 1000, "###0"), False)
@@ -209,12 +209,12 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 WriteW("    长细比验算不满足要求，建议调整步距！", False, True, True)
                 gblnOpt = False
             End If
-            InsertLaDing(strPath, 5, False)
+            PowerBmp.InsertLaDing(strPath, 5, False)
             m_RecTxt2.InsertString("=" & Format(fTemp3, "###0.000"), False)
             m_RecTxt2.InsertLineString("", False)
 
             Input(nFileNum, fResult)
-            InsertLaDing(strPath, 6, False)
+            PowerBmp.InsertLaDing(strPath, 6, False)
             ' kN times 1000 gives N, and cm² times 100 gives mm², so the stress prints in N/mm².
             ' Example: N = 10 kN, φ = 0.281 and A = 4.24 cm² print as 10000/(0.281×424) = 83.9.
             ' The result shown after "=" is the value from the file, not recomputed from these
@@ -277,7 +277,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 m_RecTxt2.InsertString("考虑风荷载时,立杆的稳定性计算公式为：", False)
                 m_RecTxt2.InsertLineString("", False)
                 WriteSpace(16, False)
-                Pow_InsertBmpFile(strPath & "BMP\CAL_POL3.BMP", 100, 100, True, False)
+                PowerBmp.Pow_InsertBmpFile(strPath & "BMP\CAL_POL3.BMP", 100, 100, True, False)
                 SetDefault(False)
 
                 WriteSpace(8, False)
@@ -382,14 +382,14 @@ Partial Public Class Jsj_SMB_High_BeamGZ
 
                 WriteSpace(8, False)
                 WriteS_U_D("立杆：u" & "&2&" & "=" & fU2 & ",l" & "&0&" & "=" & fTemp1 & "m；", False, False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" & Format(fTemp1 * 1000, "###0") & "/" & Format(fI * 10, "###0.0") & "=" & Format(fTemp2, "###0.000") & ",    ", False, False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 m_RecTxt2.InsertString("=" & Format(fTemp3, "###0.000"), False)
                 m_RecTxt2.InsertLineString("", False)
                 WriteSpace(8, False)
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 ' The bending term converts kN·m to N·mm by 1000×1000 and cm³ to mm³ by 1000.
                 ' Example: M = 0.05 kN·m and W = 4.49 cm³ print as 50000/4490, about 11.1. The
                 ' Single values fA * 100 are joined without Format, so they print with default
@@ -448,7 +448,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
             Input(nFileNum, fResult)
             WriteS_U_D("顶部立杆段：a=0.2m时，u" & "&1&" & "=" & Format(fu, "###0.000") & ",l" & "&0&" & "=" & Format(fTemp1, "###0.000") & "m；", True, False)
             m_RecTxt2.InsertString("     ", False)
-            InsertLaDing(strPath, 7, False)
+            PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & Format(fTemp1 * 1000, "###0") & "/" & Format(fI * 10, "###0.0") & "=" & Format(fTemp2, "###0.000"), True, False)
             fExactLamda = fTemp2 / dK
             ' The limit here is 210, with the same strict comparison, so a value exactly at 210 is
@@ -462,11 +462,11 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 gblnOpt = False
             End If
             m_RecTxt2.InsertString("     ", False)
-            InsertLaDing(strPath, 5, False)
+            PowerBmp.InsertLaDing(strPath, 5, False)
             m_RecTxt2.InsertLineString("=" & Format(fTemp3, "###0.000"), False)
 
             m_RecTxt2.InsertString("     ", False)
-            InsertLaDing(strPath, 6, False)
+            PowerBmp.InsertLaDing(strPath, 6, False)
             WriteS_U_D("=" & Format(fN1 * 1000, "###0") & "/(" & Format(fTemp3, "###0.000") & "×" & fA * 100 & ")=" & Format(fResult, "###0.000") & "N/mm#2#", True, False)
             m_RecTxt2.InsertLineString("", False)
 
@@ -477,7 +477,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
             Input(nFileNum, fResult)
             WriteS_U_D("a=0.5m时，u" & "&1&" & "=" & Format(fu, "###0.000") & ",l" & "&0&" & "=" & Format(fTemp1, "###0.000") & "m；", True, False)
             m_RecTxt2.InsertString("     ", False)
-            InsertLaDing(strPath, 7, False)
+            PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & Format(fTemp1 * 1000, "###0") & "/" & Format(fI * 10, "###0.0") & "=" & Format(fTemp2, "###0.000"), True, False)
             fExactLamda = fTemp2 / dK
             If fExactLamda < 210 Then
@@ -489,12 +489,12 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 gblnOpt = False
             End If
             m_RecTxt2.InsertString("     ", False)
-            InsertLaDing(strPath, 5, False)
+            PowerBmp.InsertLaDing(strPath, 5, False)
             m_RecTxt2.InsertString("=" & Format(fTemp3, "###0.000"), False)
             m_RecTxt2.InsertLineString("", False)
 
             m_RecTxt2.InsertString("     ", False)
-            InsertLaDing(strPath, 6, False)
+            PowerBmp.InsertLaDing(strPath, 6, False)
             ' The a = 0.5 m stress line reuses fN1 from the a = 0.2 m case, because the file gives
             ' the top-section axial force only once.
             WriteS_U_D("=" & Format(fN1 * 1000, "###0") & "/(" & Format(fTemp3, "###0.000") & "×" & fA * 100 & ")=" & Format(fResult, "###0.000") & "N/mm#2#", True, False)
@@ -504,7 +504,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
             ' Both the actual a and the stress interpolated between the two cases come from the
             ' file; nothing is interpolated here.
             m_RecTxt2.InsertString("依据规范做承载力插值计算 a=" & Format(fTemp1, "###0.000") & "时，", False)
-            InsertLaDing(strPath, 6, False)
+            PowerBmp.InsertLaDing(strPath, 6, False)
             WriteS_U_D("=" & Format(fResult, "###0.000") & "N/mm#2#,", False, False)
 
             Input(nFileNum, nResult)
@@ -529,7 +529,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
             WriteS_U_D("非顶部立杆段：u" & "&2&" & "=" & Format(fU2, "###0.000") & ",l" & "&0&" & "=" & Format(fTemp1, "###0.000") & "m；", True, False)
 
             m_RecTxt2.InsertString("     ", False)
-            InsertLaDing(strPath, 7, False)
+            PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & Format(fTemp1 * 1000, "###0") & "/" & Format(fI * 10, "###0.0") & "=" & Format(fTemp2, "###0.000"), True, False)
             fExactLamda = fTemp2 / dK
             If fExactLamda < 210 Then
@@ -541,12 +541,12 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 gblnOpt = False
             End If
             m_RecTxt2.InsertString("     ", False)
-            InsertLaDing(strPath, 5, False)
+            PowerBmp.InsertLaDing(strPath, 5, False)
             m_RecTxt2.InsertString("=" & Format(fTemp3, "###0.000"), False)
             m_RecTxt2.InsertLineString("", False)
 
             m_RecTxt2.InsertString("     ", False)
-            InsertLaDing(strPath, 6, False)
+            PowerBmp.InsertLaDing(strPath, 6, False)
 
             WriteS_U_D("=" & Format(fN * 1000, "###0") & "/(" & Format(fTemp3, "###0.000") & "×" & fA * 100 & ")=" & Format(fResult, "###0.000") & "N/mm#2#,", False, False)
 
@@ -569,7 +569,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 m_RecTxt2.InsertString("考虑风荷载时,立杆的稳定性计算公式为：", False)
                 m_RecTxt2.InsertLineString("", False)
                 WriteSpace(16, False)
-                Pow_InsertBmpFile(strPath & "BMP\CAL_POL3.BMP", 100, 100, True, False)
+                PowerBmp.Pow_InsertBmpFile(strPath & "BMP\CAL_POL3.BMP", 100, 100, True, False)
                 SetDefault(False)
                 m_RecTxt2.InsertString("风荷载设计值产生的立杆段弯矩 M", False)
                 WriteDownNote("W", False)
@@ -699,7 +699,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 Input(nFileNum, fResult)
                 WriteS_U_D("顶部立杆段：a=0.2m时，u" & "&1&" & "=" & Format(fu, "###0.000") & ",l" & "&0&" & "=" & Format(fTemp1, "###0.000") & "m；", True, False)
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" & Format(fTemp1 * 1000, "###0") & "/" & Format(fI * 10, "###0.0") & "=" & Format(fTemp2, "###0.000"), True, False)
                 fExactLamda = fTemp2 / dK
                 If fExactLamda < 210 Then
@@ -711,12 +711,12 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                     gblnOpt = False
                 End If
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 m_RecTxt2.InsertString("=" & Format(fTemp3, "###0.000"), False)
                 m_RecTxt2.InsertLineString("", False)
 
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
 
                 WriteS_U_D("=" & Format(fN1 * 1000, "###0") & "/(" & Format(fTemp3, "###0.000") & "×" & fA * 100 & ")+" & Format(fMoment * 1000 * 1000, "###0") & "/" & Format(fWModulus * 1000, "###0") & "=" & Format(fResult, "###0.000") & "N/mm#2#", True, False)
 
@@ -729,7 +729,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 Input(nFileNum, fResult)
                 WriteS_U_D("a=0.5m时，u" & "&1&" & "=" & Format(fu, "###0.000") & ",l" & "&0&" & "=" & Format(fTemp1, "###0.000") & "m；", True, False)
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" & Format(fTemp1 * 1000, "###0") & "/" & Format(fI * 10, "###0.0") & "=" & Format(fTemp2, "###0.000"), True, False)
                 fExactLamda = fTemp2 / dK
                 If fExactLamda < 210 Then
@@ -741,19 +741,19 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                     gblnOpt = False
                 End If
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 m_RecTxt2.InsertString("=" & Format(fTemp3, "###0.000"), False)
                 m_RecTxt2.InsertLineString("", False)
 
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
 
                 WriteS_U_D("=" & Format(fN1 * 1000, "###0") & "/(" & Format(fTemp3, "###0.000") & "×" & fA * 100 & ")+" & Format(fMoment * 1000 * 1000, "###0") & "/" & Format(fWModulus * 1000, "###0") & "=" & Format(fResult, "###0.000") & "N/mm#2#", True, False)
 
                 Input(nFileNum, fTemp1)
                 Input(nFileNum, fResult)
                 m_RecTxt2.InsertString("依据规范做承载力插值计算 a=" & Format(fTemp1, "###0.000") & "时，", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 WriteS_U_D("=" & Format(fResult, "###0.000") & "N/mm#2#,", False, False)
 
                 Input(nFileNum, nResult)
@@ -778,7 +778,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 Input(nFileNum, fResult)
                 WriteS_U_D("非顶部立杆段：u" & "&2&" & "=" & fU2 & ",l" & "&0&" & "=" & fTemp1 & "m；", True, False)
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" & Format(fTemp1 * 1000, "###0") & "/" & Format(fI * 10, "###0.0") & "=" & Format(fTemp2, "###0.000"), True, False)
                 fExactLamda = fTemp2 / dK
                 If fExactLamda < 210 Then
@@ -790,12 +790,12 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                     gblnOpt = False
                 End If
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 m_RecTxt2.InsertString("=" & Format(fTemp3, "###0.000"), False)
                 m_RecTxt2.InsertLineString("", False)
 
                 m_RecTxt2.InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 WriteS_U_D("=" & Format(fN * 1000, "###0") & "/(" & Format(fTemp3, "###0.000") & "×" & fA * 100 & ")+" & Format(fMoment * 1000 * 1000, "###0") & "/" & Format(fWModulus * 1000, "###0") & "=" & Format(fResult, "###0.000") & "N/mm#2#,", False, False)
                 Input(nFileNum, nResult)
                 If nResult = 1 Then

@@ -133,7 +133,7 @@ Partial Public Class Jsj_SMB_High_SP
             ' under strPath, so a file must exist for every value used.
             sTemp = nMark_JiaBar
             WriteSpace(12, False)
-            Pow_InsertBmpFile(strPath + "bmp\SH_Type" + sTemp + ".WMF", 60, 60, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath + "bmp\SH_Type" + sTemp + ".WMF", 60, 60, True, False)
             WriteT2("2.1梁参数:", False)
             WriteZWL_U_D("　梁截面宽度 B = " + VB.Format(fB, "###0.00") + "m,", True, False)
             WriteZWL_U_D("　梁截面高度 D = " + VB.Format(fH, "###0.00") + "m,", True, False)
@@ -259,7 +259,7 @@ Partial Public Class Jsj_SMB_High_SP
                 WriteZWL_U_D("　地基承载力特征值 g&k& = " + VB.Format(fH_Bar_D_L, "###0.00") + "kN/m#2#,", True, False)
                 WriteZWL_U_D("　基础底面扩展面积 A = " + VB.Format(fH_GBar_D_Pitch, "###0.00") + "m#2#,", True, False)
                 WriteZWL_U_D("　地基承载力调整系数按下表取值，本例取 K&c& = " + VB.Format(fH_Bar_Zhonglv, "###0.00") + "", True, False)
-                Pow_InsertBmpFile(strPath + "bmp\SH_Base.bmp", 100, 100, True, False)
+                PowerBmp.Pow_InsertBmpFile(strPath + "bmp\SH_Base.bmp", 100, 100, True, False)
             Else
                 WriteZWL_U_D("　无需验算地基承载力。", True, False)
             End If
@@ -267,7 +267,7 @@ Partial Public Class Jsj_SMB_High_SP
             WriteT2("2.6荷载参数:", False)
             WriteT3("A、永久荷载", False)
             WriteZWL_U_D("a、模板自重可按下表取值，本例取 G&1k& = " + VB.Format(fBar_D, "###0.00") + "kN/m#2#,", True, False)
-            Pow_InsertBmpFile(strPath + "bmp\SH_MB_G.bmp", 90, 90, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath + "bmp\SH_MB_G.bmp", 90, 90, True, False)
             WriteZWL_U_D("b、新浇筑混凝土自重 G&2k& = " + VB.Format(fG2k, "###0.00") + "kN/m#3#,", True, False)
             ' This converts the line load G3k into a volume load by dividing by B×H. Example: 1.2
             ' kN/m over 0.6×1.0 gives 2.000 kN/m³. A B or H of 0 gives a non-finite Single rather
@@ -275,8 +275,8 @@ Partial Public Class Jsj_SMB_High_SP
             WriteZWL_U_D("c、梁钢筋自重合计 G&3k& = " + VB.Format(fG3k, "###0.000") + "/(" & VB.Format(fB, "###0.000") + "×" + VB.Format(fH, "###0.000") & ")=" & VB.Format(fG3k / fB / fH, "###0.000") & "kN/m#3#，若为重型梁应单独计算，见2.7详细计算过程。", True, False)
             WriteZWL_U_D("提醒：对梁上无板的一般梁可取G3k =1.5kN/m3，对梁上有板的一般梁可取G3k =1.5＋1.1＝2.6kN/m3, 对重大型梁板可按本软件提示计算确定，亦可自行计算输入。", True, False)
             WriteZWL_U_D("d、模板支架自重可按下表取值 G&6k& = " + VB.Format(fHC_Bar_D_L, "###0.0000") + "kN/m。", True, False)
-            Pow_InsertBmpFile(strPath + "bmp\SH_GG_G1.bmp", 70, 70, True, False)
-            Pow_InsertBmpFile(strPath + "bmp\SH_GG_G2.bmp", 70, 70, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath + "bmp\SH_GG_G1.bmp", 70, 70, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath + "bmp\SH_GG_G2.bmp", 70, 70, True, False)
             WriteT3("B、可变荷载", False)
             WriteZWL_U_D("a、施工人员及设备均布荷载标准值 Q&1k& = " + VB.Format(fBar_Zhonglv, "###0.00") + "kN/m#2#,", True, False)
             WriteZWL_U_D("b、浇筑混凝土未预见因素对模板支架产生的水平荷载标准值：Q&2k& (当需验算总体稳定或抗倾覆时经计算取值，取模板上混凝土和钢筋重量的2％，并以线荷载形式作用在模板支架上端与风荷载同向的水平方向),", True, False)
@@ -290,7 +290,7 @@ Partial Public Class Jsj_SMB_High_SP
             WriteZWL_U_D("　　提醒，以上三值应按GB50009中重现期n=10年和项目所在区域实际情况采用；", True, False)
             WriteZWL_U_D("d、风荷载体型系数 μ&s& ，应根据验算需要按下表选取,", True, False)
             WriteZWL_U_D("　　提醒，当为周围完全封闭式支架或模板应按下表取值，当为敞开式支架应按后续要求计算；", True, False)
-            Pow_InsertBmpFile(strPath + "bmp\SH_Wind_us.bmp", 80, 80, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath + "bmp\SH_Wind_us.bmp", 80, 80, True, False)
             ' Types 6 to 9 store one extra field at this point. LineInput then consumes whatever
             ' is left of the current line, so later reads start on a fresh line.
             Input(nFileNum, sTemp)
@@ -339,7 +339,7 @@ Partial Public Class Jsj_SMB_High_SP
                 WriteT2("2.7重大型梁板钢筋自重选择参数核算:", False)
                 WriteZWL_U_D("提醒：本软件提供了一个计算梁及其相关联的板、吊梁、埋件等自重G&3k&的程序，可参照图中示意计算，也可自行计算后直接输入。", True, False)
                 WriteSpace(12, False)
-                Pow_InsertBmpFile(strPath + "bmp\SH_Steel.bmp", 100, 80, True, False)
+                PowerBmp.Pow_InsertBmpFile(strPath + "bmp\SH_Steel.bmp", 100, 80, True, False)
                 WriteZWL("", True, False)
                 WriteT3("2.7.1梁本体纵向钢筋", False)
                 setFont(False, Color.Black, 12, False, 3, 0, True, False)

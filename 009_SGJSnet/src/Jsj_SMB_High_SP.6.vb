@@ -1,4 +1,3 @@
-Imports Interop.VDProLib5
 Imports TXTextControl
 
 Imports UniteText

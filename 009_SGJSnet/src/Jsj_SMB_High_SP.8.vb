@@ -54,7 +54,7 @@ Partial Public Class Jsj_SMB_High_SP
             .InsertLineString("", False)
             .InsertLineString("", False)
             WriteSpace(16, False)
-            Pow_InsertBmpFile(strPath + "BMP\CAL_POL2.BMP", 100, 100, True, False)
+            PowerBmp.Pow_InsertBmpFile(strPath + "BMP\CAL_POL2.BMP", 100, 100, True, False)
             SetDefault(False)
             .InsertLineString("", False)
             ' nType selects how the axial force N is shown. Type 1 stores one value. Type 2 stores
@@ -122,7 +122,7 @@ Partial Public Class Jsj_SMB_High_SP
 
             End If
             .InsertString("     ", False)
-            InsertLaDing(strPath, 5, False)
+            PowerBmp.InsertLaDing(strPath, 5, False)
             .InsertString(" —— 轴心受压立杆的稳定系数,由长细比 l", False)
             WriteDownNote("0", False)
             .InsertString("/i 查表得到；", False)
@@ -146,7 +146,7 @@ Partial Public Class Jsj_SMB_High_SP
             .InsertString(")；W = " + VB.Format(fS, "###0.00") + "" + "", False)
             .InsertLineString("", False)
             .InsertString("     ", False)
-            InsertLaDing(strPath, 6, False)
+            PowerBmp.InsertLaDing(strPath, 6, False)
             .InsertString(" —— 钢管立杆抗压强度计算值 (N/mm", False)
             WriteUpNote("2", False)
             .InsertString(")；", False)
@@ -198,7 +198,7 @@ Partial Public Class Jsj_SMB_High_SP
                 .InsertString("计算结果：l", False)
                 WriteDownNote("0", False)
                 .InsertString("=" + VB.Format(fTmpData1, "###0.000") + "m    ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 ' This converts units for display: l0 goes from m to mm, and i goes from cm to mm.
                 ' For example, l0 = 2.340 m and i = 1.58 cm print as 2340/15.8 = 148.101.
                 .InsertString("=" + VB.Format(fTmpData1 * 1000, "###0") + "", False)
@@ -225,11 +225,11 @@ Partial Public Class Jsj_SMB_High_SP
 
                 ' Index 5 is the symbol the report describes as the stability coefficient, 6 the
                 ' compressive stress, and 7 the slenderness ratio.
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 .InsertString("=" + VB.Format(fTmpData2, "###0.000") + "", False)
                 .InsertLineString("", False)
                 Input(nFileNum, fN_WD)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
 
                 SetRed_Color(False)
                 ' This converts N from kN to N and A from cm² to mm², so that σ comes out in
@@ -247,13 +247,13 @@ Partial Public Class Jsj_SMB_High_SP
                 If nTmp = 1 Then
                     SetRed_Color(False)
                     .InsertString("不考虑风荷载时,立杆的稳定性计算 ", False)
-                    InsertLaDing(strPath, 6, False)
+                    PowerBmp.InsertLaDing(strPath, 6, False)
                     SetRed_Color(False)
                     .InsertString(" < [f],满足要求!", False)
                 Else
                     SetGreen_Color(False)
                     .InsertString("不考虑风荷载时,立杆的稳定性计算 ", False)
-                    InsertLaDing(strPath, 6, False)
+                    PowerBmp.InsertLaDing(strPath, 6, False)
                     SetGreen_Color(False)
                     .InsertString(" > [f],不满足要求!", False)
                 End If
@@ -309,7 +309,7 @@ Partial Public Class Jsj_SMB_High_SP
                 WriteS_U_D("顶部立杆段：a=0.2m时，u" + "&1&" + "=" + VB.Format(fUA, "###0.000") + _
                         ",l" + "&0&" + "=" + VB.Format(fTmpData, "###0.000") + "m；", True, False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" + VB.Format(fTmpData * 1000, "###0") + "/" + VB.Format(fI * 10, "###0.0") + "=" + VB.Format(fTmpData1, "###0.000"), True, False)
 
                 ni = fTmpData1 / fK
@@ -324,10 +324,10 @@ Partial Public Class Jsj_SMB_High_SP
                     gblnOpt = False
                 End If
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 .InsertLineString("=" + VB.Format(fTmpData2, "###0.000"), False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 WriteS_U_D("=" + VB.Format(fNI1 * 1000, "###0") + "/(" + VB.Format(fTmpData2, "###0.000") + _
                          "×" + CStr(fA * 100) + ")=" + VB.Format(fN_WD, "###0.000") + "N/mm#2#", True, False)
                 .InsertLineString("", False)
@@ -342,7 +342,7 @@ Partial Public Class Jsj_SMB_High_SP
                 WriteS_U_D("a=0.5m时，u" + "&1&" + "=" + VB.Format(fUA, "###0.000") + _
                          ",l" + "&0&" + "=" + VB.Format(fTmpData, "###0.000") + "m；", True, False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" + VB.Format(fTmpData * 1000, "###0") + "/" + VB.Format(fI * 10, "###0.0") + "=" + VB.Format(fTmpData1, "###0.000"), True, False)
 
                 ni = fTmpData1 / fK
@@ -357,11 +357,11 @@ Partial Public Class Jsj_SMB_High_SP
                     gblnOpt = False
                 End If
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 .InsertString("=" + VB.Format(fTmpData2, "###0.000") + "", False)
                 .InsertLineString("", False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 WriteS_U_D("=" + VB.Format(fNI1 * 1000, "###0") + "/(" + VB.Format(fTmpData2, "###0.000") + _
                          "×" + CStr(fA * 100) + ")=" + VB.Format(fN_WD, "###0.000") + "N/mm#2#", True, False)
                 ' This reads the actual a and the stress interpolated for it between the two
@@ -369,7 +369,7 @@ Partial Public Class Jsj_SMB_High_SP
                 Input(nFileNum, fTmpData)
                 Input(nFileNum, fN_WD)
                 .InsertString("依据规范做承载力插值计算 a=" + VB.Format(fTmpData, "###0.000") + "时，", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 WriteS_U_D("=" + VB.Format(fN_WD, "###0.000") + "N/mm#2#,", False, False)
                 Input(nFileNum, nTmp)
                 If nTmp = 1 Then
@@ -393,7 +393,7 @@ Partial Public Class Jsj_SMB_High_SP
                 WriteS_U_D("非顶部立杆段：u" + "&2&" + "=" + VB.Format(fLan2, "###0.000") + _
                          ",l" + "&0&" + "=" + VB.Format(fTmpData, "###0.000") + "m；", True, False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" + VB.Format(fTmpData * 1000, "###0") + "/" + VB.Format(fI * 10, "###0.0") + "=" + VB.Format(fTmpData1, "###0.000"), True, False)
 
                 ni = fTmpData1 / fK
@@ -408,11 +408,11 @@ Partial Public Class Jsj_SMB_High_SP
                     gblnOpt = False
                 End If
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 .InsertString("=" + VB.Format(fTmpData2, "###0.000") + "", False)
                 .InsertLineString("", False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 WriteS_U_D("=" + VB.Format(fN * 1000, "###0") + "/(" + VB.Format(fTmpData2, "###0.000") + _
                          "×" + CStr(fA * 100) + ")=" + VB.Format(fN_WD, "###0.000") + "N/mm#2#,", False, False)
                 Input(nFileNum, nTmp)
@@ -428,7 +428,7 @@ Partial Public Class Jsj_SMB_High_SP
                 .InsertString("考虑风荷载时,立杆的稳定性计算公式为：", False)
                 .InsertLineString("", False)
                 WriteSpace(16, False)
-                Pow_InsertBmpFile(strPath + "BMP\CAL_POL3.BMP", 100, 100, True, False)
+                PowerBmp.Pow_InsertBmpFile(strPath + "BMP\CAL_POL3.BMP", 100, 100, True, False)
                 SetDefault(False)
                 .InsertString("风荷载设计值产生的立杆段弯矩 M", False)
                 WriteDownNote("W", False)
@@ -553,7 +553,7 @@ Partial Public Class Jsj_SMB_High_SP
                 WriteS_U_D("顶部立杆段：a=0.2m时，u" + "&1&" + "=" + VB.Format(fUA, "###0.000") + _
                          ",l" + "&0&" + "=" + VB.Format(fTmpData, "###0.000") + "m；", True, False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" + VB.Format(fTmpData * 1000, "###0") + "/" + VB.Format(fI * 10, "###0.0") + "=" + VB.Format(fTmpData1, "###0.000"), True, False)
 
                 ni = fTmpData1 / fK
@@ -568,11 +568,11 @@ Partial Public Class Jsj_SMB_High_SP
                     gblnOpt = False
                 End If
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 .InsertString("=" + VB.Format(fTmpData2, "###0.000") + "", False)
                 .InsertLineString("", False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 ' σ = N/(φA) + Mw/W, with Mw converted from kN·m to N·mm and W from cm³ to mm³.
                 ' For example, Mw = 0.077 kN·m and W = 5.08 cm³ print as 77000/5080 ≈ 15.2 N/mm²
                 ' for the bending part.
@@ -594,7 +594,7 @@ Partial Public Class Jsj_SMB_High_SP
                 WriteS_U_D("a=0.5m时，u" + "&1&" + "=" + VB.Format(fUA, "###0.000") + _
                          ",l" + "&0&" + "=" + VB.Format(fTmpData, "###0.000") + "m；", True, False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" + VB.Format(fTmpData * 1000, "###0") + "/" + VB.Format(fI * 10, "###0.0") + "=" + VB.Format(fTmpData1, "###0.000"), True, False)
 
                 ni = fTmpData1 / fK
@@ -610,11 +610,11 @@ Partial Public Class Jsj_SMB_High_SP
                 End If
 
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 .InsertString("=" + VB.Format(fTmpData2, "###0.000") + "", False)
                 .InsertLineString("", False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 WriteS_U_D("=" + VB.Format(fNI1 * 1000, "###0") + "/(" + VB.Format(fTmpData2, "###0.000") + _
                 "×" + CStr(fA * 100) + ")+" + VB.Format(fTmpData3 * 1000 * 1000, "###0") + _
                 "/" + VB.Format(fTmpData4 * 1000, "###0") + "=" + VB.Format(fN_WD, "###0.000") + "N/mm#2#", True, False)
@@ -625,7 +625,7 @@ Partial Public Class Jsj_SMB_High_SP
                 Input(nFileNum, fTmpData)
                 Input(nFileNum, fN_WD)
                 .InsertString("依据规范做承载力插值计算 a=" + VB.Format(fTmpData, "###0.000") + "时，", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 WriteS_U_D("=" + VB.Format(fN_WD, "###0.000") + "N/mm#2#,", False, False)
                 Input(nFileNum, nTmp)
                 If nTmp = 1 Then
@@ -652,7 +652,7 @@ Partial Public Class Jsj_SMB_High_SP
                 WriteS_U_D("非顶部立杆段：u" + "&2&" + "=" + CStr(fLan2) + _
                        ",l" + "&0&" + "=" + CStr(fTmpData) + "m；", True, False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 7, False)
+                PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" + VB.Format(fTmpData * 1000, "###0") + "/" + VB.Format(fI * 10, "###0.0") + "=" + VB.Format(fTmpData1, "###0.000"), True, False)
 
                 ni = fTmpData1 / fK
@@ -668,11 +668,11 @@ Partial Public Class Jsj_SMB_High_SP
                 End If
 
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 5, False)
+                PowerBmp.InsertLaDing(strPath, 5, False)
                 .InsertString("=" + VB.Format(fTmpData2, "###0.000") + "", False)
                 .InsertLineString("", False)
                 .InsertString("     ", False)
-                InsertLaDing(strPath, 6, False)
+                PowerBmp.InsertLaDing(strPath, 6, False)
                 WriteS_U_D("=" + VB.Format(fN * 1000, "###0") + "/(" + VB.Format(fTmpData2, "###0.000") + _
                 "×" + CStr(fA * 100) + ")+" + VB.Format(fTmpData3 * 1000 * 1000, "###0") + _
                 "/" + VB.Format(fTmpData4 * 1000, "###0") + "=" + VB.Format(fN_WD, "###0.000") + "N/mm#2#,", False, False)

@@ -31,7 +31,6 @@ Partial Public Class Jsj_SMB_Jia
         Dim ForceS As Single, AveForce As Single
         Dim Jiao As Single
         Dim MaxM As Single, AveM As Single, Cnfn As Single, SlabM As Single, SlabM2 As Single
-        Dim powp As WORDFILESET
         Dim KeKao_XS As Single
         ' Skips the first stored record so that the next read gets the span.
         Input(nFileNum, strDummy)

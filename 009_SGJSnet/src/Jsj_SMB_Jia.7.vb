@@ -38,7 +38,7 @@ Partial Public Class Jsj_SMB_Jia
         rtx.InsertLineString("", False)
 
         WriteSpace(16, False)
-        Pow_InsertBmpFile(strPath & "BMP\WK-N-1.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strPath & "BMP\WK-N-1.bmp", 100, 100, True, False)
         SetDefault(False)
         '读入计算数据
         Input(nFileNum, p_boot)
@@ -63,7 +63,7 @@ Partial Public Class Jsj_SMB_Jia
 
         rtx.InsertLineString("", False)
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 5, False)
+        Call PowerBmp.InsertLaDing(strPath, 5, False)
         rtx.InsertString(" —— 轴心受压立杆的稳定系数,由长细比 l", False)
         WriteDownNote("0", False)
         rtx.InsertString("/i 查表得到；", False)
@@ -85,7 +85,7 @@ Partial Public Class Jsj_SMB_Jia
         rtx.InsertString(")；W = " & Format(f_pole, "###0.00"), False)
         rtx.InsertLineString("", False)
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 6, False)
+        Call PowerBmp.InsertLaDing(strPath, 6, False)
         rtx.InsertString(" —— 钢管立杆抗压强度计算值 (N/mm", False)
         WriteUpNote("2", False)
         rtx.InsertString(")；", False)
@@ -140,7 +140,7 @@ Partial Public Class Jsj_SMB_Jia
 
         WriteS_U_D("顶部立杆段：a=0.2m时，u&1&=" & Format(u, "###0.000") & ",l&0&=" & Format(Ld_pole, "###0.000") & "m；", True, False)
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 7, False)
+        Call PowerBmp.InsertLaDing(strPath, 7, False)
         ' Both sides are shown in millimetres, with l0 in metres ×1000 and i in cm ×10; 2.500 m
         ' and 1.59 cm print as 2500/15.9. The ratio after it is the value read from the file, not
         ' recomputed from these two.
@@ -166,7 +166,7 @@ Partial Public Class Jsj_SMB_Jia
         End If
 
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 5, False)
+        Call PowerBmp.InsertLaDing(strPath, 5, False)
         rtx.InsertLineString("=" & Format(A_net_pole, "###0.000"), False)
         ' Force goes from kN to N (×1000) and area from cm² to mm² (×100), so 12.345 kN and 4.24
         ' cm² print as 12345 and 424. The area product is concatenated without Format, so its
@@ -187,7 +187,7 @@ Partial Public Class Jsj_SMB_Jia
         ' is still p_boot0, which is not re-read here.
         WriteS_U_D("a=0.5m时，u&1&=" & Format(u, "###0.000") & ",l&0&=" & Format(Ld_pole, "###0.000") & "m；", True, False)
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 7, False)
+        Call PowerBmp.InsertLaDing(strPath, 7, False)
         WriteS_U_D("=" & Format(Ld_pole * 1000, "###0") & "/" & Format(ZW_pole * 10, "###0.0") & "=" & Format(solid_pole_XS, "###0.000"), True, False)
 
         rtx.InsertString("     ", False)
@@ -201,7 +201,7 @@ Partial Public Class Jsj_SMB_Jia
             gblnOpt = False
         End If
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 5, False)
+        Call PowerBmp.InsertLaDing(strPath, 5, False)
         rtx.InsertLineString("=" & Format(A_net_pole, "###0.000"), False)
         WriteS_U_D("     σ=" & Format(gfImp_XiShu, "###0.00") & "×" & Format(p_boot0 * 1000, "###0") & "/(" & _
                   Format(A_net_pole, "###0.000") & "×" & (W_pole * 100) & ")=" & Format(k, "###0.000") & "N/mm#2#", True, False)
@@ -241,7 +241,7 @@ Partial Public Class Jsj_SMB_Jia
 
         WriteS_U_D("非顶部立杆段：u&2&=" & Format(s, "###0.000") & ",l&0&=" & Format(Ld_pole, "###0.000") & "m；", True, False)
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 7, False)
+        Call PowerBmp.InsertLaDing(strPath, 7, False)
         WriteS_U_D("=" & Format(Ld_pole * 1000, "###0") & "/" & Format(ZW_pole * 10, "###0.0") & "=" & Format(solid_pole_XS, "###0.000"), True, False)
         rtx.InsertString("     ", False)
         R_boot = solid_pole_XS / L1_pole
@@ -255,7 +255,7 @@ Partial Public Class Jsj_SMB_Jia
         End If
 
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 5, False)
+        Call PowerBmp.InsertLaDing(strPath, 5, False)
         rtx.InsertString("=" & Format(A_net_pole, "###0.000"), False)
         rtx.InsertLineString("", False)
         WriteS_U_D("     σ=" & Format(gfImp_XiShu, "###0.00") & "×" & Format(p_boot * 1000, "###0") & "/(" & _
@@ -278,7 +278,7 @@ Partial Public Class Jsj_SMB_Jia
         rtx.InsertString("考虑风荷载时,立杆的稳定性计算公式为：", False)
         rtx.InsertLineString("", False)
         WriteSpace(16, False)
-        Pow_InsertBmpFile(strPath & "BMP\WK-N-2.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strPath & "BMP\WK-N-2.bmp", 100, 100, True, False)
         SetDefault(False)
 
         rtx.InsertString("风荷载设计值产生的立杆段弯矩 M", False)
@@ -434,7 +434,7 @@ Partial Public Class Jsj_SMB_Jia
 
         WriteS_U_D("顶部立杆段：a=0.2m时，u&1&=" & Format(u, "###0.000") & ",l&0&=" & Format(Ld_pole, "###0.000") & "m；", True, False)
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 7, False)
+        Call PowerBmp.InsertLaDing(strPath, 7, False)
         WriteS_U_D("=" & Format(Ld_pole * 1000, "###0") & "/" & Format(ZW_pole * 10, "###0.0") & "=" & Format(solid_pole_XS, "###0.000"), True, False)
 
 
@@ -449,7 +449,7 @@ Partial Public Class Jsj_SMB_Jia
             gblnOpt = False
         End If
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 5, False)
+        Call PowerBmp.InsertLaDing(strPath, 5, False)
         rtx.InsertString("=" & Format(A_net_pole, "###0.000"), False)
         rtx.InsertLineString("", False)
         ' The bending term is printed as Hm_pole ×10⁶ over W_net_pole ×1000, that is kN·m to N·mm
@@ -467,7 +467,7 @@ Partial Public Class Jsj_SMB_Jia
 
         WriteS_U_D("a=0.5m时，u&1&=" & Format(u, "###0.000") & ",l&0&=" & Format(Ld_pole, "###0.000") & "m；", True, False)
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 7, False)
+        Call PowerBmp.InsertLaDing(strPath, 7, False)
         WriteS_U_D("=" & Format(Ld_pole * 1000, "###0") & "/" & Format(ZW_pole * 10, "###0.0") & "=" & Format(solid_pole_XS, "###0.000"), True, False)
 
         rtx.InsertString("     ", False)
@@ -482,7 +482,7 @@ Partial Public Class Jsj_SMB_Jia
         End If
 
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 5, False)
+        Call PowerBmp.InsertLaDing(strPath, 5, False)
         rtx.InsertString("=" & Format(A_net_pole, "###0.000"), False)
         rtx.InsertLineString("", False)
         WriteS_U_D("     σ=" & Format(gfImp_XiShu, "###0.00") & "×" & Format(p_boot0 * 1000, "###0") & "/(" & _
@@ -521,7 +521,7 @@ Partial Public Class Jsj_SMB_Jia
 
         WriteS_U_D("非顶部立杆段：u&2&=" & s & ",l&0&=" & Ld_pole & "m；", True, False)
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 7, False)
+        Call PowerBmp.InsertLaDing(strPath, 7, False)
         WriteS_U_D("=" & Format(Ld_pole * 1000, "###0") & "/" & Format(ZW_pole * 10, "###0.0") & "=" & Format(solid_pole_XS, "###0.000"), True, False)
         rtx.InsertString("     ", False)
         R_boot = solid_pole_XS / L1_pole
@@ -535,7 +535,7 @@ Partial Public Class Jsj_SMB_Jia
         End If
 
         rtx.InsertString("     ", False)
-        Call InsertLaDing(strPath, 5, False)
+        Call PowerBmp.InsertLaDing(strPath, 5, False)
         rtx.InsertString("=" & Format(A_net_pole, "###0.000"), False)
         rtx.InsertLineString("", False)
         WriteS_U_D("     σ=" & Format(gfImp_XiShu, "###0.00") & "×" & Format(p_boot * 1000, "###0") & "/(" & _

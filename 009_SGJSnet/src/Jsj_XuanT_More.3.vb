@@ -3,7 +3,6 @@ Imports DevExpress.XtraEditors
 Imports Xceed.Words.NET
 Imports Xceed.Document.NET
 
-Imports System.Enum
 
 
 Imports DevExpress.XtraGrid

@@ -14,24 +14,33 @@ Public Class MyRechTxt2
     End Property
     Public SelBold As Boolean
 
-    Public Sub InsertString(ByVal strT As String, Optional ByVal blnSigle As Boolean = False)
+    ' IsBold writes the text in the book's bold style and returns to the default style after it.
+    Public Sub InsertString(ByVal strT As String, Optional ByVal blnSigle As Boolean = False, Optional ByVal IsBold As Boolean = False)
         If Not gblnSigleCalc Then
+            If IsBold Then frmBk.SetBlackBold()
             frmBk.WriteS(strT, False)
+            If IsBold Then frmBk.SetDefault()
         Else
             If blnSigle Then
+                If IsBold Then MdiMain.frmM.BookFast.SetBlackBold()
                 MdiMain.frmM.BookFast.WriteS(strT, False)
+                If IsBold Then MdiMain.frmM.BookFast.SetDefault()
             End If
         End If
 
     End Sub
 
-    Public Sub InsertLineString(ByVal strT As String, Optional ByVal blnSigle As Boolean = False)
+    Public Sub InsertLineString(Optional ByVal strT As String = "", Optional ByVal blnSigle As Boolean = False, Optional ByVal IsBold As Boolean = False)
 
         If Not gblnSigleCalc Then
+            If IsBold Then frmBk.SetBlackBold()
             frmBk.WriteS(strT, True)
+            If IsBold Then frmBk.SetDefault()
         Else
             If blnSigle Then
+                If IsBold Then MdiMain.frmM.BookFast.SetBlackBold()
                 MdiMain.frmM.BookFast.WriteS(strT, True)
+                If IsBold Then MdiMain.frmM.BookFast.SetDefault()
             End If
         End If
 

@@ -788,6 +788,6 @@ Partial Public Class clsCalcuOutPut
             .SetDefault()
             .SaveDoc("龙门架施工方案")
         End With
-        Debug.Print("b:" & CStr(Timer))
+        Debug.Print("b:" & CStr(DateAndTime.Timer))
     End Sub
 End Class

@@ -873,7 +873,7 @@ Partial Public Class clsCalcuOutPut
         ' Released only after SaveDoc has written the file.
         o3 = Nothing
 
-        Debug.Print("b:" & Timer())
+        Debug.Print("b:" & DateAndTime.Timer())
     End Sub
 
 End Class

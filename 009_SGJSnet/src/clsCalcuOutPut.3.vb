@@ -821,22 +821,22 @@ Partial Public Class clsCalcuOutPut
         ' The sketch is chosen by anchor type and, when ties are used, by the number of ties.
         If iJH = 0 Then
             If Gdxtint = 0 Then
-                Call Pow_InsertBmpFile(strBmpPath & "dl.0.2.1.bmp", 100, 100, True, False)
+                Call PowerBmp.Pow_InsertBmpFile(strBmpPath & "dl.0.2.1.bmp", 100, 100, True, False)
             Else
-                Call Pow_InsertBmpFile(strBmpPath & "dl.0.4.1.bmp", 100, 100, True, False)
+                Call PowerBmp.Pow_InsertBmpFile(strBmpPath & "dl.0.4.1.bmp", 100, 100, True, False)
             End If
         Else
             If Gdxtint = 0 Then
                 If GSw = 0 Then
-                    Call Pow_InsertBmpFile(strBmpPath & "dl.0.2.bmp", 100, 100, True, False)
+                    Call PowerBmp.Pow_InsertBmpFile(strBmpPath & "dl.0.2.bmp", 100, 100, True, False)
                 Else
-                    Call Pow_InsertBmpFile(strBmpPath & "dl.0.2.2.bmp", 100, 100, True, False)
+                    Call PowerBmp.Pow_InsertBmpFile(strBmpPath & "dl.0.2.2.bmp", 100, 100, True, False)
                 End If
             Else
                 If GSw = 0 Then
-                    Call Pow_InsertBmpFile(strBmpPath & "dl.0.4.bmp", 100, 100, True, False)
+                    Call PowerBmp.Pow_InsertBmpFile(strBmpPath & "dl.0.4.bmp", 100, 100, True, False)
                 Else
-                    Call Pow_InsertBmpFile(strBmpPath & "dl.0.4.2.bmp", 100, 100, True, False)
+                    Call PowerBmp.Pow_InsertBmpFile(strBmpPath & "dl.0.4.2.bmp", 100, 100, True, False)
                 End If
             End If
         End If

@@ -714,6 +714,6 @@ Partial Public Class clsCalcuOutPutOffice
         文档.SaveDoc("龙门架施工方案")
         文档 = Nothing
         ' Debug.Print is compiled only into debug builds.
-        Debug.Print("b:" & Timer)
+        Debug.Print("b:" & DateAndTime.Timer)
     End Sub
 End Class

@@ -890,7 +890,7 @@ Partial Public Class clsCalcuOutPut_bak
         ' The document is saved only after every section has been written.
         WordApp.SaveDoc("龙门架施工方案")
 
-        Debug.Print("b:" & Timer)
+        Debug.Print("b:" & DateAndTime.Timer)
     End Sub
 
 End Class

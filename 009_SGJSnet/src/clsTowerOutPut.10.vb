@@ -567,41 +567,41 @@ oko1:
         WriteParamInfo_FPole()
         WriteZW("计算简图如下：", True, False)
         WriteZW("", False, False)
-        Pow_InsertBmpFile(strBmpPath & "3.0.1c.BMP", 100, 100, False, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1c.BMP", 100, 100, False, False)
         If RebarNum = 0 Then
             If Te Then
                 If NumQZ = 4 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1a.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1a.BMP", 100, 100, True, False)
                 ElseIf NumQZ = 5 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1a5.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1a5.BMP", 100, 100, True, False)
                 ElseIf NumQZ = 9 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1a9.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1a9.BMP", 100, 100, True, False)
                 End If
             Else
                 If NumQZ = 4 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1e.bmp", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1e.bmp", 100, 100, True, False)
                 ElseIf NumQZ = 5 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1e5.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1e5.BMP", 100, 100, True, False)
                 ElseIf NumQZ = 9 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1e9.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1e9.BMP", 100, 100, True, False)
                 End If
             End If
         Else
             If Te Then
                 If NumQZ = 4 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1b.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1b.BMP", 100, 100, True, False)
                 ElseIf NumQZ = 5 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1b5.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1b5.BMP", 100, 100, True, False)
                 ElseIf NumQZ = 9 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1b9.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1b9.BMP", 100, 100, True, False)
                 End If
             Else
                 If NumQZ = 4 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1d.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1d.BMP", 100, 100, True, False)
                 ElseIf NumQZ = 5 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1d5.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1d5.BMP", 100, 100, True, False)
                 ElseIf NumQZ = 9 Then
-                    Pow_InsertBmpFile(strBmpPath & "3.0.1d9.BMP", 100, 100, True, False)
+                    PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.1d9.BMP", 100, 100, True, False)
                 End If
             End If
         End If
@@ -743,9 +743,9 @@ oko1:
             WriteS_U_D("暗梁的计算简图如下：（图中 L=" & Format(Lgf * 1.414, "0") & "mm，L&1&=" & (Format(L3 * 1.414, "0.00") * 1000) & "mm," & "L&2&=" & Format((Lgf - L3 * 1000) / 2 * 1.414, "0") & "mm)", True, False)
             WSpace(3, False)
             If NumQZ = 4 Then
-                Pow_InsertBmpFile(strBmpPath & "3.0.25.BMP", 100, 100, True, False)
+                PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.25.BMP", 100, 100, True, False)
             ElseIf NumQZ = 5 Or NumQZ = 9 Then
-                Pow_InsertBmpFile(strBmpPath & "3.0.25a.BMP", 100, 100, True, False)
+                PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.25a.BMP", 100, 100, True, False)
             End If
             WriteZW("塔机塔身截面对角线上立杆的荷载设计值：", True, False)
             WSpace(3, False)
@@ -800,7 +800,7 @@ oko1:
             WriteT3("2. 弯矩的计算", False)
 
             WriteZW("依据《塔式起重机混凝土基础工程技术规程》第6.4.2条", True, False)
-            WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "3.0.3a.bmp", 100, 100, True, False)
+            WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.3a.bmp", 100, 100, True, False)
             WriteS_U_D("其中 M&x&,M&y1&──计算截面处XY方向的弯矩设计值(kN.m)；", True, False)
             WSpace(5, False)
             WriteS_U_D("x&i&,y&i&──单桩相对承台中心轴的XY方向距离(m)；", True, False)
@@ -824,14 +824,14 @@ oko1:
         WriteT3("3. 配筋计算", False)
 
         WriteZW("根据《混凝土结构设计规范》GB50010-2010第6.2.10条", True, False)
-        WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "1.7.1.bmp", 100, 100, False, False)
-        WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "1.7.2.bmp", 100, 100, False, False)
-        WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "1.7.3.bmp", 100, 100, False, False)
-        WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "1.7.4.bmp", 100, 100, True, False)
+        WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "1.7.1.bmp", 100, 100, False, False)
+        WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "1.7.2.bmp", 100, 100, False, False)
+        WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "1.7.3.bmp", 100, 100, False, False)
+        WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "1.7.4.bmp", 100, 100, True, False)
 
-        InsertStringEx("式中 ", False) : InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("1", False)
-        InsertStringEx("──系数，当混凝土强度不超过C50时，", False) : InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("1", False)
-        InsertStringEx("取为1.0,当混凝土强度等级为C80时，", False) : InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("1", False)
+        InsertStringEx("式中 ", False) : PowerBmp.InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("1", False)
+        InsertStringEx("──系数，当混凝土强度不超过C50时，", False) : PowerBmp.InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("1", False)
+        InsertStringEx("取为1.0,当混凝土强度等级为C80时，", False) : PowerBmp.InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("1", False)
         WriteZW("取为0.94,期间按线性内插法确定；", True, False) : WSpace(5, False)
         InsertStringEx(" f", False) : WriteDownNote("c", False) : WriteZW("──混凝土抗压强度设计值；", True, False) : WSpace(5, False)
         InsertStringEx(" h", False) : WriteDownNote("0", False) : WriteZW("──承台的计算高度；", True, False)
@@ -842,10 +842,10 @@ oko1:
         Else
             WriteZW("底部配筋计算: ", True, False)
         End If
-        WSpace(3, False) : InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("s", False) : InsertStringEx("=" & Format(Mmax, "0.00") & "×10", False) : WriteUpNote("6", False) : InsertStringEx("/(" & Format(capf, "0.000"), False) : InsertStringEx("×" & Format(ca, "0.000"), False) : InsertStringEx("×" & Format(c1, "0.000"), False) : InsertStringEx("×" & ab, False) : WriteUpNote("2", False) : WriteZW(")=" & Format(Asr1, "0.000000"), True, False)
+        WSpace(3, False) : PowerBmp.InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("s", False) : InsertStringEx("=" & Format(Mmax, "0.00") & "×10", False) : WriteUpNote("6", False) : InsertStringEx("/(" & Format(capf, "0.000"), False) : InsertStringEx("×" & Format(ca, "0.000"), False) : InsertStringEx("×" & Format(c1, "0.000"), False) : InsertStringEx("×" & ab, False) : WriteUpNote("2", False) : WriteZW(")=" & Format(Asr1, "0.000000"), True, False)
         WSpace(3, False) : InsertStringEx("ξ=1-(1-2×" & Format(Asr1, "0.000000") & ")", False) : WriteUpNote("0.5", False) : WriteZW("=" & Format(zs1, "0.000000"), True, False)
 
-        WSpace(3, False) : InsertLaDing(app.Path & "/", 3, False) : WriteDownNote("s", False) : InsertStringEx("=1-" & Format(zs1, "0.000000"), False) : WriteZW("/2=" & Format(gamds1, "0.000000"), True, False)
+        WSpace(3, False) : PowerBmp.InsertLaDing(app.Path & "/", 3, False) : WriteDownNote("s", False) : InsertStringEx("=1-" & Format(zs1, "0.000000"), False) : WriteZW("/2=" & Format(gamds1, "0.000000"), True, False)
         WSpace(3, False) : WriteS_U_D(" A&s&=" & Format(Mmax, "0.00") & "×10#6#", False, False) : InsertStringEx("/(" & Format(gamds1, "0.000000"), False) : InsertStringEx("×" & Format(ab, "0.0"), False) : InsertStringEx("×" & Format(Asgj_s, "0.0"), False) : WriteS_U_D(")=" & Format(As1, "#0.0") & "mm#2#", True, False)
         If Te Then
             WriteS_U_D("暗梁实际选用钢筋为：钢筋直径" & Format(ZCGRebar, "0.0") & "mm，钢筋根数为" & Format(ZCGRebarNum, "0") & "根,", True, False)
@@ -885,9 +885,9 @@ oko1:
 
         If Mneg < 0 Then
             WriteZW("顶部配筋计算: ", True, False)
-            WSpace(3, False) : InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("s", False) : InsertStringEx("=" & Format(-1 * Mneg, "0.00") & "×10", False) : WriteUpNote("6", False) : InsertStringEx("/(" & Format(capf, "0.000"), False) : InsertStringEx("×" & Format(ca, "0.000"), False) : InsertStringEx("×" & Format(c1, "0.000"), False) : InsertStringEx("×" & ab, False) : WriteUpNote("2", False) : WriteZW(")=" & Format(Asr2, "0.000000"), True, False)
-            WSpace(3, False) : InsertLaDing(app.Path & "/", 18, False) : InsertStringEx("=1-(1-2×" & Format(Asr2, "0.000000") & ")", False) : WriteUpNote("0.5", False) : WriteZW("=" & Format(zs2, "0.000000"), True, False)
-            WSpace(3, False) : InsertLaDing(app.Path & "/", 3, False) : WriteDownNote("s", False) : InsertStringEx("=1-" & Format(zs2, "0.000000"), False) : WriteZW("/2=" & Format(gamds2, "0.000000"), True, False)
+            WSpace(3, False) : PowerBmp.InsertLaDing(app.Path & "/", 1, False) : WriteDownNote("s", False) : InsertStringEx("=" & Format(-1 * Mneg, "0.00") & "×10", False) : WriteUpNote("6", False) : InsertStringEx("/(" & Format(capf, "0.000"), False) : InsertStringEx("×" & Format(ca, "0.000"), False) : InsertStringEx("×" & Format(c1, "0.000"), False) : InsertStringEx("×" & ab, False) : WriteUpNote("2", False) : WriteZW(")=" & Format(Asr2, "0.000000"), True, False)
+            WSpace(3, False) : PowerBmp.InsertLaDing(app.Path & "/", 18, False) : InsertStringEx("=1-(1-2×" & Format(Asr2, "0.000000") & ")", False) : WriteUpNote("0.5", False) : WriteZW("=" & Format(zs2, "0.000000"), True, False)
+            WSpace(3, False) : PowerBmp.InsertLaDing(app.Path & "/", 3, False) : WriteDownNote("s", False) : InsertStringEx("=1-" & Format(zs2, "0.000000"), False) : WriteZW("/2=" & Format(gamds2, "0.000000"), True, False)
             WSpace(3, False) : WriteS_U_D(" A&s&=" & Format(-1 * Mneg, "0.00") & "×10#6#", False, False) : InsertStringEx("/(" & Format(gamds2, "0.000000"), False) : InsertStringEx("×" & Format(ab, "0.0"), False) : InsertStringEx("×" & Format(Asgj_s, "0.0"), False) : WriteS_U_D(")=" & Format(As2, "#0.0") & "mm#2#", True, False)
             WriteS_U_D("承台顶部实际选用钢筋为：钢筋直径" & Format(DYDFGRebar, "0") & "mm，钢筋间距为" & Format(DYDFGRebarNum, "0") & "mm,", True, False)
             WriteS_U_D("承台顶部实际配筋面积为A&s0& = 3.14×" & Format(DYDFGRebar, "0") & "#2#/4 × Int(" & Format(Lz * 1000, "0") & "/" & Format(DYDFGRebarNum, "0") & ")=" & Format(AsRt, "0") & "mm#2#", True, False)
@@ -903,8 +903,8 @@ oko1:
 
         WriteS_U_D("最大剪力设计值：    V&max&=" & Format(P_cil, "0.00") & "kN", True, False)
         WriteZW("依据《混凝土结构设计规范》(GB50010-2010)的第6.3.4条。", True, False)
-        WriteZW("我们考虑承台配置箍筋的情况，斜截面受剪承载力满足下面公式：", True, False) : WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "3.0.5a.bmp", 100, 100, True, False)
-        InsertStringEx("式中  ", False) : InsertLaDing(app.Path & "/", 7, False) : InsertStringEx("──计算截面的剪跨比,", False) : InsertLaDing(app.Path & "/", 7, False) : WriteZW("=" & Format(eth, "0.000"), True, False)
+        WriteZW("我们考虑承台配置箍筋的情况，斜截面受剪承载力满足下面公式：", True, False) : WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.5a.bmp", 100, 100, True, False)
+        InsertStringEx("式中  ", False) : PowerBmp.InsertLaDing(app.Path & "/", 7, False) : InsertStringEx("──计算截面的剪跨比,", False) : PowerBmp.InsertLaDing(app.Path & "/", 7, False) : WriteZW("=" & Format(eth, "0.000"), True, False)
         WSpace(5, False) : WriteS_U_D("f&t&──混凝土轴心抗拉强度设计值，f&t&=" & Format(Capd, "0.000") & "N/mm#2#；", True, False) : WSpace(5, False)
         WriteZW("b──承台的计算宽度，b=" & c1 & "mm；", True, False) : WSpace(5, False)
         WriteS_U_D("h&0&──承台计算截面处的计算高度，h&0&=" & ab & "mm；", True, False) : WSpace(5, False)
@@ -929,18 +929,18 @@ oko1:
         If ab < L1 Or ab < L2 Then
             WriteZW("   依据塔机规范，塔机立柱对承台的冲切可不验算，本案只计算角桩对承台的冲切！", True, False)
             WriteZW("   承台受角桩冲切的承载力可按下式计算：", True, False)
-            Pow_InsertBmpFile(strBmpPath & "20011.03.bmp", 100, 100, True, False)
-            Pow_InsertBmpFile(strBmpPath & "20011.04.bmp", 100, 100, True, False)
-            Pow_InsertBmpFile(strBmpPath & "20011.05.bmp", 100, 100, True, False)
+            PowerBmp.Pow_InsertBmpFile(strBmpPath & "20011.03.bmp", 100, 100, True, False)
+            PowerBmp.Pow_InsertBmpFile(strBmpPath & "20011.04.bmp", 100, 100, True, False)
+            PowerBmp.Pow_InsertBmpFile(strBmpPath & "20011.05.bmp", 100, 100, True, False)
             WriteS_U_D("式中 N&l&──荷载效应基本组合时，不计承台以及其上土重的角桩桩顶的竖向力设计值；", True, False)
-            WSpace(5, False) : InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("1x", False) : InsertStringEx("，", False) : InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("1y", False) : InsertStringEx("──角桩冲切系数；", False)
-            WSpace(5, False) : InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("1x", False) : InsertStringEx("=", False) : InsertLaDing(app.Path & "/", 2, False) : WriteS_U_D("&1y&=0.56/(" & Format(lam1, "0.000") & "+0.2)=" & Format(beta1x, "0.000"), True, False)
+            WSpace(5, False) : PowerBmp.InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("1x", False) : InsertStringEx("，", False) : PowerBmp.InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("1y", False) : InsertStringEx("──角桩冲切系数；", False)
+            WSpace(5, False) : PowerBmp.InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("1x", False) : InsertStringEx("=", False) : PowerBmp.InsertLaDing(app.Path & "/", 2, False) : WriteS_U_D("&1y&=0.56/(" & Format(lam1, "0.000") & "+0.2)=" & Format(beta1x, "0.000"), True, False)
             WSpace(5, False) : WriteS_U_D("c&1&，c&2&──角桩内边缘至承台外边缘的水平距离；c&1&=c&2&=" & B1X & "mm", True, False)
             WSpace(5, False) : WriteS_U_D("a&1x&，a&1y&──承台底角桩内边缘45度冲切线与承台顶面相交线至桩内边缘的水平距离；a&1x&=a&1y&=" & a1x & "mm", True, False)
-            WSpace(5, False) : InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("hp", False) : InsertStringEx("──承台受冲切承载力截面高度影响系数；", False) : InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("hp", False) : WriteZW("=" & Format(b2, "0.000"), True, False)
+            WSpace(5, False) : PowerBmp.InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("hp", False) : InsertStringEx("──承台受冲切承载力截面高度影响系数；", False) : PowerBmp.InsertLaDing(app.Path & "/", 2, False) : WriteDownNote("hp", False) : WriteZW("=" & Format(b2, "0.000"), True, False)
             WSpace(5, False) : WriteS_U_D("f&t&──承台混凝土抗拉强度设计值；f&t&=" & Capd & "N/mm#2#", True, False)
             WSpace(5, False) : WriteS_U_D("h&0&──承台外边缘的有效高度；h&0&=" & ab & "mm", True, False)
-            WSpace(5, False) : InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("1x", False) : InsertStringEx("，", False) : InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("1y", False) : InsertStringEx("──角桩冲跨比，其值应满足0.25～1.0，取", False) : InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("1x", False) : InsertStringEx("=", False) : InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("1y", False) : WriteS_U_D("=a&1x&/h&0&=" & Format(lam1, "0.000"), True, False)
+            WSpace(5, False) : PowerBmp.InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("1x", False) : InsertStringEx("，", False) : PowerBmp.InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("1y", False) : InsertStringEx("──角桩冲跨比，其值应满足0.25～1.0，取", False) : PowerBmp.InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("1x", False) : InsertStringEx("=", False) : PowerBmp.InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("1y", False) : WriteS_U_D("=a&1x&/h&0&=" & Format(lam1, "0.000"), True, False)
             WriteS_U_D("工作状态下：", True, False)
             WriteS_U_D("N&l&=1.35×F&k&/n+1.35×(M&k&+F&vk&×h)/L", True, False)
             WSpace(7, False)
@@ -973,9 +973,9 @@ oko1:
         InsertStringEx("根据第二步的计算方案可以得到桩的轴向压力设计值，", False)
         WriteZW("取其中最大值N=1.35×" & Format(Ss, "0.00") & "=" & Format(1.35 * Ss, "0.00") & "kN", True, False)
         WriteZW("桩顶轴向压力设计值应满足下面的公式：", True, False)
-        WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "3.0.6a.bmp", 100, 100, True, False)
+        WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.6a.bmp", 100, 100, True, False)
 
-        InsertStringEx("其中 ", False) : InsertLaDing(app.Path & "/", 20, False) : WriteS_U_D("&c&──基桩成桩工艺系数，取" & Format(Alpm, "0.00"), True, False)
+        InsertStringEx("其中 ", False) : PowerBmp.InsertLaDing(app.Path & "/", 20, False) : WriteS_U_D("&c&──基桩成桩工艺系数，取" & Format(Alpm, "0.00"), True, False)
         WSpace(5, False) : WriteS_U_D("f&c&──混凝土轴心抗压强度设计值，f&c&=" & Capp & "N/mm#2#；", True, False)
         WSpace(5, False) : WriteS_U_D("A&ps&──桩身截面面积，A&ps&=" & Format(A_ZJ, "0") & "mm#2#。", True, False)
 
@@ -989,7 +989,7 @@ oko1:
 
                 WriteZW("桩身受拉计算，依据《建筑桩基技术规范》JGJ94-2008 第5.8.7条 ", True, False)
                 WSpace(3, False)
-                Pow_InsertBmpFile(strBmpPath & "3.0.9b.bmp", 100, 100, True, False)
+                PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.9b.bmp", 100, 100, True, False)
                 WriteS_U_D("其中 f&y&──桩钢筋受拉强度设计值，f&y&=" & Format(Asgj, "0") & "N/mm#2#；", True, False)
                 WriteS_U_D("受拉承载力计算，最大拉力 N=1.35×Q&kmin&=1.35×" & Format(-Sx, "0.00") & " = " & (-Format(1.35 * Sx, "0.00")) & "kN", True, False)
                 WriteS_U_D("经过计算得所需受拉钢筋截面面积 A&s&=N/f&y&=" & Format(AsGF2 * 1000, "#0.000") & "mm#2#。", True, False)
@@ -1024,7 +1024,7 @@ oko1:
         If gamds > A_ZJ Then
             LiNum = LiNum + 1 : WriteT2(Change2Num(LiNum) & ". 桩配筋计算", False)
             WriteZW("依据《建筑桩基技术规范》(JGJ94-2008)第5.8.2条受压桩桩正截面受压承载力计算。", True, False)
-            WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "3.0.9a.bmp", 100, 100, True, False)
+            WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.9a.bmp", 100, 100, True, False)
             WriteS_U_D("其中 N──桩轴向压力设计值，N=1.35×Q&kmax&=" & Format(1.35 * Ss, "0.00") & "kN；", True, False)
             WSpace(7, False) : WriteS_U_D("f&c&──混凝土轴心抗压强度设计值，f&c&=" & Capp & "N/mm#2#；", True, False)
             WSpace(7, False) : WriteS_U_D("A&ps&──桩的截面面积，A&ps&=" & Format(A_ZJ, "0.00") & "mm#2#；", True, False)
@@ -1042,7 +1042,7 @@ oko1:
             If Sx < 0 Then
                 '桩身受拉计算
                 WriteZW("桩身受拉计算，依据《建筑桩基技术规范》JGJ94-2008 第5.8.7条 ", True, False)
-                Pow_InsertBmpFile(strBmpPath & "3.0.9b.bmp", 100, 100, True, False)
+                PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.9b.bmp", 100, 100, True, False)
                 WriteS_U_D("受拉承载力计算，最大拉力 N=1.35×Q&kmin&=" & (-Format(1.35 * Sx, "0.00")) & "kN", True, False)
                 WriteS_U_D("经过计算得到受拉钢筋截面面积 A&s&=" & Format(AsGF2 * 1000, "0.0") & "mm#2#", True, False)
             End If
@@ -1072,11 +1072,11 @@ oko1:
         WriteS_U_D("轴心竖向力作用下，Q&k&=" & Format(Max(Qk, Qk8), "0.00") & "kN；偏心竖向力作用下，Q&kmax&=" & Format(Ss, "0.00") & "kN", True, False)
         WriteZW("桩基竖向承载力必须满足以下两式：", True, False)
         WSpace(3, False)
-        Pow_InsertBmpFile(strBmpPath & "3.0.10e.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.10e.bmp", 100, 100, True, False)
         WSpace(3, False)
-        Pow_InsertBmpFile(strBmpPath & "3.0.10f.bmp", 100, 100, True, False)
+        PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.10f.bmp", 100, 100, True, False)
 
-        WriteZW("单桩竖向承载力特征值按下式计算：", True, False) : WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "3.0.10d.bmp", 100, 100, True, False)
+        WriteZW("单桩竖向承载力特征值按下式计算：", True, False) : WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.10d.bmp", 100, 100, True, False)
         WriteS_U_D("其中 R&a&──单桩竖向承载力特征值；", True, False) : WSpace(5, False)
         WriteS_U_D("q&sik&──第i层岩石的桩侧阻力特征值；按下表取值；", True, False) : WSpace(5, False)
         WriteS_U_D("q&pa&──桩端端阻力特征值，按下表取值；", True, False) : WSpace(5, False)
@@ -1141,11 +1141,11 @@ oko1:
             WriteZW("依据《塔式起重机混凝土基础工程技术规程》(JGJ/T 187-2019)的第6.3.5条", True, False)
             WriteS_U_D("偏心竖向力作用下，Q&kmin&=" & Format(Sx, "0.00") & "kN", True, False)
             WriteZW("桩基竖向承载力抗拔必须满足以下两式：", True, False)
-            WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "3.0.10g.bmp", 100, 100, True, False)
-            WSpace(3, False) : Pow_InsertBmpFile(strBmpPath & "3.0.10h.bmp", 100, 100, True, False)
+            WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.10g.bmp", 100, 100, True, False)
+            WSpace(3, False) : PowerBmp.Pow_InsertBmpFile(strBmpPath & "3.0.10h.bmp", 100, 100, True, False)
 
             InsertStringEx("式中 G", False) : WriteDownNote("p", False) : WriteZW("──桩身的重力标准值，水下部分按浮重度计；", True, False) : WSpace(5, False)
-            InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("i", False) : WriteZW("──抗拔系数；", True, False)
+            PowerBmp.InsertLaDing(app.Path & "/", 7, False) : WriteDownNote("i", False) : WriteZW("──抗拔系数；", True, False)
             WriteS_U_D("R&a&=" & Format(ld1, "0.00") & "×(", False, False)
             Pc7 = 0
             For i = 1 To cj

@@ -242,7 +242,7 @@ Public Class clsWordApp
     End Sub
     Public Sub SetDownNoteFont()
         On Error Resume Next
-        Debug.Print("1:" & Timer)
+        Debug.Print("1:" & DateAndTime.Timer)
         With wordSelection.Font
             .NameFarEast = "宋体"
             .Size = 10.5
@@ -250,7 +250,7 @@ Public Class clsWordApp
             .Superscript = False
             .Subscript = True
         End With
-        Debug.Print("2:" & Timer)
+        Debug.Print("2:" & DateAndTime.Timer)
     End Sub
     Public Sub InsertWarnString(ByVal strT As String)
         On Error Resume Next
@@ -268,17 +268,17 @@ Public Class clsWordApp
         wordSelection.TypeText(strT)
     End Sub
     Public Sub InsertLineString(ByVal strT As String)
-        Debug.Print(Timer)
+        Debug.Print(DateAndTime.Timer)
         On Error Resume Next
         wordSelection.TypeText(strT & vbCrLf)
-        Debug.Print(Timer)
+        Debug.Print(DateAndTime.Timer)
 
     End Sub
     Public Sub WriteSpace(ByRef iSpace As Short)
         On Error Resume Next
         If iSpace <= 0 Then Exit Sub
         Call InsertString(Space(iSpace))
-        Debug.Print(Timer)
+        Debug.Print(DateAndTime.Timer)
     End Sub
     Public Sub BackSapce()
         On Error Resume Next

@@ -188,7 +188,7 @@ ErrCtrl:
     Private Sub loadpic()
         Dim strPath As String
         strPath = app.path
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
             strPath = strPath & "\bmp\"
@@ -215,7 +215,7 @@ ErrCtrl:
     Private Sub ComboBoxEdit2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEdit2.SelectedIndexChanged
         Dim index As Integer, strPath As String
         strPath = app.path
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
             strPath = strPath & "\bmp\"
@@ -294,7 +294,7 @@ ErrCtrl:
         Dim strPath As String
 
         strPath = app.path
-        If Right(strPath, 1) <> "\" Then
+        If Strings.Right(strPath, 1) <> "\" Then
             strPath = strPath & "\"
         End If
         ' Fields are joined with ";" in a fixed order. The order and the fixed values 60 and 80

@@ -112,7 +112,7 @@ Partial Public Class frmBJLunKouXT
         str1 = app.path
         ' app.path may or may not end in a backslash. This check keeps the image path from getting
         ' a doubled separator.
-        If Right(str1, 1) = "\" Then
+        If Strings.Right(str1, 1) = "\" Then
             str1 = str1 & "bmp\"
         Else
             str1 = str1 & "\" & "bmp\"

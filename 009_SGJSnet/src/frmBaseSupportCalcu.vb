@@ -11,7 +11,7 @@ Partial Public Class frmBaseSupportCalcu
 
         pic = My.Application.Info.DirectoryPath
 
-        If Right(pic, 1) = "\" Then
+        If Strings.Right(pic, 1) = "\" Then
             pic = pic & "bmp\"
         Else
             pic = pic & "\bmp\"
@@ -102,9 +102,9 @@ Partial Public Class frmBaseSupportCalcu
             ' The picked value is "ηb,ηd": the text before the first comma goes to ButtonEdit2,
             ' the rest to ButtonEdit3.
             intPos = InStr(1, gstrReturnVal, ",")
-            v = Left(gstrReturnVal, intPos - 1)
+            v = Strings.Left(gstrReturnVal, intPos - 1)
             ButtonEdit2.Text = v
-            v = Right(gstrReturnVal, Len(gstrReturnVal) - intPos)
+            v = Strings.Right(gstrReturnVal, Len(gstrReturnVal) - intPos)
             ButtonEdit3.Text = v
             Data.UpdateData(True, Me)
         End If
@@ -118,9 +118,9 @@ Partial Public Class frmBaseSupportCalcu
         frmParamShow.ShowMe2("1010", True)
         If gstrReturnVal <> "" Then
             intPos = InStr(1, gstrReturnVal, ",")
-            v = Left(gstrReturnVal, intPos - 1)
+            v = Strings.Left(gstrReturnVal, intPos - 1)
             ButtonEdit2.Text = v
-            v = Right(gstrReturnVal, Len(gstrReturnVal) - intPos)
+            v = Strings.Right(gstrReturnVal, Len(gstrReturnVal) - intPos)
             ButtonEdit3.Text = v
             Data.UpdateData(True, Me)
         End If

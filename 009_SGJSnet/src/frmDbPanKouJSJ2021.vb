@@ -26,7 +26,7 @@ Partial Public Class frmDbPanKouJSJ2021
     Function ShowMe(Optional lngSign As Long = 1) As Boolean
         Dim path = app.path
         ' The "bmp" folder is appended whether or not app.path already ends with a backslash.
-        If Right(path, 1) = "\" Then
+        If Strings.Right(path, 1) = "\" Then
             path = path & "bmp\"
         Else
             path = path & "\bmp\"
@@ -55,7 +55,7 @@ Partial Public Class frmDbPanKouJSJ2021
 
     Private Sub loadpic()
         Dim path = app.path
-        If Right(path, 1) = "\" Then
+        If Strings.Right(path, 1) = "\" Then
             path = path & "bmp\"
         Else
             path = path & "\bmp\"

@@ -172,7 +172,7 @@ Partial Public Class frmDbPanKouXT2021
         End If
 
         ' Form values are read into the data before saving, so the engine sees the current inputs.
-        UpdateData()
+        UpdateData(True, Me)
 
 
         If gUpdateCheck("v6.0") Then

@@ -125,7 +125,7 @@ Partial Public Class frmDoorSpec
         Dim picpath As String = app.path
         ' Handles app.path both with and without a trailing backslash. For example, "C:\Tool"
         ' becomes "C:\Tool\bmp\".
-        If Right(picpath, 1) = "\" Then
+        If Strings.Right(picpath, 1) = "\" Then
             picpath += "bmp\"
         Else
             picpath += "\bmp\"

@@ -26,7 +26,7 @@ Partial Public Class frmHengXiangTip
         Dim strTemp As String
 
         strTemp = app.path
-        If Right(strTemp, 1) = "\" Then
+        If Strings.Right(strTemp, 1) = "\" Then
             strTemp = strTemp + "bmp\"
         Else
             strTemp = strTemp + "\bmp\"

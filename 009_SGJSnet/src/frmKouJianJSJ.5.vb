@@ -9,7 +9,7 @@ Partial Public Class frmKouJianJSJ
         Dim strPath As String
         strPath = app.path()
         ' app.path may or may not end in a backslash; both forms give the same "bmp" folder.
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
             strPath = strPath & "\bmp\"

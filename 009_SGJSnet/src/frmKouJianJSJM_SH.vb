@@ -29,7 +29,7 @@ Partial Public Class frmKouJianJSJM_SH
         strpath = app.path
         ' Adds exactly one separator whether or not the path ends in a backslash, e.g. "C:\x"
         ' becomes "C:\x\bmp\".
-        If Right(strpath, 1) = "\" Then
+        If Strings.Right(strpath, 1) = "\" Then
             strpath = strpath + "bmp\"
         Else
             strpath = strpath + "\bmp\"

@@ -62,7 +62,7 @@ Partial Public Class frmLanGan
         Dim strBmpPath As String
         strBmpPath = app.path()
         ' app.path may or may not end in a backslash. Add one only when it is missing.
-        If Right(strBmpPath, 1) = "\" Then
+        If Strings.Right(strBmpPath, 1) = "\" Then
             strBmpPath = strBmpPath & "bmp\"
         Else
             strBmpPath = strBmpPath & "\bmp\"

@@ -85,7 +85,7 @@ Partial Public Class frmLianQ
     Private Sub loadpic()
         Dim strPath As String = app.path
         ' This avoids a doubled backslash when app.path already ends with one.
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
             strPath = strPath & "\bmp\"

@@ -169,7 +169,7 @@ LH:
     Private Sub loadpic()
         Dim strBMPPath As String
         strBMPPath = app.path
-        If Right(strBMPPath, 1) = "\" Then
+        If Strings.Right(strBMPPath, 1) = "\" Then
             strBMPPath = strBMPPath & "bmp\"
         Else
             strBMPPath = strBMPPath & "\bmp\"
@@ -194,7 +194,7 @@ LH:
         Dim strBMPPath As String
         Dim intIndex As Integer
         strBMPPath = app.path
-        If Right(strBMPPath, 1) = "\" Then
+        If Strings.Right(strBMPPath, 1) = "\" Then
             strBMPPath = strBMPPath & "bmp\"
         Else
             strBMPPath = strBMPPath & "\bmp\"
@@ -278,7 +278,7 @@ LH:
 
 
         strBMPpath = app.path()
-        If Right(strBMPpath, 1) <> "\" Then
+        If Strings.Right(strBMPpath, 1) <> "\" Then
             strBMPpath = strBMPpath + "\"
         End If
         ' The fields are joined with ";" in a fixed order that DRAWOUT reads by position.

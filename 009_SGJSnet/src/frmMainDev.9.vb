@@ -321,7 +321,7 @@ Partial Public Class frmMainDev
                 Using sf As New StringFormat()
                     sf.Alignment = StringAlignment.Center
                     sf.LineAlignment = StringAlignment.Center
-                    g.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAlias
+                    g.TextRenderingHint = System.Drawing.Text.TextRenderingHint.AntiAlias
                     g.DrawString("Aa", fnt, Brushes.Black, rect, sf)
                     g.Dispose()
                 End Using

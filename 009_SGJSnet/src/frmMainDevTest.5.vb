@@ -295,12 +295,12 @@ Partial Public Class frmMainDevTest
 
     End Sub
 
-    Private Function GetFontImage(ByVal width As Integer, ByVal height As Integer, ByVal fontName As String, ByVal fontSize As Integer) As Image
+    Private Function GetFontImage(ByVal width As Integer, ByVal height As Integer, ByVal fontName As String, ByVal fontSize As Integer) As System.Drawing.Image
         If MdiMain.blnMsgboxTest Then MsgBox("GetFontImage")
 
         Dim imageRect As New Rectangle(0, 0, width, height)
         ' If drawing fails, a blank bitmap of the requested size is still returned.
-        Dim image As Image = New Bitmap(width, height)
+        Dim image As System.Drawing.Image = New Bitmap(width, height)
         Try
             Using imageFont As New Font(fontName, fontSize)
                 Dim g As Graphics = Graphics.FromImage(image)

@@ -79,7 +79,7 @@ Partial Public Class frmManTangJSJ_SH
         On Error Resume Next
         Dim strPath As String = app.path
         ' The bmp folder is added whether or not app.path already ends in a backslash.
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
             strPath = strPath & "\bmp\"

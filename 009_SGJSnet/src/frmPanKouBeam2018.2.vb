@@ -325,7 +325,7 @@ ErrorHandler:
 
         strPath = app.Path
 
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
             strPath = strPath & "\bmp\"

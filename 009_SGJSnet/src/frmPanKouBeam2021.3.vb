@@ -216,7 +216,7 @@ LL:
     Private Sub loadpic()
         Dim strPath As String
         strPath = app.path
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
             strPath = strPath & "\bmp\"
@@ -228,7 +228,7 @@ LL:
 
         Dim strpath As String
         strpath = app.path
-        If Right(strpath, 1) = "\" Then
+        If Strings.Right(strpath, 1) = "\" Then
             strpath = strpath & "bmp\"
         Else
             strpath = strpath & "\bmp\"

@@ -367,7 +367,7 @@ ErrorHandler:
         Dim sys_path As String
 
         sys_path = app.path()
-        If Right(sys_path, 1) = "\" Then
+        If Strings.Right(sys_path, 1) = "\" Then
             sys_path = sys_path & "bmp\"
         Else
             sys_path = sys_path & "\bmp\"
@@ -396,7 +396,7 @@ ErrorHandler:
 
         '判断是否显示图示
         lsys_path = app.path()
-        If Right(lsys_path, 1) = "\" Then
+        If Strings.Right(lsys_path, 1) = "\" Then
             lsys_path = lsys_path & "bmp\"
         Else
             lsys_path = lsys_path & "\bmp\"

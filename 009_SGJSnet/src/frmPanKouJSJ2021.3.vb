@@ -315,7 +315,7 @@ L0:
 
         ' Appends the bmp folder without doubling the separator when the path already ends in a
         ' backslash.
-        If Right(A, 1) = "\" Then
+        If Strings.Right(A, 1) = "\" Then
             A = A & "bmp\"
         Else
             A = A & "\bmp\"

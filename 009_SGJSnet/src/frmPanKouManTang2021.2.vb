@@ -1,7 +1,7 @@
 Partial Public Class frmPanKouManTang2021
     Inherits BaseForm
 
-    Private Function SaveDataToFile() As Boolean
+    Friend Shared Function SaveDataToFile() As Boolean
         On Error GoTo ErrHandle
 
         Dim i As Integer
@@ -115,7 +115,7 @@ ErrHandle:
         Dim myS As String
         myS = app.path
         ' app.path may or may not end in a backslash. This avoids a doubled or missing separator.
-        If Right(myS, 1) = "\" Then
+        If Strings.Right(myS, 1) = "\" Then
             myS = myS + "bmp\"
         Else
             myS = myS + "\bmp\"

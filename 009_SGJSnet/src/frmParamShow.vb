@@ -91,7 +91,7 @@ Partial Public Class frmParamShow
     Public Sub ShowRef()
         ' Quotes are doubled so an apostrophe in SN cannot end the SQL literal. Only the first
         ' matching row is used.
-        Dim drw As Data.DataTable = GetSQLiteData(MdiMain.sysConn, "select pID,pSN,pTitle,pType,pFile,pRemark from ParamTable where pSN='" + Replace(SN, "'", "''") + "'", "Table")
+        Dim drw As System.Data.DataTable = GetSQLiteData(MdiMain.sysConn, "select pID,pSN,pTitle,pType,pFile,pRemark from ParamTable where pSN='" + Replace(SN, "'", "''") + "'", "Table")
         Dim bytes As Byte() = Nothing
 
         If drw.Rows.Count > 0 Then

@@ -61,7 +61,7 @@ Partial Public Class frmSmallLargeJSJ_SH
         strPath = app.path
 
         ' app.path may or may not end in a backslash. Both branches give a path ending in "bmp\".
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
 
             strPath = strPath & "bmp\"
         Else

@@ -513,7 +513,7 @@ Partial Public Class frmSuportTemplate
         Dim strpath As String
         strpath = app.path
         ' app.path may or may not end in a backslash; both cases produce a single separator.
-        If Right(strpath, 1) = "\" Then '以"\"结尾
+        If Strings.Right(strpath, 1) = "\" Then '以"\"结尾
             strpath = strpath & "bmp\"
         Else
             strpath = strpath & "\bmp\"

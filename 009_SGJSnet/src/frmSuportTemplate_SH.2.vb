@@ -303,7 +303,7 @@ Partial Public Class frmSuportTemplate_SH
         strFile = app.path
 
         ' app.path may or may not end in a backslash, so one is added only when missing.
-        If Right(strFile, 1) = "\" Then
+        If Strings.Right(strFile, 1) = "\" Then
             strFile = strFile & "bmp\"
         Else
             strFile = strFile & "\bmp\"

@@ -176,7 +176,7 @@ Partial Public Class frmSupportBan_SH
             End If
         End If
 
-        Call Data.UpdateData(True)
+        Call Data.UpdateData(True, Me)
         If SaveDataToFile() Then
             ' The old result file is removed first, so finding CAL_XXXX.DAT after the run means
             ' this run wrote it.
@@ -341,7 +341,7 @@ Partial Public Class frmSupportBan_SH
         Dim strTmp As String
         strTmp = app.path()
         ' Ensures exactly one backslash between the application path and "bmp\".
-        If Right(strTmp, 1) = "\" Then
+        If Strings.Right(strTmp, 1) = "\" Then
             strTmp = strTmp + "bmp\"
         Else
             strTmp = strTmp + "\bmp\"

@@ -140,8 +140,8 @@ Partial Friend Class frmTable
             pText = Replace(pText, "～", "&")
             pText = Replace(pText, "~", "&")
             pText = Replace(pText, "-", "&")
-            firstVal = Left(pText, InStr(1, pText, "&") - 1)
-            lastVal = Right(pText, Len(pText) - InStr(1, pText, "&"))
+            firstVal = Strings.Left(pText, InStr(1, pText, "&") - 1)
+            lastVal = Strings.Right(pText, Len(pText) - InStr(1, pText, "&"))
             Return firstVal
         ElseIf InStr(1, pText, "≥") <> 0 Then
             Return pText.Replace("≥", "")

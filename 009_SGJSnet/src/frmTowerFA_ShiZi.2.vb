@@ -14,8 +14,8 @@ Prepare:     'prepare to run
         ' such as JCPJ, leaves no stale keys from an earlier save.
         If Dir$(wjm) <> "" Then Kill(wjm)
         With ob
-            .Fname() = wjm
-            .Lpname() = "Info"
+            .Fname = wjm
+            .Lpname = "Info"
             lht = CurTu : .WriString("CurTu", lht)
             ' The Boolean is written as its VB string form, "True" or "False".
             lht = blnNew : .WriString("BlnNew", lht)

@@ -39,7 +39,7 @@ Partial Public Class frmTowerFA_ThreePole
 
         ' app.path may or may not end in a backslash, so the separator is added only when it is
         ' missing.
-        If Right(sPath, 1) = "\" Then
+        If Strings.Right(sPath, 1) = "\" Then
             sPath = sPath & "bmp\"
         Else
             sPath = sPath & "\bmp\"

@@ -1,7 +1,6 @@
 Imports UniteText
 Imports Xceed.Words.NET
 Imports GarlaVik
-Imports Interop
 Imports System.Math
 
 Partial Public Class frmUnloadMatterTBeam

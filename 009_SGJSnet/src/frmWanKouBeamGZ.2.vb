@@ -295,7 +295,7 @@ SaveDataToFile_Error:
     Private Sub loadpic()
         Dim tmpstr As String
         tmpstr = app.path()
-        If Right(tmpstr, 1) = "\" Then
+        If Strings.Right(tmpstr, 1) = "\" Then
             tmpstr = tmpstr & "bmp\"
         Else
             tmpstr = tmpstr & "\bmp\"
@@ -319,7 +319,7 @@ SaveDataToFile_Error:
         Dim intIndex As Integer
         Dim tmpstr As String
         tmpstr = app.path()
-        If Right(tmpstr, 1) = "\" Then
+        If Strings.Right(tmpstr, 1) = "\" Then
             tmpstr = tmpstr & "bmp\"
         Else
             tmpstr = tmpstr & "\bmp\"

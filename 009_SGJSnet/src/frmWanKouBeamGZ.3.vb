@@ -18,7 +18,7 @@ Partial Public Class frmWanKouBeamGZ
 		
         strPath = MdlPublic.app.path()
         ' Adds a trailing backslash so that the file name can be appended directly.
-        If (Right(strPath, 1) <> "\") Then
+        If (Strings.Right(strPath, 1) <> "\") Then
             strPath = strPath & "\"
         End If
 		nIndex = 0

@@ -81,7 +81,7 @@ Partial Public Class frmWanKouJSJ
         strPath = app.path()
         ' Adds the separator only when app.path lacks a trailing backslash, so the picture path
         ' never has a doubled or missing separator.
-        If Right(strPath, 1) = "\" Then
+        If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
             strPath = strPath & "\bmp\"

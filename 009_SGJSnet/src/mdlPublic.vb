@@ -427,17 +427,17 @@ ERR_getWorkPath:
         Min = Math.Min(Num1, Num2)
     End Function
 
-    Public Function formatStr(ByVal strT As String, Optional ByVal lngT As Long = 15, _
+    Public Function formatStr(ByVal strT As String, Optional ByVal len As Long = 15, _
                               Optional ByVal replceChar As String = "#", _
                               Optional ByVal blnBack As Boolean = True) As String
         ' Length is measured in bytes of the system default code page, so on a double-byte code
         ' page each Chinese character counts 2. Example: formatStr("123") gives "123" followed by
         ' 12 "#" characters, 15 in all. Text already 15 bytes or longer is returned unchanged.
-        If LenB(strT) < lngT Then
-            lngT = lngT - LenB(strT)
+        If LenB(strT) < len Then
+            len = len - LenB(strT)
             ' One copy of replceChar is added per missing byte, so a multi-character replceChar
-            ' makes the result longer than lngT.
-            For I As Long = 0 To lngT - 1
+            ' makes the result longer than len.
+            For I As Long = 0 To len - 1
                 If blnBack = True Then
                     strT = strT & replceChar
                 Else

@@ -60,7 +60,7 @@ Partial Module yTable
     ''' values. Below 2 only the 2 table is used and above 6 only the 6 table.
     ''' </summary>
     Public Sub GetCiValue(ByVal sa1d As Double, ByVal l1d As Double, ByVal Lc1Bc As Double, _
-                          ByVal C0 As Double, ByVal C1 As Double, ByVal C2 As Double)
+                          ByRef C0 As Double, ByRef C1 As Double, ByRef C2 As Double)
         '数值u取值：
         '当u≤2 按u=2查表 ，当2<u≤8  按相邻u值插值
         '数值a取值：
@@ -115,7 +115,7 @@ Partial Module yTable
     ''' Ten tables C01 to C10 stand for Lc1Bc = 1 to 10, and each holds 39 values at indices 0 to
     ''' 38. The pair bracketing Lc1Bc, with its two bounds, goes to GetCi together with l1d.
     ''' </summary>
-    Private Sub GetC2(ByVal l1d As Double, ByVal Lc1Bc As Double, ByVal C0 As Double, ByVal C1 As Double, ByVal C2 As Double)
+    Private Sub GetC2(ByVal l1d As Double, ByVal Lc1Bc As Double, ByRef C0 As Double, ByRef C1 As Double, ByRef C2 As Double)
         Dim C01(38) As Double
         C01(0) = 0.203
         C01(1) = 1.543
