@@ -118,6 +118,8 @@ namespace DevExpress.XtraBars.Ribbon
             Toolbar.ItemLinks.Changed += (s, e) => Rebuild();
             Controls.Add(groups);
             Controls.Add(headers);
+            groups.SizeChanged += (s, e) => Height = PreferredHeight();
+            headers.SizeChanged += (s, e) => Height = PreferredHeight();
         }
 
         public event ItemClickEventHandler ItemClick;
@@ -166,7 +168,7 @@ namespace DevExpress.XtraBars.Ribbon
         public void EndInit() { initializing = false; Rebuild(); }
         public void ForceInitialize() => Rebuild();
 
-        int PreferredHeight() => (headers.Visible ? headers.PreferredSize.Height : 0) + (groups.Visible ? groups.PreferredSize.Height : 0);
+        int PreferredHeight() => (headers.Visible ? headers.GetPreferredSize(Size.Empty).Height : 0) + (groups.Visible ? groups.Height : 0);
 
         /// <summary>Lays the ribbon out again from its pages, groups and links.</summary>
         internal void Rebuild()
@@ -253,6 +255,10 @@ namespace DevExpress.XtraBars.Ribbon
                 if (disabled.Contains(l)) { BarItem.GroupDisabled.Add(v); v.Enabled = false; }
                 groups.Items.Add(v);
             }
+            int tallest = 0;
+            foreach (ToolStripItem i in groups.Items) tallest = Math.Max(tallest, i.GetPreferredSize(Size.Empty).Height);
+            groups.AutoSize = false;
+            groups.Height = Math.Max(25, tallest + groups.Padding.Vertical + 4);
             groups.ResumeLayout();
             groups.Visible = selected != null && groups.Items.Count > 0 && ShowPageHeadersMode != ShowPageHeadersMode.Hide || (selected != null && headersMode == ShowPageHeadersMode.Hide && groups.Items.Count > 0);
             Height = PreferredHeight();
