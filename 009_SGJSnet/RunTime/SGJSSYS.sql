@@ -1,0 +1,130 @@
+-- SGJSSYS.dll, the program's system database (SQLite), in its plainest working form: the tables and
+-- columns that 009 reads. The build turns this script into SGJSSYS.dll beside SGJSnet.exe.
+-- MenuTable: the tool tree (IsJS=1) and the scheme tree (IsAddFangan=1 or IsJS=0) of frmMainDev.
+-- mtype 1 is a group, 2 a module; mVersion is the edition filter of frmMainDev.loadTreeNodNew:
+-- 1 general, 2 tower-crane foundation (also the tower edition), 3 winter construction (winter edition only).
+-- Each module row has its form in MenuInterface.mnuInterface; ids and captions follow MdiMenu.
+CREATE TABLE MenuTable (mid TEXT PRIMARY KEY, pmenuid TEXT, mshowtext TEXT, mtype INTEGER, mOrder INTEGER,
+  IsVisible INTEGER, IsJS INTEGER, IsAddFangan INTEGER, mVersion INTEGER);
+INSERT INTO MenuTable VALUES('0','','脚手架工程',1,1,1,1,1,1);
+INSERT INTO MenuTable VALUES('1','','模板工程',1,2,1,1,1,1);
+INSERT INTO MenuTable VALUES('2','','塔吊基础工程',1,3,1,1,1,2);
+INSERT INTO MenuTable VALUES('3','','吊装工程',1,4,1,1,0,1);
+INSERT INTO MenuTable VALUES('4','','混凝土工程',1,5,1,1,0,1);
+INSERT INTO MenuTable VALUES('7','','临时设施',1,6,1,1,0,1);
+INSERT INTO MenuTable VALUES('9','','附录',1,7,1,1,0,1);
+INSERT INTO MenuTable VALUES('10','','基坑工程',1,8,1,0,1,1);
+INSERT INTO MenuTable VALUES('12','','冬期施工',1,9,1,1,0,3);
+INSERT INTO MenuTable VALUES('23','','市政工程',1,10,1,1,0,1);
+INSERT INTO MenuTable VALUES('27','','降排水工程',1,11,1,1,0,1);
+INSERT INTO MenuTable VALUES('20023','0','落地式钢管脚手架计算',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('20024','0','型钢悬挑脚手架计算',2,2,1,1,0,1);
+INSERT INTO MenuTable VALUES('20025','0','型钢悬挑脚手架带联梁计算',2,3,1,1,0,1);
+INSERT INTO MenuTable VALUES('20030','0','钢管悬挑脚手架计算',2,4,1,1,0,1);
+INSERT INTO MenuTable VALUES('20034','0','悬挑脚手架阳角型钢计算',2,5,1,1,0,1);
+INSERT INTO MenuTable VALUES('14002','0','多排悬挑脚手架主梁计算',2,6,1,1,0,1);
+INSERT INTO MenuTable VALUES('20027','0','落地式卸料平台计算',2,7,1,1,0,1);
+INSERT INTO MenuTable VALUES('20051','0','满堂扣件脚手架计算',2,8,1,1,0,1);
+INSERT INTO MenuTable VALUES('14001','0','附着式升降脚手架(爬架)',2,9,1,1,0,1);
+INSERT INTO MenuTable VALUES('20036','0','爬架计算',2,10,1,1,0,1);
+INSERT INTO MenuTable VALUES('14006','0','承插型盘扣式钢管脚手架计算',2,11,1,1,0,1);
+INSERT INTO MenuTable VALUES('202108004','0','双排钢管脚手架(盘扣)',2,12,1,1,0,1);
+INSERT INTO MenuTable VALUES('202108005','0','型钢悬挑脚手架(盘扣)',2,13,1,1,0,1);
+INSERT INTO MenuTable VALUES('202108010','0','型钢悬挑脚手架带联梁(盘扣)',2,14,1,1,0,1);
+INSERT INTO MenuTable VALUES('201801001','0','盘扣式满堂钢管脚手架计算',2,15,1,1,0,1);
+INSERT INTO MenuTable VALUES('202108006','0','满堂钢管脚手架(盘扣)',2,16,1,1,0,1);
+INSERT INTO MenuTable VALUES('201706001','0','双排钢管脚手架(碗扣)',2,17,1,1,0,1);
+INSERT INTO MenuTable VALUES('20041','0','门式落地外架计算',2,18,1,1,0,1);
+INSERT INTO MenuTable VALUES('201801002','0','门式满堂钢管脚手架计算',2,19,1,1,0,1);
+INSERT INTO MenuTable VALUES('202111001','0','双排落地脚手架(轮扣BJ)',2,20,1,1,0,1);
+INSERT INTO MenuTable VALUES('202111002','0','双排悬挑脚手架(轮扣BJ)',2,21,1,1,0,1);
+INSERT INTO MenuTable VALUES('202111003','0','双排悬挑脚手架带联梁(轮扣BJ)',2,22,1,1,0,1);
+INSERT INTO MenuTable VALUES('202111004','0','满堂脚手架(轮扣BJ)',2,23,1,1,0,1);
+INSERT INTO MenuTable VALUES('100181','1','中小断面柱模板计算',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('10016','1','大断面柱模板计算',2,2,1,1,0,1);
+INSERT INTO MenuTable VALUES('100161','1','大断面柱模板计算(无对拉螺栓)',2,3,1,1,0,1);
+INSERT INTO MenuTable VALUES('100180','1','墙模板计算',2,4,1,1,0,1);
+INSERT INTO MenuTable VALUES('10017','1','梁模板计算',2,5,1,1,0,1);
+INSERT INTO MenuTable VALUES('10034','1','梁侧模板计算',2,6,1,1,0,1);
+INSERT INTO MenuTable VALUES('10021','1','梁模板支架计算',2,7,1,1,0,1);
+INSERT INTO MenuTable VALUES('10020','1','落地式楼板模板支架计算',2,8,1,1,0,1);
+INSERT INTO MenuTable VALUES('10019','1','满堂楼板模板支架计算',2,9,1,1,0,1);
+INSERT INTO MenuTable VALUES('202006004','1','扣件式梁模板支撑架计算(梁板立杆共用)',2,10,1,1,0,1);
+INSERT INTO MenuTable VALUES('201901004','1','轮扣式梁模板支撑架计算',2,11,1,1,0,1);
+INSERT INTO MenuTable VALUES('201901003','1','轮扣式楼板支撑架计算',2,12,1,1,0,1);
+INSERT INTO MenuTable VALUES('202006001','1','轮扣式梁模板支撑架计算(梁板立杆共用)',2,13,1,1,0,1);
+INSERT INTO MenuTable VALUES('201706002','1','梁底模板支架(碗扣)',2,14,1,1,0,1);
+INSERT INTO MenuTable VALUES('201706003','1','楼板模板支架(碗扣)',2,15,1,1,0,1);
+INSERT INTO MenuTable VALUES('202006002','1','碗扣式梁模板支撑架计算(梁板立杆共用)',2,16,1,1,0,1);
+INSERT INTO MenuTable VALUES('14007','1','承插型盘扣式梁模板支架计算',2,17,1,1,0,1);
+INSERT INTO MenuTable VALUES('14008','1','承插型盘扣式板模板支架计算',2,18,1,1,0,1);
+INSERT INTO MenuTable VALUES('201801003','1','梁底模板支架(盘扣)',2,19,1,1,0,1);
+INSERT INTO MenuTable VALUES('202006003','1','盘扣式梁模板支撑架计算(梁板立杆共用)',2,20,1,1,0,1);
+INSERT INTO MenuTable VALUES('202108008','1','梁底模板支架(盘扣)(2021)',2,21,1,1,0,1);
+INSERT INTO MenuTable VALUES('202108009','1','梁底模架(盘扣梁板立杆共用)',2,22,1,1,0,1);
+INSERT INTO MenuTable VALUES('202108007','1','楼板模板支架(盘扣)',2,23,1,1,0,1);
+INSERT INTO MenuTable VALUES('202111005','1','楼板模板支撑架(轮扣BJ)',2,24,1,1,0,1);
+INSERT INTO MenuTable VALUES('202111006','1','梁模板支撑架(轮扣BJ)',2,25,1,1,0,1);
+INSERT INTO MenuTable VALUES('202111007','1','梁模板支撑架(轮扣BJ梁板立柱共用)',2,26,1,1,0,1);
+INSERT INTO MenuTable VALUES('10001','2','矩形承台桩基础计算',2,1,1,1,0,2);
+INSERT INTO MenuTable VALUES('30202','2','单桩基础计算',2,2,1,1,0,2);
+INSERT INTO MenuTable VALUES('30204','2','塔吊四附着计算',2,3,1,1,0,2);
+INSERT INTO MenuTable VALUES('100031','2','边坡桩基倾覆计算',2,4,1,1,0,2);
+INSERT INTO MenuTable VALUES('10095','3','柱绑扎吊点位置计算',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('10006','4','伸缩缝间距',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('10008','4','普通水泥混凝土配合比',2,2,1,1,0,1);
+INSERT INTO MenuTable VALUES('10027','7','工地临时供水计算',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('10061','7','供水管径计算',2,2,1,1,0,1);
+INSERT INTO MenuTable VALUES('10035','9','钢丝绳参数表',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('10038','9','钢结构计算参数表',2,2,1,1,0,1);
+INSERT INTO MenuTable VALUES('12001','12','混凝土养护时初始温度',2,1,1,1,0,3);
+INSERT INTO MenuTable VALUES('12002','12','加热养护阶段时间',2,2,1,1,0,3);
+INSERT INTO MenuTable VALUES('12003','12','加热养护所需热量',2,3,1,1,0,3);
+INSERT INTO MenuTable VALUES('12005','12','吴氏蓄热法热工计算',2,4,1,1,0,3);
+INSERT INTO MenuTable VALUES('12008','12','毛管模板法热工计算',2,5,1,1,0,3);
+INSERT INTO MenuTable VALUES('12009','12','电热器法热工计算',2,6,1,1,0,3);
+INSERT INTO MenuTable VALUES('12010','12','电极加热法热工计算',2,7,1,1,0,3);
+INSERT INTO MenuTable VALUES('12011','12','红外线法热工计算',2,8,1,1,0,3);
+INSERT INTO MenuTable VALUES('12012','12','用成熟度法计算',2,9,1,1,0,3);
+INSERT INTO MenuTable VALUES('S10101','23','单壁板桩墙围堰计算',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('S10305','23','梁式桥钢桁架立柱计算',2,2,1,1,0,1);
+INSERT INTO MenuTable VALUES('S10403','23','牵引索计算',2,3,1,1,0,1);
+INSERT INTO MenuTable VALUES('S10701','23','常用爆破计算一',2,4,1,1,0,1);
+INSERT INTO MenuTable VALUES('S10702','23','常用爆破计算二',2,5,1,1,0,1);
+INSERT INTO MenuTable VALUES('10022','27','基坑涌水量计算',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('A11202','0','落地式脚手架方案',2,1,1,0,0,1);
+INSERT INTO MenuTable VALUES('A11203','0','悬挑式脚手架方案',2,2,1,0,0,1);
+INSERT INTO MenuTable VALUES('A11205','0','悬挑式带联梁脚手架方案',2,3,1,0,0,1);
+INSERT INTO MenuTable VALUES('A11204','0','悬挑式卸料平台方案',2,4,1,0,0,1);
+INSERT INTO MenuTable VALUES('A11022','1','盘扣式模板支架方案',2,1,1,0,0,1);
+INSERT INTO MenuTable VALUES('A11606','1','大模板方案设计',2,2,1,0,0,1);
+INSERT INTO MenuTable VALUES('A11501','2','梁板式基础',2,1,1,0,0,2);
+INSERT INTO MenuTable VALUES('A11502','2','天然基础',2,2,1,0,0,2);
+INSERT INTO MenuTable VALUES('A11503','2','桩与十字梁基础',2,3,1,0,0,2);
+INSERT INTO MenuTable VALUES('A11504','2','四桩与承台基础',2,4,1,0,0,2);
+INSERT INTO MenuTable VALUES('A11505','2','三桩与承台基础',2,5,1,0,0,2);
+INSERT INTO MenuTable VALUES('A11506','2','单桩与承台基础',2,6,1,0,0,2);
+INSERT INTO MenuTable VALUES('A11101','10','地下连续墙',2,1,1,0,0,1);
+INSERT INTO MenuTable VALUES('A11108','10','钢支撑安装施工方案',2,2,1,0,0,1);
+-- News panel and version notes (FileUpDown.loadNews / SetVerMemo).
+CREATE TABLE NewsTable (id INTEGER PRIMARY KEY, colTitle TEXT, colContent TEXT, colDate TEXT, colPublisher TEXT,
+  colUrl TEXT, colRemark TEXT);
+CREATE TABLE VerTable (id INTEGER PRIMARY KEY, VerText TEXT, BlnSys INTEGER, FuncType INTEGER);
+-- Parameter pages (frmParamShow, frmAddendaRing, frmTable, frmShrinkTemXS): pFile holds the page.
+CREATE TABLE ParamTable (pID INTEGER PRIMARY KEY, pSN TEXT, pTitle TEXT, pType INTEGER, pFile BLOB, pRemark TEXT);
+-- Reference books of frmRef (laws 0001, danger sources 0002, emergency plans 0003, parameters 0004):
+-- Key "00nn" titles the window, "00nn.mm" is a chapter and deeper keys its entries.
+CREATE TABLE 资料表 (Key TEXT PRIMARY KEY, NodeName TEXT, MatType INTEGER, Matter BLOB, gPublicType INTEGER);
+INSERT INTO 资料表 VALUES('0001','法规',0,NULL,0);
+INSERT INTO 资料表 VALUES('0002','危险源',0,NULL,0);
+INSERT INTO 资料表 VALUES('0003','应急预案',0,NULL,0);
+INSERT INTO 资料表 VALUES('0004','计算参数表',0,NULL,0);
+-- Construction-process animations (frmSWF_JSJ).
+CREATE TABLE Template (id INTEGER PRIMARY KEY, strFileName TEXT, strText BLOB);
+-- Winter construction, maturity method (frmDJSG_CSDF).
+CREATE TABLE "混凝土成熟度计算—回归系数ab" (ID INTEGER PRIMARY KEY, 水泥品种 TEXT, 混凝土强度等级 TEXT, a REAL, b REAL);
+CREATE TABLE 温度与等效系数表 (温度 INTEGER PRIMARY KEY, 等效系数 REAL);
+CREATE TABLE 混凝土成熟度计算结果 (ID INTEGER PRIMARY KEY, 强度数 INTEGER, 温度数 INTEGER, 方法 INTEGER, 标准温度 REAL,
+  回归系数确定方法 INTEGER, 水泥品种 INTEGER, 混凝土强度等级 INTEGER, 外加剂型号 INTEGER);
+CREATE TABLE 混凝土标准养护强度 (ID INTEGER, 龄期 REAL, 强度 REAL);
+CREATE TABLE 混凝土浇筑后测温记录 (ID INTEGER, 时间 REAL, 温度 REAL);
