@@ -1,0 +1,41 @@
+Imports SGJSnet
+
+' 009's project file: values stored per calculation item are written to a .XAJS file by
+' Data.SaveData, read back by Data.Loadata and found again through FindValue/getdata.
+Public Class DataStoreTests
+
+    Private Const ItemA As String = "20023&1&P1&工程一"
+    Private Const ItemB As String = "20024&2&P1&工程一"
+
+    <Fact>
+    Public Sub ProjectFileGivesBackEachItemsValues()
+        ReDim Data.mstrdata(0)
+        ReDim Data.mProData(0)
+        ReDim Data.mProItemData(0)
+        Data.CurSubPro = ItemA
+        Data.SetValue("扣件式步距", "1.8", "")
+        Data.SetValue("扣件式立杆的纵距", 1.5, "")
+        Data.SetValue("扣件式步距", "1.7", "")
+        Data.CurSubPro = ItemB
+        Data.SetValue("扣件式步距", "2.0", "")
+
+        Dim strFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".XAJS")
+        Try
+            Assert.True(Data.SaveData(strFile))
+            ReDim Data.mstrdata(0)
+            Assert.True(Data.Loadata(strFile))
+        Finally
+            File.Delete(strFile)
+        End Try
+
+        Data.CurSubPro = ItemA
+        Assert.Equal("1.7", Data.getdata(Data.FindValue("扣件式步距", "")))
+        Assert.Equal("1.5", Data.getdata(Data.FindValue("扣件式立杆的纵距", "")))
+        Data.CurSubPro = ItemB
+        Assert.Equal("2.0", Data.getdata(Data.FindValue("扣件式步距", "")))
+        Assert.Equal(-1, Data.FindValue("扣件式立杆的纵距", ""))
+        Assert.Equal(-1, Data.FindValue("没有这个参数", ""))
+        Assert.Equal("", Data.getdata(-1))
+    End Sub
+
+End Class
