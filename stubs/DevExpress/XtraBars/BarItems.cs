@@ -199,6 +199,9 @@ namespace DevExpress.XtraBars
         internal Image SmallImage => ImageOptions.Image ?? BarImages.Get(Owner?.Images, ImageOptions.ImageIndex);
         internal Image BigImage => ImageOptions.LargeImage ?? BarImages.Get(Owner?.LargeImages, ImageOptions.LargeImageIndex) ?? SmallImage;
 
+        /// <summary>The Windows Forms items that show one link of this item (an editor adds its caption).</summary>
+        internal virtual IEnumerable<ToolStripItem> CreateViews(BarItemLink link, bool inMenu, bool large) { yield return CreateView(link, inMenu, large); }
+
         /// <summary>Makes the Windows Forms item that shows one link of this item.</summary>
         internal virtual ToolStripItem CreateView(BarItemLink link, bool inMenu, bool large)
         {
@@ -223,6 +226,7 @@ namespace DevExpress.XtraBars
         internal virtual void UpdateView(ToolStripItem v)
         {
             if (!(v is ToolStripControlHost)) v.Text = caption;
+            else if (v is ToolStripControlHost) { v.ToolTipText = hint; v.Enabled = enabled && !GroupDisabled.Contains(v); v.Visible = IsVisible; return; }
             v.ToolTipText = string.IsNullOrEmpty(hint) ? caption : hint;
             v.Enabled = enabled && !GroupDisabled.Contains(v);
             v.Visible = IsVisible;
@@ -433,8 +437,8 @@ namespace DevExpress.XtraBars
             }
         }
 
-        internal bool IsCheck => edit != null && edit.GetType().Name.Contains("CheckEdit");
-        bool IsPicture => edit != null && edit.GetType().Name.Contains("PictureEdit");
+        internal bool IsCheck => edit is XtraEditors.Repository.RepositoryItemCheckEdit;
+        bool IsPicture => edit is XtraEditors.Repository.RepositoryItemPictureEdit;
 
         internal override ToolStripItem CreateView(BarItemLink link, bool inMenu, bool large)
         {
@@ -453,14 +457,15 @@ namespace DevExpress.XtraBars
             else if (items != null)
             {
                 var cb = new ToolStripComboBox { DropDownStyle = ComboBoxStyle.DropDownList, AutoSize = false, Width = EditWidth };
-                FillCombo(cb);
-                cb.DropDown += (s, e) => FillCombo(cb);
+                FillCombo(cb.ComboBox);
+                cb.DropDown += (s, e) => FillCombo(cb.ComboBox);
                 cb.SelectedIndexChanged += (s, e) => { if (cb.SelectedItem is ComboEntry c && !Equals(c.Value, editValue)) EditValue = c.Value; };
                 v = cb;
             }
             else
             {
-                var tb = new ToolStripTextBox { AutoSize = false, Width = EditWidth, ReadOnly = !CanOpenEdit };
+                var tb = new ToolStripTextBox { ReadOnly = !CanOpenEdit };
+                tb.Size = new Size(EditWidth, tb.Height);
                 tb.Leave += (s, e) => { if (!Equals(tb.Text, editValue?.ToString() ?? "")) EditValue = tb.Text; };
                 v = tb;
             }
@@ -472,32 +477,44 @@ namespace DevExpress.XtraBars
             base.UpdateView(v);
             if (IsCheck)
             {
-                string text = BarImages.Prop(edit, "Caption") as string;
+                string text = ((XtraEditors.Repository.RepositoryItemCheckEdit)edit).Caption;
                 if (string.IsNullOrEmpty(Caption) && !string.IsNullOrEmpty(text)) v.Text = text;
                 bool c = editValue is bool b && b;
                 if (v is ToolStripButton bt) bt.Checked = c; else if (v is ToolStripMenuItem m) m.Checked = c;
             }
+            else if (IsPicture) { v.Image = editValue as Image; v.DisplayStyle = v.Image == null ? ToolStripItemDisplayStyle.Text : ToolStripItemDisplayStyle.ImageAndText; }
             else if (v is ToolStripComboBox cb)
             {
-                FillCombo(cb);
+                FillCombo(cb.ComboBox);
                 foreach (ComboEntry c in cb.Items) if (Equals(c.Value, editValue)) { if (cb.SelectedItem != c) cb.SelectedItem = c; return; }
                 if (editValue != null) { var c = new ComboEntry(editValue, editValue.ToString()); cb.Items.Add(c); cb.SelectedItem = c; }
             }
-            else if (IsPicture) { v.Image = editValue as Image; v.DisplayStyle = v.Image == null ? ToolStripItemDisplayStyle.Text : ToolStripItemDisplayStyle.ImageAndText; }
             else if (v is ToolStripTextBox tb) tb.Text = editValue?.ToString() ?? "";
         }
 
+        /// <summary>An editor shows after a label with the item's caption.</summary>
+        internal override IEnumerable<ToolStripItem> CreateViews(BarItemLink link, bool inMenu, bool large)
+        {
+            var editor = CreateView(link, inMenu, large);
+            if (editor is ToolStripControlHost && !string.IsNullOrEmpty(Caption))
+            {
+                var label = new ToolStripLabel();
+                label.Click += (s, e) => PerformClick(link);
+                yield return Register(label, false);
+            }
+            yield return editor;
+        }
+
         /// <summary>Puts the editor's list into the combo box: image-combo items give their value and description.</summary>
-        void FillCombo(ToolStripComboBox cb)
+        void FillCombo(ComboBox cb)
         {
             var items = BarImages.ListItems(edit);
             if (items == null) return;
             var want = new List<ComboEntry>();
             foreach (var i in items)
             {
-                var value = BarImages.Prop(i, "Value");
-                var text = BarImages.Prop(i, "Description") as string;
-                want.Add(value != null || text != null ? new ComboEntry(value ?? text, text ?? value.ToString()) : new ComboEntry(i, i?.ToString() ?? ""));
+                if (i is XtraEditors.Controls.ImageComboBoxItem ii) want.Add(new ComboEntry(ii.Value, ii.ToString()));
+                else want.Add(new ComboEntry(i, i?.ToString() ?? ""));
             }
             bool same = want.Count == cb.Items.Count;
             for (int k = 0; same && k < want.Count; k++) same = Equals(((ComboEntry)cb.Items[k]).Value, want[k].Value);
@@ -528,13 +545,10 @@ namespace DevExpress.XtraBars
             return null;
         }
 
-        internal static object Prop(object o, string name) => o?.GetType().GetProperty(name)?.GetValue(o, null);
 
-        internal static System.Collections.IEnumerable ListItems(object repositoryItem)
-        {
-            if (repositoryItem == null || !repositoryItem.GetType().Name.Contains("ComboBox")) return null;
-            return Prop(repositoryItem, "Items") as System.Collections.IEnumerable;
-        }
+        internal static System.Collections.IEnumerable ListItems(object repositoryItem) =>
+            repositoryItem is XtraEditors.Repository.RepositoryItemComboBox c ? c.Items
+            : repositoryItem is XtraEditors.Repository.RepositoryItemImageComboBox ic ? (System.Collections.IEnumerable)ic.Items : null;
     }
 
     /// <summary>Runs items' shortcuts from the keys the form sees first (only on forms whose items have shortcuts).</summary>
@@ -568,7 +582,7 @@ namespace DevExpress.XtraBars
             {
                 if (link.BeginGroup && target.Count > 0) target.Add(new ToolStripSeparator());
                 if (link.Item is BarButtonGroup g) { Fill(target, g.ItemLinks, inMenu, false, append: true); continue; }
-                target.Add(link.Item.CreateView(link, inMenu, large));
+                foreach (var v in link.Item.CreateViews(link, inMenu, large)) target.Add(v);
             }
         }
 
@@ -577,7 +591,7 @@ namespace DevExpress.XtraBars
             foreach (var link in links)
             {
                 if (link.BeginGroup && target.Count > 0) target.Add(new ToolStripSeparator());
-                target.Add(link.Item.CreateView(link, inMenu, large));
+                foreach (var v in link.Item.CreateViews(link, inMenu, large)) target.Add(v);
             }
         }
     }

@@ -206,9 +206,7 @@ namespace DevExpress.XtraBars.Ribbon
             foreach (var l in PageHeaderItemLinks)
             {
                 if (l.Item is BarEditItem || l.Item == ExpandCollapseItem) { if (l.Item == ExpandCollapseItem) continue; }
-                var v = l.Item.CreateView(l, false, false);
-                v.Alignment = ToolStripItemAlignment.Right;
-                right.Add(v);
+                foreach (var v in l.Item.CreateViews(l, false, false)) { v.Alignment = ToolStripItemAlignment.Right; right.Add(v); }
             }
             for (int i = right.Count - 1; i >= 0; i--) headers.Items.Add(right[i]);
             headers.ResumeLayout();
@@ -251,9 +249,11 @@ namespace DevExpress.XtraBars.Ribbon
             {
                 if (l.BeginGroup && groups.Items.Count > 0) groups.Items.Add(new ToolStripSeparator());
                 if (l.Item is BarButtonGroup bg) { foreach (var sub in bg.ItemLinks) groups.Items.Add(sub.Item.CreateView(sub, false, false)); continue; }
-                var v = l.Item.CreateView(l, false, large.Contains(l));
-                if (disabled.Contains(l)) { BarItem.GroupDisabled.Add(v); v.Enabled = false; }
-                groups.Items.Add(v);
+                foreach (var v in l.Item.CreateViews(l, false, large.Contains(l)))
+                {
+                    if (disabled.Contains(l)) { BarItem.GroupDisabled.Add(v); v.Enabled = false; }
+                    groups.Items.Add(v);
+                }
             }
             int tallest = 0;
             foreach (ToolStripItem i in groups.Items) tallest = Math.Max(tallest, i.GetPreferredSize(Size.Empty).Height);
