@@ -61,12 +61,10 @@ namespace DevExpress.XtraGrid
         public GridColumn Column { get; set; }
         public object Tag { get; set; }
         public object Value1 { get; set; }
-        public object Value2 { get; set; }
-        public bool ApplyToRow { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
 
         /// <summary>True when the value meets the condition.</summary>
-        public bool Matches(object value) => FormatConditionMatch.Matches(Condition, value, Value1, Value2);
+        public bool Matches(object value) => FormatConditionMatch.Matches(Condition, value, Value1);
     }
 
     public partial class StyleFormatConditionCollection : Collection<StyleFormatCondition>
@@ -77,7 +75,7 @@ namespace DevExpress.XtraGrid
     /// <summary>Compares a cell value with a condition's values: as numbers when both read as numbers, else as text.</summary>
     internal static class FormatConditionMatch
     {
-        internal static bool Matches(FormatConditionEnum condition, object value, object value1, object value2)
+        internal static bool Matches(FormatConditionEnum condition, object value, object value1)
         {
             switch (condition)
             {
@@ -87,8 +85,6 @@ namespace DevExpress.XtraGrid
                 case FormatConditionEnum.Greater: return Compare(value, value1) > 0;
                 case FormatConditionEnum.LessOrEqual: return Compare(value, value1) <= 0;
                 case FormatConditionEnum.GreaterOrEqual: return Compare(value, value1) >= 0;
-                case FormatConditionEnum.Between: return Compare(value, value1) >= 0 && Compare(value, value2) <= 0;
-                case FormatConditionEnum.NotBetween: return Compare(value, value1) < 0 || Compare(value, value2) > 0;
                 default: return false;
             }
         }

@@ -54,18 +54,14 @@ namespace DevExpress.XtraTreeList
         public TreeListOptionsBehavior OptionsBehavior { get; } = new TreeListOptionsBehavior();
         public TreeListOptionsFind OptionsFind { get; } = new TreeListOptionsFind();
         public TreeListOptionsDragAndDrop OptionsDragAndDrop { get; } = new TreeListOptionsDragAndDrop();
-        public TreeListOptionsSelection OptionsSelection { get; } = new TreeListOptionsSelection();
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
         public Rectangle CustomizationFormBounds { get; set; }
         /// <summary>Indent of each tree level in pixels.</summary>
         public int TreeLevelWidth { get; set; } = 18;
         /// <summary>Images shown before the node text (an ImageList or an ImageCollection); ImageIndex, or SelectImageIndex when focused, picks one.</summary>
         public object SelectImageList { get; set; }
-        public object StateImageList { get; set; }
         public string KeyFieldName { get; set; } = "ID";
         public string ParentFieldName { get; set; } = "ParentID";
-        /// <summary>Parent value of the top-level rows of a bound tree; rows whose parent is not found are top-level too.</summary>
-        public object RootValue { get; set; } = 0;
         public int AllNodesCount => AllNodes().Count();
 
         /// <summary>The rows of a bound tree: a DataTable or DataView (nodes are built by KeyFieldName and ParentFieldName).</summary>
@@ -87,7 +83,6 @@ namespace DevExpress.XtraTreeList
         #region events
         public event NodeEventHandler AfterFocusNode;
         public event BeforeFocusNodeEventHandler BeforeFocusNode;
-        public event FocusedNodeChangedEventHandler FocusedNodeChanged;
         public event NodeEventHandler AfterExpand;
         public event NodeEventHandler AfterCollapse;
         public event CellValueChangedEventHandler CellValueChanged;
@@ -129,7 +124,7 @@ namespace DevExpress.XtraTreeList
         }
 
         /// <summary>The first shown column: its cells draw the tree.</summary>
-        public TreeListColumn TreeColumn =>
+        internal TreeListColumn TreeColumn =>
             Columns.Where(c => c.Visible && c.GridViewColumn != null).OrderBy(c => c.GridViewColumn.DisplayIndex).FirstOrDefault();
 
         TreeListColumn ColumnOf(int index) => index >= 0 && index < base.Columns.Count ? (base.Columns[index] as TreeListEditColumn)?.Column : null;
@@ -148,7 +143,7 @@ namespace DevExpress.XtraTreeList
             }
         }
 
-        public void PopulateColumns()
+        void PopulateColumns()
         {
             if (dataSource == null) return;
             building = true;
@@ -208,6 +203,7 @@ namespace DevExpress.XtraTreeList
         /// <summary>Adds a node with one value per column under the parent (a TreeListNode, or a node Id, -1 for the top level).</summary>
         public TreeListNode AppendNode(object nodeData, object parentNode) => AppendNode(nodeData, parentNode, -1, -1, -1);
 
+        /// <summary>As AppendNode, with the node's image indexes.</summary>
         public TreeListNode AppendNode(object nodeData, object parentNode, int imageIndex, int selectImageIndex, int stateImageIndex)
         {
             TreeListNode parent = parentNode as TreeListNode;
@@ -221,7 +217,7 @@ namespace DevExpress.XtraTreeList
         }
 
         /// <summary>Removes a node and its children (and, in a bound tree, their rows).</summary>
-        public void DeleteNode(TreeListNode node)
+        internal void DeleteNode(TreeListNode node)
         {
             if (node == null) return;
             (node.ParentNode?.Nodes ?? Nodes).RemoveNode(node);
@@ -252,9 +248,9 @@ namespace DevExpress.XtraTreeList
         public void ExpandAll() { BeginUnboundLoad(); try { foreach (var n in AllNodes()) n.Expanded = true; } finally { EndUnboundLoad(); } }
         public void CollapseAll() { BeginUnboundLoad(); try { foreach (var n in AllNodes()) n.Expanded = false; } finally { EndUnboundLoad(); } }
 
-        public TreeListNode FindNodeByID(int id) => AllNodes().FirstOrDefault(n => n.Id == id);
+        TreeListNode FindNodeByID(int id) => AllNodes().FirstOrDefault(n => n.Id == id);
 
-        public TreeListNode FindNodeByKeyID(object keyID) => FindNodeByFieldValue(KeyFieldName, keyID);
+        TreeListNode FindNodeByKeyID(object keyID) => FindNodeByFieldValue(KeyFieldName, keyID);
 
         /// <summary>The first node whose value in the field equals the value given (compared as text when the types differ).</summary>
         public TreeListNode FindNodeByFieldValue(string fieldName, object value) =>
@@ -271,8 +267,6 @@ namespace DevExpress.XtraTreeList
 
         /// <summary>The node shown in the row given (rows count from the top of the expanded tree).</summary>
         public TreeListNode GetNodeByVisibleIndex(int visibleIndex) => visibleIndex >= 0 && visibleIndex < shown.Count ? shown[visibleIndex] : null;
-
-        public int GetVisibleIndexByNode(TreeListNode node) => shown.IndexOf(node);
 
         internal void OnNodeExpandedChanged(TreeListNode node)
         {
@@ -347,7 +341,7 @@ namespace DevExpress.XtraTreeList
 
         #region rows
         /// <summary>Shows one row per node whose parents are all expanded.</summary>
-        public void RefreshRows()
+        internal void RefreshRows()
         {
             if (unboundLoad > 0 || inRefresh > 0) return;
             inRefresh++;
@@ -413,11 +407,8 @@ namespace DevExpress.XtraTreeList
             findBox.Visible = true;
         }
 
-        /// <summary>The text of the find box.</summary>
-        public string FindFilterText => findText;
-
         /// <summary>Shows only the nodes whose shown text holds the text given, with their parents; an empty text shows all.</summary>
-        public void ApplyFindFilter(string text)
+        void ApplyFindFilter(string text)
         {
             findText = (text ?? "").Trim();
             if (findBox != null && findBox.Text.Trim() != findText) findBox.Text = findText;
@@ -531,16 +522,9 @@ namespace DevExpress.XtraTreeList
             var node = FocusedNode;
             if (node == lastFocused) return;
             var old = lastFocused;
-            var before = new BeforeFocusNodeEventArgs(old, node);
-            BeforeFocusNode?.Invoke(this, before);
-            if (!before.CanFocus && old != null && shown.Contains(old))
-            {
-                SetFocusedNode(old);
-                return;
-            }
+            BeforeFocusNode?.Invoke(this, new BeforeFocusNodeEventArgs(old, node));
             lastFocused = node;
             Invalidate();
-            FocusedNodeChanged?.Invoke(this, new FocusedNodeChangedEventArgs(old, node));
             AfterFocusNode?.Invoke(this, new NodeEventArgs(node));
         }
         #endregion
@@ -584,7 +568,7 @@ namespace DevExpress.XtraTreeList
             var column = ColumnOf(e.ColumnIndex);
             foreach (var fc in FormatConditions)
             {
-                if (fc.Column != null && fc.Column != column && !fc.ApplyToRow) continue;
+                if (fc.Column != null && fc.Column != column) continue;
                 var value = fc.Column == null ? e.Value : shown[e.RowIndex].GetValue(fc.Column);
                 if (!fc.Matches(value)) continue;
                 if (!fc.Appearance.BackColor.IsEmpty) e.CellStyle.BackColor = fc.Appearance.BackColor;
@@ -618,10 +602,16 @@ namespace DevExpress.XtraTreeList
             }
             if (!imageBox.IsEmpty)
             {
-                var args = new CustomDrawNodeImagesEventArgs(node, node.SelectImageIndex, node.StateImageIndex);
-                CustomDrawNodeImages?.Invoke(this, args);
                 int index = node.Focused ? node.SelectImageIndex : node.ImageIndex;
                 if (index < 0) index = node.ImageIndex >= 0 ? node.ImageIndex : node.SelectImageIndex;
+                var args = new CustomDrawNodeImagesEventArgs(node, index);
+                CustomDrawNodeImages?.Invoke(this, args);
+                if (args.SelectImageIndex == index)
+                {
+                    index = node.Focused ? node.SelectImageIndex : node.ImageIndex;
+                    if (index < 0) index = node.ImageIndex >= 0 ? node.ImageIndex : node.SelectImageIndex;
+                }
+                else index = args.SelectImageIndex;
                 var img = ImageAt(SelectImageList, index);
                 if (img != null) e.Graphics.DrawImage(img, imageBox);
             }
@@ -634,7 +624,7 @@ namespace DevExpress.XtraTreeList
 
         public TreeListHitInfo CalcHitInfo(Point pt)
         {
-            var info = new TreeListHitInfo { MousePoint = pt };
+            var info = new TreeListHitInfo();
             var ht = HitTest(pt.X, pt.Y);
             if (ht.Type == DataGridViewHitTestType.ColumnHeader) { info.Column = ColumnOf(ht.ColumnIndex); info.HitInfoType = HitInfoType.Column; return info; }
             if (ht.Type == DataGridViewHitTestType.RowHeader && ht.RowIndex >= 0 && ht.RowIndex < shown.Count) { info.Node = shown[ht.RowIndex]; info.HitInfoType = HitInfoType.RowIndicator; return info; }
@@ -705,10 +695,6 @@ namespace DevExpress.XtraTreeList
 
         /// <summary>Stores the open editor's value in the focused node.</summary>
         public void EndCurrentEdit() { if (IsCurrentCellInEditMode) EndEdit(); }
-        public void CloseEditor() => EndCurrentEdit();
-        public void PostEditor() { if (IsCurrentCellInEditMode) CommitEdit(DataGridViewDataErrorContexts.Commit); }
-        public void ShowEditor() => BeginEdit(true);
-        public void HideEditor() => CancelEdit();
 
         #endregion
     }

@@ -15,20 +15,11 @@ namespace DevExpress.XtraTreeList
 
     public delegate void NodeEventHandler(object sender, NodeEventArgs e);
 
-    public partial class FocusedNodeChangedEventArgs : NodeEventArgs
-    {
-        public FocusedNodeChangedEventArgs(TreeListNode oldNode, TreeListNode node) : base(node) { OldNode = oldNode; }
-        public TreeListNode OldNode { get; }
-    }
-
-    public delegate void FocusedNodeChangedEventHandler(object sender, FocusedNodeChangedEventArgs e);
-
-    /// <summary>Raised before the focus moves; CanFocus = False keeps it on the old node.</summary>
+    /// <summary>Raised before the focus moves from OldNode to Node.</summary>
     public partial class BeforeFocusNodeEventArgs : NodeEventArgs
     {
         public BeforeFocusNodeEventArgs(TreeListNode oldNode, TreeListNode node) : base(node) { OldNode = oldNode; }
         public TreeListNode OldNode { get; }
-        public bool CanFocus { get; set; } = true;
     }
 
     public delegate void BeforeFocusNodeEventHandler(object sender, BeforeFocusNodeEventArgs e);
@@ -45,14 +36,9 @@ namespace DevExpress.XtraTreeList
     /// <summary>Raised before a node's image is drawn; the handler may change the node's image indexes.</summary>
     public partial class CustomDrawNodeImagesEventArgs : NodeEventArgs
     {
-        public CustomDrawNodeImagesEventArgs(TreeListNode node, int selectImageIndex, int stateImageIndex) : base(node)
-        {
-            SelectImageIndex = selectImageIndex;
-            StateImageIndex = stateImageIndex;
-        }
+        public CustomDrawNodeImagesEventArgs(TreeListNode node, int selectImageIndex) : base(node) { SelectImageIndex = selectImageIndex; }
+        /// <summary>The image drawn for the node; the node's own ImageIndex/SelectImageIndex, as the handler leaves them, are drawn when this is left unchanged.</summary>
         public int SelectImageIndex { get; set; }
-        public int StateImageIndex { get; set; }
-        public bool Handled { get; set; }
     }
 
     public delegate void CustomDrawNodeImagesEventHandler(object sender, CustomDrawNodeImagesEventArgs e);
@@ -62,7 +48,6 @@ namespace DevExpress.XtraTreeList
     /// <summary>What lies under a point of the tree list.</summary>
     public partial class TreeListHitInfo
     {
-        public Point MousePoint { get; internal set; }
         public TreeListNode Node { get; internal set; }
         public TreeListColumn Column { get; internal set; }
         public HitInfoType HitInfoType { get; internal set; }
@@ -110,11 +95,6 @@ namespace DevExpress.XtraTreeList
         public bool ExpandNodeOnDrag { get; set; } = true;
     }
 
-    public partial class TreeListOptionsSelection
-    {
-        public bool MultiSelect { get; set; }
-    }
-
     public partial class TreeListAppearanceCollection
     {
         public AppearanceObject Empty { get; } = new AppearanceObject();
@@ -156,10 +136,8 @@ namespace DevExpress.XtraTreeList.StyleFormatConditions
         public TreeListColumn Column { get; set; }
         public object Tag { get; set; }
         public object Value1 { get; set; }
-        public object Value2 { get; set; }
-        public bool ApplyToRow { get; set; }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
-        public bool Matches(object value) => FormatConditionMatch.Matches(Condition, value, Value1, Value2);
+        public bool Matches(object value) => FormatConditionMatch.Matches(Condition, value, Value1);
     }
 
     public partial class StyleFormatConditionCollection : Collection<StyleFormatCondition>

@@ -25,7 +25,6 @@ namespace DevExpress.XtraGrid.Columns
         public string Name { get; set; } = "";
         public string FieldName { get => fieldName; set { fieldName = value ?? ""; Changed(true); } }
         public string Caption { get => caption; set { caption = value ?? ""; if (GridViewColumn != null) GridViewColumn.HeaderText = GetCaption(); } }
-        public string Tag2 { get; set; }
         public int Width { get => width; set { width = value; if (GridViewColumn != null && value > 0) GridViewColumn.Width = value; } }
         public int MinWidth { get; set; }
 
@@ -60,16 +59,18 @@ namespace DevExpress.XtraGrid.Columns
         public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
         public OptionsColumn OptionsColumn { get; } = new OptionsColumn();
         public OptionsColumnFilter OptionsFilter { get; } = new OptionsColumnFilter();
-        public FormatInfo DisplayFormat { get; } = new FormatInfo();
+        public FormatInfo DisplayFormat { get; }
         public GridColumnSummaryItemCollection Summary { get; } = new GridColumnSummaryItemCollection();
-        public int GroupIndex { get; set; } = -1;
-        public DevExpress.Data.ColumnSortOrder SortOrder { get; set; }
 
-        public GridColumn() { OptionsColumn.Changed += () => { if (GridViewColumn != null) GridViewColumn.SortMode = SortMode; }; }
+        public GridColumn()
+        {
+            OptionsColumn.Changed += () => { if (GridViewColumn != null) GridViewColumn.SortMode = SortMode; };
+            DisplayFormat = new FormatInfo(() => { if (GridViewColumn != null) GridViewColumn.DefaultCellStyle.Format = DisplayFormat.FormatString; });
+        }
 
         internal DataGridViewColumnSortMode SortMode => OptionsColumn.AllowSort == DefaultBoolean.False ? DataGridViewColumnSortMode.NotSortable : DataGridViewColumnSortMode.Automatic;
 
-        public string GetCaption() => string.IsNullOrEmpty(caption) ? fieldName : caption;
+        internal string GetCaption() => string.IsNullOrEmpty(caption) ? fieldName : caption;
 
         void Changed(bool layout)
         {
@@ -94,21 +95,21 @@ namespace DevExpress.XtraGrid.Columns
         public DefaultBoolean AllowSort { get => allowSort; set { allowSort = value; Changed?.Invoke(); } }
         public bool AllowFocus { get; set; } = true;
         public bool ReadOnly { get; set; }
-        public bool AllowSize { get; set; } = true;
+    }
+
+    /// <summary>How a column shows numbers and dates: FormatString is the format of its cells.</summary>
+    public partial class FormatInfo
+    {
+        readonly System.Action changed;
+        string formatString = "";
+        internal FormatInfo(System.Action changed) { this.changed = changed; }
+        public string FormatString { get => formatString; set { formatString = value ?? ""; changed(); } }
     }
 
     /// <summary>Filter settings; the grid here shows no filter row or menu.</summary>
     public partial class OptionsColumnFilter
     {
         public bool AllowFilter { get; set; } = true;
-        public bool AllowAutoFilter { get; set; } = true;
-    }
-
-    /// <summary>How a column shows numbers and dates: FormatString is handed to the cell style.</summary>
-    public partial class FormatInfo
-    {
-        public FormatType FormatType { get; set; }
-        public string FormatString { get; set; } = "";
     }
 
     public partial class GridColumnCollection : Collection<GridColumn>
@@ -121,17 +122,7 @@ namespace DevExpress.XtraGrid.Columns
             this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase))
             ?? this.FirstOrDefault(c => string.Equals(c.Name, fieldName, StringComparison.OrdinalIgnoreCase));
 
-        public GridColumn ColumnByFieldName(string fieldName) => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
-        public GridColumn ColumnByName(string name) => this.FirstOrDefault(c => c.Name == name);
-
         public void AddRange(GridColumn[] columns) { foreach (var c in columns) Add(c); }
-
-        public GridColumn AddField(string fieldName)
-        {
-            var c = new GridColumn { FieldName = fieldName, Name = "col" + fieldName };
-            Add(c);
-            return c;
-        }
 
         protected override void InsertItem(int index, GridColumn item)
         {
@@ -172,6 +163,5 @@ namespace DevExpress.XtraGrid.Columns
         readonly GridView view;
         public GridColumnSortInfoCollection(GridView view) { this.view = view; }
         public void AddRange(GridColumnSortInfo[] infos) { foreach (var i in infos) Add(i); view.ApplySort(); }
-        public void ClearSorting() { Clear(); view.ApplySort(); }
     }
 }

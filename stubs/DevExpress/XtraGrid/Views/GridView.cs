@@ -19,11 +19,9 @@ namespace DevExpress.XtraGrid.Views.Grid
     public partial class GridView : BaseView
     {
         /// <summary>The handle of no row.</summary>
-        public const int InvalidRowHandle = int.MinValue;
+        const int InvalidRowHandle = int.MinValue;
 
         bool building, settingValue;
-        int lastFocusedRow = InvalidRowHandle;
-        GridColumn lastFocusedColumn;
 
         public GridView()
         {
@@ -31,7 +29,6 @@ namespace DevExpress.XtraGrid.Views.Grid
             SortInfo = new GridColumnSortInfoCollection(this);
             OptionsView.Changed += ApplyOptions;
             OptionsBehavior.Changed += ApplyOptions;
-            OptionsSelection.Changed += ApplyOptions;
         }
 
         public GridView(IContainer container) : this() { container?.Add(this); }
@@ -43,7 +40,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         public GridViewAppearances Appearance { get; } = new GridViewAppearances();
         public GridOptionsView OptionsView { get; } = new GridOptionsView();
         public GridOptionsBehavior OptionsBehavior { get; } = new GridOptionsBehavior();
-        public GridOptionsSelection OptionsSelection { get; } = new GridOptionsSelection();
         /// <summary>Number of leading sort columns the rows are grouped by; the rows stay sorted by them.</summary>
         public int GroupCount { get; set; }
         public string GroupFormat { get; set; } = "";
@@ -51,7 +47,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         /// <summary>Raised before a cell editor opens; setting Cancel keeps the cell closed.</summary>
         public event CancelEventHandler ShowingEditor;
         public event CellValueChangedEventHandler CellValueChanged;
-        public event FocusedRowChangedEventHandler FocusedRowChanged;
         public event CustomRowCellEditEventHandler CustomRowCellEdit;
         public event MouseEventHandler MouseDown;
         public event MouseEventHandler MouseUp;
@@ -90,7 +85,7 @@ namespace DevExpress.XtraGrid.Views.Grid
                     };
                     if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
                     if (c.MinWidth > 2) dc.MinimumWidth = c.MinWidth;
-                    if (!string.IsNullOrEmpty(c.DisplayFormat.FormatString)) dc.DefaultCellStyle.Format = c.DisplayFormat.FormatString;
+                    dc.DefaultCellStyle.Format = c.DisplayFormat.FormatString;
                     c.GridViewColumn = dc;
                     g.Columns.Add(dc);
                 }
@@ -110,11 +105,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         }
 
         /// <summary>Adds a shown column for each field of the data source.</summary>
-        public void PopulateColumns()
-        {
-            if (GridControl?.DataSource != null) PopulateColumns(GridControl.DataSource);
-        }
-
         void PopulateColumns(object source)
         {
             var list = new List<GridColumn>();
@@ -133,7 +123,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         internal void AfterDataSourceChange()
         {
             ApplySort();
-            lastFocusedRow = FocusedRowHandle;
         }
 
         /// <summary>Sorts the rows shown by the view's SortInfo (the data source keeps its own order).</summary>
@@ -168,10 +157,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             var g = Grid;
             if (g == null) return;
             g.RowHeadersVisible = OptionsView.ShowIndicator;
-            g.ColumnHeadersVisible = OptionsView.ShowColumnHeaders;
             g.AutoSizeColumnsMode = OptionsView.ColumnAutoWidth ? DataGridViewAutoSizeColumnsMode.Fill : DataGridViewAutoSizeColumnsMode.None;
             g.ReadOnly = !OptionsBehavior.Editable || OptionsBehavior.ReadOnly;
-            g.MultiSelect = OptionsSelection.MultiSelect;
             foreach (var c in Columns)
                 if (c.GridViewColumn != null) c.GridViewColumn.ReadOnly = g.ReadOnly || !c.OptionsColumn.AllowEdit || c.OptionsColumn.ReadOnly;
         }
@@ -219,16 +206,12 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         public int RowCount => Grid?.Rows.Count ?? 0;
 
-        public bool IsValidRowHandle(int rowHandle)
+        bool IsValidRowHandle(int rowHandle)
         {
             if (Grid == null || rowHandle < 0) return false;
             var list = SourceList;
             return rowHandle < (list?.Count ?? Grid.Rows.Count);
         }
-
-        /// <summary>The handle of the record shown at a position on screen (0 = top row).</summary>
-        public int GetRowHandle(int visibleIndex) => HandleOfRow(visibleIndex);
-        public int GetVisibleIndex(int rowHandle) => RowOfHandle(rowHandle);
 
         public int FocusedRowHandle
         {
@@ -279,7 +262,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         }
 
         /// <summary>The record of the row: a DataRowView for tables.</summary>
-        public object GetRow(int rowHandle)
+        object GetRow(int rowHandle)
         {
             if (!IsValidRowHandle(rowHandle)) return null;
             var list = SourceList;
@@ -287,8 +270,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         }
 
         public DataRow GetDataRow(int rowHandle) => (GetRow(rowHandle) as DataRowView)?.Row;
-
-        public DataRow GetFocusedDataRow() => GetDataRow(FocusedRowHandle);
 
         public object GetRowCellValue(int rowHandle, GridColumn column) => column == null ? null : GetRowCellValue(rowHandle, column.FieldName, column);
 
@@ -311,17 +292,6 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (column?.GridViewColumn == null || row < 0) return null;
             return Grid.Rows[row].Cells[column.GridViewColumn.Index].Value;
         }
-
-        public string GetRowCellDisplayText(int rowHandle, GridColumn column)
-        {
-            var v = GetRowCellValue(rowHandle, column);
-            if (v == null || v is DBNull) return "";
-            if (v is IFormattable f && !string.IsNullOrEmpty(column.DisplayFormat.FormatString)) return f.ToString(column.DisplayFormat.FormatString, null);
-            return Convert.ToString(v);
-        }
-
-        public object GetFocusedRowCellValue(GridColumn column) => GetRowCellValue(FocusedRowHandle, column);
-        public object GetFocusedRowCellValue(string fieldName) => GetRowCellValue(FocusedRowHandle, fieldName);
 
         /// <summary>The value of the focused cell (the editor's text while a cell is edited).</summary>
         public object GetFocusedValue()
@@ -362,29 +332,8 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         public void SetFocusedRowCellValue(GridColumn column, object value) => SetRowCellValue(FocusedRowHandle, column, value);
         public void SetFocusedRowCellValue(string fieldName, object value) => SetRowCellValue(FocusedRowHandle, fieldName, value);
-        public void SetFocusedValue(object value) => SetRowCellValue(FocusedRowHandle, FocusedColumn, value);
 
-        /// <summary>Adds a record to the data source (or a row to the grid when unbound) and focuses it.</summary>
-        public void AddNewRow()
-        {
-            var g = Grid;
-            if (g == null) return;
-            CloseEditor();
-            var src = g.DataSource;
-            var view = g.BoundView;
-            if (src == null) g.Rows.Add();
-            else if (view != null) view.Table.Rows.Add(view.Table.NewRow());
-            else
-            {
-                var list = ListBindingHelper.GetList(src) as IBindingList;
-                if (list == null || !list.AllowNew) return;
-                var item = list.AddNew();
-                (item as IEditableObject)?.EndEdit();
-            }
-            FocusedRowHandle = (SourceList?.Count ?? g.Rows.Count) - 1;
-        }
-
-        public void DeleteRow(int rowHandle)
+        void DeleteRow(int rowHandle)
         {
             var g = Grid;
             if (g == null || !IsValidRowHandle(rowHandle)) return;
@@ -403,17 +352,8 @@ namespace DevExpress.XtraGrid.Views.Grid
         /// <summary>The editor open in the focused cell, or null.</summary>
         public BaseEdit ActiveEditor => Grid?.EditingControl as BaseEdit;
 
-        public void ShowEditor() => Grid?.BeginEdit(true);
-        public void HideEditor() => Grid?.CancelEdit();
-
         /// <summary>Ends editing, storing the editor's value in the cell.</summary>
         public void CloseEditor() { var g = Grid; if (g != null && g.IsCurrentCellInEditMode) g.EndEdit(); }
-
-        public bool PostEditor()
-        {
-            var g = Grid;
-            return g == null || !g.IsCurrentCellInEditMode || g.CommitEdit(DataGridViewDataErrorContexts.Commit);
-        }
 
         /// <summary>Stores the focused row's values in the data source.</summary>
         public bool UpdateCurrentRow()
@@ -430,7 +370,7 @@ namespace DevExpress.XtraGrid.Views.Grid
 
         public GridHitInfo CalcHitInfo(int x, int y)
         {
-            var info = new GridHitInfo { HitPoint = new Point(x, y), RowHandle = InvalidRowHandle };
+            var info = new GridHitInfo { RowHandle = InvalidRowHandle };
             var g = Grid;
             if (g == null) return info;
             var ht = g.HitTest(x, y);
@@ -451,7 +391,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         {
             g.CellBeginEdit += Grid_CellBeginEdit;
             g.CellValueChanged += Grid_CellValueChanged;
-            g.CurrentCellChanged += Grid_CurrentCellChanged;
             g.CellFormatting += Grid_CellFormatting;
             g.MouseDown += Grid_MouseDown;
             g.MouseUp += Grid_MouseUp;
@@ -463,7 +402,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         {
             g.CellBeginEdit -= Grid_CellBeginEdit;
             g.CellValueChanged -= Grid_CellValueChanged;
-            g.CurrentCellChanged -= Grid_CurrentCellChanged;
             g.CellFormatting -= Grid_CellFormatting;
             g.MouseDown -= Grid_MouseDown;
             g.MouseUp -= Grid_MouseUp;
@@ -489,19 +427,6 @@ namespace DevExpress.XtraGrid.Views.Grid
             CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(handle, column, GetRowCellValue(handle, column)));
         }
 
-        void Grid_CurrentCellChanged(object sender, EventArgs e)
-        {
-            if (!IsMine(sender) || building) return;
-            int row = FocusedRowHandle;
-            if (row != lastFocusedRow)
-            {
-                int prev = lastFocusedRow;
-                lastFocusedRow = row;
-                FocusedRowChanged?.Invoke(this, new FocusedRowChangedEventArgs(prev, row));
-            }
-            lastFocusedColumn = FocusedColumn;
-        }
-
         void Grid_CellFormatting(object sender, DataGridViewCellFormattingEventArgs e)
         {
             if (!IsMine(sender) || e.RowIndex < 0) return;
@@ -515,7 +440,7 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (column.AppearanceCell.Options.UseForeColor) e.CellStyle.ForeColor = column.AppearanceCell.ForeColor;
             foreach (var fc in FormatConditions)
             {
-                if (fc.Column != null && fc.Column != column && !fc.ApplyToRow) continue;
+                if (fc.Column != null && fc.Column != column) continue;
                 var value = fc.Column == null || fc.Column == column ? e.Value : GetRowCellValue(HandleOfRow(e.RowIndex), fc.Column);
                 if (!fc.Matches(value)) continue;
                 if (!fc.Appearance.BackColor.IsEmpty) e.CellStyle.BackColor = fc.Appearance.BackColor;
@@ -600,17 +525,12 @@ namespace DevExpress.XtraGrid.Views.Grid
 
     public partial class GridOptionsView
     {
-        bool showIndicator = true, columnAutoWidth = true, showColumnHeaders = true;
+        bool showIndicator = true, columnAutoWidth = true;
         internal event Action Changed;
         public bool ShowGroupPanel { get; set; } = true;
         public bool ShowIndicator { get => showIndicator; set { showIndicator = value; Changed?.Invoke(); } }
-        public bool ShowColumnHeaders { get => showColumnHeaders; set { showColumnHeaders = value; Changed?.Invoke(); } }
         public bool ColumnAutoWidth { get => columnAutoWidth; set { columnAutoWidth = value; Changed?.Invoke(); } }
         public GroupFooterShowMode GroupFooterShowMode { get; set; } = GroupFooterShowMode.VisibleIfExpanded;
-        public bool ShowFooter { get; set; }
-        public bool ShowGroupedColumns { get; set; }
-        public bool EnableAppearanceEvenRow { get; set; }
-        public bool EnableAppearanceOddRow { get; set; }
     }
 
     public partial class GridOptionsBehavior
@@ -619,13 +539,6 @@ namespace DevExpress.XtraGrid.Views.Grid
         internal event Action Changed;
         public bool Editable { get => editable; set { editable = value; Changed?.Invoke(); } }
         public bool ReadOnly { get => readOnly; set { readOnly = value; Changed?.Invoke(); } }
-    }
-
-    public partial class GridOptionsSelection
-    {
-        bool multiSelect;
-        internal event Action Changed;
-        public bool MultiSelect { get => multiSelect; set { multiSelect = value; Changed?.Invoke(); } }
     }
 
     public partial class GridViewAppearances
@@ -654,12 +567,9 @@ namespace DevExpress.XtraGrid.Views.Grid.ViewInfo
     /// <summary>What lies under a point of the grid.</summary>
     public partial class GridHitInfo
     {
-        public Point HitPoint { get; internal set; }
         public int RowHandle { get; internal set; }
         public GridColumn Column { get; internal set; }
         public GridHitTest HitTest { get; internal set; }
         public bool InRowCell => HitTest == GridHitTest.RowCell;
-        public bool InRow => HitTest == GridHitTest.RowCell || HitTest == GridHitTest.RowIndicator;
-        public bool InColumn => HitTest == GridHitTest.Column;
     }
 }

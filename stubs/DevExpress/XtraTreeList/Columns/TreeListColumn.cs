@@ -55,7 +55,7 @@ namespace DevExpress.XtraTreeList.Columns
         public AppearanceObject AppearanceHeader { get; } = new AppearanceObject();
         public TreeListOptionsColumn OptionsColumn { get; } = new TreeListOptionsColumn();
 
-        public string GetCaption() => string.IsNullOrEmpty(caption) ? fieldName : caption;
+        internal string GetCaption() => string.IsNullOrEmpty(caption) ? fieldName : caption;
         public override string ToString() => GetCaption();
     }
 
@@ -63,8 +63,6 @@ namespace DevExpress.XtraTreeList.Columns
     {
         public bool AllowEdit { get; set; } = true;
         public bool AllowMove { get; set; } = true;
-        public bool AllowSort { get; set; } = true;
-        public bool AllowFocus { get; set; } = true;
         public bool ReadOnly { get; set; }
     }
 
@@ -78,17 +76,7 @@ namespace DevExpress.XtraTreeList.Columns
             this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase))
             ?? this.FirstOrDefault(c => string.Equals(c.Name, fieldName, StringComparison.OrdinalIgnoreCase));
 
-        public TreeListColumn ColumnByFieldName(string fieldName) => this.FirstOrDefault(c => string.Equals(c.FieldName, fieldName, StringComparison.OrdinalIgnoreCase));
-        public TreeListColumn ColumnByName(string name) => this.FirstOrDefault(c => c.Name == name);
-
         public void AddRange(TreeListColumn[] columns) { foreach (var c in columns) Add(c); }
-
-        public TreeListColumn Add()
-        {
-            var c = new TreeListColumn();
-            Add(c);
-            return c;
-        }
 
         protected override void InsertItem(int index, TreeListColumn item)
         {

@@ -11,7 +11,7 @@ namespace DevExpress.XtraTreeList.Nodes
     public partial class TreeListNode
     {
         readonly List<object> values = new List<object>();
-        bool expanded, isChecked;
+        bool expanded;
 
         internal TreeListNode(TreeList treeList, TreeListNode parent, int id)
         {
@@ -31,16 +31,12 @@ namespace DevExpress.XtraTreeList.Nodes
         public object Tag { get; set; }
         public int ImageIndex { get; set; } = -1;
         public int SelectImageIndex { get; set; } = -1;
+        /// <summary>Kept for the node; the tree here draws no state images.</summary>
         public int StateImageIndex { get; set; } = -1;
 
-        public int Level => ParentNode == null ? 0 : ParentNode.Level + 1;
+        internal int Level => ParentNode == null ? 0 : ParentNode.Level + 1;
         public bool HasChildren => Nodes.Count > 0;
         public TreeListNode RootNode { get { var n = this; while (n.ParentNode != null) n = n.ParentNode; return n; } }
-        public TreeListNodes OwnerNodes => ParentNode?.Nodes ?? TreeList?.Nodes;
-        public TreeListNode FirstNode => Nodes.FirstNode;
-        public TreeListNode LastNode => Nodes.LastNode;
-        public TreeListNode NextNode { get { var o = OwnerNodes; int i = o?.IndexOf(this) ?? -1; return i >= 0 && i + 1 < o.Count ? o[i + 1] : null; } }
-        public TreeListNode PrevNode { get { var o = OwnerNodes; int i = o?.IndexOf(this) ?? -1; return i > 0 ? o[i - 1] : null; } }
 
         public bool Expanded
         {
@@ -56,14 +52,11 @@ namespace DevExpress.XtraTreeList.Nodes
         /// <summary>Sets Expanded without events or a new layout (the caller lays out the rows).</summary>
         internal void SetExpandedQuiet(bool value) => expanded = value;
 
-        public bool Checked { get => isChecked; set { isChecked = value; TreeList?.InvalidateNode(this); } }
-        public bool Visible { get; set; } = true;
-        public bool Focused => TreeList?.FocusedNode == this;
+        bool visible = true;
+        /// <summary>A hidden node and its children are left out of the shown rows.</summary>
+        public bool Visible { get => visible; set { if (visible == value) return; visible = value; TreeList?.RefreshRows(); } }
+        internal bool Focused => TreeList?.FocusedNode == this;
         public bool Selected { get => TreeList != null && TreeList.IsNodeSelected(this); set { if (value && TreeList != null) TreeList.FocusedNode = this; } }
-
-        public void ExpandAll() { Expanded = true; foreach (var n in Nodes) n.ExpandAll(); }
-        public void Collapse() => Expanded = false;
-        public void Expand() => Expanded = true;
 
         /// <summary>The value of the cell in the column given as a TreeListColumn, a field name or a column index.</summary>
         public object GetValue(object column)
@@ -128,7 +121,6 @@ namespace DevExpress.XtraTreeList.Nodes
         public int Count => list.Count;
         public TreeListNode this[int index] => list[index];
         public TreeListNode FirstNode => list.Count > 0 ? list[0] : null;
-        public TreeListNode LastNode => list.Count > 0 ? list[list.Count - 1] : null;
 
         public int IndexOf(TreeListNode node) => list.IndexOf(node);
 
