@@ -123,7 +123,33 @@ namespace DevExpress.XtraBars.Docking
             if (Appearance.Options.UseFont) Font = Appearance.Font;
         }
 
-        protected override void OnParentChanged(EventArgs e) { base.OnParentChanged(e); Dock = dock; }
+        Splitter splitter;
+
+        /// <summary>A panel docked to a side of a form gets a splitter beside it to resize it.</summary>
+        protected override void OnParentChanged(EventArgs e)
+        {
+            base.OnParentChanged(e);
+            Dock = dock;
+            splitter?.Parent?.Controls.Remove(splitter);
+            if (Parent == null || Parent is DockPanel || base.Dock == DockStyle.None || base.Dock == DockStyle.Fill) return;
+            if (splitter == null) splitter = new Splitter { MinSize = 20 };
+            splitter.Dock = base.Dock;
+            splitter.Visible = Visible;
+            Parent.Controls.Add(splitter);
+            Parent.Controls.SetChildIndex(splitter, Parent.Controls.GetChildIndex(this));
+        }
+
+        protected override void OnDockChanged(EventArgs e)
+        {
+            base.OnDockChanged(e);
+            if (splitter != null && base.Dock != DockStyle.None && base.Dock != DockStyle.Fill) splitter.Dock = base.Dock;
+        }
+
+        protected override void OnVisibleChanged(EventArgs e)
+        {
+            base.OnVisibleChanged(e);
+            if (splitter != null && Parent != null) splitter.Visible = Visible;
+        }
 
         protected override void OnControlAdded(ControlEventArgs e)
         {
