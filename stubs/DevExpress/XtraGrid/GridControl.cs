@@ -78,6 +78,14 @@ namespace DevExpress.XtraGrid
 
         void EditorKeyPressRelay(object sender, KeyPressEventArgs e) => EditorKeyPress?.Invoke(sender, e);
 
+        /// <summary>A click on a cell opens its editor, as a click on a grid cell does.</summary>
+        protected override void OnCellClick(DataGridViewCellEventArgs e)
+        {
+            base.OnCellClick(e);
+            if (e.RowIndex >= 0 && e.ColumnIndex >= 0 && CurrentCell != null && CurrentCell.RowIndex == e.RowIndex && CurrentCell.ColumnIndex == e.ColumnIndex && !IsCurrentCellInEditMode)
+                BeginEdit(false);
+        }
+
         protected override void OnDataError(bool displayErrorDialogIfNoHandler, DataGridViewDataErrorEventArgs e)
         {
             // A value that does not fit the field is refused and the cell keeps its old value.

@@ -56,6 +56,20 @@ namespace DevExpress.XtraTreeList
         public TreeListOptionsDragAndDrop OptionsDragAndDrop { get; } = new TreeListOptionsDragAndDrop();
         public DevExpress.LookAndFeel.UserLookAndFeel LookAndFeel { get; } = new DevExpress.LookAndFeel.UserLookAndFeel();
         public Rectangle CustomizationFormBounds { get; set; }
+
+        DevExpress.XtraEditors.Controls.BorderStyles borderStyle;
+        /// <summary>The border: none, a single line, or sunken for Default and Style3D.</summary>
+        public new DevExpress.XtraEditors.Controls.BorderStyles BorderStyle
+        {
+            get => borderStyle;
+            set
+            {
+                borderStyle = value;
+                base.BorderStyle = value == DevExpress.XtraEditors.Controls.BorderStyles.NoBorder ? System.Windows.Forms.BorderStyle.None
+                    : value == DevExpress.XtraEditors.Controls.BorderStyles.Default || value == DevExpress.XtraEditors.Controls.BorderStyles.Style3D ? System.Windows.Forms.BorderStyle.Fixed3D
+                    : System.Windows.Forms.BorderStyle.FixedSingle;
+            }
+        }
         /// <summary>Indent of each tree level in pixels.</summary>
         public int TreeLevelWidth { get; set; } = 18;
         /// <summary>Images shown before the node text (an ImageList or an ImageCollection); ImageIndex, or SelectImageIndex when focused, picks one.</summary>
@@ -642,15 +656,26 @@ namespace DevExpress.XtraTreeList
             return info;
         }
 
+        bool glyphClicked;
+
         protected override void OnMouseDown(MouseEventArgs e)
         {
             var hit = CalcHitInfo(e.Location);
-            if (e.Button == MouseButtons.Left && hit.HitInfoType == HitInfoType.Button)
+            glyphClicked = e.Button == MouseButtons.Left && hit.HitInfoType == HitInfoType.Button;
+            if (glyphClicked)
             {
                 hit.Node.Expanded = !hit.Node.Expanded;
                 return;
             }
             base.OnMouseDown(e);
+        }
+
+        /// <summary>A click on a cell text opens its editor (in an editable tree).</summary>
+        protected override void OnCellClick(DataGridViewCellEventArgs e)
+        {
+            base.OnCellClick(e);
+            if (glyphClicked || e.RowIndex < 0 || e.ColumnIndex < 0 || IsCurrentCellInEditMode) return;
+            if (CurrentCell != null && CurrentCell.RowIndex == e.RowIndex && CurrentCell.ColumnIndex == e.ColumnIndex) BeginEdit(false);
         }
 
         protected override void OnMouseDoubleClick(MouseEventArgs e)
