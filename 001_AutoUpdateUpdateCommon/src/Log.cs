@@ -4,7 +4,7 @@ using System.IO;
 namespace AutoUpdate.UpdateCommon
 {
     /// <summary>
-    /// 升级日志：追加写入程序目录下的 AutoUpdate.log
+    /// 升级日志：追加写入程序目录下的 update.log（升级窗口失败时提示查看此文件）
     /// </summary>
     public static class Log
     {
@@ -12,7 +12,7 @@ namespace AutoUpdate.UpdateCommon
         {
             try
             {
-                File.AppendAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AutoUpdate.log"),
+                File.AppendAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "update.log"),
                     DateTime.Now.ToString(XmlFileGetVersionInfo.timeFormat) + " " + message + Environment.NewLine);
             }
             catch (IOException) { }

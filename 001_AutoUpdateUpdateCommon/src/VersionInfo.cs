@@ -29,7 +29,7 @@ namespace AutoUpdate.UpdateCommon
         /// <summary>相对路径（发布时为文件夹，读取时含文件名）</summary>
         public string RelativePath { get; set; }
         public string Description { get; set; }
-        /// <summary>发布时源文件的实际路径</summary>
+        /// <summary>文件的实际位置：发布时为源文件路径，升级服务下发时为下载地址</summary>
         public string RealPath { get; set; }
         public bool HaveDownFlag { get; set; }
         public bool HaveUpdateFlag { get; set; }

@@ -327,7 +327,16 @@ namespace ClientForm
                 Process[] pArry = Process.GetProcesses();
                 foreach (Process p in pArry)
                 {
-                    string processName = p.ProcessName.ToUpper() + ".exe";
+                    string processName;
+                    try
+                    {
+                        processName = p.ProcessName.ToUpper() + ".exe";
+                    }
+                    catch (InvalidOperationException)
+                    {
+                        // the process ended after the list was taken
+                        continue;
+                    }
                     if (processName == tName)
                     {
                         retry = false;
