@@ -20,15 +20,6 @@ namespace DevExpress.XtraTab
         public AppearanceObject PageClient { get; } = new AppearanceObject();
     }
 
-    public delegate void TabPageChangedEventHandler(object sender, TabPageChangedEventArgs e);
-
-    public partial class TabPageChangedEventArgs : EventArgs
-    {
-        public TabPageChangedEventArgs(XtraTabPage prevPage, XtraTabPage page) { PrevPage = prevPage; Page = page; }
-        public XtraTabPage PrevPage { get; }
-        public XtraTabPage Page { get; }
-    }
-
     public partial class XtraTabPage : TabPage
     {
         bool pageVisible = true;
@@ -60,7 +51,7 @@ namespace DevExpress.XtraTab
     public partial class XtraTabControl : TabControl, ISupportInitialize
     {
         bool syncing;
-        XtraTabPage selectedBefore, pending;
+        XtraTabPage pending;
         DefaultBoolean showTabHeader = DefaultBoolean.Default;
         readonly ToolStrip headerButtons = new ToolStrip { GripStyle = ToolStripGripStyle.Hidden, Dock = DockStyle.None, AutoSize = true, RenderMode = ToolStripRenderMode.System };
 
@@ -70,7 +61,6 @@ namespace DevExpress.XtraTab
             CustomHeaderButtons = new Buttons.CustomHeaderButtonCollection(this);
         }
 
-        public event TabPageChangedEventHandler SelectedPageChanged;
         public event ViewInfo.CustomHeaderButtonEventHandler CustomHeaderButtonClick;
 
         public new XtraTabPageCollection TabPages { get; }
@@ -137,22 +127,6 @@ namespace DevExpress.XtraTab
                 ResumeLayout();
             }
             finally { syncing = false; }
-            FireSelected();
-        }
-
-        protected override void OnSelectedIndexChanged(EventArgs e)
-        {
-            base.OnSelectedIndexChanged(e);
-            if (!syncing) FireSelected();
-        }
-
-        void FireSelected()
-        {
-            var now = SelectedTabPage;
-            if (now == selectedBefore) return;
-            var prev = selectedBefore;
-            selectedBefore = now;
-            SelectedPageChanged?.Invoke(this, new TabPageChangedEventArgs(prev, now));
         }
 
         internal void HeaderButtonsChanged()
