@@ -126,6 +126,7 @@ namespace DevExpress.XtraTreeList
                     };
                     if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
                     if (c.MinWidth > 2) dc.MinimumWidth = c.MinWidth;
+                    dc.HeaderCell.Style.Alignment = DevExpress.XtraGrid.Columns.GridColumn.Align(c.AppearanceHeader.TextOptions.HAlignment);
                     c.GridViewColumn = dc;
                     base.Columns.Add(dc);
                 }

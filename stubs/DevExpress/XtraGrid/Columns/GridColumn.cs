@@ -18,15 +18,14 @@ namespace DevExpress.XtraGrid.Columns
         RepositoryItem columnEdit;
 
         /// <summary>The view whose Columns hold this column.</summary>
-        public GridView View { get; internal set; }
+        internal GridView View { get; set; }
         /// <summary>The DataGridView column that shows this column while the grid is built.</summary>
         internal DataGridViewColumn GridViewColumn { get; set; }
 
         public string Name { get; set; } = "";
         public string FieldName { get => fieldName; set { fieldName = value ?? ""; Changed(true); } }
         public string Caption { get => caption; set { caption = value ?? ""; if (GridViewColumn != null) GridViewColumn.HeaderText = GetCaption(); } }
-        public int Width { get => width; set { width = value; if (GridViewColumn != null && value > 0) GridViewColumn.Width = value; } }
-        public int MinWidth { get; set; }
+        public int Width { get => width; set { width = value; if (GridViewColumn != null && value > 0) { GridViewColumn.Width = value; GridViewColumn.FillWeight = value; } } }
 
         /// <summary>Shown columns have a VisibleIndex of 0 or more; hiding a column sets it to -1.</summary>
         public bool Visible
@@ -50,7 +49,6 @@ namespace DevExpress.XtraGrid.Columns
 
         /// <summary>Index of the column in its view's Columns.</summary>
         public int AbsoluteIndex => View == null ? -1 : View.Columns.IndexOf(this);
-        public int ColumnHandle => AbsoluteIndex;
 
         /// <summary>The editor the cells of this column edit with.</summary>
         public RepositoryItem ColumnEdit { get => columnEdit; set => columnEdit = value; }
@@ -67,6 +65,12 @@ namespace DevExpress.XtraGrid.Columns
             OptionsColumn.Changed += () => { if (GridViewColumn != null) GridViewColumn.SortMode = SortMode; };
             DisplayFormat = new FormatInfo(() => { if (GridViewColumn != null) GridViewColumn.DefaultCellStyle.Format = DisplayFormat.FormatString; });
         }
+
+        /// <summary>The Windows Forms alignment of a horizontal alignment (Default leaves it as it is).</summary>
+        internal static DataGridViewContentAlignment Align(HorzAlignment h) =>
+            h == HorzAlignment.Center ? DataGridViewContentAlignment.MiddleCenter
+            : h == HorzAlignment.Far ? DataGridViewContentAlignment.MiddleRight
+            : h == HorzAlignment.Near ? DataGridViewContentAlignment.MiddleLeft : DataGridViewContentAlignment.NotSet;
 
         internal DataGridViewColumnSortMode SortMode => OptionsColumn.AllowSort == DefaultBoolean.False ? DataGridViewColumnSortMode.NotSortable : DataGridViewColumnSortMode.Automatic;
 

@@ -1,4 +1,4 @@
-// Stand-in for DevExpress DevExpress.XtraGrid.Views.Grid: the grid view; its columns become DataGridView columns and a row handle is a DataGridView row index.
+// Stand-in for DevExpress DevExpress.XtraGrid.Views.Grid: the grid view; its columns become DataGridView columns, and a row handle is the index of the record in the data source.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -30,8 +30,6 @@ namespace DevExpress.XtraGrid.Views.Grid
             OptionsView.Changed += ApplyOptions;
             OptionsBehavior.Changed += ApplyOptions;
         }
-
-        public GridView(IContainer container) : this() { container?.Add(this); }
 
         public GridColumnCollection Columns { get; }
         public GridColumnSortInfoCollection SortInfo { get; }
@@ -84,8 +82,8 @@ namespace DevExpress.XtraGrid.Views.Grid
                         SortMode = c.SortMode,
                     };
                     if (c.Width > 0) { dc.Width = c.Width; dc.FillWeight = c.Width; }
-                    if (c.MinWidth > 2) dc.MinimumWidth = c.MinWidth;
                     dc.DefaultCellStyle.Format = c.DisplayFormat.FormatString;
+                    dc.HeaderCell.Style.Alignment = GridColumn.Align(c.AppearanceHeader.TextOptions.HAlignment);
                     c.GridViewColumn = dc;
                     g.Columns.Add(dc);
                 }
@@ -436,6 +434,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (Appearance.SelectedRow.Options.UseBackColor && !Appearance.SelectedRow.BackColor.IsEmpty) e.CellStyle.SelectionBackColor = Appearance.SelectedRow.BackColor;
             if (Appearance.SelectedRow.Options.UseForeColor && !Appearance.SelectedRow.ForeColor.IsEmpty) e.CellStyle.SelectionForeColor = Appearance.SelectedRow.ForeColor;
             if (column == null) return;
+            var align = GridColumn.Align(column.AppearanceCell.TextOptions.HAlignment);
+            if (align != DataGridViewContentAlignment.NotSet) e.CellStyle.Alignment = align;
             if (column.AppearanceCell.Options.UseBackColor) e.CellStyle.BackColor = column.AppearanceCell.BackColor;
             if (column.AppearanceCell.Options.UseForeColor) e.CellStyle.ForeColor = column.AppearanceCell.ForeColor;
             foreach (var fc in FormatConditions)
