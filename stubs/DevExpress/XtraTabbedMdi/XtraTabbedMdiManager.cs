@@ -24,19 +24,16 @@ namespace DevExpress.XtraTabbedMdi
         internal readonly ToolStripButton Button = new ToolStripButton { DisplayStyle = ToolStripItemDisplayStyle.ImageAndText };
         internal XtraTabbedMdiManager Manager;
         int imageIndex = -1;
-        Image image;
         internal XtraMdiTabPage(XtraTabbedMdiManager manager, Form child) { Manager = manager; MdiChild = child; Button.Tag = this; Update(); }
         public Form MdiChild { get; }
-        public string Text { get => MdiChild.Text; set => MdiChild.Text = value; }
-        public DefaultBoolean ShowCloseButton { get; set; }
-        public bool PageEnabled { get => Button.Enabled; set => Button.Enabled = value; }
-        public string Tooltip { get => Button.ToolTipText; set => Button.ToolTipText = value; }
-        public Image Image { get => image; set { image = value; Update(); } }
+        DefaultBoolean showClose;
+        /// <summary>False takes the close mark off the page's tab.</summary>
+        public DefaultBoolean ShowCloseButton { get => showClose; set { showClose = value; Update(); } }
         public int ImageIndex { get => imageIndex; set { imageIndex = value; Update(); } }
         internal void Update()
         {
             Button.Text = MdiChild.Text + (ShowCloseButton == DefaultBoolean.False ? "" : "   \u00D7");
-            Button.Image = image ?? XtraBars.BarImages.Get(Manager.Images, imageIndex);
+            Button.Image = XtraBars.BarImages.Get(Manager.Images, imageIndex);
         }
     }
 
@@ -45,8 +42,7 @@ namespace DevExpress.XtraTabbedMdi
         internal readonly List<XtraMdiTabPage> List = new List<XtraMdiTabPage>();
         public int Count => List.Count;
         public XtraMdiTabPage this[int index] => List[index];
-        public XtraMdiTabPage this[Form child] { get { foreach (var p in List) if (p.MdiChild == child) return p; return null; } }
-        public int IndexOf(XtraMdiTabPage page) => List.IndexOf(page);
+        internal XtraMdiTabPage this[Form child] { get { foreach (var p in List) if (p.MdiChild == child) return p; return null; } }
         public IEnumerator<XtraMdiTabPage> GetEnumerator() => List.GetEnumerator();
         System.Collections.IEnumerator System.Collections.IEnumerable.GetEnumerator() => List.GetEnumerator();
     }
