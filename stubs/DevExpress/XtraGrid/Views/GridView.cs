@@ -202,7 +202,8 @@ namespace DevExpress.XtraGrid.Views.Grid
             return -1;
         }
 
-        public int RowCount => Grid?.Rows.Count ?? 0;
+        /// <summary>Number of records (rows when unbound).</summary>
+        public int RowCount => Grid == null ? 0 : SourceList?.Count ?? Grid.Rows.Count;
 
         bool IsValidRowHandle(int rowHandle)
         {
@@ -217,7 +218,10 @@ namespace DevExpress.XtraGrid.Views.Grid
             {
                 var g = Grid;
                 int row = g?.CurrentCell?.RowIndex ?? g?.CurrentRow?.Index ?? -1;
-                return HandleOfRow(row);
+                if (row >= 0) return HandleOfRow(row);
+                // With records but no current cell yet (the grid is not shown), the first record has the focus.
+                if (RowCount == 0) return InvalidRowHandle;
+                return g.Rows.Count > 0 ? HandleOfRow(0) : 0;
             }
             set
             {
