@@ -88,7 +88,10 @@ namespace ClientForm
                 return;
             e.DrawDefault = false;
             e.Graphics.FillRectangle(SystemBrushes.Window, e.Bounds);
-            ButtonRenderer.DrawButton(e.Graphics, Rectangle.Inflate(e.Bounds, -1, 0), e.SubItem.Text, listView.Font, false, PushButtonState.Normal);
+            Rectangle button = Rectangle.Inflate(e.Bounds, -1, 0);
+            ButtonRenderer.DrawButton(e.Graphics, button, PushButtonState.Normal);
+            TextRenderer.DrawText(e.Graphics, e.SubItem.Text, listView.Font, button, SystemColors.ControlText,
+                TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.NoPadding);
         }
 
         private void listView_MouseClick(object sender, MouseEventArgs e)
