@@ -1,12 +1,6 @@
 Partial Public Class MDIMain
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Declare Function GetCursorPos Lib "user32" (ByRef lpPoint As Point) As Boolean
-    Private Declare Function GetDC Lib "user32" (ByVal ptr As IntPtr) As IntPtr
-    Private Declare Function GetDeviceCaps Lib "gdi32" (ByVal hdc As IntPtr, ByVal nIndex As Integer) As Integer
-    Private Declare Function ReleaseDC Lib "user32" (ByVal hWnd As IntPtr, ByVal hDc As IntPtr) As IntPtr
-    Const VERTRES As Integer = 10
-    Const DESKTOPVERTRES As Integer = 117
 
 
 

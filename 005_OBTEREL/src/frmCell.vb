@@ -304,7 +304,7 @@ ErrHandler:
                     ' A name with no dot gets ".cll"; any other ending that is not ".CLL" in any
                     ' case also gets ".cll" appended, so "calc.v2" becomes "calc.v2.cll".
                     If InStr(1, strFile, ".") = 0 Then strFile = strFile + ".cll"
-                    If Right(UCase(strFile), 4) <> ".CLL" Then
+                    If Strings.Right(UCase(strFile), 4) <> ".CLL" Then
                         strFile = strFile + ".cll"
                     Else
                         blnExtOK = True

@@ -1,0 +1,4 @@
+Partial Public Class frmSelect
+    Private components As System.ComponentModel.IContainer
+    Private powerTemp As String
+End Class
