@@ -240,8 +240,10 @@ namespace DevExpress.XtraBars
     }
 
     /// <summary>A panel that an item drops down; here it shows in a ToolStripDropDown.</summary>
-    public partial class PopupControlContainer : Panel
+    public partial class PopupControlContainer : Panel, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         ToolStripDropDown dropDown;
         internal IBarItemOwner owner;
         public PopupControlContainer() { Visible = false; }

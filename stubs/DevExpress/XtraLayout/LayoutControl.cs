@@ -14,8 +14,10 @@ namespace DevExpress.XtraLayout
         public Size Size { get; set; }
     }
 
-    public partial class LayoutControlGroup : BaseLayoutItem
+    public partial class LayoutControlGroup : BaseLayoutItem, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         public DefaultBoolean EnableIndentsWithoutBorders { get; set; }
         public bool GroupBordersVisible { get; set; } = true;
     }

@@ -330,8 +330,10 @@ namespace DevExpress.XtraBars.Ribbon
     }
 
     /// <summary>One recent file in the application menu's right pane: a label with a pin image.</summary>
-    public partial class AppMenuFileLabel : Label
+    public partial class AppMenuFileLabel : Label, ISupportInitialize
     {
+        public void BeginInit() { }
+        public void EndInit() { }
         string caption; bool isChecked;
         public AppMenuFileLabel() { ImageAlign = ContentAlignment.MiddleRight; TextAlign = ContentAlignment.MiddleLeft; Cursor = Cursors.Hand; }
         public event EventHandler LabelClick;
