@@ -57,9 +57,8 @@ namespace TXTextControl
                 }
             }
             image.ReadFile();
-            int pos = textPosition < 0 ? _tx.SelectionStart : textPosition;
-            _tx.InsertAt(pos, textPosition < 0 ? _tx.SelectionLength : 0, "\uFFFC", _tx.Pending, image);
-            _tx.Select(pos + 1, 0);
+            int pos = textPosition < 0 ? _tx.CaretStart : textPosition;
+            _tx.InsertAt(pos, textPosition < 0 ? _tx.CaretLength : 0, "\uFFFC", _tx.Pending, image);
             return true;
         }
 
@@ -146,10 +145,10 @@ namespace TXTextControl
             {
                 string v = TextControl.Normalize(value).Replace('\n', ' ').Replace('\t', ' ');
                 // the caret stays where it was (after the table while a writer fills it)
-                int caret = _t.Tx.SelectionStart, start = _t.CellStart(_r, _c), old = Length;
+                int caret = _t.Tx.CaretStart, start = _t.CellStart(_r, _c), old = Length;
                 _t.Tx.InsertAt(start, old, v, _t.Tx.Pending);
                 if (caret >= start + old) caret += v.Length - old;
-                _t.Tx.Select(Math.Min(caret, _t.Tx.Doc.Length), 0);
+                _t.Tx.SetCaret(caret, 0);
             }
         }
     }
@@ -219,7 +218,7 @@ namespace TXTextControl
         {
             if (rows < 1 || columns < 1) return false;
             Items.RemoveAll(t => t.ID == id);
-            int pos = _tx.SelectionStart;
+            int pos = _tx.CaretStart;
             if (pos > 0 && _tx.Doc[pos - 1] != '\n') { _tx.InsertAt(pos, 0, "\n", _tx.Pending); pos++; }
             var sb = new System.Text.StringBuilder();
             for (int r = 0; r < rows; r++) sb.Append(new string('\t', columns - 1)).Append('\n');
@@ -227,7 +226,7 @@ namespace TXTextControl
             _tx.InsertAt(pos, 0, sb.ToString(), _tx.Pending);
             table.Start = pos;
             Items.Add(table);
-            _tx.Select(pos + sb.Length, 0);
+            _tx.SetCaret(pos + sb.Length, 0);
             return true;
         }
 

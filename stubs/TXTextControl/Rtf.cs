@@ -12,21 +12,27 @@ namespace TXTextControl
 {
     internal static class RtfWriter
     {
-        public static string Write(TextControl tx)
+        public static string Write(TextControl tx) => Write(tx, false);
+
+        /// <summary>RTF for the control's own view: the body only, tables as tab-separated lines,
+        /// pictures as one placeholder character each, so the view's text matches the document.</summary>
+        public static string WriteView(TextControl tx) => Write(tx, true);
+
+        private static string Write(TextControl tx, bool view)
         {
             var fonts = new List<string> { "Arial" };
             var colors = new List<int> { Color.Black.ToArgb() };
             var body = new StringBuilder();
             var header = tx.Sections.First.HeadersAndFooters.Items;
-            foreach (var hf in header)
+            foreach (var hf in view ? new List<HeaderFooter>() : header)
             {
                 string kw = hf.Type == HeaderFooterType.Footer ? "footer" : hf.Type == HeaderFooterType.FirstPageHeader ? "headerf"
                     : hf.Type == HeaderFooterType.FirstPageFooter ? "footerf" : "header";
                 body.Append("{\\").Append(kw).Append(' ');
-                WriteBody(hf.Body, body, fonts, colors);
+                WriteBody(hf.Body, body, fonts, colors, false);
                 body.Append("}\r\n");
             }
-            WriteBody(tx, body, fonts, colors);
+            WriteBody(tx, body, fonts, colors, view);
 
             var sb = new StringBuilder();
             sb.Append("{\\rtf1\\ansi\\ansicpg936\\deff0\\uc1{\\fonttbl");
@@ -49,10 +55,10 @@ namespace TXTextControl
         // Page margins are kept in hundredths of an inch (79 = 2 cm).
         private static int Twips(double hundredthsInch) => (int)Math.Round(hundredthsInch * 14.4);
 
-        private static void WriteBody(TextControl tx, StringBuilder sb, List<string> fonts, List<int> colors)
+        private static void WriteBody(TextControl tx, StringBuilder sb, List<string> fonts, List<int> colors, bool view)
         {
             string text = tx.Doc.ToString();
-            var tables = tx.Tables.Items.OrderBy(t => t.Start).ToList();
+            var tables = view ? new List<Table>() : tx.Tables.Items.OrderBy(t => t.Start).ToList();
             int pos = 0;
             while (pos < text.Length)
             {
@@ -70,7 +76,7 @@ namespace TXTextControl
                 if (next != null && next.Start <= end) { end = next.Start; par = false; }
                 var pf = tx.Formats[Math.Min(par ? end : Math.Max(pos, end - 1), tx.Formats.Count - 1)];
                 sb.Append("\\pard").Append(ParaProps(pf));
-                WriteRuns(tx, pos, end, sb, fonts, colors);
+                WriteRuns(tx, pos, end, sb, fonts, colors, view);
                 if (par) sb.Append("\\par\r\n"); else sb.Append("\r\n");
                 pos = par ? end + 1 : end;
             }
@@ -101,7 +107,7 @@ namespace TXTextControl
                     int s = t.CellStart(r, c), e = s + t.Len[r, c];
                     var pf = tx.Formats[Math.Min(e, tx.Formats.Count - 1)];
                     sb.Append("\\pard\\intbl").Append(ParaProps(pf));
-                    WriteRuns(tx, s, e, sb, fonts, colors);
+                    WriteRuns(tx, s, e, sb, fonts, colors, false);
                     sb.Append("\\cell\r\n");
                 }
                 sb.Append("\\row\r\n");
@@ -119,13 +125,13 @@ namespace TXTextControl
             return sb.Append(' ').ToString();
         }
 
-        private static void WriteRuns(TextControl tx, int start, int end, StringBuilder sb, List<string> fonts, List<int> colors)
+        private static void WriteRuns(TextControl tx, int start, int end, StringBuilder sb, List<string> fonts, List<int> colors, bool view)
         {
             int i = start;
             while (i < end)
             {
                 var f = tx.Formats[i];
-                if (f.Image != null) { WritePicture(f.Image, sb); i++; continue; }
+                if (f.Image != null && !view) { WritePicture(f.Image, sb); i++; continue; }
                 int j = i + 1;
                 while (j < end && tx.Formats[j].SameRun(f)) j++;
                 int fi = fonts.IndexOf(f.FontName ?? "Arial"); if (fi < 0) { fonts.Add(f.FontName ?? "Arial"); fi = fonts.Count - 1; }
@@ -135,8 +141,10 @@ namespace TXTextControl
                 if (f.Italic) sb.Append("\\i");
                 if (f.Underline == FontUnderlineStyle.Single) sb.Append("\\ul");
                 else if (f.Underline == FontUnderlineStyle.Doubled) sb.Append("\\uldb");
-                if (f.Baseline > 0) sb.Append("\\up").Append(f.Baseline / 10);
-                else if (f.Baseline < 0) sb.Append("\\dn").Append(-f.Baseline / 10);
+                // the view leaves raised and lowered text on the line (Mono's RichTextBox lays out
+                // character offsets wrongly)
+                if (f.Baseline > 0 && !view) sb.Append("\\up").Append(f.Baseline / 10);
+                else if (f.Baseline < 0 && !view) sb.Append("\\dn").Append(-f.Baseline / 10);
                 sb.Append(' ').Append(Escape(tx.Doc.ToString(i, j - i), true)).Append('}');
                 i = j;
             }
@@ -272,8 +280,7 @@ namespace TXTextControl
             {
                 _tx.InsertAt(_at, 0, _doc.ToString(), _st.Fmt);
                 for (int k = 0; k < _fmts.Count; k++) _tx.Formats[_at + k] = _fmts[k];
-                _tx.FormatRange(_at, _fmts.Count, f => { });
-                _tx.Select(_at + _doc.Length, 0);
+                _tx.SetCaret(_at + _doc.Length, 0);
             }
         }
 

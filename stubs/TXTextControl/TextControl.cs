@@ -1,8 +1,10 @@
 // Stand-in for TX Text Control's TextControl (namespace TXTextControl), built on RichTextBox.
 // The control keeps its own document (characters with their font and paragraph format, images,
-// tables, header/footer) and shows it in the RichTextBox underneath; Save writes that document, so
-// RTF written here keeps Chinese text, sizes, colours, alignment, indents, line spacing, pictures and
-// tables even where Mono's RichTextBox cannot. The control's own binary formats
+// tables, header/footer) and its own caret; the RichTextBox underneath shows the document, redrawn
+// from RTF when the program is idle (Mono's RichTextBox is slow to format piece by piece), and its
+// edits by the user are taken back into the document. Save writes the document, so RTF written here
+// keeps Chinese text, sizes, colours, alignment, indents, line spacing, pictures and tables even
+// where Mono's RichTextBox cannot. The control's own binary formats
 // (StreamType/BinaryStreamType InternalFormat and InternalUnicodeFormat) are kept as RTF.
 // Tables are shown as text (a row per line, cells split by tabs) and saved as RTF tables.
 using System;
@@ -44,7 +46,8 @@ namespace TXTextControl
         internal readonly StringBuilder Doc = new StringBuilder();
         internal readonly List<CharFormat> Formats = new List<CharFormat>();
         internal CharFormat Pending = new CharFormat();
-        private bool _internal;
+        private bool _internal, _viewDirty;
+        private int _caret, _selLen;
         private readonly Selection _selection;
         private readonly TableCollection _tables;
         private readonly ImageCollection _images;
@@ -111,8 +114,8 @@ namespace TXTextControl
 
         public InputPosition InputPosition
         {
-            get => new InputPosition(SelectionStart);
-            set => Select(Math.Max(0, Math.Min(value.TextPosition, Doc.Length)), 0);
+            get => new InputPosition(_caret);
+            set => SetCaret(value.TextPosition, 0);
         }
 
         /// <summary>Paragraph format at the caret (the selection's).</summary>
@@ -166,31 +169,33 @@ namespace TXTextControl
             }
         }
 
-        public bool CanCopy => SelectionLength > 0;
+        public bool CanCopy => _selLen > 0;
         public bool CanPaste => Clipboard.ContainsText();
 
         public override string Text
         {
             get => Doc.ToString();
-            set { ResetContents(); if (!string.IsNullOrEmpty(value)) InsertAt(0, 0, value, Pending); Select(0, 0); }
+            set
+            {
+                // the body only: header and footer stay
+                _tables.Items.Clear();
+                InsertAt(0, Doc.Length, value ?? "", Pending);
+                SetCaret(0, 0);
+            }
         }
 
         /// <summary>Clears text, tables, images and header/footer.</summary>
         public void ResetContents()
         {
-            _internal = true;
-            try
-            {
-                Doc.Clear(); Formats.Clear(); _tables.Items.Clear();
-                _sections.Reset();
-                base.Text = "";
-            }
-            finally { _internal = false; }
+            Doc.Clear(); Formats.Clear(); _tables.Items.Clear();
+            _sections.Reset();
+            _caret = _selLen = 0;
+            MarkViewDirty();
         }
 
         public new void Clear()
         {
-            if (SelectionLength > 0) ReplaceSelection("");
+            if (_selLen > 0) ReplaceSelection("");
             else ResetContents();
         }
 
@@ -198,9 +203,7 @@ namespace TXTextControl
 
         internal void ReplaceSelection(string text)
         {
-            int start = SelectionStart, len = SelectionLength;
-            InsertAt(start, len, text, Pending);
-            Select(start + Normalize(text).Length, 0);
+            InsertAt(_caret, _selLen, text, Pending);
         }
 
         internal static string Normalize(string s) => (s ?? "").Replace("\r\n", "\n").Replace('\r', '\n');
@@ -220,16 +223,8 @@ namespace TXTextControl
                 Formats.Insert(start + i, f);
             }
             _tables.Shift(start, len, text.Length);
-            _internal = true;
-            try
-            {
-                base.Select(start, len);
-                base.SelectedText = text;
-                ApplyViewFormat(start, text.Length, fmt);
-                base.Select(start + text.Length, 0);
-            }
-            finally { _internal = false; }
-            if (base.TextLength != Doc.Length) SyncFromView();
+            _caret = start + text.Length; _selLen = 0;
+            MarkViewDirty();
             Changed?.Invoke(this, EventArgs.Empty);
         }
 
@@ -240,48 +235,72 @@ namespace TXTextControl
             {
                 var f = Formats[i].Clone(); f.Image = Formats[i].Image; change(f); Formats[i] = f;
             }
-            if (len <= 0) return;
+            if (len > 0) MarkViewDirty();
+        }
+
+        /// <summary>Selects text of the document (the caret when length is 0).</summary>
+        public new void Select(int start, int length) => SetCaret(start, length);
+
+        internal int CaretStart => _caret;
+        internal int CaretLength => _selLen;
+
+        internal void SetCaret(int start, int length)
+        {
+            _caret = Math.Max(0, Math.Min(start, Doc.Length));
+            _selLen = Math.Max(0, Math.Min(length, Doc.Length - _caret));
+            if (_viewDirty || !IsHandleCreated) return;
+            _internal = true;
+            try { base.Select(_caret, _selLen); } finally { _internal = false; }
+        }
+
+        private void MarkViewDirty()
+        {
+            if (_viewDirty) return;
+            _viewDirty = true;
+            Application.Idle += OnIdle;
+        }
+
+        private void OnIdle(object sender, EventArgs e)
+        {
+            Application.Idle -= OnIdle;
+            if (!IsDisposed) RefreshView();
+        }
+
+        /// <summary>Shows the document in the RichTextBox (plain text where the view's RTF reading
+        /// does not give the same text).</summary>
+        internal void RefreshView()
+        {
+            if (!_viewDirty) return;
+            _viewDirty = false;
+            Application.Idle -= OnIdle;
             _internal = true;
             try
             {
-                int s0 = SelectionStart, l0 = SelectionLength;
-                int i = start;
-                while (i < start + len && i < Formats.Count)
-                {
-                    int j = i + 1;
-                    while (j < start + len && j < Formats.Count && Formats[j].SameRun(Formats[i]) && Formats[j].SamePara(Formats[i])) j++;
-                    ApplyViewFormat(i, j - i, Formats[i]);
-                    i = j;
-                }
-                base.Select(s0, l0);
+                string text = Doc.ToString();
+                try { base.Rtf = RtfWriter.WriteView(this); } catch (Exception) { base.Text = text; }
+                if ((base.Text ?? "") != text) base.Text = text;
+                base.Select(_caret, _selLen);
             }
             finally { _internal = false; }
         }
 
-        internal void ApplyViewFormat(int start, int len, CharFormat f)
+        protected override void OnHandleCreated(EventArgs e)
         {
-            if (len <= 0) return;
-            try
-            {
-                base.Select(start, len);
-                var style = (f.Bold ? FontStyle.Bold : 0) | (f.Italic ? FontStyle.Italic : 0) |
-                            (f.Underline != FontUnderlineStyle.None ? FontStyle.Underline : 0);
-                float pt = Math.Max(1f, f.FontSize / 20f);
-                base.SelectionFont = new Font(f.FontName ?? "Arial", pt, style);
-                base.SelectionColor = f.ForeColor;
-                base.SelectionCharOffset = f.Baseline / 15;
-                base.SelectionIndent = f.LeftIndent / 15;
-                base.SelectionAlignment = f.Alignment == HorizontalAlignment.Center ? System.Windows.Forms.HorizontalAlignment.Center
-                    : f.Alignment == HorizontalAlignment.Right ? System.Windows.Forms.HorizontalAlignment.Right
-                    : System.Windows.Forms.HorizontalAlignment.Left;
-            }
-            catch (Exception) { /* the view's formatting is only for display */ }
+            base.OnHandleCreated(e);
+            if (Doc.Length > 0) { _viewDirty = true; RefreshView(); }
+        }
+
+        protected override void Dispose(bool disposing)
+        {
+            Application.Idle -= OnIdle;
+            base.Dispose(disposing);
         }
 
         /// <summary>Takes edits made in the view (typing, paste, undo) into the document: the changed
         /// middle part gets the format of the character before it.</summary>
         private void SyncFromView()
         {
+            if (_viewDirty) return;
             string now = base.Text ?? "", old = Doc.ToString();
             int p = 0;
             while (p < now.Length && p < old.Length && now[p] == old[p]) p++;
@@ -315,8 +334,9 @@ namespace TXTextControl
         protected override void OnSelectionChanged(EventArgs e)
         {
             base.OnSelectionChanged(e);
-            if (_internal) return;
-            int p = SelectionStart;
+            if (_internal || _viewDirty) return;
+            _caret = base.SelectionStart; _selLen = base.SelectionLength;
+            int p = _caret;
             if (p > 0 && p <= Formats.Count && Formats[p - 1].Image == null) Pending = Formats[p - 1].Clone();
             UpdateStatusBar();
             InputPositionChanged?.Invoke(this, EventArgs.Empty);
@@ -325,10 +345,10 @@ namespace TXTextControl
         private void UpdateStatusBar()
         {
             if (_statusBar == null) return;
-            int p = SelectionStart;
-            int line = GetLineFromCharIndex(p);
-            int col = p - GetFirstCharIndexFromLine(line);
-            _statusBar.Show(line + 1, col + 1);
+            string before = Doc.ToString(0, Math.Min(_caret, Doc.Length));
+            int line = before.Split('\n').Length;
+            int col = before.Length - before.LastIndexOf('\n');
+            _statusBar.Show(line, col);
         }
 
         internal void RaiseHeaderFooter(HeaderFooter hf, bool activated)
@@ -448,7 +468,7 @@ namespace TXTextControl
         {
             ResetContents();
             AppendData(data, t, 0);
-            Select(0, 0);
+            SetCaret(0, 0);
         }
 
         private void AppendData(byte[] data, StreamType t, int at)
@@ -540,8 +560,8 @@ namespace TXTextControl
 
         public ParagraphFormat ParagraphFormat { get; }
 
-        public int Start { get => _tx.SelectionStart; set => _tx.Select(Math.Max(0, Math.Min(value, _tx.Doc.Length)), 0); }
-        public int Length { get => _tx.SelectionLength; set => _tx.SelectionLength = Math.Max(0, value); }
+        public int Start { get => _tx.CaretStart; set => _tx.SetCaret(value, 0); }
+        public int Length { get => _tx.CaretLength; set => _tx.SetCaret(_tx.CaretStart, value); }
 
         public string Text
         {
