@@ -562,11 +562,22 @@ namespace DevExpress.XtraBars
             foreach (var i in items) if (i?.ItemShortcut != null && i.ItemShortcut.Key != Keys.None) any = true;
             if (!any) return;
             if (hooked.TryGetValue(items, out var old)) { if (old.Key == f) return; old.Key.KeyDown -= old.Value; }
-            KeyEventHandler h = (s, e) => { foreach (var i in items) if (i != null && i.ProcessShortcut(e.KeyData)) { e.Handled = true; return; } };
+            KeyEventHandler h = (s, e) =>
+            {
+                if (Focused(f) is TextBoxBase) return;   // a text field keeps its own editing keys (Ctrl+C, Ctrl+V ...)
+                foreach (var i in items) if (i != null && i.ProcessShortcut(e.KeyData)) { e.Handled = true; return; }
+            };
             hooked[items] = new KeyValuePair<Form, KeyEventHandler>(f, h);
             f.KeyPreview = true;
             f.KeyDown += h;
             f.Disposed += (s, e) => hooked.Remove(items);
+        }
+
+        static Control Focused(Form f)
+        {
+            Control c = f.ActiveMdiChild ?? (Control)f;
+            while (c is ContainerControl cc && cc.ActiveControl != null) c = cc.ActiveControl;
+            return c;
         }
     }
 
