@@ -29,6 +29,7 @@ Partial Public Class frmTempWaterProject
 
     ''' <summary>Sets the number of rows; rows kept keep their values.</summary>
     Public Sub SetGridRows(ByVal Rows As Integer)
+        If dt Is Nothing Then Exit Sub
         If Rows < 1 Then Rows = 1
         While dt.Rows.Count > Rows
             dt.Rows.RemoveAt(dt.Rows.Count - 1)
@@ -41,6 +42,7 @@ Partial Public Class frmTempWaterProject
     ''' <summary>Σ of column 1 × column 2 over the rows.</summary>
     Private Function SumQN() As Double
         Dim s As Double = 0
+        If dt Is Nothing Then Return 0
         For Each r As System.Data.DataRow In dt.Rows
             s += Val(r(1).ToString()) * Val(r(2).ToString())
         Next
