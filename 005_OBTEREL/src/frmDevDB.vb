@@ -18,14 +18,15 @@ Public Class frmDevDB
         GridControl1 = New DevExpress.XtraGrid.GridControl
         grdDev = New DevExpress.XtraGrid.Views.Grid.GridView
         GridControl1.MainView = grdDev
-        GridControl1.Location = New Point(8, 8)
-        GridControl1.Size = New Size(760, 380)
-        GridControl1.Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right
-        cmdInsert = New Button With {.Text = "增加", .Location = New Point(8, 400), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
-        cmdDelete = New Button With {.Text = "删除", .Location = New Point(96, 400), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Left}
-        cmdOK = New Button With {.Text = "确定", .Location = New Point(600, 400), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
-        cmdCancel = New Button With {.Text = "取消", .Location = New Point(688, 400), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right, .DialogResult = DialogResult.Cancel}
-        Controls.AddRange(New Control() {GridControl1, cmdInsert, cmdDelete, cmdOK, cmdCancel})
+        GridControl1.Dock = DockStyle.Fill
+        Dim pnlButtons As New Panel With {.Dock = DockStyle.Bottom, .Height = 40}
+        cmdInsert = New Button With {.Text = "增加", .Location = New Point(8, 8)}
+        cmdDelete = New Button With {.Text = "删除", .Location = New Point(96, 8)}
+        cmdOK = New Button With {.Text = "确定", .Location = New Point(600, 8)}
+        cmdCancel = New Button With {.Text = "取消", .Location = New Point(688, 8), .DialogResult = DialogResult.Cancel}
+        pnlButtons.Controls.AddRange(New Control() {cmdInsert, cmdDelete, cmdOK, cmdCancel})
+        Controls.Add(GridControl1)
+        Controls.Add(pnlButtons)
         CancelButton = cmdCancel
         ShowInTaskbar = False
         StartPosition = FormStartPosition.CenterParent

@@ -10,10 +10,13 @@ Public Class frmDevice
     Private m_Grids As New List(Of DataGridView)
 
     Public Sub New()
-        tabPara = New TabControl With {.Location = New Point(8, 8), .Size = New Size(760, 380), .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
-        cmdOK = New Button With {.Text = "确定", .Location = New Point(600, 400), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right}
-        cmdCancel = New Button With {.Text = "取消", .Location = New Point(688, 400), .Anchor = AnchorStyles.Bottom Or AnchorStyles.Right, .DialogResult = DialogResult.Cancel}
-        Controls.AddRange(New Control() {tabPara, cmdOK, cmdCancel})
+        tabPara = New TabControl With {.Dock = DockStyle.Fill}
+        Dim pnlButtons As New Panel With {.Dock = DockStyle.Bottom, .Height = 40}
+        cmdOK = New Button With {.Text = "确定", .Location = New Point(600, 8)}
+        cmdCancel = New Button With {.Text = "取消", .Location = New Point(688, 8), .DialogResult = DialogResult.Cancel}
+        pnlButtons.Controls.AddRange(New Control() {cmdOK, cmdCancel})
+        Controls.Add(tabPara)
+        Controls.Add(pnlButtons)
         CancelButton = cmdCancel
         ShowInTaskbar = False
         StartPosition = FormStartPosition.CenterParent
