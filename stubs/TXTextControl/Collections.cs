@@ -70,8 +70,6 @@ namespace TXTextControl
             finally { _tx.Pending.Alignment = old; }
         }
 
-        public int Count => this.Cast<Image>().Count();
-
         public IEnumerator GetEnumerator() =>
             _tx.Formats.Where(f => f.Image != null).Select(f => f.Image).Distinct().ToList().GetEnumerator();
     }
@@ -82,7 +80,6 @@ namespace TXTextControl
         public int RightBorderWidth { get; set; }
         public int TopBorderWidth { get; set; }
         public int BottomBorderWidth { get; set; }
-        public Color BackColor { get; set; } = Color.Empty;
     }
 
     /// <summary>A table shown as text: a line per row, cells split by tabs.</summary>
@@ -126,8 +123,6 @@ namespace TXTextControl
         private readonly int _r, _c;
         internal TableCell(Table t, int r, int c) { _t = t; _r = r; _c = c; }
 
-        public int Row => _r + 1;
-        public int Column => _c + 1;
         /// <summary>1-based position of the cell's first character.</summary>
         public int Start => _t.CellStart(_r, _c) + 1;
         public int Length => _t.Len[_r, _c];
@@ -153,7 +148,7 @@ namespace TXTextControl
         }
     }
 
-    public class TableCellCollection : IEnumerable
+    public class TableCellCollection
     {
         private readonly Table _t;
         internal TableCellCollection(Table t) { _t = t; }
@@ -163,13 +158,6 @@ namespace TXTextControl
         {
             if (row < 1 || row > _t.Rows || column < 1 || column > _t.Cols) return null;
             return new TableCell(_t, row - 1, column - 1);
-        }
-
-        public int Count => _t.Rows * _t.Cols;
-
-        public IEnumerator GetEnumerator()
-        {
-            for (int r = 1; r <= _t.Rows; r++) for (int c = 1; c <= _t.Cols; c++) yield return GetItem(r, c);
         }
     }
 
@@ -203,10 +191,9 @@ namespace TXTextControl
         }
 
         public TableColumn GetItem(int column) => column >= 1 && column <= _t.Cols ? new TableColumn(this, column - 1) : null;
-        public int Count => _t.Cols;
     }
 
-    public class TableCollection : IEnumerable
+    public class TableCollection
     {
         private readonly TextControl _tx;
         internal readonly List<Table> Items = new List<Table>();
@@ -231,8 +218,6 @@ namespace TXTextControl
         }
 
         public Table GetItem(int id) => Items.LastOrDefault(t => t.ID == id);
-        public int Count => Items.Count;
-        public IEnumerator GetEnumerator() => Items.GetEnumerator();
 
         /// <summary>Moves tables after an edit of [start, start+oldLen) that now holds newLen
         /// characters; an edit inside one cell changes that cell; an edit across cells drops the
@@ -264,10 +249,9 @@ namespace TXTextControl
         internal HeaderFooter(HeaderFooterType type) { Type = type; }
         public HeaderFooterType Type { get; }
         public Selection Selection => Body.Selection;
-        public string Text => Body.Text;
     }
 
-    public class HeaderFooterCollection : IEnumerable
+    public class HeaderFooterCollection
     {
         internal readonly List<HeaderFooter> Items = new List<HeaderFooter>();
         public bool Add(HeaderFooterType type)
@@ -277,8 +261,6 @@ namespace TXTextControl
             return true;
         }
         public HeaderFooter GetItem(HeaderFooterType type) => Items.FirstOrDefault(h => h.Type == type);
-        public void Remove(HeaderFooterType type) => Items.RemoveAll(h => h.Type == type);
-        public IEnumerator GetEnumerator() => Items.GetEnumerator();
     }
 
     public class Section
@@ -287,16 +269,14 @@ namespace TXTextControl
     }
 
     /// <summary>The document's sections; this control has one, number 1.</summary>
-    public class SectionCollection : IEnumerable
+    public class SectionCollection
     {
         private readonly TextControl _tx;
         private Section _one = new Section();
         internal SectionCollection(TextControl tx) { _tx = tx; }
         public Section Item(int index) => index == 1 ? _one : null;
-        public int Count => 1;
         internal Section First => _one;
         internal void Reset() { _one = new Section(); }
-        public IEnumerator GetEnumerator() { yield return _one; }
     }
 
     /// <summary>A field in the text: 1-based Start and Length.</summary>
@@ -305,7 +285,6 @@ namespace TXTextControl
         public int Start { get; set; }
         public int Length { get; set; }
         public string Text { get; set; } = "";
-        public string Name { get; set; } = "";
     }
 
     public class HypertextLink : TextField
@@ -315,6 +294,5 @@ namespace TXTextControl
 
     public class DocumentLink : TextField
     {
-        public string TargetName { get; set; } = "";
     }
 }

@@ -375,11 +375,6 @@ namespace TXTextControl
             LoadData(data, StreamType.RichTextFormat);
         }
 
-        public void Load(string text, StringStreamType streamType)
-        {
-            LoadData(Encoding.UTF8.GetBytes(text ?? ""), streamType == StringStreamType.RichTextFormat ? StreamType.RichTextFormat : StreamType.PlainText);
-        }
-
         /// <summary>Asks for a file of the given types and loads it.</summary>
         public DialogResult Load(StreamType streamTypes, LoadSettings settings)
         {
@@ -402,7 +397,7 @@ namespace TXTextControl
             }
         }
 
-        public void Append(string fileName, StreamType streamType, AppendSettings appendSettings)
+        private void Append(string fileName, StreamType streamType, AppendSettings appendSettings)
         {
             byte[] data = File.ReadAllBytes(fileName);
             int at = Doc.Length;
@@ -424,11 +419,6 @@ namespace TXTextControl
             if (streamType == BinaryStreamType.MSWord || streamType == BinaryStreamType.WordprocessingML)
                 throw new NotSupportedException("Word formats are not written by this text control.");
             data = SaveData(StreamType.RichTextFormat);
-        }
-
-        public void Save(out string text, StringStreamType streamType)
-        {
-            text = streamType == StringStreamType.RichTextFormat ? RtfWriter.Write(this) : Doc.ToString().Replace("\n", "\r\n");
         }
 
         /// <summary>Asks for a file name and type and saves.</summary>
@@ -549,8 +539,6 @@ namespace TXTextControl
             }
         }
     }
-
-    public enum StringStreamType { RichTextFormat = 1, PlainText = 2, HTMLFormat = 3 }
 
     /// <summary>The text selection (caret when empty) and the format of text written next.</summary>
     public class Selection
