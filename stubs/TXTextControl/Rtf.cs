@@ -380,7 +380,7 @@ namespace TXTextControl
                 case "ulnone": Flush(); f.Underline = FontUnderlineStyle.None; break;
                 case "fs": Flush(); f.FontSize = v * 10; break;
                 case "f": Flush(); _st.Font = v; if (_fonts.TryGetValue(v, out var name)) f.FontName = name; break;
-                case "cf": Flush(); f.ForeColor = v > 0 && v <= _colors.Count ? _colors[v - 1] : Color.Black; break;
+                case "cf": Flush(); f.ForeColor = v >= 0 && v < _colors.Count ? _colors[v] : Color.Black; break;
                 case "up": Flush(); f.Baseline = v * 10; break;
                 case "dn": Flush(); f.Baseline = -v * 10; break;
                 case "super": Flush(); f.Baseline = f.FontSize / 3; break;
