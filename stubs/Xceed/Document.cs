@@ -161,8 +161,8 @@ namespace Xceed.Document.NET
             return InsertTable(t);
         }
 
-        /// <summary>Appends (or puts first) the body of another document, with its pictures and the
-        /// styles this document lacks.</summary>
+        /// <summary>Appends (or puts first) the body of another document, with its pictures, the
+        /// styles this document lacks and its sections (its last one ends the inserted part).</summary>
         public void InsertDocument(Document other, bool append = true)
         {
             var srcMain = other.Main;
@@ -187,8 +187,16 @@ namespace Xceed.Document.NET
                     using (var s = src.GetStream()) dst.FeedData(s);
                     blip.Embed = Main.GetIdOfPart(dst);
                 }
-            // numbering and other relationships are not copied: drop the references
-            foreach (var e in blocks) foreach (var np in e.Descendants<W.NumberingProperties>().ToList()) np.Remove();
+            // the inserted document's last section comes along as a section break after its content
+            var lastSect = other.Body.Elements<W.SectionProperties>().LastOrDefault();
+            if (lastSect != null) blocks.Add(new W.Paragraph(new W.ParagraphProperties(lastSect.CloneNode(true))));
+            // numbering, headers and footers are not copied: drop the references
+            foreach (var e in blocks)
+            {
+                foreach (var np in e.Descendants<W.NumberingProperties>().ToList()) np.Remove();
+                foreach (var hr in e.Descendants<W.HeaderReference>().ToList()) hr.Remove();
+                foreach (var fr in e.Descendants<W.FooterReference>().ToList()) fr.Remove();
+            }
             if (append) foreach (var e in blocks) AppendBlock(e);
             else { var first = Body.FirstChild; foreach (var e in blocks) Body.InsertBefore(e, first); }
         }
