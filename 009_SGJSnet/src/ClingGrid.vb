@@ -5,6 +5,31 @@
 ''' scheme forms frmTowerFA*). The form's SpinEdit1 sets the number of rows.
 ''' </summary>
 Partial Public Class ClingGrid
+
+    ' The form the control was placed on. A popup shows the control in a drop-down window of its
+    ' own, where FindForm finds no form, so the form is kept from when the control was placed, and
+    ' the main window's active child stands in when it was never seen.
+    Private mHost As System.Windows.Forms.Form
+
+    Protected Overrides Sub OnParentChanged(ByVal e As System.EventArgs)
+        MyBase.OnParentChanged(e)
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Protected Overrides Sub OnHandleCreated(ByVal e As System.EventArgs)
+        MyBase.OnHandleCreated(e)
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Private Function HostForm() As System.Windows.Forms.Form
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+        If mHost Is Nothing AndAlso frmM IsNot Nothing Then Return frmM.ActiveMdiChild
+        Return mHost
+    End Function
+
     Public dt As System.Data.DataTable
     Private mblnLoading As Boolean
 
@@ -22,7 +47,7 @@ Partial Public Class ClingGrid
     End Function
 
     Private Function Key() As String
-        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        Dim frm As System.Windows.Forms.Form = HostForm()
         Return GetKey(If(frm Is Nothing, "", frm.Name))
     End Function
 
@@ -94,7 +119,7 @@ Partial Public Class ClingGrid
 
     Private Sub SaveData()
         If mblnLoading Then Exit Sub
-        If Me.FindForm() Is Nothing Then Exit Sub
+        If HostForm() Is Nothing Then Exit Sub
         Dim s As String = ""
         Dim i As Integer
         For i = 0 To dt.Rows.Count - 1

@@ -7,6 +7,31 @@
 ''' </summary>
 Partial Public Class Num_JSJ
 
+    ' The form the control was placed on. A popup shows the control in a drop-down window of its
+    ' own, where FindForm finds no form, so the form is kept from when the control was placed, and
+    ' the main window's active child stands in when it was never seen.
+    Private mHost As System.Windows.Forms.Form
+
+    Protected Overrides Sub OnParentChanged(ByVal e As System.EventArgs)
+        MyBase.OnParentChanged(e)
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Protected Overrides Sub OnHandleCreated(ByVal e As System.EventArgs)
+        MyBase.OnHandleCreated(e)
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Private Function HostForm() As System.Windows.Forms.Form
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+        If mHost Is Nothing AndAlso frmM IsNot Nothing Then Return frmM.ActiveMdiChild
+        Return mHost
+    End Function
+
+
     Public Structure QtyResult
         Dim PoleCount As Integer
         Dim PoleLength As Double
@@ -32,7 +57,7 @@ Partial Public Class Num_JSJ
     End Function
 
     Private Function Prefix() As String
-        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        Dim frm As System.Windows.Forms.Form = HostForm()
         If frm IsNot Nothing Then
             Dim s As String = UCase(frm.Name)
             If InStr(s, "XUANTIAO") > 0 Or InStr(s, "XT") > 0 Then Return "悬挑式"
@@ -51,7 +76,7 @@ Partial Public Class Num_JSJ
             MsgBox("请输入脚手架总长度!", MsgBoxStyle.Exclamation, "错误")
             Exit Sub
         End If
-        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        Dim frm As System.Windows.Forms.Form = HostForm()
         If frm IsNot Nothing Then Data.UpdateData(True, frm)
         Dim r As QtyResult = Estimate(Val(TextEdit1.Text), Stored("立杆的纵距"), Stored("立杆的横距"), Stored("步距"), Stored("脚手架搭设高度"))
         If r.PoleCount = 0 Then

@@ -6,6 +6,31 @@
 ''' captions follow the form's input mode (ComboBoxEdit9: 0 characteristic, 1 standard value).
 ''' </summary>
 Partial Public Class TuGrid
+
+    ' The form the control was placed on. A popup shows the control in a drop-down window of its
+    ' own, where FindForm finds no form, so the form is kept from when the control was placed, and
+    ' the main window's active child stands in when it was never seen.
+    Private mHost As System.Windows.Forms.Form
+
+    Protected Overrides Sub OnParentChanged(ByVal e As System.EventArgs)
+        MyBase.OnParentChanged(e)
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Protected Overrides Sub OnHandleCreated(ByVal e As System.EventArgs)
+        MyBase.OnHandleCreated(e)
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Private Function HostForm() As System.Windows.Forms.Form
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+        If mHost Is Nothing AndAlso frmM IsNot Nothing Then Return frmM.ActiveMdiChild
+        Return mHost
+    End Function
+
     Public dt As System.Data.DataTable
     Private mblnLoading As Boolean
     Private mnType As Integer
@@ -26,7 +51,7 @@ Partial Public Class TuGrid
     End Function
 
     Private Function Prefix() As String
-        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        Dim frm As System.Windows.Forms.Form = HostForm()
         Return GetPrefix(If(frm Is Nothing, "", frm.Name))
     End Function
 
@@ -118,7 +143,7 @@ Partial Public Class TuGrid
 
     Private Sub SaveData()
         If mblnLoading Then Exit Sub
-        If Me.FindForm() Is Nothing Then Exit Sub
+        If HostForm() Is Nothing Then Exit Sub
         Dim i As Integer, j As Integer
         For j = 0 To 3
             Dim s As String = ""

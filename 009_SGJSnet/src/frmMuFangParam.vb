@@ -24,8 +24,33 @@ Partial Public Class frmMuFangParam
         Return "盘扣式木方计算方法2"
     End Function
 
-    Private Function HostName() As String
+
+    ' The form the control was placed on. A popup shows the control in a drop-down window of its
+    ' own, where FindForm finds no form, so the form is kept from when the control was placed, and
+    ' the main window's active child stands in when it was never seen.
+    Private mHost As System.Windows.Forms.Form
+
+    Protected Overrides Sub OnParentChanged(ByVal e As System.EventArgs)
+        MyBase.OnParentChanged(e)
         Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Protected Overrides Sub OnHandleCreated(ByVal e As System.EventArgs)
+        MyBase.OnHandleCreated(e)
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Private Function HostForm() As System.Windows.Forms.Form
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+        If mHost Is Nothing AndAlso frmM IsNot Nothing Then Return frmM.ActiveMdiChild
+        Return mHost
+    End Function
+
+    Private Function HostName() As String
+        Dim frm As System.Windows.Forms.Form = HostForm()
         If frm Is Nothing Then Return ""
         Return frm.Name
     End Function
@@ -52,7 +77,7 @@ Partial Public Class frmMuFangParam
         If HostName() = "" Then Exit Sub
         Data.SetValue(GetKey(HostName()), IIf(RadioGroup1.SelectedIndex = 1, "2", "1"), "")
         ' The host closes its popup.
-        Dim frm As BaseForm = TryCast(Me.FindForm(), BaseForm)
+        Dim frm As BaseForm = TryCast(HostForm(), BaseForm)
         If frm IsNot Nothing Then frm.MuFangSel()
     End Sub
 End Class

@@ -5,6 +5,31 @@
 ''' to the form (FinishSelDraw).
 ''' </summary>
 Partial Public Class frmSuportPoleDraw
+
+    ' The form the control was placed on. A popup shows the control in a drop-down window of its
+    ' own, where FindForm finds no form, so the form is kept from when the control was placed, and
+    ' the main window's active child stands in when it was never seen.
+    Private mHost As System.Windows.Forms.Form
+
+    Protected Overrides Sub OnParentChanged(ByVal e As System.EventArgs)
+        MyBase.OnParentChanged(e)
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Protected Overrides Sub OnHandleCreated(ByVal e As System.EventArgs)
+        MyBase.OnHandleCreated(e)
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+    End Sub
+
+    Private Function HostForm() As System.Windows.Forms.Form
+        Dim frm As System.Windows.Forms.Form = Me.FindForm()
+        If frm IsNot Nothing Then mHost = frm
+        If mHost Is Nothing AndAlso frmM IsNot Nothing Then Return frmM.ActiveMdiChild
+        Return mHost
+    End Function
+
     Private Sub setControl()
         ComboBoxEdit2.Enabled = False
         ComboBoxEdit1.Enabled = False
@@ -67,7 +92,7 @@ Partial Public Class frmSuportPoleDraw
             Exit Sub
         End If
         Call SetValue()
-        Dim frmNow As BaseForm = TryCast(Me.FindForm(), BaseForm)
+        Dim frmNow As BaseForm = TryCast(HostForm(), BaseForm)
         If frmNow IsNot Nothing Then frmNow.FinishSelDraw()
     End Sub
 End Class

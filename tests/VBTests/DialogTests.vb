@@ -1,6 +1,10 @@
 Imports SGJSnet
 Imports System.Windows.Forms
 
+' The tests of this assembly share 009's module state (Data's values, the current item, the main
+' window) and Windows Forms, so they run one after the other.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ' Dialogs that a calculation form opens for one of its values: the form stores its inputs, the
 ' dialog computes the value from them and the form shows it afterwards.
 Public Class DialogTests
