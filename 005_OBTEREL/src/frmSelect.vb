@@ -86,7 +86,7 @@ Partial Public Class frmSelect
     ''' Order matters here: the cell position is reset, earlier input is restored, and the tree is
     ''' built before the combo boxes and tooltips are set up.
     ''' </summary>
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '赋当前单元格的行列号初值
         iCurrentCol = 0
@@ -118,14 +118,14 @@ Partial Public Class frmSelect
     ''' <summary>
     ''' Refit the tree columns after every size change so they keep matching the visible width.
     ''' </summary>
-    Private Sub frmSelect_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmSelect_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         Me.TreeList1.BestFitColumns()
     End Sub
 
     ''' <summary>
     ''' Fit again once the form is first shown, when the tree has its final on-screen size.
     ''' </summary>
-    Private Sub frmSelect_Shown(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub frmSelect_Shown(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Shown
         Me.TreeList1.BestFitColumns()
     End Sub
 

@@ -7,8 +7,8 @@ CREATE TABLE 干线表 (ID INTEGER PRIMARY KEY AUTOINCREMENT, Name varchar(255),
 CREATE TABLE 分配箱表 (ID INTEGER PRIMARY KEY AUTOINCREMENT, Name varchar(255), Num_EG int, Kx single, Cosin_Fai single, Len single, GXID int, VType int, WireType int, CableFS_Type int DEFAULT 0, WireFS_Type int DEFAULT 0, WireCore_Type int DEFAULT 1, TaoDia int DEFAULT 50, WireInsuType int DEFAULT 1, CableInsuType int DEFAULT 1, CrePos int DEFAULT 1, GroupType int DEFAULT 0);
 CREATE TABLE 电机组表 (ID INTEGER PRIMARY KEY AUTOINCREMENT, Name varchar(255), GroupID int, PeUnit varchar(50), Pe single, Kx single, Jc single, Jc1 single, Cosin_Fai single, Num int, FPXID int, VType int, Len single, Type int DEFAULT 1, WireType int DEFAULT 2, WireCore_Type int DEFAULT 1, TaoDia int DEFAULT 50, WireInsuType int DEFAULT 1, CableInsuType int DEFAULT 1, WireFS_Type int DEFAULT 1, CableFS_Type int DEFAULT 1);
 CREATE TABLE 工程设置 (ID INTEGER PRIMARY KEY AUTOINCREMENT, 场外线路电压 single, 导线温度 single, 允许电压降 single, 增容系数 single, 总线长度 single, 同期系数 single, 保护级别 int, 小功率电机 int, 干线需要系数 single, 干线功率因素 single, 分配箱需要系数 single, 分配箱功率因素 single, wmftype int DEFAULT 1, haspe int DEFAULT 0, 总线 int, 普通线芯材料 int, 普通绝缘材料 int, 普通敷设方式 int, 普通套管直径 int, 成套敷设方式 int, 成套绝缘材料 int, 成套线芯材料 int);
--- 10 kV outside line, ampacity factor 1, 5 % allowed voltage drop, transformer reserve 1.1, 20 m main line,
+-- 10 kV outside line, ampacity factor 1, allowed voltage drop 0.05 (5 %), transformer reserve 1.1, 20 m main line,
 -- simultaneity 0.9, leakage protection class 1, knife switch and fuse for small motors, trunk Kx 0.7 cos 0.8,
 -- box Kx 0.7 cos 0.8, main line a copper cable laid in air.
 INSERT INTO 工程设置 (场外线路电压, 导线温度, 允许电压降, 增容系数, 总线长度, 同期系数, 保护级别, 小功率电机, 干线需要系数, 干线功率因素, 分配箱需要系数, 分配箱功率因素, wmftype, haspe, 总线, 普通线芯材料, 普通绝缘材料, 普通敷设方式, 普通套管直径, 成套敷设方式, 成套绝缘材料, 成套线芯材料)
-VALUES (10, 1, 5, 1.1, 20, 0.9, 1, 1, 0.7, 0.8, 0.7, 0.8, 1, 0, 2, 1, 2, 1, 50, 1, 1, 1);
+VALUES (10, 1, 0.05, 1.1, 20, 0.9, 1, 1, 0.7, 0.8, 0.7, 0.8, 1, 0, 2, 1, 2, 1, 50, 1, 1, 1);
