@@ -75,4 +75,17 @@ Public Class DialogTests
         Assert.Equal("100", Data.getdata(Data.FindValue("生活施工工地高峰昼夜人数", "")))
     End Sub
 
+    <Fact>
+    Public Sub PanelAndBattenValuesGoToTheColumnFormworkKeys()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "100181&1&P1&工程一"
+        Using frm As New frmPoleKCal
+            RunWithDialog(Of frmMatterSelect)(frm, "SimpleButton4_Click", Sub(dlg) dlg.TextEdit1.Text = "18")
+        End Using
+        ' The column formwork writes the "材料选择…" group to JS.exe; the whole group is stored.
+        Assert.Equal("18", Data.getdata(Data.FindValue("材料选择面板的厚度", "")))
+        Assert.Equal("9000", Data.getdata(Data.FindValue("材料选择木方的弹性模量", "")))
+        Assert.Equal(-1, Data.FindValue("盘扣式面板厚度", ""))
+    End Sub
+
 End Class
