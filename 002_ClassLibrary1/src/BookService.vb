@@ -5,6 +5,10 @@
 ''' </summary>
 Public Class BookService
     Public Sub show(ByVal strPath As String, ByVal strWork As String, ByVal nType As Integer)
+        ' 009's InsertBmp and Jkzh_ZW_TaD type through frmTestMyControl, which 009's Sub main makes.
+        If frmTestMyControl Is Nothing Then
+            frmTestMyControl = New SGJSnet.frmTestMyControl1
+        End If
         Select Case nType
             Case 1 '锚杆 DangXXXX.TXT
                 Dim clsJSS As New AnchorReportWriter
@@ -55,10 +59,6 @@ Public Class BookService
                 Dim clsJSS As New jkzh_ZW_Simple
                 clsJSS.WriteJiSuanShu(strPath, strWork)
             Case 22 '塔吊桩基础稳定性 DangXXXX.TXT, the same type as in 009
-                ' The writer types through frmTestMyControl, which 009's Sub main makes.
-                If frmTestMyControl Is Nothing Then
-                    frmTestMyControl = New SGJSnet.frmTestMyControl1
-                End If
                 Dim clsJSS As New SGJSnet.Jkzh_ZW_TaD
                 clsJSS.WriteJiSuanShu(strPath, strWork)
         End Select
