@@ -53,7 +53,8 @@ namespace AxCELL50Lib
         /// <summary>The designer's saved ActiveX state: kept, nothing in it is needed here.</summary>
         public AxHost.State OcxState { get; set; }
 
-        public int RdonlyCellColor { get; set; } = 0xFFFFFF;
+        // The forms assign either an OLE colour number (&HFFFFFF) or a Color (the program's own RGB).
+        public object RdonlyCellColor { get; set; } = 0xFFFFFF;
         public bool AllowDragdrop { get; set; }
         public bool AllowExtend { get; set; }
 
