@@ -10,7 +10,7 @@ Partial Public Class frmSelect
     ''' One code is added next to each row: 1 for a main box, 4 for a distribution box, sub-box or
     ''' motor group, 3 for a motor with a switch, and 2 for a motor with a knife switch and fuse.
     ''' </summary>
-    Public iRowDataType As List(Of Short)
+    Public iRowDataType As New List(Of Short)
     ''' <summary>
     ''' After a fill, this equals the number of rows added. Each child row adds one as it is added,
     ''' and each main box adds one after its children.

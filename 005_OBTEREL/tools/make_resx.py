@@ -86,4 +86,22 @@ def main():
                         % (name.replace('$', '$'), t, mime, b64(data)))
             w.write('</root>\n')
 
+def my_resources():
+    """My/Resources/Resources.resx: the pictures and icons the code takes from My.Resources."""
+    src = ''.join(open(f, encoding='utf-8').read() for f in glob.glob(os.path.join(SRC, '*.vb')))
+    used = sorted(set(re.findall(r'My\.Resources\.(?:Resources\.)?(\w+)', src)) - {'Resources'})
+    designer = open(os.path.join(SRC, 'My', 'Resources', 'Resources.Designer.vb'), encoding='utf-8').read()
+    with open(os.path.join(SRC, 'My', 'Resources', 'Resources.resx'), 'w', encoding='utf-8', newline='\n') as w:
+        w.write(HEAD)
+        for name in used:
+            m = re.search(r'Property %s\(\) As System\.Drawing\.(\w+)' % name, designer)
+            if m.group(1) == 'Icon':
+                typ, data = 'System.Drawing.Icon, System.Drawing', ico()
+            else:
+                typ, data = 'System.Drawing.Bitmap, System.Drawing', png(16)
+            w.write('  <data name="%s" type="%s" mimetype="application/x-microsoft.net.object.bytearray.base64">\n    <value>\n%s\n</value>\n  </data>\n'
+                    % (name, typ, b64(data)))
+        w.write('</root>\n')
+
 main()
+my_resources()
