@@ -11,6 +11,8 @@ Public Class DialogTests
 
     ' Runs the caller's button handler; while its dialog is open, fills the dialog and presses OK.
     Private Shared Sub RunWithDialog(Of T As Form)(ByVal caller As Form, ByVal strHandler As String, ByVal fill As Action(Of T))
+        ' The callers here are not inside a main window.
+        MdiMain.frmM = Nothing
         Dim tmr As New Timer With {.Interval = 50}
         Dim blnSeen As Boolean = False
         AddHandler tmr.Tick, Sub()
