@@ -31,8 +31,9 @@ Public Class frmBook
     End Sub
 
     Private Sub frmBook_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        ' Closed once Show has returned: closing inside Show disposes the window under it.
         If Not mBlnShow Then
-            Me.Close()
+            Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close))
         End If
     End Sub
 
