@@ -143,7 +143,7 @@ Partial Public Class frmMainDev
     End Function
 #End Region
 
-    Private Sub hyperLinkPKPM_ItemClick(sender As Object, e As ItemClickEventArgs) Handles hyperLinkPKPM.ItemClick
+    Private Sub hyperLinkPKPM_ItemClick(sender As Object, e As ItemClickEventArgs) Handles hyperLinkFENBEVO.ItemClick
 
     End Sub
 

@@ -10,7 +10,6 @@ Partial Class frmMainDev
     Friend WithEvents BookFast As SGJSnet.BookCon
     Public WithEvents lstCulcuNote As System.Windows.Forms.ListView
     Friend WithEvents iCell As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents hyperLinkPKPM As DevExpress.XtraBars.BarEditItem
     Friend WithEvents RepositoryItemPictureEdit2 As DevExpress.XtraEditors.Repository.RepositoryItemPictureEdit
     Friend WithEvents lstPro As DevExpress.XtraTreeList.TreeList
     Friend WithEvents iConColor1 As DevExpress.XtraBars.BarEditItem

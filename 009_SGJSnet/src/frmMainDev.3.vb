@@ -120,7 +120,7 @@ Partial Public Class frmMainDev
 
         InitForm()
         BarEditItem1.EditValue = My.Resources.pkpmcn
-        hyperLinkPKPM.EditValue = My.Resources.tel
+        hyperLinkFENBEVO.EditValue = My.Resources.tel
         ' gblnTable is read from the checkbox before the checkbox is disabled, for the case where
         ' Word is not installed.
         gblnTable = CBool(iCheckTab.EditValue)
@@ -231,9 +231,9 @@ Partial Public Class frmMainDev
             FileUpDown.ShowNews()
         End If
         If gPublicType = 99 Then
-            hyperLinkPKPM.Caption = "24小时销售服务电话：010-00000000 13000000000"
+            hyperLinkFENBEVO.Caption = "24小时销售服务电话：010-00000000 13000000000"
         Else
-            hyperLinkPKPM.Caption = "技术服务专线：13000000001  QQ技术交流群：100000001(1群) / 100000002(2群)              PKPM官网:"
+            hyperLinkFENBEVO.Caption = "技术服务专线：13000000001  QQ技术交流群：100000001(1群) / 100000002(2群)              PKPM官网:"
         End If
         If BlnLogin Then
             GetLoginInfo()

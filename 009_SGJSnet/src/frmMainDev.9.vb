@@ -160,6 +160,8 @@ Partial Public Class frmMainDev
         End If
     End Sub
     Private Sub iTextStyle_EditValueChanged(sender As Object, e As EventArgs) Handles iTextStyle.EditValueChanged
+        ' The designer's empty value names no style (as in ShowFontDialog).
+        If CStr(iTextStyle.EditValue) = "" Then Exit Sub
         LoadStyle(CStr(iTextStyle.EditValue))
     End Sub
     Private Sub LoadStyle(ByVal mStyleName As String)
