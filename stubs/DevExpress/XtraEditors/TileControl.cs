@@ -113,7 +113,7 @@ namespace DevExpress.XtraEditors
                         ForeColor = item.AppearanceItem.Normal.ForeColor,
                     };
                     int img = el?.ImageOptions.ImageIndex ?? -1;
-                    if (Images != null && img >= 0 && img < Images.Images.Count) b.Image = Images.Images[img];
+                    if (Images != null) b.Image = Images.Images[img];
                     b.Click += (s, e) => ItemClick?.Invoke(this, new TileItemEventArgs(item));
                     Controls.Add(b);
                     i += w > ItemSize ? 2 : 1;
