@@ -13,7 +13,7 @@ namespace DevExpress.XtraEditors
     public partial class ComboBoxEdit : ComboBox
     {
         object editValue;
-        bool inSync;
+        bool inSync, quiet;
         string toolTip;
         SuperToolTip superTip;
 
@@ -21,12 +21,12 @@ namespace DevExpress.XtraEditors
         {
             DropDownStyle = ComboBoxStyle.DropDown;
             Properties.Attach(this);
-            // A change of the list keeps EditValue and shows it again (its item may have come or gone).
+            // A change of the list keeps EditValue and shows it again (its item may have come or gone);
+            // the value has not changed, so no SelectedIndexChanged is raised.
             Properties.Items.MirrorTo(Items, change =>
             {
-                inSync = true;
-                try { change(); } finally { inSync = false; }
-                Show(editValue);
+                inSync = quiet = true;
+                try { change(); Show(editValue); } finally { inSync = quiet = false; }
             });
             Properties.PropertiesChanged += (s, e) => MaxDropDownItems = Math.Max(1, Math.Min(100, Properties.DropDownRows));
             var strip = new ButtonStrip(this, Properties.Buttons, b => b.Kind != ButtonPredefines.Combo && b.Kind != ButtonPredefines.DropDown, SystemInformation.VerticalScrollBarWidth);
@@ -67,10 +67,23 @@ namespace DevExpress.XtraEditors
             finally { inSync = false; }
         }
 
+        /// <summary>An index outside the items clears the value (no exception, as the forms expect).</summary>
+        public override int SelectedIndex
+        {
+            get => base.SelectedIndex;
+            set
+            {
+                if (value >= 0 && value < Items.Count) base.SelectedIndex = value;
+                else if (inSync) base.SelectedIndex = -1;
+                else EditValue = null;
+            }
+        }
+
         bool TextEditorDisabled => Properties.TextEditStyle != TextEditStyles.Standard || Properties.ReadOnly;
 
         protected override void OnSelectedIndexChanged(EventArgs e)
         {
+            if (quiet) return;
             if (!inSync) EditValue = SelectedIndex >= 0 ? Items[SelectedIndex] : null;
             base.OnSelectedIndexChanged(e);
             Properties.RaiseSelectedIndexChanged(this, e);
