@@ -19,6 +19,7 @@ Public Class BookTests
         Directory.CreateDirectory(strWork)
         If strFile <> "" Then WriteResult(strWork & strFile, values)
         Dim strText As String = Nothing
+        Dim book As Form = Nothing
         Dim n As Integer = 0
         Dim tmr As New Timer With {.Interval = 10}
         AddHandler tmr.Tick, Sub()
@@ -29,6 +30,7 @@ Public Class BookTests
                                  If boxes.Count = 0 Then
                                      For Each bk As SGJSnet.frmBook In forms.OfType(Of SGJSnet.frmBook)()
                                          strText = bk.frmBookOut.Text
+                                         book = bk
                                          bk.Close()
                                      Next
                                  End If
@@ -42,6 +44,7 @@ Public Class BookTests
             Assert.True(New ClassLibrary1.BookOut.ComUploadCheck().PKPMshow(strWork, strWork, nType))
         Finally
             tmr.Dispose()
+            If book IsNot Nothing Then book.Dispose()
             RemoveHandler Application.ThreadException, onError
         End Try
         Assert.Null(err)
