@@ -1,0 +1,33 @@
+Imports SGJSnet
+
+' 009's main window opens a calculation module through frmMainDev.OpenNode, which hands the menu
+' id to MenuInterface.mnuInterface: the module's form opens inside the main window with the layout
+' of that id, and the status bar names it.
+Public Class StartupTests
+
+    <Fact>
+    Public Sub OpenNodeOpensTheFormOfTheMenuIdWithItsLayout()
+        mdlPublic.app = New App1
+        Dim frmMain As New frmMainDev
+        MdiMain.frmM = frmMain
+        Try
+            ' Tree keys come in letter form (Change2Key); OpenNode turns them back into the id.
+            frmMain.OpenNode(Change2Key("20051", True))
+            Dim frm As System.Windows.Forms.Form = Array.Find(frmMain.MdiChildren, Function(f) TypeOf f Is frmUnloadMatterL)
+            Assert.NotNull(frm)
+            Assert.Equal("满堂扣件脚手架计算", frm.Text)
+            Assert.Equal(frm.Text, MdiMain.gFunName)
+            frm.Close()
+
+            ' The same form opens as the unloading platform for 20027.
+            Assert.Equal("落地式卸料平台计算", MenuInterface.mnuInterface("20027").Text)
+            Assert.Null(MenuInterface.mnuInterface("no such id"))
+        Finally
+            For Each f As System.Windows.Forms.Form In frmMain.MdiChildren
+                f.Close()
+            Next
+            frmMain.Dispose()
+        End Try
+    End Sub
+
+End Class
