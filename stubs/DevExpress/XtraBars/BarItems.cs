@@ -133,6 +133,8 @@ namespace DevExpress.XtraBars
     {
         object Images { get; }
         object LargeImages { get; }
+        /// <summary>True between the designer's BeginInit and EndInit: items raise no change events then.</summary>
+        bool Initializing { get; }
         void RaiseItemClick(ItemClickEventArgs e);
     }
 
@@ -178,6 +180,8 @@ namespace DevExpress.XtraBars
         public Image LargeGlyph { get => ImageOptions.LargeImage; set => ImageOptions.LargeImage = value; }
         public int ImageIndex { get => ImageOptions.ImageIndex; set => ImageOptions.ImageIndex = value; }
         public int LargeImageIndex { get => ImageOptions.LargeImageIndex; set => ImageOptions.LargeImageIndex = value; }
+
+        internal bool Initializing => Owner != null && Owner.Initializing;
 
         internal bool IsVisible => visibility == BarItemVisibility.Always || visibility == BarItemVisibility.OnlyInRuntime;
 
@@ -275,7 +279,7 @@ namespace DevExpress.XtraBars
             {
                 if (down == value) return;
                 down = value; UpdateViews();
-                DownChanged?.Invoke(this, new ItemClickEventArgs(this, null));
+                if (!Initializing) DownChanged?.Invoke(this, new ItemClickEventArgs(this, null));
             }
         }
 
@@ -327,7 +331,7 @@ namespace DevExpress.XtraBars
             {
                 if (isChecked == value) return;
                 isChecked = value; UpdateViews();
-                CheckedChanged?.Invoke(this, new ItemClickEventArgs(this, null));
+                if (!Initializing) CheckedChanged?.Invoke(this, new ItemClickEventArgs(this, null));
             }
         }
 
@@ -433,7 +437,7 @@ namespace DevExpress.XtraBars
             {
                 if (Equals(editValue, value)) return;
                 editValue = value; UpdateViews();
-                EditValueChanged?.Invoke(this, EventArgs.Empty);
+                if (!Initializing) EditValueChanged?.Invoke(this, EventArgs.Empty);
             }
         }
 

@@ -49,6 +49,7 @@ namespace DevExpress.XtraBars
 
 
         void IBarItemOwner.RaiseItemClick(ItemClickEventArgs e) => ItemClick?.Invoke(this, e);
+        bool IBarItemOwner.Initializing => initializing;
 
         public void BeginInit() => initializing = true;
         public void EndInit() { initializing = false; Refresh(); }

@@ -163,6 +163,7 @@ namespace DevExpress.XtraBars.Ribbon
         }
 
         void IBarItemOwner.RaiseItemClick(ItemClickEventArgs e) => ItemClick?.Invoke(this, e);
+        bool IBarItemOwner.Initializing => initializing;
 
         public void BeginInit() => initializing = true;
         public void EndInit() { initializing = false; Rebuild(); }
