@@ -147,7 +147,7 @@ namespace DevExpress.XtraEditors
         protected override void OnDropDownClosed(EventArgs e)
         {
             base.OnDropDownClosed(e);
-            Closed?.Invoke(this, new ClosedEventArgs(PopupCloseMode.Normal));
+            Closed?.Invoke(this, new ClosedEventArgs());
         }
     }
 }

@@ -140,7 +140,7 @@ namespace DevExpress.XtraEditors
             if (drop == null)
             {
                 drop = new ToolStripDropDown { Padding = Padding.Empty };
-                drop.Closed += (s, e) => Closed?.Invoke(this, new ClosedEventArgs(PopupCloseMode.Normal));
+                drop.Closed += (s, e) => Closed?.Invoke(this, new ClosedEventArgs());
             }
             drop.AutoClose = Properties.CloseOnOuterMouseClick;
             drop.Items.Clear();

@@ -36,7 +36,7 @@ namespace DevExpress.XtraEditors.Repository
             EventHandler changed, Action<object> show)
         {
             if (Equals(field, value)) return false;
-            var args = new ChangingEventArgs(field, value);
+            var args = new ChangingEventArgs(value);
             changing?.Invoke(editor, args);
             EditValueChanging?.Invoke(editor, args);
             if (args.Cancel) { show(field); return false; }
