@@ -95,7 +95,12 @@ namespace DevExpress.XtraEditors
 
         protected override void OnMouseWheel(MouseEventArgs e) { if (Focused) Step(Math.Sign(e.Delta)); base.OnMouseWheel(e); }
 
-        protected override void OnLeave(EventArgs e) { Value = Value; base.OnLeave(e); }
+        /// <summary>A typed value outside MinValue..MaxValue is brought within them when the focus leaves.</summary>
+        protected override void OnLeave(EventArgs e)
+        {
+            if (Limit(Value) != Value) Value = Value;
+            base.OnLeave(e);
+        }
     }
 
     /// <summary>A colour editor: shows the colour's name; its button opens the colour dialog.</summary>
