@@ -1,5 +1,6 @@
 // Stand-in for DevExpress DevExpress.XtraEditors: GroupControl (GroupBox), PanelControl and PopupContainerControl
 // (Panel), SplitContainerControl (SplitContainer), XtraForm, XtraFontDialog (FontDialog).
+using System;
 using System.ComponentModel;
 using System.Drawing;
 using System.Windows.Forms;
@@ -41,10 +42,40 @@ namespace DevExpress.XtraEditors
         public void EndInit() { }
     }
 
-    /// <summary>The content of a PopupContainerEdit's drop-down; hidden until it drops down.</summary>
+    /// <summary>The content of a PopupContainerEdit's drop-down; hidden until it drops down. It has one drop-down
+    /// of its own, whichever editor opens it.</summary>
     public partial class PopupContainerControl : PanelControl
     {
+        ToolStripDropDown drop;
+        ToolStripControlHost host;
+        PopupContainerEdit openedBy;
+
         public PopupContainerControl() { Visible = false; }
+
+        internal bool IsOpenFor(PopupContainerEdit edit) => openedBy == edit && drop != null && drop.Visible;
+
+        internal void ShowBelow(PopupContainerEdit edit, bool closeOnOuterClick)
+        {
+            if (drop == null)
+            {
+                drop = new ToolStripDropDown { Padding = Padding.Empty };
+                host = new ToolStripControlHost(this) { AutoSize = false, Margin = Padding.Empty, Padding = Padding.Empty };
+                // Mono's host disposes its control when finalized; both live as long as this control.
+                GC.SuppressFinalize(host);
+                GC.SuppressFinalize(drop);
+                drop.Items.Add(host);
+                drop.Closed += (s, e) => { var by = openedBy; openedBy = null; by?.OnPopupClosed(); };
+            }
+            if (drop.Visible) drop.Close();
+            openedBy = edit;
+            drop.AutoClose = closeOnOuterClick;
+            Visible = true;
+            Location = Point.Empty;   // Mono's host keeps the place the control had on its form
+            host.Size = Size;
+            drop.Show(edit, new Point(0, edit.Height));
+        }
+
+        internal void ClosePopup() => drop?.Close();
     }
 
     /// <summary>One side of a SplitContainerControl: a panel filling the split container's own panel.</summary>

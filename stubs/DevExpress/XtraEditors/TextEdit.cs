@@ -128,34 +128,25 @@ namespace DevExpress.XtraEditors
     /// <summary>A text editor whose button drops down its PopupControl.</summary>
     public partial class PopupContainerEdit : ButtonEdit
     {
-        ToolStripDropDown drop;
-
         public PopupContainerEdit() : base(new RepositoryItemPopupContainerEdit()) { }
         public new RepositoryItemPopupContainerEdit Properties => (RepositoryItemPopupContainerEdit)Item;
 
         public event EventHandler Popup;
         public event ClosedEventHandler Closed;
 
-        public bool IsPopupOpen => drop != null && drop.Visible;
+        public bool IsPopupOpen => Properties.PopupControl?.IsOpenFor(this) ?? false;
 
         public void ShowPopup()
         {
             var pc = Properties.PopupControl;
             if (pc == null || IsPopupOpen) return;
-            if (drop == null)
-            {
-                drop = new ToolStripDropDown { Padding = Padding.Empty };
-                drop.Closed += (s, e) => Closed?.Invoke(this, new ClosedEventArgs());
-            }
-            drop.AutoClose = Properties.CloseOnOuterMouseClick;
-            drop.Items.Clear();
-            pc.Visible = true;
-            drop.Items.Add(new ToolStripControlHost(pc) { AutoSize = false, Size = pc.Size, Margin = Padding.Empty, Padding = Padding.Empty });
             Popup?.Invoke(this, EventArgs.Empty);
-            drop.Show(this, new Point(0, Height));
+            pc.ShowBelow(this, Properties.CloseOnOuterMouseClick);
         }
 
-        public void ClosePopup() { if (IsPopupOpen) drop.Close(); }
+        public void ClosePopup() { if (IsPopupOpen) Properties.PopupControl.ClosePopup(); }
+
+        internal void OnPopupClosed() => Closed?.Invoke(this, new ClosedEventArgs());
 
         protected override void OnButtonClick(ButtonPressedEventArgs e)
         {
@@ -171,7 +162,7 @@ namespace DevExpress.XtraEditors
 
         protected override void OnLeave(EventArgs e)
         {
-            if (Properties.CloseOnLostFocus && !(drop?.ContainsFocus ?? false)) ClosePopup();
+            if (Properties.CloseOnLostFocus && !(Properties.PopupControl?.ContainsFocus ?? false)) ClosePopup();
             base.OnLeave(e);
         }
     }
