@@ -463,6 +463,7 @@ namespace DevExpress.XtraBars
                 var cb = new ToolStripComboBox { DropDownStyle = ComboBoxStyle.DropDownList, AutoSize = false, Width = EditWidth };
                 FillCombo(cb.ComboBox);
                 cb.DropDown += (s, e) => FillCombo(cb.ComboBox);
+                cb.ComboBox.HandleCreated += (s, e) => UpdateView(cb);   // a selection made before the list exists is made again
                 cb.SelectedIndexChanged += (s, e) => { if (cb.SelectedItem is ComboEntry c && !Equals(c.Value, editValue)) EditValue = c.Value; };
                 v = cb;
             }
@@ -543,7 +544,7 @@ namespace DevExpress.XtraBars
         internal static Image Get(object images, int index)
         {
             if (index < 0 || images == null) return null;
-            if (images is ImageCollection ic) images = ic.Images;
+            if (images is ImageCollection ic) return ic.Images[index];
             if (images is ImageList il) images = il.Images;
             if (images is ImageList.ImageCollection c) return index < c.Count ? c[index] : null;
             return null;

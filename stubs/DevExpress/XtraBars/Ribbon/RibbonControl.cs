@@ -157,7 +157,8 @@ namespace DevExpress.XtraBars.Ribbon
             {
                 if (selected == value) return;
                 selected = value;
-                Rebuild();
+                if (initializing) return;
+                if (selected != null && selected.Visible && Pages.Contains(selected)) BuildGroups(); else Rebuild();
                 SelectedPageChanged?.Invoke(this, EventArgs.Empty);
             }
         }
@@ -190,6 +191,7 @@ namespace DevExpress.XtraBars.Ribbon
             {
                 var appButton = new ToolStripMenuItem(string.IsNullOrEmpty(ApplicationButtonText) ? "\u2261" : ApplicationButtonText) { Font = new Font(headers.Font, FontStyle.Bold) };
                 appButton.DropDownItems.Add(new ToolStripSeparator());
+                appButton.DropDownOpening += (s, e) => { app.owner = app.owner ?? this; app.FillMenu(appButton.DropDownItems); };
                 if (app is ApplicationMenu am) am.Opened = appButton;
                 headers.Items.Add(appButton);
             }
@@ -198,9 +200,9 @@ namespace DevExpress.XtraBars.Ribbon
             {
                 if (!p.Visible || !showHeaders) continue;
                 var page = p;
-                var h = new ToolStripMenuItem(p.Text) { Checked = p == selected, Image = p.Image };
-                if (p == selected) h.Font = new Font(headers.Font, FontStyle.Bold | FontStyle.Underline);
-                h.Click += (s, e) => SelectedPage = page;
+                var h = new ToolStripMenuItem(p.Text) { Image = p.Image, Tag = page };
+                // The page changes after the click has finished in the header row.
+                h.Click += (s, e) => { if (IsHandleCreated) BeginInvoke((Action)(() => SelectedPage = page)); else SelectedPage = page; };
                 headers.Items.Add(h);
             }
             var right = new List<ToolStripItem>();
@@ -212,6 +214,18 @@ namespace DevExpress.XtraBars.Ribbon
             for (int i = right.Count - 1; i >= 0; i--) headers.Items.Add(right[i]);
             headers.ResumeLayout();
             headers.Visible = headers.Items.Count > 0;
+            BuildGroups();
+        }
+
+        /// <summary>Marks the selected page's header and puts its groups in the lower row.</summary>
+        void BuildGroups()
+        {
+            foreach (ToolStripItem h in headers.Items)
+                if (h.Tag is RibbonPage hp)
+                {
+                    ((ToolStripMenuItem)h).Checked = hp == selected;
+                    h.Font = hp == selected ? new Font(headers.Font, FontStyle.Bold | FontStyle.Underline) : headers.Font;
+                }
 
             groups.SuspendLayout();
             var links = new List<BarItemLink>();
