@@ -596,17 +596,25 @@ namespace DevExpress.XtraBars
             foreach (ToolStripItem old in olds) if (old.Tag is BarItem) old.Dispose();
             foreach (var link in links)
             {
-                if (link.BeginGroup && target.Count > 0) target.Add(new ToolStripSeparator());
+                if (link.BeginGroup && link.Item.IsVisible && NeedsSeparator(target)) target.Add(new ToolStripSeparator());
                 if (link.Item is BarButtonGroup g) { Fill(target, g.ItemLinks, inMenu, false, append: true); continue; }
                 foreach (var v in link.Item.CreateViews(link, inMenu, large)) target.Add(v);
             }
+        }
+
+        /// <summary>A group starts with a separator unless nothing shown comes before it or a separator does already.</summary>
+        internal static bool NeedsSeparator(ToolStripItemCollection target)
+        {
+            for (int i = target.Count - 1; i >= 0; i--)
+                if (target[i].Available) return !(target[i] is ToolStripSeparator);
+            return false;
         }
 
         static void Fill(ToolStripItemCollection target, IEnumerable<BarItemLink> links, bool inMenu, bool large, bool append)
         {
             foreach (var link in links)
             {
-                if (link.BeginGroup && target.Count > 0) target.Add(new ToolStripSeparator());
+                if (link.BeginGroup && link.Item.IsVisible && NeedsSeparator(target)) target.Add(new ToolStripSeparator());
                 foreach (var v in link.Item.CreateViews(link, inMenu, large)) target.Add(v);
             }
         }

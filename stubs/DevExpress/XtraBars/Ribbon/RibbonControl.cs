@@ -262,7 +262,7 @@ namespace DevExpress.XtraBars.Ribbon
             foreach (var o in oldGroups) if (o.Tag is BarItem) o.Dispose();
             foreach (var l in links)
             {
-                if (l.BeginGroup && groups.Items.Count > 0) groups.Items.Add(new ToolStripSeparator());
+                if (l.BeginGroup && l.Item.IsVisible && BarLayout.NeedsSeparator(groups.Items)) groups.Items.Add(new ToolStripSeparator());
                 if (l.Item is BarButtonGroup bg) { foreach (var sub in bg.ItemLinks) groups.Items.Add(sub.Item.CreateView(sub, false, false)); continue; }
                 foreach (var v in l.Item.CreateViews(l, false, large.Contains(l)))
                 {
