@@ -42,7 +42,7 @@ Partial Module Data
         ' Every Case exits, so these separate Select blocks behave as one ordered list. The first
         ' Case that holds a name wins, and a name repeated in a later Case is never routed there.
         Select Case UCase(clsForm.Name)
-            Case "FRBEAMA" '柱式台身及扶壁框架式桥墩重力式U型桥台验算
+            Case "FRMBEAMA" '柱式台身及扶壁框架式桥墩重力式U型桥台验算
                 UpdateDataGeneralMJ(blnToData, clsForm)
                 Exit Sub
 

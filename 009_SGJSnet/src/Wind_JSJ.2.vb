@@ -67,4 +67,8 @@ Partial Public Class Wind_JSJ
         PopupContainerEdit3.Text = wind
     End Sub
 
+    ' A city belongs to its province: choosing another province clears the city chosen before.
+    Private Sub ComboBoxEdit3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxEdit3.SelectedIndexChanged
+        ComboBoxEdit2.Text = ""
+    End Sub
 End Class

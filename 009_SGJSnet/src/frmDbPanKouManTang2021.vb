@@ -178,4 +178,69 @@ Partial Public Class frmDbPanKouManTang2021
                 TextEdit28.Enabled = False
         End Select
     End Sub
+
+    ' As in frmPanKouManTang2021, whose layout and engine run this form shares.
+    Private Sub ButtonEdit3_ButtonClick(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles ButtonEdit3.ButtonClick
+        gstrReturnVal = ""
+        frmTable.ShowDialog(MdiMain.frmM)
+        If gstrReturnVal <> "" Then
+            ButtonEdit3.Text = gstrReturnVal
+        End If
+    End Sub
+
+    Private Sub TextEdit34_EditValueChanged(sender As Object, e As EventArgs) Handles TextEdit34.EditValueChanged
+    End Sub
+
+    Private Sub Label60_Click(sender As Object, e As EventArgs) Handles Label60.Click
+    End Sub
+
+    Private Sub BtnStructCoff_Click(sender As Object, e As EventArgs) Handles BtnStructCoff.Click
+        frmStructSafeCoff.ShowMe(1)
+    End Sub
+
+    Private Sub CheckEdit4_CheckedChanged(sender As Object, e As EventArgs) Handles CheckEdit4.CheckedChanged
+        TextEdit3.Enabled = CheckEdit4.Checked
+    End Sub
+
+    Private Sub ComboBoxEdit20_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxEdit20.SelectedIndexChanged
+        ' Index 2 gives 1.0 whatever ComboBoxEdit19 holds, so it is pinned to 0 and locked.
+        ComboBoxEdit19.Enabled = True
+        If ComboBoxEdit20.SelectedIndex = 2 Then
+            ComboBoxEdit19.SelectedIndex = 0
+            ComboBoxEdit19.Enabled = False
+        End If
+        GetXisu_JSJ()
+    End Sub
+
+    Private Sub ComboBoxEdit19_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxEdit19.SelectedIndexChanged
+        GetXisu_JSJ()
+    End Sub
+
+    ' The coefficient from both combos: 0.8 or 0.4, 0.9 or 0.5, or 1.0.
+    Private Sub GetXisu_JSJ()
+        Select Case ComboBoxEdit20.SelectedIndex
+            Case 0
+                If ComboBoxEdit19.SelectedIndex = 0 Then
+                    PopupContainerEdit2.Text = "0.8"
+                Else
+                    PopupContainerEdit2.Text = "0.4"
+                End If
+            Case 1
+                If ComboBoxEdit19.SelectedIndex = 0 Then
+                    PopupContainerEdit2.Text = "0.9"
+                Else
+                    PopupContainerEdit2.Text = "0.5"
+                End If
+            Case 2
+                PopupContainerEdit2.Text = "1.0"
+        End Select
+        PopupContainerEdit2.ClosePopup()
+    End Sub
+
+    Private Sub TextEdit36_Leave(sender As Object, e As EventArgs) Handles TextEdit36.Leave
+        If Val(TextEdit36.Text) < 1 Then
+            MsgBox("承载力设计值调整系数，根据脚手架重复使用情况取值，不小于1.0")
+            TextEdit36.Focus()
+        End If
+    End Sub
 End Class

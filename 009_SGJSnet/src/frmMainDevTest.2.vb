@@ -498,5 +498,20 @@ Partial Public Class frmMainDevTest
         ProInfo()
     End Sub
 
+    ' As on the main window frmMainDev: the electricity program, the scaffold program and the shop.
+    Private Sub iElec_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iElec.ItemClick
+        If Dir(Application.StartupPath & "\OBTEREL.exe") <> "" Then
+            Shell(Application.StartupPath & "\OBTEREL.exe /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
+        Else
+            Shell(Application.StartupPath & "\OBTEREL\OBTEREL.exe /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
+        End If
+    End Sub
 
+    Private Sub iJSJ_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iJSJ.ItemClick
+        Shell(Application.StartupPath & "\JSJ\SGJSJS.exe -MJ", AppWinStyle.MaximizedFocus)
+    End Sub
+
+    Private Sub iShop_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iShop.ItemClick
+        System.Diagnostics.Process.Start("https://mall.example/index-shop.html")
+    End Sub
 End Class
