@@ -169,7 +169,9 @@ namespace DevExpress.XtraBars.Docking
             {
                 int a = total * i / n, b = total * (i + 1) / n;
                 children[i].Bounds = across ? new Rectangle(a, 0, b - a, ClientSize.Height) : new Rectangle(0, a, ClientSize.Width, b - a);
+                children[i].Invalidate(true);
             }
+            Invalidate();
         }
 
         /// <summary>Showing a panel shows its container; hiding the last shown panel of a container hides the container.</summary>

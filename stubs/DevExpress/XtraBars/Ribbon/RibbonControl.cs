@@ -103,7 +103,7 @@ namespace DevExpress.XtraBars.Ribbon
     {
         readonly MenuStrip headers = new MenuStrip { Dock = DockStyle.Top, ShowItemToolTips = true };
         readonly ToolStrip groups = new ToolStrip { Dock = DockStyle.Top, GripStyle = ToolStripGripStyle.Hidden, ShowItemToolTips = true, ImageScalingSize = new Size(32, 32) };
-        bool initializing;
+        bool initializing, built;
         RibbonPage selected;
         ShowPageHeadersMode headersMode;
         RibbonStatusBar statusBar;
@@ -137,7 +137,7 @@ namespace DevExpress.XtraBars.Ribbon
         public int MaxItemId { get; set; }
         public string ApplicationButtonText { get; set; }
         Component appMenu;
-        public Component ApplicationButtonDropDownControl { get => appMenu; set { appMenu = value; Rebuild(); } }
+        public Component ApplicationButtonDropDownControl { get => appMenu; set { if (appMenu == value) return; appMenu = value; Rebuild(); } }
         public RibbonControlStyle RibbonStyle { get; set; }
         public RibbonQuickAccessToolbarLocation ToolbarLocation { get; set; }
         public RibbonPageCategoryAlignment PageCategoryAlignment { get; set; }
@@ -145,7 +145,8 @@ namespace DevExpress.XtraBars.Ribbon
         public DefaultBoolean TransparentEditorsMode { get; set; }
         public bool TransparentEditors { get; set; }
         public bool AllowCustomization { get; set; }
-        public bool Minimized { get => !groups.Visible; set { groups.Visible = !value; Height = PreferredHeight(); } }
+        bool minimized, headersShown, groupsShown;
+        public bool Minimized { get => minimized; set { minimized = value; groups.Visible = groupsShown && !value; Height = PreferredHeight(); } }
         public Utils.ToolTipController ToolTipController { get; set; }
         public RibbonStatusBar StatusBar { get => statusBar; set { statusBar = value; if (value != null) value.Ribbon = this; } }
         public ShowPageHeadersMode ShowPageHeadersMode { get => headersMode; set { headersMode = value; Rebuild(); } }
@@ -168,14 +169,17 @@ namespace DevExpress.XtraBars.Ribbon
 
         public void BeginInit() => initializing = true;
         public void EndInit() { initializing = false; Rebuild(); }
-        public void ForceInitialize() => Rebuild();
+        /// <summary>Lays the ribbon out if that has not happened yet.</summary>
+        public void ForceInitialize() { if (!built) Rebuild(); }
 
-        int PreferredHeight() => (headers.Visible ? headers.GetPreferredSize(Size.Empty).Height : 0) + (groups.Visible ? groups.Height : 0);
+        // Measured from what is shown, not from Visible (which is false until the form shows).
+        int PreferredHeight() => (headersShown ? headers.GetPreferredSize(Size.Empty).Height : 0) + (groupsShown && !minimized ? groups.Height : 0);
 
         /// <summary>Lays the ribbon out again from its pages, groups and links.</summary>
         internal void Rebuild()
         {
             if (initializing) return;
+            built = true;
             foreach (var i in Items) if (i != null && i.Owner == null) i.Owner = this;
             if (selected == null || !selected.Visible || !Pages.Contains(selected))
             {
@@ -213,7 +217,8 @@ namespace DevExpress.XtraBars.Ribbon
             }
             for (int i = right.Count - 1; i >= 0; i--) headers.Items.Add(right[i]);
             headers.ResumeLayout();
-            headers.Visible = headers.Items.Count > 0;
+            headersShown = headers.Items.Count > 0;
+            headers.Visible = headersShown;
             BuildGroups();
         }
 
@@ -275,7 +280,8 @@ namespace DevExpress.XtraBars.Ribbon
             groups.AutoSize = false;
             groups.Height = Math.Max(25, tallest + groups.Padding.Vertical + 4);
             groups.ResumeLayout();
-            groups.Visible = selected != null && groups.Items.Count > 0 && ShowPageHeadersMode != ShowPageHeadersMode.Hide || (selected != null && headersMode == ShowPageHeadersMode.Hide && groups.Items.Count > 0);
+            groupsShown = selected != null && groups.Items.Count > 0;
+            groups.Visible = groupsShown && !minimized;
             Height = PreferredHeight();
             statusBar?.Rebuild();
         }
@@ -285,7 +291,7 @@ namespace DevExpress.XtraBars.Ribbon
             i is BarLargeButtonItem || (i.RibbonStyle & RibbonItemStyles.Large) != 0 &&
             (i.RibbonStyle != RibbonItemStyles.All || i.ImageOptions.LargeImage != null || i.ImageOptions.LargeImageIndex >= 0);
 
-        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); Rebuild(); }
+        protected override void OnHandleCreated(EventArgs e) { base.OnHandleCreated(e); if (!built) Rebuild(); }
 
         protected override void OnParentChanged(EventArgs e)
         {
