@@ -593,13 +593,20 @@ namespace DevExpress.XtraBars
         {
             var olds = new System.Collections.ArrayList(target);
             target.Clear();
-            foreach (ToolStripItem old in olds) if (old.Tag is BarItem) old.Dispose();
+            foreach (ToolStripItem old in olds) if (old.Tag is BarItem) DisposeView(old);
             foreach (var link in links)
             {
                 if (link.BeginGroup && link.Item.IsVisible && NeedsSeparator(target)) target.Add(new ToolStripSeparator());
                 if (link.Item is BarButtonGroup g) { Fill(target, g.ItemLinks, inMenu, false, append: true); continue; }
                 foreach (var v in link.Item.CreateViews(link, inMenu, large)) target.Add(v);
             }
+        }
+
+        /// <summary>Drops a view; an editor's control is taken off the strip first, which Mono leaves showing otherwise.</summary>
+        internal static void DisposeView(ToolStripItem v)
+        {
+            if (v is ToolStripControlHost h && h.Control != null) { h.Control.Visible = false; h.Control.Parent?.Controls.Remove(h.Control); }
+            v.Dispose();
         }
 
         /// <summary>A group starts with a separator unless nothing shown comes before it or a separator does already.</summary>

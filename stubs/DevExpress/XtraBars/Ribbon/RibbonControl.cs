@@ -190,7 +190,7 @@ namespace DevExpress.XtraBars.Ribbon
             var olds = new List<ToolStripItem>();
             foreach (ToolStripItem i in headers.Items) olds.Add(i);
             headers.Items.Clear();
-            foreach (var o in olds) if (o.Tag is BarItem) o.Dispose();
+            foreach (var o in olds) if (o.Tag is BarItem) BarLayout.DisposeView(o);
             if (ApplicationButtonDropDownControl is PopupMenu app)
             {
                 var appButton = new ToolStripMenuItem(string.IsNullOrEmpty(ApplicationButtonText) ? "\u2261" : ApplicationButtonText) { Font = new Font(headers.Font, FontStyle.Bold) };
@@ -264,7 +264,7 @@ namespace DevExpress.XtraBars.Ribbon
             var oldGroups = new List<ToolStripItem>();
             foreach (ToolStripItem i in groups.Items) oldGroups.Add(i);
             groups.Items.Clear();
-            foreach (var o in oldGroups) if (o.Tag is BarItem) o.Dispose();
+            foreach (var o in oldGroups) if (o.Tag is BarItem) BarLayout.DisposeView(o);
             foreach (var l in links)
             {
                 if (l.BeginGroup && l.Item.IsVisible && BarLayout.NeedsSeparator(groups.Items)) groups.Items.Add(new ToolStripSeparator());
