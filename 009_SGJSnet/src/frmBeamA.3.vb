@@ -106,18 +106,13 @@ Partial Public Class frmBeamA
         gclsOutPut.WriteBook(app.path() & "\bmp\", app.path() & "\", 808, Me, "")
     End Sub
 
-    ' Index 0 and 1 fill in fixed factor pairs and lock them; any other index leaves them editable.
+    ' GB50068 (index 0) fills in its factor pair and locks it; custom factors (index 1) stay editable.
     Private Sub Combo_Load_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Combo_Load.SelectedIndexChanged
         TDeadLoad.Enabled = True
         TLiveLoad.Enabled = True
         If Combo_Load.SelectedIndex = 0 Then
             TDeadLoad.Text = "1.30"
             TLiveLoad.Text = "1.50"
-            TDeadLoad.Enabled = False
-            TLiveLoad.Enabled = False
-        ElseIf Combo_Load.SelectedIndex = 1 Then
-            TDeadLoad.Text = "1.20"
-            TLiveLoad.Text = "1.40"
             TDeadLoad.Enabled = False
             TLiveLoad.Enabled = False
         End If
