@@ -84,12 +84,12 @@ Partial Public Class frmMainDev
     Friend WithEvents RibbonPageGroup5 As DevExpress.XtraBars.Ribbon.RibbonPageGroup
 
     ''' <summary>
-    ''' Fills the point with the cursor position in screen coordinates and returns False if the call
-    ''' fails. Point is two 32-bit integers, which matches the native POINT layout, so it can be
-    ''' passed ByRef as is.
+    ''' Fills the point with the cursor position in screen coordinates. Read through Windows Forms
+    ''' (Control.MousePosition), since user32's GetCursorPos is not there under Mono.
     ''' </summary>
-    <DllImport("user32.dll")> _
     Private Shared Function GetCursorPos(ByRef lpPoint As Point) As Boolean
+        lpPoint = Control.MousePosition
+        Return True
     End Function
     ''' <summary>
     ''' Holds the result of the last tree list hit test. It is Nothing until one is taken.
