@@ -7,6 +7,7 @@
 // where Mono's RichTextBox cannot. The control's own binary formats
 // (StreamType/BinaryStreamType InternalFormat and InternalUnicodeFormat) are kept as RTF.
 // Tables are shown as text (a row per line, cells split by tabs) and saved as RTF tables.
+// WordprocessingML (.docx) is read as its paragraphs' text only.
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -477,8 +478,18 @@ namespace TXTextControl
                 case StreamType.PlainAnsiText:
                     InsertAt(at, 0, DecodeText(data), Pending);
                     break;
+                case StreamType.WordprocessingML:
+                    // The paragraphs' text, read through DocumentFormat.OpenXml; Word formatting is not kept.
+                    using (var doc = DocumentFormat.OpenXml.Packaging.WordprocessingDocument.Open(new MemoryStream(data), false))
+                    {
+                        var text = new StringBuilder();
+                        foreach (var p in doc.MainDocumentPart.Document.Body.Descendants<DocumentFormat.OpenXml.Wordprocessing.Paragraph>())
+                            text.Append(p.InnerText).Append('\n');
+                        InsertAt(at, 0, text.ToString(), Pending);
+                    }
+                    break;
                 default:
-                    throw new NotSupportedException("This text control reads RTF and plain text only, not " + t + ".");
+                    throw new NotSupportedException("This text control reads RTF, plain text and WordprocessingML only, not " + t + ".");
             }
         }
 
