@@ -146,4 +146,37 @@ Public Class ElectricityTests
         Assert.False(ok)
     End Sub
 
+    ' 临电规范: the code texts open from Doc\CodePart*.rtf in the viewer; after 生成 the viewer shows the report.
+    <Fact>
+    Public Sub ViewerShowsCodeTextAndReport()
+        Using f As New frmTestMyControl
+            f.ShowMe(ExeDir & "\Doc\CodePart1.rtf")
+            Assert.Contains("总则", f.TextControl1.Text)
+            Dim strDir As String = NewSite(1)
+            InitCal()
+            sCur_RTF_Name = strDir & "site.docx"
+            WriteBookNew()
+            Dbcon.Close()
+            f.LoadFile(sCur_RTF_Name)
+            Assert.Contains("选择开关箱内开关为DZ20Y-200/3300-180A", f.TextControl1.Text)
+        End Using
+    End Sub
+
+    ' Recent projects: the newest first, one entry per file, nine at most unless pinned.
+    <Fact>
+    Public Sub RecentProjectsKeepNineNewestAndPinned()
+        Dim strFile As String = Path.GetTempFileName()
+        File.WriteAllLines(strFile, {"a.OBTEREL,true", "b.OBTEREL,false"})
+        Dim mru As New MRUArrayList(New Panel, Nothing, Nothing)
+        mru.Init(strFile, "")
+        For i As Integer = 1 To 9
+            mru.InsertElement("p" & i & ".OBTEREL")
+        Next
+        mru.InsertElement("P9.obterel")
+        Assert.Equal("P9.obterel", mru(0))
+        Assert.Equal(10, mru.Count)
+        Assert.Contains("a.OBTEREL", mru.ToArray())
+        Assert.DoesNotContain("b.OBTEREL", mru.ToArray())
+    End Sub
+
 End Class
