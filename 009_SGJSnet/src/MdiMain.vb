@@ -1905,7 +1905,7 @@ L17:
         Try
             If System.IO.File.Exists(app.path() & "\ClientForm.exe") Then
                 Dim myProcess As New Process()
-                myProcess.StartInfo.FileName = app.path() & "\ClientForm.exe"
+                myProcess.StartInfo.FileName = System.IO.Path.Combine(app.path(), "ClientForm.exe")
                 myProcess.StartInfo.Arguments = sArguments
                 myProcess.StartInfo.RedirectStandardOutput = True
                 myProcess.StartInfo.UseShellExecute = False
@@ -1937,7 +1937,7 @@ L17:
         Try
             If System.IO.File.Exists(app.path() & "\ClientForm.exe") Then
                 Dim myProcess As New Process()
-                myProcess.StartInfo.FileName = app.path() & "\ClientForm.exe"
+                myProcess.StartInfo.FileName = System.IO.Path.Combine(app.path(), "ClientForm.exe")
                 myProcess.StartInfo.Arguments = "check"
                 myProcess.StartInfo.RedirectStandardOutput = True
                 myProcess.StartInfo.UseShellExecute = False
