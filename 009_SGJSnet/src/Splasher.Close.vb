@@ -12,7 +12,7 @@ Partial Class Splasher
                 frm.Close()
             End If
         Catch ex As Exception
-            ' The splash thread may already be gone (MdiMain aborts it first).
+            ' The window may already be gone.
         End Try
     End Sub
 End Class

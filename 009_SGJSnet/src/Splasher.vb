@@ -5,7 +5,7 @@ Public Class Splasher
     Public Shared Sub ShowThread()
         On Error GoTo L0
         mySplasher = New frmSplash
-        If MdiMain.blnMsgboxTest = False Then mySplasher.ShowDialog()
+        If MdiMain.blnMsgboxTest = False Then mySplasher.Show() : mySplasher.Update()
         Exit Sub
 L0:
         MsgBox(Err.Description)
@@ -16,11 +16,9 @@ L0:
         ' The field is never cleared, so the splash shows at most once.
         If MySplashThread Is Nothing = False Then Exit Sub
         MySplashThread = New System.Threading.Thread(AddressOf ShowThread)
-        ' Background, so this thread never keeps the process alive.
-        MySplashThread.IsBackground = True
-        ' Must precede Start, because Windows Forms dialogs need a single-threaded apartment.
-        MySplashThread.SetApartmentState(System.Threading.ApartmentState.STA)
-        MySplashThread.Start()
+        ' Shown on the calling (main) thread: Mono's Windows Forms hangs with two UI threads. The
+        ' thread is never started, so the callers' MySplashThread.Abort() does nothing.
+        ShowThread()
     End Sub
 
     Public Shared Property Status() As String

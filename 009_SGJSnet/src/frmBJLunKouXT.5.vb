@@ -115,7 +115,7 @@ Partial Public Class frmBJLunKouXT
         If Strings.Right(str1, 1) = "\" Then
             str1 = str1 & "bmp\"
         Else
-            str1 = str1 & "\" & "bmp\"
+            str1 = str1 & "/" & "bmp/"
         End If
         ' Image.FromFile throws if the bitmap is missing and keeps the file locked while the image
         ' is in use.

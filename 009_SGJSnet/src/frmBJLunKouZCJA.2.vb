@@ -295,7 +295,7 @@ err_label:
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
 
         ' Image.FromFile throws if the file is missing and keeps the file open while the image is

@@ -340,7 +340,7 @@ SaveDataToFileErr:
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
         ' FromFile throws if either picture is missing from the bmp folder.
         Me.PictureEdit1.Image = System.Drawing.Image.FromFile(strPath & "SlabPK.bmp")

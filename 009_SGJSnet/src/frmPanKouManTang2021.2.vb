@@ -118,7 +118,7 @@ ErrHandle:
         If Strings.Right(myS, 1) = "\" Then
             myS = myS + "bmp\"
         Else
-            myS = myS + "\bmp\"
+            myS = myS + "/bmp/"
         End If
 
         ' Image.FromFile keeps the bitmap file open for as long as the image is in use.

@@ -42,7 +42,7 @@ Partial Public Class frmPanKouManTang2021
         If Microsoft.VisualBasic.Right(strGlPath, 1) = "\" Then
             strGlPath = strGlPath & "bmp\"
         Else
-            strGlPath = strGlPath & "\bmp\"
+            strGlPath = strGlPath & "/bmp/"
         End If
         glngModSign = 1
         loadpic()

@@ -78,7 +78,7 @@ Partial Public Class frmPanKouXT2021
         If Strings.Right(str, 1) = "\" Then
             str = str & "bmp\"
         Else
-            str = str & "\" & "bmp\"
+            str = str & "/" & "bmp/"
         End If
 
         ' There is no existence check here. Image.FromFile throws FileNotFoundException for a
@@ -289,7 +289,7 @@ Partial Public Class frmPanKouXT2021
         If Strings.Right(str, 1) = "\" Then
             str = str & "bmp\"
         Else
-            str = str & "\" & "bmp\"
+            str = str & "/" & "bmp/"
         End If
 
         ' Cases 2 and 3 share one picture. Any unlisted index, including -1 for no selection,

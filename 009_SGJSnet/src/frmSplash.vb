@@ -1,5 +1,5 @@
 ''' <summary>
-''' The start-up window Splasher shows on its own thread while MdiMain starts: the program title
+''' The start-up window Splasher shows while MdiMain starts: the program title
 ''' and a status line. StatusInfo may be set from the starting thread.
 ''' </summary>
 Partial Public Class frmSplash
@@ -12,7 +12,7 @@ Partial Public Class frmSplash
         Set(ByVal value As String)
             mstrStatus = value
             If Not Me.IsHandleCreated Then Exit Property
-            ' The window lives on the splash thread; the text is set there.
+            ' Set on the window's own thread.
             If Me.InvokeRequired Then
                 Try
                     Me.BeginInvoke(New Action(Sub() Label2.Text = mstrStatus))

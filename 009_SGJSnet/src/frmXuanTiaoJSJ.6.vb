@@ -148,7 +148,7 @@ Partial Class frmXuanTiaoJSJ
         If Strings.Right(patch, 1) = "\" Then
             patch = patch & "bmp\"
         Else
-            patch = patch & "\bmp\"
+            patch = patch & "/bmp/"
         End If
         ' FromFile is called without an existence check, so a missing bitmap raises an exception
         ' here, unlike Lloadpic.
@@ -284,7 +284,7 @@ Partial Class frmXuanTiaoJSJ
         If Strings.Right(patch, 1) = "\" Then
             patch = patch & "bmp\"
         Else
-            patch = patch & "\bmp\"
+            patch = patch & "/bmp/"
         End If
         ' Cases 2 and 3 share one picture. Case 5 splits again: LComboBoxEdit12 index 0 picks
         ' K1–K4, any other index picks P1–P3, chosen by LComboBoxEdit13.

@@ -11,7 +11,7 @@ Partial Public Class frmXuanTiaoJSJMore
         If Strings.Right(path1, 1) = "\" Then
             path1 = path1 & "bmp\"
         Else
-            path1 = path1 & "\bmp\"
+            path1 = path1 & "/bmp/"
         End If
         Me.PictureEdit1.Image = Image.FromFile(path1 & "XuanTMore.jpg")
         ' Setting the load count to 3 also resizes the load table through

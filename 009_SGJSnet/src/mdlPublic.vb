@@ -3,7 +3,7 @@ Option Explicit On
 Imports System.Runtime.InteropServices
 Module mdlPublic
 
-    Public Declare Sub ShowOut Lib "CalcuOutn.dll" Alias "ShowOut" (ByVal strT As String, ByVal MenuId As String, ByRef strOutT As String)
+    Public Declare Sub ShowOut Lib "CalcuOutn.dll" Alias "ShowOut" (ByVal strT As String, ByVal MenuId As String, <MarshalAs(UnmanagedType.LPStr)> ByRef strOutT As String)
     Public Declare Function RunProcess Lib "VCserve.dll" (ByVal strFileName As String) As Boolean
 
     Public Const PI As Single = 3.1415925
