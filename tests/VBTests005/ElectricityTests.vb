@@ -162,6 +162,25 @@ Public Class ElectricityTests
         End Using
     End Sub
 
+    ' frmSelect: choosing another breaker for the crane's line in the tree changes the equipment's breaker.
+    <Fact>
+    Public Sub SelectFormAdjustsTheCraneBreaker()
+        NewSite(1)
+        InitCal()
+        Using f As New frmSelect
+            f.Show()
+            f.TreeList1.FocusedNode = f.TreeList1.FindNodeByFieldValue("sn", "eg1")
+            f.TreeList1.FocusedColumn = f.TreeList1.Columns("switch_Renamed")
+            f.cmbSwitch.Items.Add("DZ20Y-200/3300-160A")
+            Dim cmb As New ComboBox
+            cmb.Items.Add("DZ20Y-200/3300-160A")
+            cmb.SelectedIndex = 0
+            GetType(frmSelect).GetMethod("cmbSwitch_SelectedIndexChanged", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {cmb, EventArgs.Empty})
+        End Using
+        Assert.Equal("DZ20Y-200/3300-160A", EG(1).Switch.Name)
+        Dbcon.Close()
+    End Sub
+
     ' Recent projects: the newest first, one entry per file, nine at most unless pinned.
     <Fact>
     Public Sub RecentProjectsKeepNineNewestAndPinned()
