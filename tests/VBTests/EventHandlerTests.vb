@@ -37,6 +37,7 @@ Public Class EventHandlerTests
             Assert.Equal("60.00", frm.tw_c.Text)
         Finally
             frm.Dispose()
+            zKilltmpFile()      ' the step files the calculations wrote beside the program
         End Try
     End Sub
 
