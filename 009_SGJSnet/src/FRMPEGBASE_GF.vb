@@ -117,7 +117,7 @@ Partial Public Class FRMPEGBASE_GF
         If Strings.Right(strPath, 1) = "\" Then
             strPath += "bmp\"
         Else
-            strPath += "\bmp\"
+            strPath += "/bmp/"
         End If
         ' Index 0 is a round pile. Any other index, including -1, takes the square-pile drawings.
         If ComboBoxEdit8.SelectedIndex = 0 Then

@@ -191,7 +191,7 @@ ErrCtrl:
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
 
     End Sub
@@ -218,7 +218,7 @@ ErrCtrl:
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
 
         ' Changing the support mode always resets spacing to automatic. The manual marker in

@@ -176,7 +176,7 @@ ErrorHandler:
         If Strings.Right(tmppath, 1) = "\" Then
             tmppath = tmppath + "bmp\"
         Else
-            tmppath = tmppath + "\bmp\"
+            tmppath = tmppath + "/bmp/"
         End If
 
 
@@ -201,7 +201,7 @@ ErrorHandler:
         If Strings.Right(tmppath, 1) = "\" Then
             tmppath = tmppath + "bmp\"
         Else
-            tmppath = tmppath + "\bmp\"
+            tmppath = tmppath + "/bmp/"
         End If
         Dim n As Integer
         n = ComboBoxEdit2.SelectedIndex

@@ -126,7 +126,7 @@ Partial Public Class frmBJLunKouJSJ
         If (Microsoft.VisualBasic.Right(strPath, 1) = "\") Then
             strPath = strPath + "bmp\"
         Else
-            strPath = strPath + "\bmp\"
+            strPath = strPath + "/bmp/"
         End If
 
         ' Image.FromFile throws if the bitmap is missing, and nothing here catches it, so the

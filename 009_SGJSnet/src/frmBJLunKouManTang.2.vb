@@ -110,7 +110,7 @@ errH:
         If Strings.Right(strTemp, 1) = "\" Then
             strTemp = strTemp + "bmp\"
         Else
-            strTemp = strTemp + "\bmp\"
+            strTemp = strTemp + "/bmp/"
         End If
         ' Image.FromFile throws if the bitmap is missing and keeps the file open while the image
         ' is in use.

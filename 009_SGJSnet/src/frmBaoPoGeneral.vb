@@ -42,7 +42,7 @@ Partial Public Class frmBaoPoGeneral
         If Microsoft.VisualBasic.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
 
 

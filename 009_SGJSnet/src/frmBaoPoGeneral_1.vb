@@ -17,7 +17,7 @@ Partial Public Class frmBaoPoGeneral_1
         If Microsoft.VisualBasic.Right(pth, 1) = "\" Then
             pth = pth & "bmp\"
         Else
-            pth = pth & "\bmp\"
+            pth = pth & "/bmp/"
         End If
 
 

@@ -22,7 +22,7 @@ Partial Public Class frmBeamZZCalcu_SH
         If Microsoft.VisualBasic.Right(BasePath, 1) = "\" Then
             BasePath = BasePath + "bmp\"
         Else
-            BasePath = BasePath + "\bmp\"
+            BasePath = BasePath + "/bmp/"
         End If
 
         ' The brace and bolt controls are reset first. Each case below then enables only what its

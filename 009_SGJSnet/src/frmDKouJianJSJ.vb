@@ -71,7 +71,7 @@ Partial Public Class frmDKouJianJSJ
         If Strings.Right(strPath, 1) = "\" Then
             strPath += "bmp\"
         Else
-            strPath += "\bmp\"
+            strPath += "/bmp/"
         End If
 
         If m_PK_WK = 0 Then

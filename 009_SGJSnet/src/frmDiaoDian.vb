@@ -100,7 +100,7 @@ Partial Public Class frmDiaoDian
         If Strings.Right(spath, 1) = "\" Then
             spath = spath + "bmp\"
         Else
-            spath = spath + "\bmp\"
+            spath = spath + "/bmp/"
         End If
 
         ' If no item is selected, no case matches and the previous image stays.

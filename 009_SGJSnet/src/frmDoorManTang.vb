@@ -87,7 +87,7 @@ Partial Public Class frmDoorManTang
         If Microsoft.VisualBasic.Right$(appname, 1) = "\" Then
             appname = appname & "bmp\"
         Else
-            appname = appname & "\bmp\"
+            appname = appname & "/bmp/"
         End If
         ' Image.FromFile throws when a bitmap is missing and keeps the file open while the image
         ' is in use.

@@ -128,7 +128,7 @@ Partial Public Class frmDoorSpec
         If Strings.Right(picpath, 1) = "\" Then
             picpath += "bmp\"
         Else
-            picpath += "\bmp\"
+            picpath += "/bmp/"
         End If
         Me.PictureEdit1.Image = Image.FromFile(picpath & "23.0.1.bmp")
     End Sub

@@ -15,7 +15,7 @@ Partial Public Class frmHangjiaPole
         If Microsoft.VisualBasic.Right(Path, 1) = "\" Then
             Path = Path + "bmp\"
         Else
-            Path = Path + "\bmp\"
+            Path = Path + "/bmp/"
         End If
 
         ' The column and truss keys set the upper diagram PictureEdit2. The lacing and batten keys

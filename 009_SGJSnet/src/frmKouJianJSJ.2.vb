@@ -92,7 +92,7 @@ Partial Public Class frmKouJianJSJ
         If Strings.Right(path, 1) = "\" Then
             path = path & "bmp\"
         Else
-            path = path & "\bmp\"
+            path = path & "/bmp/"
         End If
 
         ' Image.FromFile throws if a file is missing, which stops the form's Load handler.

@@ -12,7 +12,7 @@ Partial Public Class frmKouJianJSJ
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
 
         Dim strPicName As String

@@ -148,7 +148,7 @@ Line1:
         If VB.Right(mstrPath, 1) = "\" Then
             mstrPath = mstrPath & "bmp\"
         Else
-            mstrPath = mstrPath & "\bmp\"
+            mstrPath = mstrPath & "/bmp/"
         End If
     End Sub
     Private Sub setControl()
@@ -172,7 +172,7 @@ Line1:
         If VB.Right(mstrPath, 1) = "\" Then
             mstrPath = mstrPath & "bmp\"
         Else
-            mstrPath = mstrPath & "\bmp\"
+            mstrPath = mstrPath & "/bmp/"
         End If
         Temp = ComboBoxEdit2.SelectedIndex
         PopupContainerEdit5.Enabled = True

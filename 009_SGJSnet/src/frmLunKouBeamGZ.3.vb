@@ -172,7 +172,7 @@ LH:
         If Strings.Right(strBMPPath, 1) = "\" Then
             strBMPPath = strBMPPath & "bmp\"
         Else
-            strBMPPath = strBMPPath & "\bmp\"
+            strBMPPath = strBMPPath & "/bmp/"
         End If
     End Sub
     Private Sub setControl()
@@ -197,7 +197,7 @@ LH:
         If Strings.Right(strBMPPath, 1) = "\" Then
             strBMPPath = strBMPPath & "bmp\"
         Else
-            strBMPPath = strBMPPath & "\bmp\"
+            strBMPPath = strBMPPath & "/bmp/"
         End If
         intIndex = ComboBoxEdit2.SelectedIndex
         PopupContainerEdit5.Enabled = True

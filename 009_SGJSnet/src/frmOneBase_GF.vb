@@ -42,7 +42,7 @@ Partial Public Class frmOneBase_GF
         If Strings.Right(sPath, 1) = "\" Then
             sPath = sPath & "bmp\"
         Else
-            sPath = sPath & "\bmp\"
+            sPath = sPath & "/bmp/"
         End If
         If CheckEdit1.Checked = False Then
             PictureEdit1.Image = Image.FromFile(sPath & "3.0.20c.BMP")

@@ -147,7 +147,7 @@ Ln:
         If Microsoft.VisualBasic.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
         ' Throws if the bitmap is missing from the bmp folder.
         PictureEdit1.Image = System.Drawing.Image.FromFile(strPath & "pk_bmp.bmp")

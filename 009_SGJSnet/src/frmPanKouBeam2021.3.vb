@@ -219,7 +219,7 @@ LL:
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
     End Sub
 
@@ -231,7 +231,7 @@ LL:
         If Strings.Right(strpath, 1) = "\" Then
             strpath = strpath & "bmp\"
         Else
-            strpath = strpath & "\bmp\"
+            strpath = strpath & "/bmp/"
         End If
 
         Dim intComboBox As Integer

@@ -370,7 +370,7 @@ ErrorHandler:
         If Strings.Right(sys_path, 1) = "\" Then
             sys_path = sys_path & "bmp\"
         Else
-            sys_path = sys_path & "\bmp\"
+            sys_path = sys_path & "/bmp/"
         End If
 
     End Sub
@@ -399,7 +399,7 @@ ErrorHandler:
         If Strings.Right(lsys_path, 1) = "\" Then
             lsys_path = lsys_path & "bmp\"
         Else
-            lsys_path = lsys_path & "\bmp\"
+            lsys_path = lsys_path & "/bmp/"
         End If
 
         '当选择组合时

@@ -61,7 +61,7 @@ Partial Public Class frmPanKouBeamGZ2018
             If Microsoft.VisualBasic.Right(curpath, 1) = "\" Then
                 curpath = curpath + "bmp\"
             Else
-                curpath = curpath + "\bmp\"
+                curpath = curpath + "/bmp/"
             End If
 
             PictureEdit1.Image = System.Drawing.Image.FromFile(curpath & "pk_bmp.bmp")

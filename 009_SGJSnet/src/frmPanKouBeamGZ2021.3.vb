@@ -210,7 +210,7 @@ local_error:
         If Strings.Right(strpath, 1) = "\" Then
             strpath = strpath & "bmp\"
         Else
-            strpath = strpath & "\bmp\"
+            strpath = strpath & "/bmp/"
         End If
     End Sub
     Private Sub setControl()
@@ -236,7 +236,7 @@ local_error:
         If Strings.Right(strpath, 1) = "\" Then
             strpath = strpath & "bmp\"
         Else
-            strpath = strpath & "\bmp\"
+            strpath = strpath & "/bmp/"
         End If
 
         Index = ComboBoxEdit2.SelectedIndex
@@ -329,7 +329,7 @@ local_error:
             If Strings.Right(strPath, 1) = "\" Then
                 strPath = strPath & "bmp\"
             Else
-                strPath = strPath & "\bmp\"
+                strPath = strPath & "/bmp/"
             End If
             PictureEdit1.Image = System.Drawing.Bitmap.FromFile(strPath & "pk_bmp.bmp")
             Exit Sub

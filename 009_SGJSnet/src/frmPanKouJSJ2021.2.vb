@@ -41,7 +41,7 @@ Partial Public Class frmPanKouJSJ2021
         If Strings.Right(path, 1) = "\" Then
             path = path & "bmp\"
         Else
-            path = path & "\bmp\"
+            path = path & "/bmp/"
         End If
         ' Image.FromFile throws if the file is missing. It also keeps the file open for as long as
         ' the image is in use.

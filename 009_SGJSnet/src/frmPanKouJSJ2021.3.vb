@@ -318,7 +318,7 @@ L0:
         If Strings.Right(A, 1) = "\" Then
             A = A & "bmp\"
         Else
-            A = A & "\bmp\"
+            A = A & "/bmp/"
         End If
         Dim b As String
         ' With no selection (-1), Case Else shows Lian_KouJ.jpg.

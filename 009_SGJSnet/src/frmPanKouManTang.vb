@@ -256,7 +256,7 @@ merror:
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath + "bmp\"
         Else
-            strPath = strPath + "\bmp\"
+            strPath = strPath + "/bmp/"
         End If
         ' Image.FromFile throws if the bitmap is missing, so the form fails to load without it.
         PictureEdit2.Image = Image.FromFile(strPath & "SlabPKM.bmp")

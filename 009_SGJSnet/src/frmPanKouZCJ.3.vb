@@ -298,7 +298,7 @@ err_Renamed:
         If VB.Right(appath, 1) = "\" Then
             appath = appath & "bmp\"
         Else
-            appath = appath & "\bmp\"
+            appath = appath & "/bmp/"
         End If
 
         PictureEdit1.Image = System.Drawing.Bitmap.FromFile(appath & "SlabPK.bmp")

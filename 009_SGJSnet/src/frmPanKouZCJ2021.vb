@@ -297,7 +297,7 @@ Save_Err:
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath + "bmp\"
         Else
-            strPath = strPath + "\bmp\"
+            strPath = strPath + "/bmp/"
         End If
 
         ' Image.FromFile throws if SlabPK.bmp is missing and keeps the file locked while the image

@@ -27,7 +27,7 @@ Partial Public Class frmPegSteady
         If Strings.Right(tpath, 1) = "\" Then
             tpath = tpath & "bmp\"
         Else
-            tpath = tpath & "\bmp\"
+            tpath = tpath & "/bmp/"
         End If
         Me.PictureEdit1.Image = Image.FromFile(tpath & "15.0.5.BMP")
     End Sub

@@ -26,7 +26,7 @@ Partial Public Class frmPoleDicCalcu
         If Microsoft.VisualBasic.Right(bmppath, 1) = "\" Then
             bmppath = bmppath & "bmp\"
         Else
-            bmppath = bmppath & "\bmp\"
+            bmppath = bmppath & "/bmp/"
         End If
         Me.PictureEdit1.Image = Image.FromFile(bmppath & "19.1.17.bmp")
     End Sub

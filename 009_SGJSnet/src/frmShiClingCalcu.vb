@@ -64,7 +64,7 @@ Partial Public Class frmShiClingCalcu
         If Strings.Right(ll, 1) = "\" Then
             ll = ll & "bmp\"
         Else
-            ll = ll & "\bmp\"
+            ll = ll & "/bmp/"
         End If
 
         ' Indexes 0 to 2 load .bmp files and 3 to 7 load .jpg files. Any other index, including -1

@@ -37,7 +37,7 @@ Partial Public Class frmSingleBanPeg
         If Strings.Right(strFile, 1) = "\" Then
             strFile = strFile & "bmp\"
         Else
-            strFile = strFile & "\bmp\"
+            strFile = strFile & "/bmp/"
         End If
         PictureEdit1.Image = Image.FromFile(strFile & "WY_BZ01.bmp")
     End Sub

@@ -516,7 +516,7 @@ Partial Public Class frmSuportTemplate
         If Strings.Right(strpath, 1) = "\" Then '以"\"结尾
             strpath = strpath & "bmp\"
         Else
-            strpath = strpath & "\bmp\"
+            strpath = strpath & "/bmp/"
         End If
 
         ' For a layout index outside 0–2, the current picture is kept.

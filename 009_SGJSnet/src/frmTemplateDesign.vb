@@ -43,7 +43,7 @@ Partial Public Class frmTemplateDesign
         If Microsoft.VisualBasic.Right(path, 1) = "\" Then
             path = path + "bmp\"
         Else
-            path = path + "\bmp\"
+            path = path + "/bmp/"
         End If
 
         PictureEdit1.Image = System.Drawing.Image.FromFile(path & "15.0.4.bmp")

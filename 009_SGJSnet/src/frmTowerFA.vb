@@ -24,7 +24,7 @@ Partial Public Class frmTowerFA
         If Strings.Right(sPath, 1) = "\" Then
             sPath = sPath & "bmp\"
         Else
-            sPath = sPath & "\bmp\"
+            sPath = sPath & "/bmp/"
         End If
         ' Each tie type has its own picture. With no selection (index -1), PictureEdit1 keeps its
         ' current image.

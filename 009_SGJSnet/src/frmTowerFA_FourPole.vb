@@ -27,7 +27,7 @@ Partial Public Class frmTowerFA_FourPole
         If Strings.Right(strPicPath, 1) = "\" Then
             strPicPath = strPicPath & "bmp\"
         Else
-            strPicPath = strPicPath & "\bmp\"
+            strPicPath = strPicPath & "/bmp/"
         End If
 
         ' A SelectedIndex outside 0 to 3, such as -1 with nothing chosen, leaves PictureEdit1

@@ -30,7 +30,7 @@ Partial Public Class frmTowerFA_Sa
         If Strings.Right(strPicPath, 1) = "\" Then
             strPicPath = strPicPath & "bmp\"
         Else
-            strPicPath = strPicPath & "\bmp\"
+            strPicPath = strPicPath & "/bmp/"
         End If
 
         ' When no tie type is chosen (index -1), PictureEdit1 keeps whatever it showed before. The

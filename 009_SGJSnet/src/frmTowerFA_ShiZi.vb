@@ -50,7 +50,7 @@ Partial Public Class frmTowerFA_ShiZi
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
         ' An index outside 0 to 3, such as -1 with nothing selected, leaves PictureEdit1
         ' unchanged.

@@ -39,7 +39,7 @@ Partial Public Class frmTowerFA_SinglePole
         If Microsoft.VisualBasic.Right(strPatch, 1) = "\" Then
             strPatch = strPatch & "bmp\"
         Else
-            strPatch = strPatch & "\bmp\"
+            strPatch = strPatch & "/bmp/"
 
         End If
         ' An index outside 0 to 3 leaves PictureEdit1 unchanged.

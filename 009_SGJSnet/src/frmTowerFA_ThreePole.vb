@@ -42,7 +42,7 @@ Partial Public Class frmTowerFA_ThreePole
         If Strings.Right(sPath, 1) = "\" Then
             sPath = sPath & "bmp\"
         Else
-            sPath = sPath & "\bmp\"
+            sPath = sPath & "/bmp/"
         End If
 
         ' Only indexes 0 to 3 have an image. Any other selection leaves PictureEdit1 showing

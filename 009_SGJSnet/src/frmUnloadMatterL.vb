@@ -135,7 +135,7 @@ err:    MsgBox(Err.Description)
         If Microsoft.VisualBasic.Right(filen, 1) = "\" Then
             filen = filen & "bmp\"
         Else
-            filen = filen & "\bmp\"
+            filen = filen & "/bmp/"
         End If
 
         ' The first tab shows SlabManT2 and the second shows SlabManT1.

@@ -309,7 +309,7 @@ errProc:
         If Microsoft.VisualBasic.Right(strPath, 1) = "\" Then
             strPath = strPath + "bmp\"
         Else
-            strPath = strPath + "\bmp\"
+            strPath = strPath + "/bmp/"
         End If
 
     End Sub
@@ -336,7 +336,7 @@ errProc:
         If Microsoft.VisualBasic.Right(strPath, 1) = "\" Then
             strPath = strPath + "bmp\"
         Else
-            strPath = strPath + "\bmp\"
+            strPath = strPath + "/bmp/"
         End If
         idx = ComboBoxEdit2.SelectedIndex
         PopupContainerEdit5.Enabled = True

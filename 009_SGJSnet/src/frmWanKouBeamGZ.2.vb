@@ -298,7 +298,7 @@ SaveDataToFile_Error:
         If Strings.Right(tmpstr, 1) = "\" Then
             tmpstr = tmpstr & "bmp\"
         Else
-            tmpstr = tmpstr & "\bmp\"
+            tmpstr = tmpstr & "/bmp/"
         End If
     End Sub
     Private Sub setControl()
@@ -322,7 +322,7 @@ SaveDataToFile_Error:
         If Strings.Right(tmpstr, 1) = "\" Then
             tmpstr = tmpstr & "bmp\"
         Else
-            tmpstr = tmpstr & "\bmp\"
+            tmpstr = tmpstr & "/bmp/"
         End If
 
         intIndex = ComboBoxEdit2.SelectedIndex

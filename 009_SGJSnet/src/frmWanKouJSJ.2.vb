@@ -84,7 +84,7 @@ Partial Public Class frmWanKouJSJ
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
 
         ' Image.FromFile throws if a picture is missing, which stops the rest of the form's Load

@@ -105,7 +105,7 @@ Partial Public Class frmXuanTiaoJSJ_FA
         If VB.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
 
         ' Image.FromFile throws if the bitmap is missing. An index outside 0 to 8, including -1

@@ -178,7 +178,7 @@ Partial Public Class frmXuanTiaoXinGang
         If Strings.Right(abc, 1) = "\" Then
             abc = abc & "bmp\"
         Else
-            abc = abc & "\bmp\"
+            abc = abc & "/bmp/"
         End If
         ' Image.FromFile keeps the file open until the image is disposed.
         PictureEdit1.Image = Image.FromFile(abc & "XuanYaA.bmp")

@@ -123,7 +123,7 @@ Partial Public Class frmYongWater
         If Strings.Right(ImgPath, 1) = "\" Then
             ImgPath &= "bmp\"
         Else
-            ImgPath &= "\bmp\"
+            ImgPath &= "/bmp/"
         End If
 
         ' Case n loads "9.n.1.bmp" and "a9.n.1.bmp"; a new combo item needs both files and a case
