@@ -35,6 +35,7 @@ Public Class BookTests
         Data.SetValue("采暖蒸汽管道管径计算", "0", "")
 
         app = New App1
+        MdiMain.frmM = Nothing
         frmTestMyControl = New frmTestMyControl1
         gblnSigleCalc = False
         blnWordBook = True
