@@ -128,3 +128,28 @@ CREATE TABLE 混凝土成熟度计算结果 (ID INTEGER PRIMARY KEY, 强度数 I
   回归系数确定方法 INTEGER, 水泥品种 INTEGER, 混凝土强度等级 INTEGER, 外加剂型号 INTEGER);
 CREATE TABLE 混凝土标准养护强度 (ID INTEGER, 龄期 REAL, 强度 REAL);
 CREATE TABLE 混凝土浇筑后测温记录 (ID INTEGER, 时间 REAL, 温度 REAL);
+-- Reference entries of frmRef (2 chapters and an entry each); Matter is the entry's text as RTF.
+INSERT INTO 资料表 VALUES('0001.01','安全生产法律',0,NULL,0);
+INSERT INTO 资料表 VALUES('0001.01.01','中华人民共和国安全生产法',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u31532?\u19968?\u26465? \u20026?\u20102?\u21152?\u24378?\u23433?\u20840?\u29983?\u20135?\u24037?\u20316?\u-244?\u-27086?\u27490?\u21644?\u20943?\u23569?\u29983?\u20135?\u23433?\u20840?\u20107?\u25925?\u-244?\u21046?\u23450?\u26412?\u27861?\u12290?\par}' AS BLOB),0);
+INSERT INTO 资料表 VALUES('0001.02','建设工程安全规章',0,NULL,0);
+INSERT INTO 资料表 VALUES('0001.02.01','建设工程安全生产管理条例',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u26045?\u24037?\u21333?\u20301?\u24212?\u24403?\u22312?\u26045?\u24037?\u32452?\u32455?\u-29762?\u-29791?\u20013?\u32534?\u21046?\u23433?\u20840?\u25216?\u26415?\u25514?\u26045?\u12290?\par}' AS BLOB),0);
+INSERT INTO 资料表 VALUES('0002.01','脚手架工程危险源',0,NULL,0);
+INSERT INTO 资料表 VALUES('0002.01.01','立杆基础沉降',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u22320?\u22522?\u26410?\u22831?\u23454?\u25110?\u26080?\u25490?\u27700?\u25514?\u26045?\u-244?\u31435?\u26438?\u27785?\u-27059?\u23548?\u-32268?\u26550?\u20307?\u20542?\u26012?\u12290?\par}' AS BLOB),0);
+INSERT INTO 资料表 VALUES('0002.02','模板工程危险源',0,NULL,0);
+INSERT INTO 资料表 VALUES('0002.02.01','支架失稳',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u31435?\u26438?\u-27148?\u-29219?\u-28729?\u22823?\u25110?\u27700?\u24179?\u26438?\u32570?\u22833?\u-244?\u27975?\u31569?\u26102?\u25903?\u26550?\u22833?\u31283?\u22349?\u22604?\u12290?\par}' AS BLOB),0);
+INSERT INTO 资料表 VALUES('0003.01','坍塌事故应急预案',0,NULL,0);
+INSERT INTO 资料表 VALUES('0003.01.01','应急响应',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u21457?\u29616?\u22349?\u22604?\u31435?\u21363?\u20572?\u27490?\u20316?\u19994?\u-244?\u25764?\u31163?\u20154?\u21592?\u24182?\u19978?\u25253?\u-26503?\u30446?\u-29409?\u-29405?\u20154?\u12290?\par}' AS BLOB),0);
+INSERT INTO 资料表 VALUES('0003.02','高处坠落应急预案',0,NULL,0);
+INSERT INTO 资料表 VALUES('0003.02.01','现场救护',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u22368?\u-31683?\u20154?\u21592?\u19981?\u24471?\u-26993?\u24847?\u25644?\u21160?\u-244?\u25320?\u25171?\u24613?\u25937?\u30005?\u-29731?\u24182?\u20445?\u25252?\u29616?\u22330?\u12290?\par}' AS BLOB),0);
+INSERT INTO 资料表 VALUES('0004.01','钢材计算参数',0,NULL,0);
+INSERT INTO 资料表 VALUES('0004.01.01','Q235钢材强度设计值',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u25239?\u25289?\u12289?\u25239?\u21387?\u21644?\u25239?\u24367?\u24378?\u24230?\u-29762?\u-29791?\u20540? f=205 N/mm2\u12290?\par}' AS BLOB),0);
+INSERT INTO 资料表 VALUES('0004.02','木材计算参数',0,NULL,0);
+INSERT INTO 资料表 VALUES('0004.02.01','方木抗弯强度设计值',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 TC13 \u32423?\u26041?\u26408?\u25239?\u24367?\u24378?\u24230?\u-29762?\u-29791?\u20540? fm=13 N/mm2\u12290?\par}' AS BLOB),0);
+-- Parameter pages of frmAddendaTable/frmParamShow (pType 0: pFile is an RTF page).
+INSERT INTO ParamTable (pSN,pTitle,pType,pFile,pRemark) VALUES('1006','钢丝绳破断拉力换算系数',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u-27486?\u19997?\u32499? 6x19 \u25442?\u31639?\u31995?\u25968? 0.85\u-229?6x37 \u25442?\u31639?\u31995?\u25968? 0.82\u-229?6x61 \u25442?\u31639?\u31995?\u25968? 0.80\u12290?\par}' AS BLOB),'');
+INSERT INTO ParamTable (pSN,pTitle,pType,pFile,pRemark) VALUES('1010','Q235钢材强度设计值',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u21402?\u24230? \u8804?16mm\u-230?f=205 N/mm2\u-244?fv=120 N/mm2\u-229?\u21402?\u24230? 16~40mm\u-230?f=200 N/mm2\u-244?fv=115 N/mm2\u12290?\par}' AS BLOB),'');
+-- News panel and version notes.
+INSERT INTO NewsTable VALUES(1,'计算软件2026版发布','新增盘扣式脚手架计算。','2026-01-05','技术部','','');
+INSERT INTO NewsTable VALUES(2,'规范更新提示','模板支架计算按新版规范调整。','2026-03-10','技术部','','');
+INSERT INTO VerTable VALUES(1,'V6.2.0 升版说明：新增盘扣式脚手架计算；计算书样式可保存。',1,0);
+INSERT INTO VerTable VALUES(2,'V6.2.0 冬期施工版升版说明：成熟度法计算。',1,1);

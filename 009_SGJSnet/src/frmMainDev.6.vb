@@ -87,7 +87,8 @@ Partial Public Class frmMainDev
         If lstPro.Nodes.Count = 0 Then
             Exit Sub
         End If
-        If e.Node Is Nothing Then Exit Sub
+        ' The designer's blank node has no tag until LoadPro fills the tree.
+        If e.Node Is Nothing OrElse e.Node.Tag Is Nothing Then Exit Sub
         If e.Node.Tag.ToString.StartsWith("D") Then
             If e.Node.Tag.ToString.StartsWith("D,F") Then
                 If e.Node.Expanded Then
