@@ -146,8 +146,8 @@ INSERT INTO 资料表 VALUES('0004.01.01','Q235钢材强度设计值',0,CAST('{\
 INSERT INTO 资料表 VALUES('0004.02','木材计算参数',0,NULL,0);
 INSERT INTO 资料表 VALUES('0004.02.01','方木抗弯强度设计值',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 TC13 \u32423?\u26041?\u26408?\u25239?\u24367?\u24378?\u24230?\u-29762?\u-29791?\u20540? fm=13 N/mm2\u12290?\par}' AS BLOB),0);
 -- Parameter pages of frmAddendaTable/frmParamShow (pType 0: pFile is an RTF page).
-INSERT INTO ParamTable (pSN,pTitle,pType,pFile,pRemark) VALUES('1006','钢丝绳破断拉力换算系数',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u-27486?\u19997?\u32499? 6x19 \u25442?\u31639?\u31995?\u25968? 0.85\u-229?6x37 \u25442?\u31639?\u31995?\u25968? 0.82\u-229?6x61 \u25442?\u31639?\u31995?\u25968? 0.80\u12290?\par}' AS BLOB),'');
-INSERT INTO ParamTable (pSN,pTitle,pType,pFile,pRemark) VALUES('1010','Q235钢材强度设计值',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u21402?\u24230? \u8804?16mm\u-230?f=205 N/mm2\u-244?fv=120 N/mm2\u-229?\u21402?\u24230? 16~40mm\u-230?f=200 N/mm2\u-244?fv=115 N/mm2\u12290?\par}' AS BLOB),'');
+INSERT INTO ParamTable (pSN,pTitle,pType,pFile,pRemark) VALUES('1006','保温材料的导热系数表',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u-32678?\u-32017?\u20057?\u28911?\u27873?\u27819?\u22609?\u26009? \u955?=0.047 W/(m\u183?K)\u-229?\u23721?\u26825?\u26495? \u955?=0.045 W/(m\u183?K)\u-229?\u-31927?\u24088? \u955?=0.14 W/(m\u183?K)\u12290?\par}' AS BLOB),'');
+INSERT INTO ParamTable (pSN,pTitle,pType,pFile,pRemark) VALUES('1010','地基承载力修正系数表',0,CAST('{\rtf1\ansi\deff0{\fonttbl{\f0 SimSun;}}\f0\fs24 \u31896?\u24615?\u22303? e\u21450?IL\u22343?\u23567?\u20110?0.85\u-230?\u951?b=0.3\u-244?\u951?d=1.6\u-229?\u20013?\u30722?\u12289?\u31895?\u30722?\u12289?\u30782?\u30722?\u21644?\u30862?\u30707?\u22303?\u-230?\u951?b=3.0\u-244?\u951?d=4.4\u12290?\par}' AS BLOB),'');
 -- News panel and version notes.
 INSERT INTO NewsTable VALUES(1,'计算软件2026版发布','新增盘扣式脚手架计算。','2026-01-05','技术部','','');
 INSERT INTO NewsTable VALUES(2,'规范更新提示','模板支架计算按新版规范调整。','2026-03-10','技术部','','');
