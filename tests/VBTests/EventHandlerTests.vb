@@ -76,8 +76,6 @@ Public Class EventHandlerTests
     <Fact>
     Public Sub DiscLockCantileverMainBeamKindRefillsItsSections()
         Using frm As New frmPanKouXT
-            ' The form has no constructor of its own yet: its designer's controls are made here.
-            GetType(frmPanKouXT).GetMethod("InitializeComponent", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, Nothing)
             frm.ComboBoxEdit2.SelectedIndex = 1    ' channel
             Assert.Equal("主梁槽钢型号", frm.Label5.Text)
             Assert.Equal("[16a槽钢", frm.ComboBoxEdit1.Text)
