@@ -102,9 +102,9 @@ Partial Public Class frmMainDev
     Private Sub iElec_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iElec.ItemClick
         '招投标平台
         If Dir(Application.StartupPath & "\OBTEREL.exe") <> "" Then
-            Shell(Application.StartupPath & "\OBTEREL.exe /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
+            Shell(System.IO.Path.Combine(Application.StartupPath, "OBTEREL.exe") & " /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
         Else
-            Shell(Application.StartupPath & "\OBTEREL\OBTEREL.exe /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
+            Shell(System.IO.Path.Combine(Application.StartupPath, "OBTEREL", "OBTEREL.exe") & " /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
         End If
     End Sub
 

@@ -501,9 +501,9 @@ Partial Public Class frmMainDevTest
     ' As on the main window frmMainDev: the electricity program, the scaffold program and the shop.
     Private Sub iElec_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iElec.ItemClick
         If Dir(Application.StartupPath & "\OBTEREL.exe") <> "" Then
-            Shell(Application.StartupPath & "\OBTEREL.exe /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
+            Shell(System.IO.Path.Combine(Application.StartupPath, "OBTEREL.exe") & " /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
         Else
-            Shell(Application.StartupPath & "\OBTEREL\OBTEREL.exe /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
+            Shell(System.IO.Path.Combine(Application.StartupPath, "OBTEREL", "OBTEREL.exe") & " /PKPM_WEBCMIS", AppWinStyle.MinimizedFocus)
         End If
     End Sub
 
