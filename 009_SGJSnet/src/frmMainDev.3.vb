@@ -99,10 +99,10 @@ Partial Public Class frmMainDev
             Timer1.Interval = 1000
         End If
 
-        ' The form stays invisible and off the taskbar while it is built; frmMainDev_Shown
-        ' restores both.
+        ' The form stays invisible while it is built; frmMainDev_Shown restores it. It is not
+        ' taken off the taskbar here: changing ShowInTaskbar once the handle exists recreates the
+        ' handle, and under Mono the old windows (with the MDI children) stay over the new ones.
         Me.Opacity = 0
-        Me.ShowInTaskbar = False
         bColor1 = Color.White
         bColor2 = Color.LightSkyBlue
 
