@@ -251,6 +251,9 @@ Partial Public Class frmMainDev
 
         SetControl()
 
+        ' Made a child before Show: set in its own Load, MdiParent recreates the shown handle and
+        ' under Mono the new, empty window covers the home page's controls.
+        frmDefaultNew.MdiParent = Me
         frmDefaultNew.Show()
 
         ' Records the sizes of the four dock panels as they are after loading.
