@@ -275,6 +275,14 @@ Partial Class frmBeamA
         Me.InitializeComponentPart3()
         Me.InitializeComponentPart4()
         Me.InitializeComponentPart5()
+        ' The parts never place these in the form's panel: the tab controls and buttons go at the
+        ' positions their parts give, the member pages in the tab control above the elevation tabs.
+        Me.XtraTabControl3.Location = New System.Drawing.Point(373, 12)
+        Me.XtraTabControl3.Size = New System.Drawing.Size(469, 224)
+        Me.XtraTabControl3.TabPages.AddRange(New DevExpress.XtraTab.XtraTabPage() {Me.XtraTabPage_SecondBeam, Me.XtraTabPage_MainBeam, Me.XtraTabPage_MidBeam, Me.XtraTabPage_HengPole, Me.XtraTabPage_Pole, Me.XtraTabPage_Frame})
+        Me.OkCancel_H1.Location = New System.Drawing.Point(510, 645)
+        Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.XtraTabControl1, Me.XtraTabControl3, Me.XtraTabControl2, Me.SimpleButton2, Me.Label44, Me.OkCancel_H1})
     End Sub
 
 End Class

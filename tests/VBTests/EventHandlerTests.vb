@@ -105,17 +105,13 @@ Public Class EventHandlerTests
 
     <Fact>
     Public Sub DiaphragmWallTableKeepsItsRowNumbersClosed()
-        Using host As New Form, frm As New frmLianXiuQiang
-            frm.GridControl1 = New DevExpress.XtraGrid.GridControl
-            frm.GridView1 = New DevExpress.XtraGrid.Views.Grid.GridView
-            frm.GridControl1.MainView = frm.GridView1
+        Using frm As New frmLianXiuQiang
             Dim dt As New DataTable
             dt.Columns.Add("序号")
             dt.Columns.Add("名称")
             dt.Rows.Add("1", "")
             frm.GridControl1.DataSource = dt
-            host.Controls.Add(frm.GridControl1)
-            host.Show()
+            frm.Show()
             Dim grid As DataGridView = frm.GridControl1
             grid.CurrentCell = grid.Rows(0).Cells(0)
             Assert.False(grid.BeginEdit(False))
