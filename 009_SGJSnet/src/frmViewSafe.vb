@@ -92,9 +92,9 @@ Partial Public Class frmViewSafe
 
         If IO.File.Exists(MdiMain.mstrFileName) Then
             Dim FN As String = IO.Path.GetFileNameWithoutExtension(MdiMain.mstrFileName)       '提取文件名
-            ' This keeps the folder up to and including the last backslash: "C:\x\demo.prj" gives
-            ' "C:\x\", so the database is "C:\x\demo.aqxcgx".
-            Dim mpath As String = MdiMain.mstrFileName.Substring(0, (MdiMain.mstrFileName.LastIndexOf("\") + 1))       ' 提取模型所在目录
+            ' This keeps the folder up to and including the last folder separator ("\" or "/"):
+            ' "C:\x\demo.prj" gives "C:\x\", so the database is "C:\x\demo.aqxcgx".
+            Dim mpath As String = MdiMain.mstrFileName.Substring(0, (MdiMain.mstrFileName.LastIndexOfAny({"\"c, "/"c}) + 1))       ' 提取模型所在目录
             aqDBPath = mpath & FN & ".aqxcgx"
             If Not IO.File.Exists(aqDBPath) Then IO.File.Copy(app.path & "\SGJSAQ.dll", aqDBPath)
 
@@ -1494,7 +1494,9 @@ GetCellRang:
             If e.Item Is selListitem Then
                 e.Item.Selected = True
             Else
-                e.Item.ForeColor = Color.Black
+                ' The colour is set only when it changes: under Mono every set repaints the item,
+                ' which would raise DrawItem again without end.
+                If e.Item.ForeColor <> Color.Black Then e.Item.ForeColor = Color.Black
                 e.DrawDefault = True
                 Exit Sub
             End If
@@ -1502,7 +1504,7 @@ GetCellRang:
         e.Graphics.FillRectangle(New SolidBrush(Color.LightSkyBlue), e.Bounds)
         TextRenderer.DrawText(e.Graphics, e.Item.SubItems.Item(1).Text, New Font(lvCell.Font, FontStyle.Regular), New Point(e.Bounds.Left + 3, e.Bounds.Top + 2), Color.Blue)
         TextRenderer.DrawText(e.Graphics, e.Item.SubItems.Item(2).Text, New Font(lvCell.Font, FontStyle.Regular), New Point(e.Bounds.Left + lvCell.Columns(1).Width + 3, e.Bounds.Top + 2), Color.Blue)
-        e.Item.ForeColor = Color.Blue
+        If e.Item.ForeColor <> Color.Blue Then e.Item.ForeColor = Color.Blue
     End Sub
 
     ''' <summary>

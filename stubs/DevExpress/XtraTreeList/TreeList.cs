@@ -369,6 +369,8 @@ namespace DevExpress.XtraTreeList
                 found = FindMatches();
                 AddShown(Nodes);
                 if (base.Columns.Count == 0) { Rows.Clear(); return; }
+                // A shown tree that was empty gets its top node focused with its first nodes (no focus event).
+                if (keep == null && IsHandleCreated && Rows.Count == 0 && shown.Count > 0) lastFocused = keep = shown[0];
                 RowCount = shown.Count;
                 // A focused node hidden by a collapse hands the focus to its nearest shown parent.
                 while (keep != null && !shown.Contains(keep)) keep = keep.ParentNode;
