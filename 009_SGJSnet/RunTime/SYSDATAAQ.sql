@@ -1,8 +1,9 @@
 -- SYSDATAAQ.dll, the safety-checklist template database (SQLite) that frmViewSafe reads: the
 -- checklist tree (cell实体表) and the cell-to-field map (cell对应表). haschild and hastab are flags that the
 -- code reads as Booleans; file is a checklist template in the Cell stand-in's format (tab-separated fields,
--- one line a record). cell对应表 gives a template cell its input when a checklist is filled in: fdType 8 a date,
--- fdType 10 a choice (tpid 50 √/×/／, 51 符合要求/合格/不合格).
+-- one line a record; written here with ~ for a tab and | for a line break). cell对应表 gives a template cell
+-- its input when a checklist is filled in: fdType 8 a date, fdType 10 a choice (tpid 50 √/×/／,
+-- 51 符合要求/合格/不合格).
 CREATE TABLE cell实体表 (id INTEGER PRIMARY KEY, sn TEXT, name TEXT, text TEXT, haschild BOOLEAN, parent TEXT,
   hastab BOOLEAN, celltype INTEGER, file BLOB);
 CREATE TABLE cell对应表 (id INTEGER PRIMARY KEY, cellSN TEXT, mfield TEXT, remark TEXT, col INTEGER, row INTEGER,
