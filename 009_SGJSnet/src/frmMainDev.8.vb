@@ -372,9 +372,10 @@ Partial Public Class frmMainDev
 
     Private Sub iCal_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles iCal.ItemClick
 
-        ' The calculator is started from the Windows system folder.
+        ' The calculator is started from the Windows system folder; Mono has none, and then calc.exe
+        ' is looked up by name in the working folder and the search path.
         Dim strCalcPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.System)
-        Shell(strCalcPath + "\calc.exe", AppWinStyle.MinimizedFocus)
+        Shell(System.IO.Path.Combine(strCalcPath, "calc.exe"), AppWinStyle.MinimizedFocus)
 
     End Sub
 

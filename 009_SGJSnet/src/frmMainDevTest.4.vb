@@ -64,8 +64,9 @@ Partial Public Class frmMainDevTest
     End Sub
     Private Sub iCal_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iCal.ItemClick
         If blnMsgboxTest Then MsgBox("iCal_ItemClick")
-        ' calc.exe is looked up in the Windows system folder, not on the search path.
-        Shell(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\calc.exe", AppWinStyle.MinimizedFocus)
+        ' calc.exe is looked up in the Windows system folder; Mono has none, and then it is looked up by
+        ' name in the working folder and the search path.
+        Shell(System.IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.System), "calc.exe"), AppWinStyle.MinimizedFocus)
     End Sub
     Private Sub iAppendTab_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iAppendTab.ItemClick
 
