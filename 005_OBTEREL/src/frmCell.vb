@@ -30,14 +30,16 @@ Friend Class frmCell
         My.Forms.MDIMain.AllowDisplayRibbon = False
         My.Forms.MDIMain.MainMenu1.Height = 28
         My.Forms.MDIMain.SplitContainer1.Panel2.Controls.Add(Me.Cell1)
+        ' A control added last lies behind the others; the table goes in front of the node editors.
+        Me.Cell1.BringToFront()
     End Sub
 
     Private Sub frmCell_Deactivate(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Deactivate
         My.Forms.MDIMain.Toolbar2.Visible = False
         My.Forms.MDIMain.MainMenu1.Height = 0
         My.Forms.MDIMain.AllowDisplayRibbon = True
-        ' Clears every control in Panel2, not only Cell1; Activated adds Cell1 back each time.
-        My.Forms.MDIMain.SplitContainer1.Panel2.Controls.Clear()
+        ' Only Cell1 leaves Panel2; the node editors (XtraTabMain) stay. Activated adds Cell1 back each time.
+        My.Forms.MDIMain.SplitContainer1.Panel2.Controls.Remove(Me.Cell1)
     End Sub
 
     Private Sub frmCell_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
