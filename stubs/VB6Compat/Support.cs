@@ -11,10 +11,15 @@ namespace Microsoft.VisualBasic.Compatibility.VB6
     {
         private const double TwipsPerInch = 1440.0;
 
-        /// <summary>Hands on to Visual Basic's own Format.</summary>
+        /// <summary>
+        /// Hands on to Visual Basic's own Format. As in VB6, a numeric string is formatted as its
+        /// number (Mono's Format gives "0.00" for Format("1.09", "0.00")).
+        /// </summary>
         public static string Format(object Expression, string Style = "",
             FirstDayOfWeek DayOfWeek = FirstDayOfWeek.Sunday, FirstWeekOfYear WeekOfYear = FirstWeekOfYear.Jan1)
         {
+            if (Expression is string && !string.IsNullOrEmpty(Style) && Information.IsNumeric(Expression))
+                Expression = Conversions.ToDouble(Expression);
             return Strings.Format(Expression, Style);
         }
 
