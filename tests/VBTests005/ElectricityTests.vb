@@ -8,11 +8,11 @@ Imports OBTEREL
 ' the equipment lines, and the report carries the results. The catalogue is the shipped DevDB.mdb.
 Public Class ElectricityTests
 
-    Private Shared ReadOnly ExeDir As String = Path.GetDirectoryName(GetType(MDIMain).Assembly.Location)
+    Friend Shared ReadOnly ExeDir As String = Path.GetDirectoryName(GetType(MDIMain).Assembly.Location)
 
     ' What the program does at start (catalogue) and for 新建 (template copy, settings), then what
     ' the three panels add: a main box, a trunk line, a box with a tower crane and a rammer.
-    Private Shared Function NewSite(ByVal nGX As Integer) As String
+    Friend Shared Function NewSite(ByVal nGX As Integer) As String
         Dim strDir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")) & "/"
         Directory.CreateDirectory(strDir)
         Device.Clear() : DeviceKind.Clear() : Switch.Clear() : DaoSwi.Clear() : Fuse.Clear()
