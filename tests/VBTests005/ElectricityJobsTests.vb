@@ -23,17 +23,17 @@ Public Class ElectricityJobsTests
     Private Shared Sub RunAnswering(ByVal job As Action, ByVal ParamArray answers() As Action(Of Form))
         Dim i As Integer = 0
         Dim strExtra As String = Nothing
-        Dim last As Form = Nothing
+        Dim answered As New HashSet(Of Form)
         Dim tmr As New Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
-                                 If last IsNot Nothing AndAlso last.Visible Then Exit Sub
+                                 answered.RemoveWhere(Function(x) Not x.Visible)
                                  Dim open As New List(Of Form)
                                  For Each f As Form In Application.OpenForms
                                      open.Add(f)
                                  Next
                                  For Each f As Form In open
-                                     If f.Visible AndAlso f.Modal Then
-                                         last = f
+                                     If f.Visible AndAlso f.Modal AndAlso Not answered.Contains(f) Then
+                                         answered.Add(f)
                                          If i < answers.Length Then
                                              i += 1
                                              answers(i - 1)(f)
@@ -144,6 +144,215 @@ Public Class ElectricityJobsTests
             Assert.Equal("回路名称", f.Cell1.GetCellString(1, 4, 0))
             Assert.Equal("绝缘电阻测验记录", f.Cell1.GetSheetLabel(0))
         End Using
+    End Sub
+
+    ' The first sheet of a written .xls, row by row, cells as text.
+    Private Shared Function ReadSheet(ByVal strFile As String) As List(Of String())
+        Dim rows As New List(Of String())
+        Using fs As New FileStream(strFile, FileMode.Open, FileAccess.Read)
+            Dim sh As NPOI.SS.UserModel.ISheet = New NPOI.HSSF.UserModel.HSSFWorkbook(fs).GetSheetAt(0)
+            For r As Integer = 0 To sh.LastRowNum
+                Dim cells As New List(Of String)
+                If sh.GetRow(r) IsNot Nothing Then
+                    For c As Integer = 0 To sh.GetRow(r).LastCellNum - 1
+                        cells.Add(If(sh.GetRow(r).GetCell(c) Is Nothing, "", sh.GetRow(r).GetCell(c).ToString()))
+                    Next
+                End If
+                rows.Add(cells.ToArray())
+            Next
+        End Using
+        Return rows
+    End Function
+
+    ' 导出Excel on the main box's 用电量统计表: the table's rows, with the crane's current and breaker.
+    <Fact>
+    Public Sub MainBoxLoadTableIsExportedToExcel()
+        Dim strDir As String = ElectricityTests.NewSite(1)
+        InitCal()
+        sCurrentNodeText = "总配箱1"
+        Dim strXls As String = strDir & "zpx.xls"
+        Using p As New PKPMZPX
+            p.LoadZPX(0)
+            RunAnswering(Sub() Invoke(p, "XtraTabControl1_CustomHeaderButtonClick", Nothing), FileName(strXls), Press(DialogResult.OK))
+        End Using
+        Dim rows As List(Of String()) = ReadSheet(strXls)
+        Assert.Equal("项目", rows(0)(0))
+        Dim crane As String() = rows.Single(Function(r) r.Length > 0 AndAlso r(0).StartsWith("塔式起重机"))
+        Assert.Equal("153.76", crane(2))
+        Assert.Contains("DZ20Y-200/3300-180A", crane)
+        Dbcon.Close()
+    End Sub
+
+    ' 导出Excel on the trunk line's 采购统计表: the parts to buy under the line, with their counts.
+    <Fact>
+    Public Sub TrunkLinePurchaseListIsExportedToExcel()
+        Dim strDir As String = ElectricityTests.NewSite(1)
+        InitCal()
+        sCurrentNodeText = "干线1"
+        Dim strXls As String = strDir & "gx.xls"
+        Using p As New PKPMGX
+            p.LoadGX(0)
+            p.XtraTabControl1.SelectedTabPageIndex = 1
+            RunAnswering(Sub() Invoke(p, "XtraTabControl1_CustomHeaderButtonClick", Nothing), FileName(strXls), Press(DialogResult.OK))
+        End Using
+        Dim rows As List(Of String()) = ReadSheet(strXls)
+        Assert.Equal("物品名称", rows(0)(0))
+        ' The 180 A breaker on the line, in the box and for the crane; 30 m + 20 m + 3 m of the cable.
+        Assert.Equal({"DZ20Y-200/3300-180A", "3", "开关"}, rows.Single(Function(r) r(0) = "DZ20Y-200/3300-180A"))
+        Assert.Equal({"VV-3×70+2×35", "53", "成套电缆"}, rows.Single(Function(r) r(0) = "VV-3×70+2×35"))
+        Dbcon.Close()
+    End Sub
+
+    ' 工程信息: the dialog's values become the project's and are saved with it.
+    <Fact>
+    Public Sub ProjectInformationIsSavedWithTheProject()
+        ElectricityTests.NewSite(1)
+        Using dlg As New dlgPrjInfo
+            dlg.Show()
+            Assert.Equal("Site One", dlg.txtPrjName.Text)
+            dlg.txtAddress.Text = "北京市"
+            dlg.txtPreparer.Text = "张工"
+            dlg.OK_Button.PerformClick()
+        End Using
+        Assert.True(IsProjDirty)
+        SaveDatabase()
+        Dbcon.Close()
+        CommonData_Init()
+        Assert.True(ConnectDatabase())
+        ReadDatabase()
+        Assert.Equal("北京市", sCur_PRJ_Address)
+        Assert.Equal("张工", sCur_Preparer)
+        Dbcon.Close()
+    End Sub
+
+    ' 工程设置: the ampacity factor picked in dlgK0's table (65 °C conductor, 35 °C air: 1.09)
+    ' comes back through dlgK into the settings, and OK makes it the project's Kt.
+    <Fact>
+    Public Sub ProjectSettingsTakeTheAmpacityFactorFromTheTable()
+        Kt = 1
+        Using dlg As New dlgProjOpt
+            dlg.Show()
+            RunAnswering(Sub() dlg.Command1.PerformClick(),
+                         Sub(f) f.BeginInvoke(New Action(Sub() CType(f, dlgK).Command1.PerformClick())),
+                         Sub(f)
+                             Dim lbl As Label = FindLabel(f, "1.09")
+                             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lbl, {EventArgs.Empty})
+                         End Sub)
+            Assert.Equal("1.09", dlg.txtWorkTem.Text)
+            dlg.cmdOK.PerformClick()
+        End Using
+        Assert.Equal(1.09F, Kt)
+        Assert.True(IsProjDirty)
+    End Sub
+
+    Private Shared Function FindLabel(ByVal parent As Control, ByVal strText As String) As Label
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Label AndAlso c.Text = strText Then Return c
+            Dim lbl As Label = FindLabel(c, strText)
+            If lbl IsNot Nothing Then Return lbl
+        Next
+        Return Nothing
+    End Function
+
+    ' 设备参数: 增加 adds a device to the library, which 确定 takes into the program's list.
+    <Fact>
+    Public Sub DeviceLibraryTakesANewDevice()
+        ElectricityTests.NewSite(1)
+        Dbcon.Close()
+        Dim n As Integer = Device.Count
+        Using f As New frmDevDB
+            f.grdDev.OptionsBehavior.Editable = True
+            f.Show()
+            f.cmdInsert.PerformClick()
+            f.cmdOK.PerformClick()
+        End Using
+        Assert.Equal(n + 1, iCur_Num_Dev)
+        Assert.Equal("新设备", Device(n).Name)
+        Assert.Equal(n, iCur_Ind_Dev)
+        Assert.Equal("塔式起重机 QTZ63", Device(1).Name)
+    End Sub
+
+    ' 电器件参数: a breaker added on the 自动开关 page joins the breakers the calculation picks from.
+    <Fact>
+    Public Sub PartsCatalogueTakesANewBreaker()
+        ElectricityTests.NewSite(1)
+        Dbcon.Close()
+        Dim n As Integer = Switch.Count
+        Using f As New frmDevice
+            f.Show()
+            CType(f.tabPara.TabPages(2).Controls(0), DataGridView).Rows.Add("DZ20-400/3300-315A", "400", "315")
+            f.cmdOK.PerformClick()
+        End Using
+        Assert.Equal(n + 1, iCur_Num_Swi)
+        Assert.Equal("DZ20-400/3300-315A", Switch(n).Name)
+        Assert.Equal(315.0F, Switch(n).Iz)
+    End Sub
+
+    ' 增加节点 on a main box: the trunk line panel opens for a new line; 保存 adds it under the box.
+    ' (The main window is not shown here, so its buttons' handlers are called as their clicks do.)
+    <Fact>
+    Public Sub AddingATrunkLineUnderTheMainBox()
+        ElectricityTests.NewSite(1)
+        TreeNode_Refresh()
+        sCurrentNodeKey = "ZPX0"
+        sCurrentNodeText = "总配箱1"
+        RunAnswering(Sub()
+                         Invoke(Main, "ContextAddNode_Click", EventArgs.Empty)
+                         Main.Pkpmgx1.txtName.Text = "干线B"
+                         Invoke(Main.Pkpmgx1, "cmdOK_Click", EventArgs.Empty)
+                     End Sub)
+        Assert.Equal(2, CInt(iCur_Num_GX))
+        Assert.Equal("干线B", GX(1).Name)
+        Assert.Equal(0, GX(1).ZPXID)
+        Assert.Equal(2, ZPX(0).Num_GX)
+        Assert.Equal("干线B", Main.trnNode.Nodes.Find("ZPX0", True).Single().Nodes("GX1").Text)
+        Dbcon.Close()
+    End Sub
+
+    ' 复制节点 on a trunk line, 粘贴节点 on the main box: the copy carries its box and equipment,
+    ' which the calculation sizes as the original.
+    <Fact>
+    Public Sub PastingACopiedTrunkLineCopiesItsBoxAndEquipment()
+        ElectricityTests.NewSite(1)
+        TreeNode_Refresh()
+        Main.sCopyKey = "GX0"
+        GetType(MDIMain).GetField("curNode", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, Main.trnNode.Nodes.Find("ZPX0", True).Single())
+        RunAnswering(Sub() Invoke(Main, "ContextPasteNode_Click", EventArgs.Empty), Press(DialogResult.Yes))
+
+        Assert.Equal("干线2", GX(1).Name)
+        Assert.Equal(2, ZPX(0).Num_GX)
+        Assert.Equal(1, FPX(1).GXID)
+        Assert.Equal(4, iCur_Num_EG)
+        Assert.Equal(1, EG(3).FPXID)
+        Assert.Equal("塔式起重机 QTZ63", EG(3).Device.Name)
+        Assert.Equal(153.76, Math.Round(EG(3).Ijs, 2))
+        Assert.Equal("分配箱2", Main.trnNode.Nodes.Find("GX1", True).Single().Nodes("FPX1").Text)
+        Dbcon.Close()
+    End Sub
+
+    ' 增加 in a distribution box: the device picked in the library joins the box as a new group.
+    <Fact>
+    Public Sub AddingEquipmentToADistributionBox()
+        ElectricityTests.NewSite(1)
+        TreeNode_Refresh()
+        iCur_Ind_GX = -1
+        iCur_Ind_FPX = 0
+        sCurrentNodeKey = "FPX0"
+        sCurrentNodeText = "分配箱1"
+        Main.Pkpmfpx1.LoadFPX(0)
+        Dim iDev As Integer = Device.FindIndex(Function(d) d.Name = "混凝土搅拌机 JZC350")
+        RunAnswering(Sub() Invoke(Main.Pkpmfpx1, "cmdInsert_Click", EventArgs.Empty),
+                     Sub(f)
+                         CType(f, frmDevDB).grdDev.FocusedRowHandle = iDev
+                         CType(f, frmDevDB).cmdOK.PerformClick()
+                     End Sub)
+        RunAnswering(Sub() Assert.True(Main.Pkpmfpx1.SaveFPX(True)))
+
+        Assert.Equal(3, iCur_Num_EG)
+        Assert.Equal("混凝土搅拌机 JZC350", EG(2).Device.Name)
+        Assert.Equal(0, EG(2).FPXID)
+        Assert.Equal(3, FPX(0).Num_EG)
+        Dbcon.Close()
     End Sub
 
 End Class
