@@ -23,17 +23,25 @@ Public Class ElectricityJobsTests
     Private Shared Sub RunAnswering(ByVal job As Action, ByVal ParamArray answers() As Action(Of Form))
         Dim i As Integer = 0
         Dim strExtra As String = Nothing
-        Dim answered As New HashSet(Of Form)
+        Dim answered As New Dictionary(Of Form, Date)
         Dim tmr As New Timer With {.Interval = 50}
         AddHandler tmr.Tick, Sub()
-                                 answered.RemoveWhere(Function(x) Not x.Visible)
+                                 For Each x As Form In answered.Keys.ToList()
+                                     If Not x.Visible Then
+                                         answered.Remove(x)
+                                     ElseIf (Date.Now - answered(x)).TotalSeconds > 10 Then
+                                         ' An answer that did not close its window: cancelled, and the test fails.
+                                         strExtra = "still open: " & x.GetType().Name & " " & x.Text
+                                         x.DialogResult = DialogResult.Cancel
+                                     End If
+                                 Next
                                  Dim open As New List(Of Form)
                                  For Each f As Form In Application.OpenForms
                                      open.Add(f)
                                  Next
                                  For Each f As Form In open
-                                     If f.Visible AndAlso f.Modal AndAlso Not answered.Contains(f) Then
-                                         answered.Add(f)
+                                     If f.Visible AndAlso f.Modal AndAlso Not answered.ContainsKey(f) Then
+                                         answered(f) = Date.Now
                                          If i < answers.Length Then
                                              i += 1
                                              answers(i - 1)(f)
@@ -60,19 +68,25 @@ Public Class ElectricityJobsTests
         Return Sub(f) f.DialogResult = result
     End Function
 
-    ' A file dialog given a file name and accepted (its Open or Save button).
+    ' A file dialog given a file name and accepted with its Open or Save button (clicked once the
+    ' answer is back, so a message the dialog shows is answered too).
     Private Shared Function FileName(ByVal strFile As String) As Action(Of Form)
         Return Sub(f)
                    For Each c As Control In f.Controls
                        Dim cmb As ComboBox = TryCast(c, ComboBox)
                        If cmb IsNot Nothing AndAlso cmb.DropDownStyle = ComboBoxStyle.DropDown Then cmb.Text = strFile
                    Next
-                   CType(f.AcceptButton, Button).PerformClick()
+                   f.BeginInvoke(New Action(Sub() CType(f.AcceptButton, Button).PerformClick()))
                End Sub
     End Function
 
     Private Shared Sub Invoke(ByVal target As Object, ByVal strHandler As String, ByVal e As Object)
         target.GetType().GetMethod(strHandler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {Nothing, e})
+    End Sub
+
+    ' Raises a form's event through its On... method, as Windows Forms does.
+    Private Shared Sub Raise(ByVal f As Form, ByVal strOn As String)
+        GetType(Form).GetMethod(strOn, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty})
     End Sub
 
     ' 另存为: the saved project is copied under the name given in the save dialog, which becomes
@@ -82,6 +96,8 @@ Public Class ElectricityJobsTests
         Dim strDir As String = ElectricityTests.NewSite(1)
         IsProjDirty = False
         Dim strNew As String = strDir & "copy.OBTEREL"
+        ' The dialog opens in the project's folder (the program sets no folder without a cfg path).
+        Main.CommonDialog1Save.InitialDirectory = strDir
         RunAnswering(Sub() Invoke(Main, "mnuFileSaveAs_ItemClick", Nothing), FileName(strNew))
 
         Assert.Equal(strNew, sCur_DB_Name)
@@ -120,6 +136,7 @@ Public Class ElectricityJobsTests
         con.Close()
         GetType(MDIMain).GetField("arMRUList", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, New MRUArrayList(New Panel, Nothing, Nothing))
 
+        Main.CommonDialog1Open.InitialDirectory = strDir
         RunAnswering(Sub() Invoke(Main, "mnuOpenOld3_ItemClick", Nothing), Press(DialogResult.OK), FileName(strOld))
 
         Assert.Equal(strOpen, sCur_DB_Name)
@@ -135,14 +152,27 @@ Public Class ElectricityJobsTests
     End Sub
 
     ' 验收表格: the table opens with its cells and no message (the Cell control's registration
-    ' with the program's key is answered as registered).
+    ' with the program's key is answered as registered), in the main window's panel.
     <Fact>
     Public Sub AcceptanceTableOpensWithItsCells()
         Using f As New frmCell
-            RunAnswering(Sub() f.LoadFile(ElectricityTests.ExeDir & "\doc\tab1.cll", "绝缘电阻测验记录"))
+            ' frmCell is a child of the main window, which is not shown here, so Show raises no Load
+            ' and no Activated: the tests raise them.
+            RunAnswering(Sub()
+                             Raise(f, "OnLoad")
+                             f.LoadFile(ElectricityTests.ExeDir & "\doc\tab1.cll", "绝缘电阻测验记录")
+                         End Sub)
             Assert.Equal("绝缘电阻测验记录", f.Cell1.GetCellString(1, 1, 0))
             Assert.Equal("回路名称", f.Cell1.GetCellString(1, 4, 0))
             Assert.Equal("绝缘电阻测验记录", f.Cell1.GetSheetLabel(0))
+            ' Active, the table shows in the main window in front of the node editors; leaving it
+            ' takes only the table away.
+            Raise(f, "OnActivated")
+            Assert.Same(Main.SplitContainer1.Panel2, f.Cell1.Parent)
+            Assert.Equal(0, Main.SplitContainer1.Panel2.Controls.GetChildIndex(f.Cell1))
+            Raise(f, "OnDeactivate")
+            Assert.Null(f.Cell1.Parent)
+            Assert.Same(Main.SplitContainer1.Panel2, Main.XtraTabMain.Parent)
         End Using
     End Sub
 
