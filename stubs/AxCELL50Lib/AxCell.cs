@@ -64,11 +64,8 @@ namespace AxCELL50Lib
             set { workbookReadonly = value; ReadOnly = value; }
         }
 
-        /// <summary>
-        /// The component's registration with the user, serial and key the program passes: answered
-        /// as the registered control answers it (1). No key is checked or made here.
-        /// </summary>
-        public int Login(string user, string serial, string key) { return 1; }
+        /// <summary>The component's registration: none can be made here, so it is refused (0).</summary>
+        public int Login(string user, string serial, string key) { return 0; }
 
         /// <summary>The grid's own menus and messages are not shown here, so there is nothing to localize.</summary>
         public void LocalizeControl(int languageId) { }
