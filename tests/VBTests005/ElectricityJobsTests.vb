@@ -151,8 +151,8 @@ Public Class ElectricityJobsTests
         Dbcon.Close()
     End Sub
 
-    ' 验收表格: the table opens with its cells and no message (the Cell control's registration
-    ' with the program's key is answered as registered), in the main window's panel.
+    ' 验收表格: the table opens with its cells after the Cell control's registration message (the
+    ' stand-in refuses every registration), in the main window's panel.
     <Fact>
     Public Sub AcceptanceTableOpensWithItsCells()
         Using f As New frmCell
@@ -161,7 +161,7 @@ Public Class ElectricityJobsTests
             RunAnswering(Sub()
                              Raise(f, "OnLoad")
                              f.LoadFile(ElectricityTests.ExeDir & "\doc\tab1.cll", "绝缘电阻测验记录")
-                         End Sub)
+                         End Sub, Press(DialogResult.OK))
             Assert.Equal("绝缘电阻测验记录", f.Cell1.GetCellString(1, 1, 0))
             Assert.Equal("回路名称", f.Cell1.GetCellString(1, 4, 0))
             Assert.Equal("绝缘电阻测验记录", f.Cell1.GetSheetLabel(0))
