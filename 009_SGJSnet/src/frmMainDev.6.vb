@@ -357,6 +357,11 @@ Partial Public Class frmMainDev
                 mProItemData(i).strName = NewName
             End If
         Next i
+        ' The items' stored values and the current item are keyed "funKey&num&id&project" too.
+        For i = 1 To UBound(mstrdata)
+            If mstrdata(i).strValue.EndsWith("&" & OldName) Then mstrdata(i).strValue = mstrdata(i).strValue.Substring(0, mstrdata(i).strValue.Length - OldName.Length) & NewName
+        Next i
+        If CurSubPro IsNot Nothing AndAlso CurSubPro.EndsWith("&" & OldName) Then CurSubPro = CurSubPro.Substring(0, CurSubPro.Length - OldName.Length) & NewName
     End Sub
     '编辑属性
     Private Sub EditPro(ByVal strOldName As String)

@@ -111,8 +111,9 @@ Partial Public Class frmNewPro
                 Data.mProData(i).strValue = "@@@," & strSaveString
             End If
             If mblnNewFile Then
-                ' For example, "D:\Work" with the name "Tower" gives "D:\Work\Tower.XAJS".
-                strProjectName = IIf(txtPath.Text.EndsWith("\"), txtPath.Text, txtPath.Text & "\") & TextEdit1.Text & ".XAJS"
+                ' For example, "D:\Work" with the name "Tower" gives "D:\Work\Tower.XAJS"; joined with the
+                ' system's separator, so that under Mono the recent-file list holds the file's real path.
+                strProjectName = IO.Path.Combine(txtPath.Text, TextEdit1.Text & ".XAJS")
                 If IO.File.Exists(strProjectName) Then
                     TextEdit1.Focus()
                     MsgBox("该工程文件已经存在！")

@@ -340,7 +340,14 @@ namespace DevExpress.XtraBars.Ribbon
             if (host != null) return host;
             c.Parent?.Controls.Remove(c);
             c.Visible = true;
-            return new ToolStripControlHost(c) { AutoSize = false, Size = c.Size };
+            return new PaneHost(c) { AutoSize = false, Size = c.Size };
+        }
+
+        /// <summary>A pane keeps its own size: Mono's menu layout takes each item's preferred height.</summary>
+        sealed class PaneHost : ToolStripControlHost
+        {
+            public PaneHost(Control c) : base(c) { }
+            public override Size GetPreferredSize(Size constrainingSize) => AutoSize ? base.GetPreferredSize(constrainingSize) : Size;
         }
 
         public new void HidePopup()
