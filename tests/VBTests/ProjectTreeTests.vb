@@ -257,7 +257,7 @@ Public Class ProjectTreeTests
 
     ' Job 1: Save As writes a copy under the name typed into the save dialog, Open loads a file
     ' chosen in the open dialog, a click on a recent file of the application menu opens it, and
-    ' the start wizard lists the recent files and opens the one chosen.
+    ' the start wizard lists the recent files, newest first, and opens the one chosen.
     <Fact>
     Public Sub SaveAsOpenAndRecentFiles()
         Dim frm As frmMainDev = ShowWithNewProject()
@@ -287,10 +287,15 @@ Public Class ProjectTreeTests
         Assert.Equal(strCopy, MdiMain.mstrFileName)
         Assert.Equal("工地临时供水计算1", ItemNodes(Tree(frm).Nodes).Single()(0).ToString)
 
-        ' The next start: the wizard lists both files; the copy is chosen.
+        Dim strThird As String = Path.Combine(strDir, "一号楼三.XAJS")
+        Using answers As New DialogAnswers(FileAnswer(strThird))
+            Run(frm, "iSaveAs_ItemClick", frm, Nothing)
+        End Using
+
+        ' The next start: the wizard lists the files last saved or opened first; the copy is chosen.
         Dim lstRecent As New List(Of String)
         ShowMainWindow(WizardAnswer(2, lstRecent, strCopy))
-        Assert.Equal({strFile, strCopy}, lstRecent.OrderBy(Function(s) s.Length).ToArray())
+        Assert.Equal({strThird, strFile, strCopy}, lstRecent.ToArray())
         Assert.Equal(strCopy, MdiMain.mstrFileName)
         Assert.Equal("一号楼", Tree(frmMain).Nodes(0)(0).ToString)
     End Sub
