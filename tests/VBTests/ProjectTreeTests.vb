@@ -323,7 +323,8 @@ Public Class ProjectTreeTests
         Assert.Equal("0.25", CType(frmMain.ActiveMdiChild, frmTempWater).ButtonEdit1.Text)
     End Sub
 
-    ' Job 2: a deleted item leaves the tree with its stored values; the other item keeps its own.
+    ' Job 2: a deleted item leaves the tree with its stored values, the other item keeps its own;
+    ' a deleted folder takes its items along.
     <Fact>
     Public Sub DeletedItemLeavesTreeAndValues()
         Dim frm As frmMainDev = ShowWithNewProject()
@@ -342,6 +343,15 @@ Public Class ProjectTreeTests
         Assert.Equal(2, Data.mProItemData.Length)   ' slot 0 and the item left
         Assert.Equal(-1, Data.FindValue(WaterValue, strKey1))
         Assert.Equal("0.33", Data.getdata(Data.FindValue(WaterValue, strKey2)))
+
+        ' The folder 临时设施 goes with the item left in it.
+        Using answers As New DialogAnswers(Answer("OK"))
+            PopupOn(frm, nd2.ParentNode, "iPopDelProj_ItemClick")
+        End Using
+        Assert.Empty(ItemNodes(Tree(frm).Nodes))
+        Assert.Equal(1, Tree(frm).Nodes.Count)
+        Assert.Equal(1, Data.mProItemData.Length)
+        Assert.Equal(-1, Data.FindValue(WaterValue, strKey2))
     End Sub
 
     ' Job 2: a copied item pasted on its project becomes a new item with the copy's values, and
