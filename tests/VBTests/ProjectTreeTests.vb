@@ -38,9 +38,9 @@ Public Class ProjectTreeTests
 
     ' ---- the window and its members ----
 
-    ' The system database, made from the run-time script as the build makes SGJSSYS.dll.
-    Private Shared Function OpenSysDatabase(<CallerFilePath> Optional ByVal strHere As String = "") As System.Data.SQLite.SQLiteConnection
-        Dim strDb As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".dll")
+    ' The system database, made in strFolder from the run-time script as the build makes SGJSSYS.dll.
+    Private Shared Function OpenSysDatabase(ByVal strFolder As String, <CallerFilePath> Optional ByVal strHere As String = "") As System.Data.SQLite.SQLiteConnection
+        Dim strDb As String = Path.Combine(strFolder, Guid.NewGuid().ToString("N") & ".dll")
         Dim conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & strDb)
         conn.Open()
         Using cmd As New System.Data.SQLite.SQLiteCommand(File.ReadAllText(Path.Combine(Path.GetDirectoryName(strHere), "../../009_SGJSnet/RunTime/SGJSSYS.sql")), conn)
@@ -87,7 +87,7 @@ Public Class ProjectTreeTests
     ' database; the steps answer its start wizard.
     Private Function ShowMainWindow(ParamArray wizard() As Func(Of Form, Boolean)) As frmMainDev
         CloseMainWindow()
-        MdiMain.sysConn = OpenSysDatabase()
+        MdiMain.sysConn = OpenSysDatabase(strDir)
         MdiMain.CmdArr(0) = "999" : MdiMain.CmdArr(1) = ""
         MdiMain.gPublicType = 999 : MdiMain.gVersion = 999
         MdiMain.cfgDestInterrupt = 999
