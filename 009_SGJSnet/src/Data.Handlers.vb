@@ -49,7 +49,9 @@ Partial Module Data
                     End If
                 End If
             End If
-            If ctl.HasChildren Then TransferControls(blnToData, ctl, strPrefix, blnTake)
+            ' A user control's own controls are named in its own designer (Num_JSJ1 holds a TextEdit1
+            ' as the form may), so they are stored under the user control's name.
+            If ctl.HasChildren Then TransferControls(blnToData, ctl, If(TypeOf ctl Is UserControl, strPrefix & ctl.Name & ".", strPrefix), blnTake)
         Next
     End Sub
 

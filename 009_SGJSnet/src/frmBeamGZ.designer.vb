@@ -2049,7 +2049,7 @@ Partial Class frmBeamGZ
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(1223, 790)
         Me.Controls.Add(Me.Panel1)
-        Me.Name = "frmBeamGZ"
+        Me.Name = "frmSupportBeamGZ"
         Me.ShowIcon = False
         Me.Text = "扣件式梁模板支架计算(梁板立杆共用)"
         CType(Me.ComboBoxEdit2.Properties, System.ComponentModel.ISupportInitialize).EndInit()

@@ -361,6 +361,11 @@ aaa:
         Dim strType As String = GetSubStr(strTag, 1, ",")
         Dim constr As String = GetSubStr(strTag, 2, ",")
         Dim frm As Form
+        ' The item left keeps its form's values: they are stored before its window closes below, as
+        ' lstPro_DoubleClick does (once closed, it is no longer the active child).
+        If strType = "I" AndAlso Me.ActiveMdiChild IsNot Nothing AndAlso Me.ActiveMdiChild.Tag IsNot Nothing Then
+            Data.CurSubPro = CStr(Me.ActiveMdiChild.Tag) : Data.UpdateData(True, Me.ActiveMdiChild)
+        End If
         For Each frm In Me.MdiChildren
             If Not UCase(frm.Name).Equals("FRMDEFAULTNEW") Then
                 frm.Close()

@@ -17,7 +17,7 @@ Partial Public Class frmMuFangParam
             Case "FRMLUNKOUBEAMGZ" : Return "LKBZ次龙骨计算方法"
             Case "FRMLUNKOUZCJA" : Return "LKZ次龙骨计算方法"
             Case "FRMPANKOUBEAM", "FRMSUPORTTEMPLATE", "FRMSUPORTTEMPLATE_SH", "FRMSUPPORTBAN", "FRMSUPPORTBAN_SH", _
-                 "FRMBEAMGZ", "FRMLUNKOUBEAM"
+                 "FRMSUPPORTBEAMGZ", "FRMLUNKOUBEAM"
                 Return "木方计算方法"
         End Select
         If InStr(UCase(strFormName), "WANKOU") > 0 Then Return "碗扣式木方计算方法2"

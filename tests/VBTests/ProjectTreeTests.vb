@@ -154,7 +154,8 @@ Public Class ProjectTreeTests
             If frm Is Nothing Then Return
             If Not seen.ContainsKey(frm) Then seen(frm) = Now
             If (Now - seen(frm)).TotalSeconds > 5 Then
-                Unexpected.Add(frm.GetType().Name & ": " & frm.Text)
+                Dim fText As FieldInfo = frm.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                Unexpected.Add(frm.GetType().Name & ": " & frm.Text & If(fText Is Nothing, "", " " & CStr(fText.GetValue(frm))))
                 frm.Close()
             ElseIf steps.Count > 0 Then
                 Dim stepAnswer As Func(Of Form, Boolean) = steps(0)
@@ -321,6 +322,28 @@ Public Class ProjectTreeTests
         Tree(frmMain).SetFocusedNode(lst(0))
         Run(frmMain, "lstPro_DoubleClick", frmMain, EventArgs.Empty)
         Assert.Equal("0.25", CType(frmMain.ActiveMdiChild, frmTempWater).ButtonEdit1.Text)
+    End Sub
+
+    ' Job 2: reopening an item gives its form back the values it had. The beam support form (named
+    ' frmSupportBeamGZ, as the data and report code name it) holds a list ComboBoxEdit1 of its own
+    ' and material panels (user controls) that hold lists of the same name.
+    <Fact>
+    Public Sub ReopenedItemGetsBackItsFormsValues()
+        Dim frm As frmMainDev = ShowWithNewProject()
+        Using answers As New DialogAnswers()
+            Dim ndBeam As TreeListNode = frm.AddProItemFromTool(Change2Key("1", True) & "," & Change2Key("202006004", True) & ",模板工程,扣件式梁模板支撑架计算(梁板立杆共用)", True, False)
+            frm.OpenDialog(CStr(ndBeam.Tag))
+            Dim cboOwn As ComboBox = Member(Of ComboBox)(frm.ActiveMdiChild, "ComboBoxEdit1")
+            Dim cboPanel As ComboBox = Member(Of ComboBox)(Member(Of Control)(frm.ActiveMdiChild, "FrmSecondMatterSel1"), "ComboBoxEdit1")
+            cboOwn.SelectedIndex = 2
+            cboPanel.SelectedIndex = 1
+            AddWaterItem(frm, "0.25")   ' a module from the tool tree: the beam item is left
+
+            Tree(frm).SetFocusedNode(ndBeam)
+            Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)
+            Assert.Equal(2, Member(Of ComboBox)(frm.ActiveMdiChild, "ComboBoxEdit1").SelectedIndex)
+            Assert.Equal(1, Member(Of ComboBox)(Member(Of Control)(frm.ActiveMdiChild, "FrmSecondMatterSel1"), "ComboBoxEdit1").SelectedIndex)
+        End Using
     End Sub
 
     ' Job 2: a deleted item leaves the tree with its stored values, the other item keeps its own;
