@@ -77,6 +77,8 @@ Partial Public Class frmMainDev
             ' focus in the project tree.
             SelTreeNode(lstPro, Nothing, "I," + XtraTabbedMdiManager1.SelectedPage.MdiChild.Tag.ToString())
             m_CurTab = XtraTabbedMdiManager1.SelectedPage.MdiChild.Tag.ToString()
+            ' The item shown is the current one: Save and the next opening store its form's values.
+            CurSubPro = m_CurTab
         End If
         If lstPro.FocusedNode Is Nothing Then
             gFunName = ""

@@ -346,6 +346,23 @@ Public Class ProjectTreeTests
         End Using
     End Sub
 
+    ' Job 2: with two items open in tabs, Save stores the form of the tab chosen as that item's.
+    <Fact>
+    Public Sub SaveStoresTheChosenTabsItem()
+        Dim frm As frmMainDev = ShowWithNewProject()
+        Dim ndWater As TreeListNode = AddWaterItem(frm, "0.25")
+        Dim ndRope As TreeListNode = frm.AddProItemFromTool(Change2Key("23", True) & "," & Change2Key("S10403", True) & ",市政工程,牵引索计算", True, False)
+        Tree(frm).SetFocusedNode(ndRope)
+        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' the water item's tab stays open
+
+        Dim mgr As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager = Member(Of DevExpress.XtraTabbedMdi.XtraTabbedMdiManager)(frm, "XtraTabbedMdiManager1")
+        mgr.SelectedPage = mgr.Pages.Cast(Of DevExpress.XtraTabbedMdi.XtraMdiTabPage).Single(Function(p) TypeOf p.MdiChild Is frmTempWater)
+        CType(frm.ActiveMdiChild, frmTempWater).ButtonEdit1.Text = "0.3"
+        Run(frm, "iSave_ItemClick", frm, Nothing)
+        Assert.Equal("0.3", Data.getdata(Data.FindValue(WaterValue, ItemKey(ndWater))))
+        Assert.Equal(-1, Data.FindValue(WaterValue, ItemKey(ndRope)))
+    End Sub
+
     ' Job 2: a deleted item leaves the tree with its stored values, the other item keeps its own;
     ' a deleted folder takes its items along.
     <Fact>
