@@ -38,4 +38,18 @@ Public Class DataStoreTests
         Assert.Equal("", Data.getdata(-1))
     End Sub
 
+    ' A module's form gets back its stored values, numbers shown with two decimals (the VB run-time's
+    ' Format of the stored text), and its defaults where nothing was stored.
+    <Fact>
+    Public Sub ReopenedFormShowsItsStoredNumbersWithTwoDecimals()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = ItemA
+        Data.SetValue("模板自重1", "1,215.5", "")
+        Using frm As New frmHangjiaPole
+            Data.UpdateData(False, frm)
+            Assert.Equal("1,215.50", frm.TextEdit1.Text)
+            Assert.Equal("25.50", frm.TextEdit2.Text)
+        End Using
+    End Sub
+
 End Class
