@@ -71,7 +71,8 @@ Module ModShell
     myProcess.StartInfo.CreateNoWindow = True '不显示命令行窗口
 
 
-    myProcess.StartInfo.WorkingDirectory = WorkDir '进程使用的活动目录
+    ' Joined with the system separator: Mono can't start a program in a folder named with "\".
+    myProcess.StartInfo.WorkingDirectory = WorkDir.Replace("\"c, IO.Path.DirectorySeparatorChar) '进程使用的活动目录
     Select Case start_size
       Case enSW.SW_NORMAL
         myProcess.StartInfo.WindowStyle = ProcessWindowStyle.Normal

@@ -25,6 +25,19 @@ Public Class ExternalProgramTests
         Assert.Equal("-MJ", strArgs(2))
     End Sub
 
+    ' 三维图 of the formwork-support forms: SuperShell starts pkpm3d.exe in the program folder, both
+    ' named with backslashes as getCFGPath gives them; the program still runs when the wait ends.
+    <Fact>
+    Public Sub DrawingProgramStartsInTheFolderItIsGiven()
+        mdlPublic.app = New App1
+        Dim strFolder As String = MainProgramFolder()
+        Dim lstBefore As List(Of Integer) = Running(strFolder, "pkpm3d.exe").Keys.ToList()
+        Assert.True(ModShell.SuperShell(strFolder & "\pkpm3d.exe", strFolder & "\", 3000, ModShell.enSW.SW_NORMAL, ModShell.enPriority_Class.HIGH_PRIORITY_CLASS))
+        Dim started As List(Of Integer) = Running(strFolder, "pkpm3d.exe").Keys.Where(Function(pid) Not lstBefore.Contains(pid)).ToList()
+        Assert.Single(started)
+        Process.GetProcessById(started(0)).Kill()
+    End Sub
+
     ' Run in the child process: the main window's ribbon item with this caption is clicked.
     Public Shared Sub ClickRibbonItem(ByVal strCaption As String)
         Using frmMain As New frmMainDev
