@@ -1,25 +1,13 @@
 Imports SGJSnet
-Imports System.Runtime.CompilerServices
 Imports System.Windows.Forms
 
 ' The main window's own jobs (issue 13), run through their own forms' code.
 Public Class MainWindowJobsTests
 
-    ' The system database, made from the run-time script as the build makes SGJSSYS.dll.
-    Private Shared Function OpenSysDatabase(<CallerFilePath> Optional ByVal strHere As String = "") As System.Data.SQLite.SQLiteConnection
-        Dim strDb As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".dll")
-        Dim conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & strDb)
-        conn.Open()
-        Using cmd As New System.Data.SQLite.SQLiteCommand(File.ReadAllText(Path.Combine(Path.GetDirectoryName(strHere), "../../009_SGJSnet/RunTime/SGJSSYS.sql")), conn)
-            cmd.ExecuteNonQuery()
-        End Using
-        Return conn
-    End Function
-
     ' Job 3: the ribbon's 法规 and 危险源 open the reference viewer on the 资料表 records of their book.
     <Fact>
     Public Sub ReferenceViewerListsTheBooksRecords()
-        MdiMain.sysConn = OpenSysDatabase()
+        MdiMain.sysConn = OpenRunTimeDatabase("SGJSSYS.sql")
         MdiMain.gPublicType = 0
         MdiMain.frmM = Nothing
         Dim frm As New frmRef

@@ -1,6 +1,5 @@
 Imports SGJSnet
 Imports System.Reflection
-Imports System.Runtime.CompilerServices
 Imports System.Windows.Forms
 Imports DevExpress.XtraTreeList
 Imports DevExpress.XtraTreeList.Nodes
@@ -37,17 +36,6 @@ Public Class ProjectTreeTests
     End Sub
 
     ' ---- the window and its members ----
-
-    ' The system database, made in strFolder from the run-time script as the build makes SGJSSYS.dll.
-    Private Shared Function OpenSysDatabase(ByVal strFolder As String, <CallerFilePath> Optional ByVal strHere As String = "") As System.Data.SQLite.SQLiteConnection
-        Dim strDb As String = Path.Combine(strFolder, Guid.NewGuid().ToString("N") & ".dll")
-        Dim conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & strDb)
-        conn.Open()
-        Using cmd As New System.Data.SQLite.SQLiteCommand(File.ReadAllText(Path.Combine(Path.GetDirectoryName(strHere), "../../009_SGJSnet/RunTime/SGJSSYS.sql")), conn)
-            cmd.ExecuteNonQuery()
-        End Using
-        Return conn
-    End Function
 
     ' A designer member of the program's forms (Friend or Private).
     Private Shared Function Member(Of T)(ByVal obj As Object, ByVal strName As String) As T
@@ -87,7 +75,7 @@ Public Class ProjectTreeTests
     ' database; the steps answer its start wizard.
     Private Function ShowMainWindow(ParamArray wizard() As Func(Of Form, Boolean)) As frmMainDev
         CloseMainWindow()
-        MdiMain.sysConn = OpenSysDatabase(strDir)
+        MdiMain.sysConn = OpenRunTimeDatabase("SGJSSYS.sql", Path.Combine(strDir, Guid.NewGuid().ToString("N") & ".dll"))
         MdiMain.CmdArr(0) = "999" : MdiMain.CmdArr(1) = ""
         MdiMain.gPublicType = 999 : MdiMain.gVersion = 999
         MdiMain.cfgDestInterrupt = 999

@@ -1,6 +1,5 @@
 Imports SGJSnet
 Imports System.Reflection
-Imports System.Runtime.CompilerServices
 Imports System.Drawing
 Imports System.Windows.Forms
 
@@ -8,21 +7,6 @@ Imports System.Windows.Forms
 ' checklist, the book styles, version notes and news, skins, dock toggles and About, each run
 ' through its own form's code as the ribbon item (or tool-tree item) opens it.
 Public Class RibbonToolTests
-
-    Private Shared Function RunTimeScript(ByVal strName As String, <CallerFilePath> Optional ByVal strHere As String = "") As String
-        Return File.ReadAllText(Path.Combine(Path.GetDirectoryName(strHere), "../../009_SGJSnet/RunTime", strName))
-    End Function
-
-    ' A database made from a run-time script, as the build makes SGJSSYS.dll, SYSDATAAQ.dll, SGJSAQ.dll.
-    Private Shared Function OpenDatabase(ByVal strScript As String, Optional ByVal strFile As String = Nothing) As System.Data.SQLite.SQLiteConnection
-        If strFile Is Nothing Then strFile = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".dll")
-        Dim conn As New System.Data.SQLite.SQLiteConnection("Data Source=" & strFile)
-        conn.Open()
-        Using cmd As New System.Data.SQLite.SQLiteCommand(RunTimeScript(strScript), conn)
-            cmd.ExecuteNonQuery()
-        End Using
-        Return conn
-    End Function
 
     ' Runs the opener; while the modal window of type T is open, checks it and closes it, unless
     ' the check has closed it already.
@@ -67,7 +51,7 @@ Public Class RibbonToolTests
     ' 工具 → 附录表: the chosen appendix page opens as a table (ParamTable, Cell buffer).
     <Fact>
     Public Sub AppendixListOpensTheChosenParameterTable()
-        MdiMain.sysConn = OpenDatabase("SGJSSYS.sql")
+        MdiMain.sysConn = OpenRunTimeDatabase("SGJSSYS.sql")
         MdiMain.frmM = Nothing
         Using frm As New frmAddendaTable
             frm.ComboBoxEdit3.SelectedIndex = 1
@@ -85,7 +69,7 @@ Public Class RibbonToolTests
     ' 附录表 → 地基承载力特征值 opens frmTable; a double click on a range hands back its lower bound.
     <Fact>
     Public Sub BearingCapacityTableHandsBackTheLowerBoundOfARange()
-        MdiMain.sysConn = OpenDatabase("SGJSSYS.sql")
+        MdiMain.sysConn = OpenRunTimeDatabase("SGJSSYS.sql")
         MdiMain.frmM = Nothing
         mdlPublic.gstrReturnVal = ""
         Using frm As New frmAddendaTable
@@ -106,7 +90,7 @@ Public Class RibbonToolTests
     ' 附录 → 钢丝绳参数表 (10035) and 钢结构计算参数表 (10038): the parameter page of the first entry.
     <Fact>
     Public Sub AppendixItemsOpenTheirParameterPages()
-        MdiMain.sysConn = OpenDatabase("SGJSSYS.sql")
+        MdiMain.sysConn = OpenRunTimeDatabase("SGJSSYS.sql")
         MdiMain.frmM = Nothing
         WhileShown(Of frmAddendaRing)(Sub() MenuInterface.mnuInterface("10035"),
                                       Sub(dlg)
@@ -131,10 +115,10 @@ Public Class RibbonToolTests
         MdiMain.mstrFileName = Path.Combine(strDir, "工程一.XAJS")
         File.WriteAllText(MdiMain.mstrFileName, "<PKPM/>")
         ' The project's checklist database, as frmViewSafe copies it from SGJSAQ.dll.
-        OpenDatabase("SGJSAQ.sql", Path.Combine(strDir, "工程一.aqxcgx")).Close()
+        OpenRunTimeDatabase("SGJSAQ.sql", Path.Combine(strDir, "工程一.aqxcgx")).Close()
         Using frm As New frmViewSafe
             ' What Load opens from the program folder.
-            frm.GetType().GetField("aqSysConn", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, OpenDatabase("SYSDATAAQ.sql"))
+            frm.GetType().GetField("aqSysConn", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(frm, OpenRunTimeDatabase("SYSDATAAQ.sql"))
             Invoke(frm, "loadAQDB")
             Invoke(frm, "loadCellTree", "", True, Nothing)
             Dim ndRoot As DevExpress.XtraTreeList.Nodes.TreeListNode = frm.tvCell.Nodes(0)
@@ -201,7 +185,7 @@ Public Class RibbonToolTests
         Using frm As New frmAboutUpdate
             Assert.StartsWith("V6.2.0 升版说明", frm.RichTextBox1.Text)
         End Using
-        MdiMain.sysConn = OpenDatabase("SGJSSYS.sql")
+        MdiMain.sysConn = OpenRunTimeDatabase("SGJSSYS.sql")
         Using frmMain As New frmMainDev
             MdiMain.frmM = frmMain
             MdiMain.gPublicType = 0
