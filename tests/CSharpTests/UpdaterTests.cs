@@ -11,6 +11,10 @@ using ClientForm.UpdateReference;
 using UpdateServer;
 using Xunit;
 
+// The sign-in and update tests each serve HTTP from the test process; run side by side under Mono,
+// their blocking calls left the servers' request callbacks waiting and the calls timed out.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
 namespace SGJS.Tests
 {
     /// <summary>
