@@ -20,6 +20,8 @@ Public Class CloudLoginTests
         Dim server As New LoginServer.LoginServerHost(strUrl & "/", Path.Combine(strDir, "accounts.xml"), Path.Combine(strDir, "up"))
         server.Start()
         MdiMain.cfgDestInterrupt = 100
+        ' The edition's dongle key goes with the sign-in (GetDogKey); another edition asks for a reinstall.
+        MdiMain.gPublicType = 0
         MdiMain.BlnLogin = False
         Dim frmMain As New frmMainDev
         MdiMain.frmM = frmMain
