@@ -5,7 +5,7 @@
 ''' </summary>
 Public Class BookService
     Public Sub show(ByVal strPath As String, ByVal strWork As String, ByVal nType As Integer)
-        ' 009's InsertBmp and Jkzh_ZW_TaD type through frmTestMyControl, which 009's Sub main makes.
+        ' 009's InsertBmp types through frmTestMyControl, which 009's Sub main makes.
         If frmTestMyControl Is Nothing Then
             frmTestMyControl = New SGJSnet.frmTestMyControl1
         End If
@@ -58,8 +58,8 @@ Public Class BookService
             Case 16 '排桩/钢板桩/地下连续墙(简) DangXXXX.TXT
                 Dim clsJSS As New jkzh_ZW_Simple
                 clsJSS.WriteJiSuanShu(strPath, strWork)
-            Case 22 '塔吊桩基础稳定性 DangXXXX.TXT, the same type as in 009
-                Dim clsJSS As New SGJSnet.Jkzh_ZW_TaD
+            Case 22 '塔吊桩基础稳定性 DangXXXX.TXT
+                Dim clsJSS As New PileFoundationReport
                 clsJSS.WriteJiSuanShu(strPath, strWork)
         End Select
     End Sub

@@ -94,8 +94,8 @@ Public Class BookTests
         AssertBook(ShowBook(13, "DangXXXX.TXT", {2}), "SMW工法计算书", "(J10036-2000)")
         ' simple pile row: code 1, steel sheet pile
         AssertBook(ShowBook(16, "DangXXXX.TXT", {1, 1, 1}), "钢板桩规范计算书", "(DBJ08-61-97)")
-        ' tower-crane pile foundation, written by 009's copy
-        AssertBook(ShowBook(22, "DangXXXX.TXT", {1}), "塔吊桩基础稳定性计算书", "上海基坑工程设计规程")
+        ' tower-crane pile foundation: code 8 (JGJ120-2012 in 002's writer; 009's Jkzh_ZW_TaD writes no basis for it)
+        AssertBook(ShowBook(22, "DangXXXX.TXT", {8, "x", 1, "粉土", 2.5, 18.5}), "塔吊桩基础稳定性计算书", "(JGJ120-2012)", "2.50", "18.50", "粉土")
     End Sub
 
     <Fact>
