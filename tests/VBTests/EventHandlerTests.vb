@@ -82,12 +82,19 @@ Public Class EventHandlerTests
         End Using
     End Sub
 
+    ' The click starts JSJ\SGJSJS.exe -MJ beside the program: clicked in a child process run from 009's
+    ' build folder, as ExternalProgramTests clicks frmMainDev's items.
     <Fact>
     Public Sub TestMainWindowScaffoldButtonStartsItsProgram()
+        Dim strArgs() As String = ExternalProgramTests.ClickAndFindStarted("复杂脚手架", "SGJSJS.exe", GetType(EventHandlerTests).GetMethod(NameOf(ClickTestWindowScaffold)))
+        Assert.Equal(ExternalProgramTests.MainProgramFolder() & "\JSJ\SGJSJS.exe", strArgs(1))
+        Assert.Equal("-MJ", strArgs(2))
+    End Sub
+
+    ' Run in the child process.
+    Public Shared Sub ClickTestWindowScaffold(ByVal strCaption As String)
         Using frm As New frmMainDevTest
-            ' The scaffold program is not installed beside the tests, so starting it fails.
-            Dim ex As Exception = Record.Exception(Sub() frm.iJSJ.PerformClick())
-            Assert.NotNull(ex)
+            frm.iJSJ.PerformClick()
         End Using
     End Sub
 

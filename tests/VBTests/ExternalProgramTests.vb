@@ -48,7 +48,7 @@ Public Class ExternalProgramTests
     End Sub
 
     ' 009's build folder: tests/VBTests/bin/<Config> → 009_SGJSnet/src/bin/<Config>.
-    Private Shared Function MainProgramFolder() As String
+    Friend Shared Function MainProgramFolder() As String
         Dim strTestBin As String = TestFolder()
         Return Path.GetFullPath(Path.Combine(strTestBin, "../../../../009_SGJSnet/src/bin", Path.GetFileName(strTestBin)))
     End Function
@@ -57,14 +57,15 @@ Public Class ExternalProgramTests
         Return Path.GetDirectoryName(New Uri(GetType(ExternalProgramTests).Assembly.CodeBase).LocalPath)
     End Function
 
-    ' Clicks the item in a child process started from 009's build folder, and returns the command
-    ' line (runtime, program, arguments) of the program that the click started there, which is then
+    ' Clicks the item in a child process started from 009's build folder (through click, a shared
+    ' method taking the caption; ClickRibbonItem when none is given), and returns the command line
+    ' (runtime, program, arguments) of the program that the click started there, which is then
     ' ended by its process id.
-    Private Shared Function ClickAndFindStarted(ByVal strCaption As String, ByVal strProgram As String) As String()
+    Friend Shared Function ClickAndFindStarted(ByVal strCaption As String, ByVal strProgram As String, Optional ByVal click As MethodInfo = Nothing) As String()
         Dim strFolder As String = MainProgramFolder()
         Dim lstBefore As List(Of Integer) = Running(strFolder, strProgram).Keys.ToList()
         Dim strDriver As String = Path.Combine(strFolder, "ExternalProgramTests.Click.exe")
-        WriteClickProgram(strDriver, strCaption)
+        WriteClickProgram(strDriver, strCaption, If(click, GetType(ExternalProgramTests).GetMethod(NameOf(ClickRibbonItem))))
         Try
             Dim psi As New ProcessStartInfo("mono", """" & strDriver & """") With {.UseShellExecute = False, .WorkingDirectory = strFolder}
             psi.EnvironmentVariables("MONO_PATH") = TestFolder()
@@ -88,15 +89,15 @@ Public Class ExternalProgramTests
         End Try
     End Function
 
-    ' A program whose Main calls ClickRibbonItem(strCaption).
-    Private Shared Sub WriteClickProgram(ByVal strFile As String, ByVal strCaption As String)
+    ' A program whose Main calls click(strCaption).
+    Private Shared Sub WriteClickProgram(ByVal strFile As String, ByVal strCaption As String, ByVal click As MethodInfo)
         Dim name As New AssemblyName(Path.GetFileNameWithoutExtension(strFile))
         Dim asm As AssemblyBuilder = AppDomain.CurrentDomain.DefineDynamicAssembly(name, AssemblyBuilderAccess.Save, Path.GetDirectoryName(strFile))
         Dim tb As TypeBuilder = asm.DefineDynamicModule(name.Name, Path.GetFileName(strFile)).DefineType("Program", TypeAttributes.Public Or TypeAttributes.Abstract Or TypeAttributes.Sealed)
         Dim main As MethodBuilder = tb.DefineMethod("Main", MethodAttributes.Public Or MethodAttributes.Static, Nothing, Type.EmptyTypes)
         Dim il As ILGenerator = main.GetILGenerator()
         il.Emit(OpCodes.Ldstr, strCaption)
-        il.Emit(OpCodes.Call, GetType(ExternalProgramTests).GetMethod(NameOf(ClickRibbonItem)))
+        il.Emit(OpCodes.Call, click)
         il.Emit(OpCodes.Ret)
         tb.CreateType()
         asm.SetEntryPoint(main, PEFileKinds.WindowApplication)

@@ -1,29 +1,13 @@
 Imports SGJSnet
-Imports System.Runtime.CompilerServices
 
-' The system database SGJSSYS.dll as the build makes it from its script, opened as MainInterface opens
-' it (with the password set), read through the program's own helpers and its tool tree; and a form
-' built on the VB6 control-array stand-in.
+' The system database SGJSSYS.dll as the build makes it from its script (the password MainInterface
+' sets is kept, not applied, by the SQLite stand-in), read through the program's own helpers and its
+' tool tree; and a form built on the VB6 control-array stand-in.
 Public Class SystemDatabaseTests
-
-    Private Shared Function OpenSysDatabase(<CallerFilePath> Optional ByVal strHere As String = "") As System.Data.SQLite.SQLiteConnection
-        Dim strDb As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".dll")
-        Using make As New System.Data.SQLite.SQLiteConnection("Data Source=" & strDb)
-            make.Open()
-            Using cmd As New System.Data.SQLite.SQLiteCommand(File.ReadAllText(Path.Combine(Path.GetDirectoryName(strHere), "../../009_SGJSnet/RunTime/SGJSSYS.sql")), make)
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-        Dim conn As New System.Data.SQLite.SQLiteConnection
-        conn.ConnectionString = "Data Source=" & strDb
-        conn.SetPassword("<SYS_DB_PASSWORD>")
-        conn.Open()
-        Return conn
-    End Function
 
     <Fact>
     Public Sub ToolTreeListsTheEditionsModulesFromMenuTable()
-        MdiMain.sysConn = OpenSysDatabase()
+        MdiMain.sysConn = OpenRunTimeDatabase("SGJSSYS.sql")
         Assert.Equal("落地式钢管脚手架计算", GetSQLiteString(MdiMain.sysConn, "Select mshowtext From MenuTable Where mid='20023'"))
 
         MdiMain.gVersion = 0
