@@ -24,7 +24,6 @@ namespace Microsoft.Practices.EnterpriseLibrary.Data
         }
 
         public string ConnectionString { get { return _connectionString; } }
-        public DbProviderFactory DbProviderFactory { get { return _factory; } }
 
         public virtual DbConnection CreateConnection()
         {

@@ -12,8 +12,6 @@ namespace AxShockwaveFlashObjects
 {
     public class _IShockwaveFlashEvents_OnReadyStateChangeEvent
     {
-        public int newState;
-        public _IShockwaveFlashEvents_OnReadyStateChangeEvent(int newState) { this.newState = newState; }
     }
 
     public delegate void _IShockwaveFlashEvents_OnReadyStateChangeEventHandler(object sender, _IShockwaveFlashEvents_OnReadyStateChangeEvent e);
@@ -56,7 +54,7 @@ namespace AxShockwaveFlashObjects
                     timer.Interval = Math.Max(1, 1000 / Math.Max(1, rate));
                     ReadyState = 4;
                 }
-                OnReadyStateChange?.Invoke(this, new _IShockwaveFlashEvents_OnReadyStateChangeEvent(ReadyState));
+                OnReadyStateChange?.Invoke(this, new _IShockwaveFlashEvents_OnReadyStateChangeEvent());
             }
         }
 

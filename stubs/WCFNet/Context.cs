@@ -83,7 +83,5 @@ namespace WCFNet.Core
 {
     public class ChildChangedEventArgs : EventArgs
     {
-        public ChildChangedEventArgs(object childObject) { ChildObject = childObject; }
-        public object ChildObject { get; private set; }
     }
 }

@@ -137,7 +137,7 @@ namespace DevExpress.XtraTab
                 var btn = b;
                 var item = new ToolStripButton(btn.Caption) { Image = btn.Image, ToolTipText = btn.ToolTip, Visible = btn.Visible, Enabled = btn.Enabled };
                 if (item.Image != null) item.DisplayStyle = ToolStripItemDisplayStyle.Image;
-                item.Click += (s, e) => CustomHeaderButtonClick?.Invoke(this, new ViewInfo.CustomHeaderButtonEventArgs(btn, SelectedTabPage));
+                item.Click += (s, e) => CustomHeaderButtonClick?.Invoke(this, new ViewInfo.CustomHeaderButtonEventArgs(btn));
                 headerButtons.Items.Add(item);
             }
             if (headerButtons.Parent == null && CustomHeaderButtons.Count > 0) Parent?.Controls.Add(headerButtons);
@@ -163,9 +163,8 @@ namespace DevExpress.XtraTab.ViewInfo
 
     public partial class CustomHeaderButtonEventArgs : EventArgs
     {
-        public CustomHeaderButtonEventArgs(Buttons.CustomHeaderButton button, XtraTabPage activePage) { Button = button; ActivePage = activePage; }
+        public CustomHeaderButtonEventArgs(Buttons.CustomHeaderButton button) { Button = button; }
         public Buttons.CustomHeaderButton Button { get; }
-        public XtraTabPage ActivePage { get; }
     }
 
 }

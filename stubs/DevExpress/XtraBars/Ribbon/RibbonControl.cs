@@ -22,8 +22,6 @@ namespace DevExpress.XtraBars.Ribbon
 
     public partial class RibbonPageGroupEventArgs : EventArgs
     {
-        public RibbonPageGroupEventArgs(RibbonPageGroup group) { PageGroup = group; }
-        public RibbonPageGroup PageGroup { get; }
     }
 
     public partial class RibbonPageGroup : Component
@@ -50,7 +48,7 @@ namespace DevExpress.XtraBars.Ribbon
         public RibbonPage Owner => Page;
         internal bool HasCaptionButtonHandler => CaptionButtonClick != null;
         /// <summary>Runs the group's caption button (the "..." after the group's name).</summary>
-        internal void PerformCaptionButtonClick() => CaptionButtonClick?.Invoke(this, new RibbonPageGroupEventArgs(this));
+        internal void PerformCaptionButtonClick() => CaptionButtonClick?.Invoke(this, new RibbonPageGroupEventArgs());
     }
 
     public partial class RibbonPageGroupCollection : Collection<RibbonPageGroup>
