@@ -89,10 +89,6 @@ Partial Module Data
         UpdateFormControls(blnToData, clsForm)
     End Sub
 
-    Private Sub UpdateDataTemplate(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
     Private Sub UpdateDataSupport(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
