@@ -24,9 +24,12 @@ namespace TXTextControl
         internal byte[] Png;
         internal Size Pixels;
 
+        // The file is opened as a stream: GDI+ takes no Windows path ("…\bmp\x.bmp") under Mono,
+        // File does (MONO_IOMAP), as the control's own file reading does on Windows.
         internal void ReadFile()
         {
-            using (var bmp = new Bitmap(FileName))
+            using (var fs = File.OpenRead(FileName))
+            using (var bmp = new Bitmap(fs))
             using (var ms = new MemoryStream())
             {
                 Pixels = bmp.Size;
