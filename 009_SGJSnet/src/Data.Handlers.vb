@@ -77,10 +77,6 @@ Partial Module Data
         End If
     End Sub
 
-    Private Sub UpdateDataGeneralMJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
     Private Sub UpdateDataSavage(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub

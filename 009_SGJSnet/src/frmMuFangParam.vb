@@ -13,7 +13,7 @@ Partial Public Class frmMuFangParam
             Case "FRMBJLUNKOUBEAMA" : Return "BJLKB次龙骨计算方法"
             Case "FRMBJLUNKOUBEAMGZ" : Return "BJLKBZ次龙骨计算方法"
             Case "FRMBJLUNKOUZCJA" : Return "BJLKZ次龙骨计算方法"
-            Case "FRMLUNKOUBEAMA" : Return "LKB次龙骨计算方法"
+            Case "FRMLUNKOUBEAMA", "FRMBEAMA" : Return "LKB次龙骨计算方法"
             Case "FRMLUNKOUBEAMGZ" : Return "LKBZ次龙骨计算方法"
             Case "FRMLUNKOUZCJA" : Return "LKZ次龙骨计算方法"
             Case "FRMPANKOUBEAM", "FRMSUPORTTEMPLATE", "FRMSUPORTTEMPLATE_SH", "FRMSUPPORTBAN", "FRMSUPPORTBAN_SH", _

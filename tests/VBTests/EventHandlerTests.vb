@@ -52,12 +52,11 @@ Public Class EventHandlerTests
             frm.Combo_Load.SelectedIndex = 1       ' custom factors
             Assert.True(frm.TLiveLoad.Enabled)
 
-            ' Data routes the form by its name, so its controls' values are taken (the beam width
-            ' is placed on the form itself: the form's root designer does not yet add its tabs).
-            frm.Controls.Add(frm.TextEdit14)
+            ' Data routes the form by its name, so the beam width goes under the name its input
+            ' file and book read.
             frm.TextEdit14.Text = "0.35"
             Data.UpdateData(True, frm)
-            Assert.Equal("0.35", Data.getdata(Data.FindValue("FRMBEAMA.TextEdit14", "")))
+            Assert.Equal("0.35", Data.getdata(Data.FindValue("LKB梁截面宽度", "")))
         End Using
     End Sub
 
