@@ -715,7 +715,7 @@ Partial Class frmPankouBeam_FA
         Me.Controls.Add(Me.barDockControlRight)
         Me.Controls.Add(Me.barDockControlBottom)
         Me.Controls.Add(Me.barDockControlTop)
-        Me.Name = "frmPankouBeam_FA"
+        Me.Name = "frmSupportBeam_FA"
         Me.Text = "盘扣式梁模板支架方案"
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
