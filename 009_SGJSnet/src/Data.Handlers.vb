@@ -129,10 +129,6 @@ Partial Module Data
         UpdateFormControls(blnToData, clsForm)
     End Sub
 
-    Private Sub UpdateData_FA2(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
     Private Sub UpdateDataSH(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
