@@ -26,7 +26,8 @@ namespace TXTextControl
 
         internal void ReadFile()
         {
-            using (var bmp = new Bitmap(FileName))
+            // Read through a managed stream: GDI+ under Mono takes no backslash path, File does (MONO_IOMAP).
+            using (var bmp = new Bitmap(new MemoryStream(File.ReadAllBytes(FileName))))
             using (var ms = new MemoryStream())
             {
                 Pixels = bmp.Size;

@@ -61,6 +61,36 @@ Public Class BookTests
     End Sub
 
     <Fact>
+    Public Sub PipeBookInsertsItsPictureByABackslashPathAndRunsToItsLastLine()
+        Dim strDir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(strDir & "/bmp")
+        Using bmp As New Bitmap(40, 20)
+            bmp.Save(strDir & "/bmp/19.1.17.bmp")
+        End Using
+
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "10061&1&P1&工程一"
+        Data.SetValue("供水管径施工工地总用水量", "10", "")
+        Data.SetValue("供水管径管网中水流速度", "1.5", "")
+        app = New App1
+        MdiMain.frmM = Nothing
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        blnWordBook = True
+        gclsOutPut = New clsOutPut
+        Using frm As New Form
+            frm.Name = "frmPoleDicCalcu"
+            ' as the form joins it: app.path & "\bmp\"
+            gclsOutPut.WriteBook(strDir & "\bmp\", strDir & "\", 24, frm)
+        End Using
+
+        Assert.Contains("临时网路需用内径为92mm 供水管。", frmBk.frmBookOut.Text)
+        Assert.Single(frmBk.frmBookOut.Images.Cast(Of Object)())
+        frmBk.Close()
+        Directory.Delete(strDir, True)
+    End Sub
+
+    <Fact>
     Public Sub SchemeDocxHoldsTheWritersHeadingsAndFigures()
         Dim w As New clsWordNewApp
         w.initDoc()
