@@ -8,7 +8,7 @@ Partial Public Class frmSlotSpace
     Private Sub loadpic()
         Dim bmppath As String
         bmppath = app.path
-        If Strings.Right(bmppath, 1) = "\" Then bmppath = bmppath & "bmp\" Else bmppath = bmppath & "\bmp\"
+        If Strings.Right(bmppath, 1) = "\" Then bmppath = bmppath & "bmp\" Else bmppath = bmppath & "/bmp/"
         Me.PictureEdit1.Image = Image.FromFile(bmppath & "7.0.0.BMP")
     End Sub
 

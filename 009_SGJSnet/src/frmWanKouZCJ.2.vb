@@ -186,7 +186,7 @@ errdeal:
 
         ' app.path may or may not end with a backslash, so one is added only when missing before
         ' the bmp folder.
-        If Strings.Right(strPath, 1) = "\" Then strPath = strPath & "bmp\" Else strPath = strPath & "\bmp\"
+        If Strings.Right(strPath, 1) = "\" Then strPath = strPath & "bmp\" Else strPath = strPath & "/bmp/"
 
 
         Me.PictureEdit1.Image = System.Drawing.Image.FromFile(strPath & "SlabPK.bmp")
