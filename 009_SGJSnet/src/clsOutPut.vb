@@ -493,9 +493,8 @@ Public Class clsOutPut
 
         Try '20100506 
 
-            ' An existing file is decrypted before being overwritten. An error here goes to the
-            ' Catch, and the file is left as it was.
-            If File.Exists(app.path & "\" & "BookSetting.xml") Then
+            ' An existing file that Windows keeps encrypted is decrypted before being overwritten.
+            If File.Exists(app.path & "\" & "BookSetting.xml") AndAlso (File.GetAttributes(app.path & "\" & "BookSetting.xml") And FileAttributes.Encrypted) = FileAttributes.Encrypted Then
                 File.Decrypt(app.path & "\" & "BookSetting.xml")
             End If
             '创建xml文件
