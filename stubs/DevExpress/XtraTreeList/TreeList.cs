@@ -537,7 +537,9 @@ namespace DevExpress.XtraTreeList
         void CheckFocusChange()
         {
             var node = FocusedNode;
-            if (node == lastFocused) return;
+            // Only a node takes the focus: the grid's own rebinding (as when its form is disposed) passes
+            // through no current row, which is no focus change of the tree.
+            if (node == null || node == lastFocused) return;
             var old = lastFocused;
             BeforeFocusNode?.Invoke(this, new BeforeFocusNodeEventArgs(old, node));
             lastFocused = node;
