@@ -126,7 +126,7 @@ Partial Public Class frmDiaoDian
         End Select
 
     End Sub
-    Private Sub frmDiaoDian_Load(sender As Object, e As EventArgs)
+    Private Sub frmDiaoDian_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' The panel is laid out before the diagram for the current type is loaded.
         SetPos()
         loadpic()

@@ -22,6 +22,14 @@ Public Class StartupTests
             ' The same form opens as the unloading platform for 20027.
             Assert.Equal("落地式卸料平台计算", MenuInterface.mnuInterface("20027").Text)
             Assert.Null(MenuInterface.mnuInterface("no such id"))
+
+            ' Forms whose designer part is not in the code open with the fields their code names.
+            For Each strId As String In New String() {"10095", "A11503", "A11505", "A11506"}
+                frmMain.OpenNode(Change2Key(strId, True))
+                frm = Array.Find(frmMain.MdiChildren, Function(f) f.Text = MdiMain.gFunName)
+                Assert.NotEmpty(frm.Controls.Find("TextEdit1", True))
+                frm.Close()
+            Next
         Finally
             For Each f As System.Windows.Forms.Form In frmMain.MdiChildren
                 f.Close()
