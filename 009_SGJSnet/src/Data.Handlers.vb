@@ -125,10 +125,6 @@ Partial Module Data
         UpdateFormControls(blnToData, clsForm)
     End Sub
 
-    Private Sub UpdateData_FA1(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
     Private Sub UpdateDataSH(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
