@@ -125,8 +125,4 @@ Partial Module Data
         UpdateFormControls(blnToData, clsForm)
     End Sub
 
-    Private Sub UpdateDataSH(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
 End Module
