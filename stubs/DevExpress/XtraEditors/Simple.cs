@@ -126,13 +126,22 @@ namespace DevExpress.XtraEditors
     {
         ImageLocation imageLocation;
         object imageList;
+        int imageIndex = -1;
         public AppearanceObject Appearance { get; } = new AppearanceObject();
 
         /// <summary>The images ImageIndex picks from: an ImageList or an ImageCollection.</summary>
         public new object ImageList
         {
             get => imageList;
-            set { imageList = value; base.ImageList = value is ImageCollection c ? c.List : value as ImageList; }
+            set { imageList = value; base.ImageList = value is ImageCollection c ? c.List : value as ImageList; ShowImage(); }
+        }
+
+        /// <summary>An index past the images shows the last one, or none, as Windows Forms does (Mono's button throws as it paints).</summary>
+        public new int ImageIndex { get => imageIndex; set { imageIndex = value; ShowImage(); } }
+
+        void ShowImage()
+        {
+            if (imageIndex >= 0) base.ImageIndex = base.ImageList == null ? imageIndex : Math.Min(imageIndex, base.ImageList.Images.Count - 1);
         }
 
         public bool AllowFocus { get => GetStyle(ControlStyles.Selectable); set => SetStyle(ControlStyles.Selectable, value); }
