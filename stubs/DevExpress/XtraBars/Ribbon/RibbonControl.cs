@@ -330,6 +330,10 @@ namespace DevExpress.XtraBars.Ribbon
 
         internal override void FillMenu(ToolStripItemCollection items)
         {
+            // Removed one by one, the panes leave the menu's controls and join them again below (Mono's
+            // Clear keeps them as the menu's, so they were not shown from the second opening on).
+            if (rightHost != null) items.Remove(rightHost);
+            if (bottomHost != null) items.Remove(bottomHost);
             base.FillMenu(items);
             if (ShowRightPane && RightPaneControlContainer != null) { items.Add(new ToolStripSeparator()); items.Add(rightHost = Host(rightHost, RightPaneControlContainer)); }
             if (BottomPaneControlContainer != null) { items.Add(new ToolStripSeparator()); items.Add(bottomHost = Host(bottomHost, BottomPaneControlContainer)); }
@@ -338,6 +342,7 @@ namespace DevExpress.XtraBars.Ribbon
         static ToolStripControlHost Host(ToolStripControlHost host, PopupControlContainer c)
         {
             if (host != null) return host;
+            c.Font = c.Font; // the font of the form it was laid out on: in the menu's larger font Mono leaves the exit button's caption out
             c.Parent?.Controls.Remove(c);
             c.Visible = true;
             return new PaneHost(c) { AutoSize = false, Size = c.Size };
