@@ -385,4 +385,26 @@ Public Class ElectricityJobsTests
         Dbcon.Close()
     End Sub
 
+    ' 设备 table of a box: a quantity typed in the grid stays in the row when the edit ends (the
+    ' grid's CellValueChanged handler posts the row) and is saved with the box.
+    <Fact>
+    Public Sub EquipmentQuantityTypedInTheGridIsSaved()
+        ElectricityTests.NewSite(1)
+        TreeNode_Refresh()
+        iCur_Ind_FPX = 0
+        sCurrentNodeText = "分配箱1"
+        Using f As New Form, p As New PKPMFPX With {.Dock = DockStyle.Fill}
+            f.Controls.Add(p)
+            f.Show()
+            p.LoadFPX(0)
+            p.GridControl1.CurrentCell = p.GridControl1.Rows(0).Cells("GridColumn3")
+            p.GridControl1.BeginEdit(True)
+            p.GridControl1.EditingControl.Text = "3"
+            p.GridControl1.EndEdit()
+            RunAnswering(Sub() Assert.True(p.SaveFPX(True)))
+        End Using
+        Assert.Equal(3, EG(0).Num)
+        Dbcon.Close()
+    End Sub
+
 End Class

@@ -21,7 +21,7 @@ namespace DevExpress.XtraGrid.Views.Grid
         /// <summary>The handle of no row.</summary>
         const int InvalidRowHandle = int.MinValue;
 
-        bool building, settingValue;
+        bool building, settingValue, committing;
 
         public GridView()
         {
@@ -354,8 +354,9 @@ namespace DevExpress.XtraGrid.Views.Grid
         /// <summary>The editor open in the focused cell, or null.</summary>
         public BaseEdit ActiveEditor => Grid?.EditingControl as BaseEdit;
 
-        /// <summary>Ends editing, storing the editor's value in the cell.</summary>
-        public void CloseEditor() { var g = Grid; if (g != null && g.IsCurrentCellInEditMode) g.EndEdit(); }
+        /// <summary>Ends editing, storing the editor's value in the cell; nothing while the cell's own commit raises CellValueChanged,
+        /// which the grid raises inside EndEdit (a handler's UpdateCurrentRow ended the edit again, over and over).</summary>
+        public void CloseEditor() { var g = Grid; if (g != null && g.IsCurrentCellInEditMode && !committing) g.EndEdit(); }
 
         /// <summary>Stores the focused row's values in the data source.</summary>
         public bool UpdateCurrentRow()
@@ -426,7 +427,10 @@ namespace DevExpress.XtraGrid.Views.Grid
             if (!IsMine(sender) || settingValue || building || e.RowIndex < 0 || e.ColumnIndex < 0) return;
             var column = ColumnOf(e.ColumnIndex);
             int handle = HandleOfRow(e.RowIndex);
-            CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(handle, column, GetRowCellValue(handle, column)));
+            bool was = committing;
+            committing |= Grid.IsCurrentCellInEditMode;
+            try { CellValueChanged?.Invoke(this, new CellValueChangedEventArgs(handle, column, GetRowCellValue(handle, column))); }
+            finally { committing = was; }
         }
 
         void Grid_CellFormatting(object sender, DataGridViewCellFormattingEventArgs e)
