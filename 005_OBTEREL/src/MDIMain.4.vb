@@ -76,6 +76,7 @@ Partial Public Class MDIMain
         setDirty(True)
         SetPopMenuState(trnNode.SelectedNode)
         mduCaculate.InitCal()
+        trnNode_NodeMouseClick(trnNode, New TreeNodeMouseClickEventArgs(trnNode.SelectedNode, MouseButtons.Left, 1, trnNode.SelectedNode.Bounds.X, trnNode.SelectedNode.Bounds.Y))
     End Sub
 
     ''' <summary>

@@ -360,6 +360,23 @@ Public Class ElectricityJobsTests
         Dbcon.Close()
     End Sub
 
+    ' 粘贴节点 selects the pasted line, and 删除【干线2】 right after deletes that line alone.
+    <Fact>
+    Public Sub DeletingRightAfterAPasteDeletesThePastedLine()
+        ElectricityTests.NewSite(1)
+        TreeNode_Refresh()
+        Main.sCopyKey = "GX0"
+        sCurrentNodeKey = "ZPX0"
+        GetType(MDIMain).GetField("curNode", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, Main.trnNode.Nodes.Find("ZPX0", True).Single())
+        RunAnswering(Sub() Invoke(Main, "ContextPasteNode_Click", EventArgs.Empty), Press(DialogResult.Yes))
+        RunAnswering(Sub() Invoke(Main, "ContextDelNode_Click", EventArgs.Empty))
+
+        Assert.Equal("总配箱1", ZPX.Single().Name)
+        Assert.Equal("干线1", GX.Single().Name)
+        Assert.Equal(2, iCur_Num_EG)
+        Dbcon.Close()
+    End Sub
+
     ' 增加 in a distribution box: the device picked in the library joins the box as a new group.
     <Fact>
     Public Sub AddingEquipmentToADistributionBox()
