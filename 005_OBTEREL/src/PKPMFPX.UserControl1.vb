@@ -89,7 +89,7 @@ Public Class PKPMFPX
             Label3.Text = "分配箱名称:"
             Label3.Left = 26
             Label3.ForeColor = SystemColors.ControlText
-            txtName.Text = sCurrentNodeText
+            txtName.Text = FPX(m_FPXID).Name
             txtKX.Text = MyFloatToStr(FPX(m_FPXID).Kx)
             txtCOS.Text = MyFloatToStr(FPX(m_FPXID).Cosin_Fai)
             txtGXlen.Text = MyFloatToStr(FPX(m_FPXID).Len_Renamed)

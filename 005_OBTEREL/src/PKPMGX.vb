@@ -87,7 +87,7 @@ Public Class PKPMGX
                 ._lblGX_0.Text = "干线名称:"
                 ._lblGX_0.Left = 39
                 ._lblGX_0.ForeColor = System.Drawing.SystemColors.ControlText
-                .txtName.Text = sCurrentNodeText
+                .txtName.Text = GX(m_GXID).Name
                 .txtGXLen.Text = MyFloatToStr(GX(m_GXID).Len_Renamed)
                 .txtCOS.Text = MyFloatToStr(GX(m_GXID).Cosin_Fai)
                 .txtKX.Text = MyFloatToStr(GX(m_GXID).Kx)

@@ -102,9 +102,8 @@ Public Class PKPMZPX
          _lblGX_0.Left = 26
          _lblGX_0.ForeColor = System.Drawing.SystemColors.ControlText
 
-         ' The name comes from the selected tree node, not from mduData.ZPX. SaveZPX relies on the
-         ' same node being selected when it renames.
-         txtZPXName.Text = mduData.sCurrentNodeText
+         ' SaveZPX relies on the box's node being selected when it renames.
+         txtZPXName.Text = mduData.ZPX.Item(m_ZPXID).Name
          txtZPXLen.Text = MyFloatToStr(mduData.ZPX.Item(m_ZPXID).Len_Renamed)
          txtKx.Text = MyFloatToStr(mduData.ZPX.Item(m_ZPXID).Kx)
          ' Stored codes start at 1 and combo indexes start at 0, so one is subtracted here and
