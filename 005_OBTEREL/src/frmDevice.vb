@@ -25,6 +25,9 @@ Public Class frmDevice
     End Sub
 
     Private Sub frmDevice_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        ' Load runs at each ShowDialog of the form, as on Windows: the pages are made anew from the
+        ' lists, so an edit cancelled before is gone.
+        tabPara.TabPages.Clear() : m_Grids.Clear()
         AddPage("导线", {"型号", "线芯材料", "绝缘体", "空气中明敷安全载流量(A)", "穿钢管安全载流量(A)", "穿塑料管安全载流量(A)"}, Wire.ConvertAll(Function(w) New Object() {w.Name, w.WireType, w.InsuType, w.Ia, w.Is_Renamed, w.Ip}))
         AddPage("电缆", {"型号", "线芯材料", "绝缘体", "截面", "明敷安全载流量(A)", "埋地安全载流量(A)"}, Cable.ConvertAll(Function(c) New Object() {c.Name, c.WireType, c.InsuType, c.Section, c.Ia, c.Id}))
         AddPage("自动开关", {"型号", "额定电流(A)", "脱扣器整定电流(A)"}, Switch.ConvertAll(Function(s) New Object() {s.Name, s.I, s.Iz}))
