@@ -988,7 +988,8 @@ Module mduCaculate
         Dim i As Short, l As Short, m As Short, j As Short
         Dim Temp As Short
 
-        ' Appends to aSorted without clearing, then sorts ascending by I.
+        ' Cleared first, as the wire and cable sorts do, then sorted ascending by I.
+        aSorted.Clear()
         For i = 0 To iCur_Num_Swi - 1
             Temp = i
             aSorted.Add(Temp)
@@ -1009,6 +1010,7 @@ Module mduCaculate
         Dim i As Short, l As Short, m As Short, j As Short
         Dim Temp As Short
 
+        aSorted.Clear()
         For i = 0 To iCur_Num_Cre - 1
             Temp = i
             aSorted.Add(Temp)
@@ -1029,6 +1031,7 @@ Module mduCaculate
         Dim i As Short, l As Short, m As Short, j As Short
         Dim Temp As Short
 
+        aSorted.Clear()
         For i = 0 To iCur_Num_Dao - 1
             Temp = i
             aSorted.Add(Temp)
@@ -1049,6 +1052,7 @@ Module mduCaculate
         Dim i As Short, l As Short, m As Short, j As Short
         Dim Temp As Short
 
+        aSorted.Clear()
         For i = 0 To iCur_Num_Fus - 1
             Temp = i
             aSorted.Add(Temp)
@@ -1069,6 +1073,7 @@ Module mduCaculate
         Dim i As Short, l As Short, m As Short, j As Short
         Dim Temp As Short
 
+        aSorted.Clear()
         For i = 0 To iCur_Num_Tra - 1
             Temp = i
             aSorted.Add(Temp)

@@ -302,20 +302,23 @@ Public Class ElectricityJobsTests
         Assert.Equal("塔式起重机 QTZ63", Device(1).Name)
     End Sub
 
-    ' 电器件参数: a breaker added on the 自动开关 page joins the breakers the calculation picks from.
+    ' 电器件参数: a breaker added on the 自动开关 page joins the breakers the calculation picks from;
+    ' the next calculation gives the crane's 153.76 A line the new 180 A frame before the 200 A ones.
     <Fact>
     Public Sub PartsCatalogueTakesANewBreaker()
         ElectricityTests.NewSite(1)
-        Dbcon.Close()
+        InitCal()
         Dim n As Integer = Switch.Count
         Using f As New frmDevice
             f.Show()
-            CType(f.tabPara.TabPages(2).Controls(0), DataGridView).Rows.Add("DZ20-400/3300-315A", "400", "315")
+            CType(f.tabPara.TabPages(2).Controls(0), DataGridView).Rows.Add("CM1-180/3300-180A", "180", "180")
             f.cmdOK.PerformClick()
         End Using
         Assert.Equal(n + 1, iCur_Num_Swi)
-        Assert.Equal("DZ20-400/3300-315A", Switch(n).Name)
-        Assert.Equal(315.0F, Switch(n).Iz)
+        Assert.Equal(180.0F, Switch(n).Iz)
+        InitCal()
+        Assert.Equal("CM1-180/3300-180A", EG(1).Switch.Name)
+        Dbcon.Close()
     End Sub
 
     ' 增加节点 on a main box: the trunk line panel opens for a new line; 保存 adds it under the box.
