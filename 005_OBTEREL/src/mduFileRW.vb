@@ -461,9 +461,11 @@ Module mduFileRW
         If Conn Is Nothing Then Exit Sub
         If Not IsExistField(Conn, "干线表", "CableFS_Type") Then
             Conn.Execute("ALTER TABLE 干线表 ADD CableFS_Type int null default 0 ")
+            Conn.Execute("UPDATE 干线表 SET CableFS_Type = 1")
         End If
         If Not IsExistField(Conn, "干线表", "WireFS_Type") Then
             Conn.Execute("ALTER TABLE 干线表 ADD WireFS_Type int null default 0 ")
+            Conn.Execute("UPDATE 干线表 SET WireFS_Type = 1")
         End If
         If Not IsExistField(Conn, "干线表", "WireCore_Type") Then
             Conn.Execute("ALTER TABLE 干线表 ADD WireCore_Type int null default 1 ")
@@ -479,9 +481,11 @@ Module mduFileRW
 
         If Not IsExistField(Conn, "分配箱表", "CableFS_Type") Then
             Conn.Execute("ALTER TABLE 分配箱表 ADD CableFS_Type int null default 0 ")
+            Conn.Execute("UPDATE 分配箱表 SET CableFS_Type = 1")
         End If
         If Not IsExistField(Conn, "分配箱表", "WireFS_Type") Then
             Conn.Execute("ALTER TABLE 分配箱表 ADD WireFS_Type int null default 0 ")
+            Conn.Execute("UPDATE 分配箱表 SET WireFS_Type = 1")
         End If
         If Not IsExistField(Conn, "分配箱表", "WireCore_Type") Then
             Conn.Execute("ALTER TABLE 分配箱表 ADD WireCore_Type int null default 1 ")

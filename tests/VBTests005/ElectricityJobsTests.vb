@@ -111,7 +111,8 @@ Public Class ElectricityJobsTests
     End Sub
 
     ' 导入旧版本: a 3.0 project (no main-box table, trunk lines without length or main box) is
-    ' copied over the open project and brought up to the current layout; it gets one main box.
+    ' copied over the open project and brought up to the current layout; it gets one main box,
+    ' and its line and box cables, laid in air as the mended rows say, are sized.
     <Fact>
     Public Sub OldProjectIsImportedOverTheOpenOne()
         Dim strDir As String = ElectricityTests.NewSite(1)
@@ -148,6 +149,9 @@ Public Class ElectricityJobsTests
         Assert.Equal("老分配箱", FPX.Single().Name)
         Assert.Equal("蛙式打夯机 HW-60", EG.Single().Device.Name)
         Assert.Equal("老分配箱", Main.trnNode.Nodes.Find("FPX0", True).Single().Text)
+        InitCal()
+        Assert.Equal("VV-3×10+2×6", GX(0).sWire)
+        Assert.Equal("VV-3×10+2×6", FPX(0).sWire)
         Dbcon.Close()
     End Sub
 
