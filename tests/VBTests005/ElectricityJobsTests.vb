@@ -111,7 +111,8 @@ Public Class ElectricityJobsTests
     End Sub
 
     ' 导入旧版本: a 3.0 project (no main-box table, trunk lines without length or main box) is
-    ' copied over the open project and brought up to the current layout; it gets one main box.
+    ' copied over the open project and brought up to the current layout; it gets one main box,
+    ' and its line and box cables, laid in air as the mended rows say, are sized.
     <Fact>
     Public Sub OldProjectIsImportedOverTheOpenOne()
         Dim strDir As String = ElectricityTests.NewSite(1)
@@ -148,6 +149,9 @@ Public Class ElectricityJobsTests
         Assert.Equal("老分配箱", FPX.Single().Name)
         Assert.Equal("蛙式打夯机 HW-60", EG.Single().Device.Name)
         Assert.Equal("老分配箱", Main.trnNode.Nodes.Find("FPX0", True).Single().Text)
+        InitCal()
+        Assert.Equal("VV-3×10+2×6", GX(0).sWire)
+        Assert.Equal("VV-3×10+2×6", FPX(0).sWire)
         Dbcon.Close()
     End Sub
 
@@ -302,20 +306,23 @@ Public Class ElectricityJobsTests
         Assert.Equal("塔式起重机 QTZ63", Device(1).Name)
     End Sub
 
-    ' 电器件参数: a breaker added on the 自动开关 page joins the breakers the calculation picks from.
+    ' 电器件参数: a breaker added on the 自动开关 page joins the breakers the calculation picks from;
+    ' the next calculation gives the crane's 153.76 A line the new 180 A frame before the 200 A ones.
     <Fact>
     Public Sub PartsCatalogueTakesANewBreaker()
         ElectricityTests.NewSite(1)
-        Dbcon.Close()
+        InitCal()
         Dim n As Integer = Switch.Count
         Using f As New frmDevice
             f.Show()
-            CType(f.tabPara.TabPages(2).Controls(0), DataGridView).Rows.Add("DZ20-400/3300-315A", "400", "315")
+            CType(f.tabPara.TabPages(2).Controls(0), DataGridView).Rows.Add("CM1-180/3300-180A", "180", "180")
             f.cmdOK.PerformClick()
         End Using
         Assert.Equal(n + 1, iCur_Num_Swi)
-        Assert.Equal("DZ20-400/3300-315A", Switch(n).Name)
-        Assert.Equal(315.0F, Switch(n).Iz)
+        Assert.Equal(180.0F, Switch(n).Iz)
+        InitCal()
+        Assert.Equal("CM1-180/3300-180A", EG(1).Switch.Name)
+        Dbcon.Close()
     End Sub
 
     ' 增加节点 on a main box: the trunk line panel opens for a new line; 保存 adds it under the box.
@@ -360,6 +367,23 @@ Public Class ElectricityJobsTests
         Dbcon.Close()
     End Sub
 
+    ' 粘贴节点 selects the pasted line, and 删除【干线2】 right after deletes that line alone.
+    <Fact>
+    Public Sub DeletingRightAfterAPasteDeletesThePastedLine()
+        ElectricityTests.NewSite(1)
+        TreeNode_Refresh()
+        Main.sCopyKey = "GX0"
+        sCurrentNodeKey = "ZPX0"
+        GetType(MDIMain).GetField("curNode", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, Main.trnNode.Nodes.Find("ZPX0", True).Single())
+        RunAnswering(Sub() Invoke(Main, "ContextPasteNode_Click", EventArgs.Empty), Press(DialogResult.Yes))
+        RunAnswering(Sub() Invoke(Main, "ContextDelNode_Click", EventArgs.Empty))
+
+        Assert.Equal("总配箱1", ZPX.Single().Name)
+        Assert.Equal("干线1", GX.Single().Name)
+        Assert.Equal(2, iCur_Num_EG)
+        Dbcon.Close()
+    End Sub
+
     ' 增加 in a distribution box: the device picked in the library joins the box as a new group.
     <Fact>
     Public Sub AddingEquipmentToADistributionBox()
@@ -382,6 +406,28 @@ Public Class ElectricityJobsTests
         Assert.Equal("混凝土搅拌机 JZC350", EG(2).Device.Name)
         Assert.Equal(0, EG(2).FPXID)
         Assert.Equal(3, FPX(0).Num_EG)
+        Dbcon.Close()
+    End Sub
+
+    ' 设备 table of a box: a quantity typed in the grid stays in the row when the edit ends (the
+    ' grid's CellValueChanged handler posts the row) and is saved with the box.
+    <Fact>
+    Public Sub EquipmentQuantityTypedInTheGridIsSaved()
+        ElectricityTests.NewSite(1)
+        TreeNode_Refresh()
+        iCur_Ind_FPX = 0
+        sCurrentNodeText = "分配箱1"
+        Using f As New Form, p As New PKPMFPX With {.Dock = DockStyle.Fill}
+            f.Controls.Add(p)
+            f.Show()
+            p.LoadFPX(0)
+            p.GridControl1.CurrentCell = p.GridControl1.Rows(0).Cells("GridColumn3")
+            p.GridControl1.BeginEdit(True)
+            p.GridControl1.EditingControl.Text = "3"
+            p.GridControl1.EndEdit()
+            RunAnswering(Sub() Assert.True(p.SaveFPX(True)))
+        End Using
+        Assert.Equal(3, EG(0).Num)
         Dbcon.Close()
     End Sub
 
