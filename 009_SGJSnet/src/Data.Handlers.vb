@@ -66,17 +66,6 @@ Partial Module Data
         gblnFilishData = True
     End Sub
 
-    ''' <summary>
-    ''' The wall-tie panel of the scaffold forms: its controls are the ones named L + editor type
-    ''' (LTextEdit5, LComboBoxEdit1 ...).
-    ''' </summary>
-    Private Sub SetLianQiangJian(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        If TypeOf clsForm Is Control Then
-            TransferControls(blnToData, CType(clsForm, Control), "连墙件.",
-                             Function(s As String) s.Length > 1 AndAlso s.StartsWith("L") AndAlso Char.IsUpper(s(1)))
-        End If
-    End Sub
-
     Private Sub UpdateDataGeneralMJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
@@ -90,10 +79,6 @@ Partial Module Data
     End Sub
 
     Private Sub UpdateDataTemplate(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataSupport(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
 

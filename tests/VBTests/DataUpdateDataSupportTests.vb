@@ -1,0 +1,57 @@
+Imports SGJSnet
+Imports System.Reflection
+
+' Issue 23: the scaffold and support forms on Data.UpdateDataSupport keep their values under the
+' names their input files and reports read. 落地式钢管脚手架 (20023) is opened as the tool tree
+' opens it, values are typed, and the first steps of its Calc run: UpdateData, then SaveDataToFile,
+' which writes CAL_TKOUJIAN.DAT for JS.exe (the test host has no JS.exe to start after it).
+Public Class DataUpdateDataSupportTests
+
+    <Fact>
+    Public Sub ScaffoldValuesReachTheSolversFileAndComeBack()
+        mdlPublic.app = New App1
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "20023&1&P1&工程一"
+        ' The form's Load shows its pictures: blank ones stand in the test host's bmp folder.
+        Dim strBmp As String = Path.Combine(app.path(), "bmp")
+        Directory.CreateDirectory(strBmp)
+        For Each strName As String In New String() {"小横杆在上", "大横杆在上", "koujian.19.2", "Lian_KouJ", "Lian_HanF", "Lian_LuoS", "Lian_LaJie", "Lian_LaCheng", "Lian_LaChengK1", "Lian_LaChengP1"}
+            Using bmp As New Drawing.Bitmap(1, 1)
+                bmp.Save(Path.Combine(strBmp, strName & ".jpg"))
+            End Using
+        Next
+        Dim frmMain As New frmMainDev
+        MdiMain.frmM = frmMain
+        Try
+            frmMain.OpenNode(Change2Key("20023", True))
+            Dim frm As frmKouJianJSJ = Array.Find(frmMain.MdiChildren, Function(f) TypeOf f Is frmKouJianJSJ)
+            frm.Txt_La.Text = "1.5"            ' 立杆纵向间距
+            frm.Txt_Lb.Text = "1.05"           ' 立杆横距
+            frm.Txt_High.Text = "24"
+            frm.Wind_JSJ1.PopupContainerEdit3.Text = "0.45"
+            frm.LTextEdit16.Text = "424"       ' wall tie section area
+            Data.UpdateData(True, frm)
+            frm.GetType().GetMethod("SaveDataToFile", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(frm, Nothing)
+
+            Dim lines() As String = File.ReadAllLines(Path.Combine(app.path(), "CAL_TKOUJIAN.DAT"))
+            Assert.Equal("1.5############", lines(6))
+            Assert.Equal("1.05###########", lines(7))
+            Assert.Equal("24#############", lines(11))
+            Assert.Equal("0.45###########", lines(15))
+            Assert.Equal("424", Data.getdata(Data.FindValue("连墙件截面积", "")))
+
+            ' Reopened, the form shows the stored values again.
+            frm.Txt_La.Text = ""
+            frm.LTextEdit16.Text = ""
+            Data.UpdateData(False, frm)
+            Assert.Equal("1.5", frm.Txt_La.Text)
+            Assert.Equal("424", frm.LTextEdit16.Text)
+        Finally
+            For Each f As System.Windows.Forms.Form In frmMain.MdiChildren
+                f.Dispose()
+            Next
+            frmMain.Dispose()
+        End Try
+    End Sub
+
+End Class
