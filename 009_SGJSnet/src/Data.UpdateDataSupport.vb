@@ -11,6 +11,8 @@ Partial Module Data
         Select Case UCase(clsForm.Name)
             Case "FRMKOUJIANJSJ"
                 Call SetKouJianJSJ(blnToData, clsForm)
+            Case "FRMXUANTIAOJSJ"
+                Call SetXuanTiaoJSJ(blnToData, clsForm)
             Case Else
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
@@ -151,6 +153,293 @@ Partial Module Data
     End Sub
 
     ''' <summary>
+    ''' 悬挑脚手架 (frmXuanTiaoJSJ, 20024 and 20025): the values its SaveDataToFile writes to
+    ''' CAL_TXUANTIAO.DAT and its report reads. The beam frame shown is Frame5 (立杆作用在悬挑主梁,
+    ''' m_glngSign 19) or Frame7 with the secondary beam (立杆作用在次梁, 20): the values come from it.
+    ''' The embedded parts (预埋件) are inputs of the Shanghai forms only, where their page shows; elsewhere
+    ''' SaveDataToFile writes its defaults for them.
+    ''' </summary>
+    Private Sub SetXuanTiaoJSJ(ByVal blnToData As Boolean, ByVal frm As frmXuanTiaoJSJ)
+        Dim lngItem As Integer
+        With frm
+            If blnToData Then
+                SetValue("悬挑式规范选择", .ComboBoxEdit15.SelectedIndex, "")
+                SetValue("悬挑式结构重要性系数", .TextEdit41.Text, "")
+                SetValue("钢管强度折减系数", .Txt_Coff.Text, "")
+                SetValue("拉环个数或螺栓对数", .TextEdit14.Text, "")
+                SetValue("悬挑式楼板厚度", .TextEdit12.Text, "")
+                SetValue("悬挑式保护层厚度", .TextEdit13.Text, "")
+                SetValue("悬挑式钢管类型", .Combo_TubeType.SelectedIndex, "")
+                SetValue("悬挑式立杆的纵距", .Txt_La.Text, "") ' 立杆纵向间距 (la)
+                SetValue("悬挑式立杆的横距", .Txt_Lb.Text, "") ' 立杆横距或排距 (lb)
+                SetValue("悬挑式步距", .Txt_h.Text, "")
+                SetValue("悬挑式单双排脚手架类型", .Combo_JSJ.SelectedIndex, "")
+                SetValue("悬挑式连墙件布置", .Combo_WithWall.SelectedIndex, "")
+                SetValue("悬挑式脚手架搭设高度", .Txt_High.Text, "")
+                SetValue("悬挑式小横杆上大横杆根数", .Spin_Num.Text, "")
+                SetValue("悬挑式是否计算风载", IIf(.Wind_JSJ1.CheckEdit1.Checked, 1, 0), "")
+                SetValue("悬挑式基本风压", .Wind_JSJ1.PopupContainerEdit3.Text, "")
+                SetValue("悬挑式地面粗糙度类别", .Wind_JSJ1.ComboBoxEdit1.SelectedIndex, "")
+                SetValue("悬挑式脚手架类型", .Wind_JSJ1.ComboBoxEdit4.SelectedIndex, "")
+                SetValue("悬挑式风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
+                SetValue("悬挑式风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
+                SetValue("悬挑式脚手板类型", .HeZhai_JSJ1.ComboBoxEdit2.SelectedIndex, "")
+                SetValue("悬挑式脚手板自重标准值", .HeZhai_JSJ1.PopupContainerEdit3.Text, "")
+                SetValue("悬挑式栏杆档板类型", .HeZhai_JSJ1.ComboBoxEdit1.SelectedIndex, "")
+                SetValue("悬挑式栏杆脚手板标准值", .HeZhai_JSJ1.PopupContainerEdit2.Text, "")
+                SetValue("悬挑式安全网自重标准值", .HeZhai_JSJ1.TextEdit3.Text, "")
+                SetValue("悬挑式脚手板的铺设层数", .HeZhai_JSJ1.SpinEdit2.Text, "")
+                SetValue("悬挑式均布荷载标准值", .HeZhai_JSJ1.PopupContainerEdit1.Text, "")
+                SetValue("悬挑式同时施工层数", .HeZhai_JSJ1.SpinEdit1.Text, "")
+                SetValue("悬挑式横向水平杆外伸长度", .Txt_WallDist.Text, "") ' 内排架距离墙体长度: the form's only distance of the inner row to the wall
+                SetValue("悬挑式横杆布置", .Combo_SetType.SelectedIndex, "")
+                SetValue("悬挑式墙支点计算条件", .ComboBoxEdit6.SelectedIndex, "")
+                SetValue("悬挑式水平支撑梁与楼板连接", .ComboBoxEdit9.SelectedIndex, "")
+                SetValue("钢筋拉环直径", .TextEdit44.Text, "")
+                SetValue("悬挑式第一道支撑与墙的距离", .TextEdit8.Text, "")
+                SetValue("悬挑式上部是否布置钢绳", IIf(.CheckEdit1.Checked, 1, 0), "")
+                SetValue("悬挑式钢丝绳是否参与计算", IIf(.CheckEdit3.Checked, 1, 0), "")
+                SetValue("悬挑式下部是否布置支杆", IIf(.CheckEdit2.Checked, 1, 0), "")
+                SetValue("悬挑式支撑间距", .TextEdit9.Text, "")
+                SetValue("悬挑式支撑数量", .SpinEdit1.Text, "")
+                SetValue("悬挑式上部是否钢绳平行", .ComboBoxEdit11.SelectedIndex, "")
+                SetValue("悬挑式上部拉绳点与墙支点的距离", .TextEdit10.Text, "") ' the angle when ComboBoxEdit11 is 平行
+                SetValue("悬挑式下部是否支杆平行", .ComboBoxEdit12.SelectedIndex, "")
+                SetValue("悬挑式下部支点与墙支点的距离", .TextEdit11.Text, "") ' the angle when ComboBoxEdit12 is 平行
+                SetValue("悬挑式连墙件类型", .Combo_WithWallType.SelectedIndex, "")
+                SetValue("悬挑式连接螺栓直径", .TextEdit7.Text, "")
+                SetValue("悬挑式楼板混凝土号", .ComboBoxEdit10.SelectedIndex, "")
+                SetValue("悬挑式钢丝绳卸荷计算", .ComboBoxEdit5.SelectedIndex, "")
+                If .m_glngSign = 20 Then
+                    SetValue("悬挑式截面特征", .ComboBoxEdit2.SelectedIndex, "")
+                    SetValue("悬挑式工字钢型号", .ComboBoxEdit1.SelectedIndex, "")
+                    SetValue("悬挑式次梁截面特征", .ComboBoxEdit3.SelectedIndex, "")
+                    SetValue("悬挑式次梁工字钢型号", .ComboBoxEdit4.SelectedIndex, "")
+                    SetValue("悬挑式水平支撑梁悬挑长度", .TextEdit1.Text, "")
+                    SetValue("悬挑式水平支撑梁锚固实际长度", .TextEdit42.Text, "") ' 锚固长度L2
+                    SetValue("悬挑式水平支撑梁锚固长度", .TextEdit2.Text, "") ' 支承点到锚固中心点距离Lc (CheckData: 锚固长度不能为0)
+                    SetValue("悬挑式阳台作为锚固长度", .TextEdit40.Text, "")
+                    SetValue("主梁间距几倍于立杆间距", .TextEdit3.Text, "")
+                Else
+                    SetValue("悬挑式截面特征", .ComboBoxEdit8.SelectedIndex, "")
+                    SetValue("悬挑式工字钢型号", .ComboBoxEdit7.SelectedIndex, "")
+                    SetValue("悬挑式水平支撑梁悬挑长度", .TextEdit4.Text, "")
+                    SetValue("悬挑式水平支撑梁锚固实际长度", .TextEdit43.Text, "") ' 锚固长度L2
+                    SetValue("悬挑式水平支撑梁锚固长度", .TextEdit5.Text, "") ' 支承点到锚固中心点距离Lc (CheckData: 锚固长度不能为0)
+                    SetValue("悬挑式阳台作为锚固长度", .TextEdit6.Text, "")
+                End If
+                If .XtraTabPage1.PageVisible Then
+                    SetValue("预埋件混凝土强度等级", .ComboBoxEdit14.Text, "") ' its text: SaveDataToFile looks its strength up by the name (C30 ...)
+                    SetValue("预埋件混凝土养护天数", .TextEdit15.Text, "")
+                    SetValue("预埋件锚筋级别", .ComboBoxEdit13.SelectedIndex, "")
+                    SetValue("预埋件锚板的厚宽高1", .TextEdit18.Text, "")
+                    SetValue("预埋件锚板的厚宽高2", .TextEdit19.Text, "")
+                    SetValue("预埋件锚板的厚宽高3", .TextEdit20.Text, "")
+                    SetValue("预埋件锚固钢筋的直径", .TextEdit21.Text, "")
+                    SetValue("预埋件锚固钢筋的层数", .TextEdit17.Text, "")
+                    SetValue("预埋件锚固钢筋的排距", .TextEdit22.Text, "")
+                    SetValue("预埋件锚固钢筋的层距", .TextEdit23.Text, "")
+                    SetValue("预埋件锚板的厚宽高x1", .TextEdit24.Text, "") ' x: 下部支杆预埋件参数
+                    SetValue("预埋件锚板的厚宽高x2", .TextEdit25.Text, "")
+                    SetValue("预埋件锚板的厚宽高x3", .TextEdit26.Text, "")
+                    SetValue("预埋件锚固钢筋的直径x", .TextEdit29.Text, "")
+                    SetValue("预埋件锚固钢筋的层数x", .TextEdit28.Text, "")
+                    SetValue("预埋件锚固钢筋的排距x", .TextEdit30.Text, "")
+                    SetValue("预埋件锚固钢筋的层距x", .TextEdit31.Text, "")
+                    SetValue("预埋件锚板的厚宽高s1", .TextEdit37.Text, "") ' s: 上部拉杆预埋件参数
+                    SetValue("预埋件锚板的厚宽高s2", .TextEdit38.Text, "")
+                    SetValue("预埋件锚板的厚宽高s3", .TextEdit39.Text, "")
+                    SetValue("预埋件锚固钢筋的直径s", .TextEdit34.Text, "")
+                    SetValue("预埋件锚固钢筋的层数s", .TextEdit35.Text, "")
+                    SetValue("预埋件锚固钢筋的排距s", .TextEdit33.Text, "")
+                    SetValue("预埋件锚固钢筋的层距s", .TextEdit32.Text, "")
+                End If
+                SetValue("悬挑式脚手架纵向长度", .Num_JSJ1.TextEdit1.Text, "") ' 杆件用量计算: 脚手架总长度
+            Else
+                lngItem = FindValue("悬挑式是否计算风载", "")
+                If lngItem <> -1 Then .Wind_JSJ1.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("悬挑式上部是否布置钢绳", "")
+                If lngItem <> -1 Then .CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("悬挑式钢丝绳是否参与计算", "")
+                If lngItem <> -1 Then .CheckEdit3.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("悬挑式下部是否布置支杆", "")
+                If lngItem <> -1 Then .CheckEdit2.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("悬挑式规范选择", "")
+                If lngItem <> -1 Then .ComboBoxEdit15.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式钢管类型", "")
+                If lngItem <> -1 Then .Combo_TubeType.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式单双排脚手架类型", "")
+                If lngItem <> -1 Then .Combo_JSJ.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式连墙件布置", "")
+                If lngItem <> -1 Then .Combo_WithWall.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式地面粗糙度类别", "")
+                If lngItem <> -1 Then .Wind_JSJ1.ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式脚手架类型", "")
+                If lngItem <> -1 Then .Wind_JSJ1.ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式脚手板类型", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式栏杆档板类型", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式横杆布置", "")
+                If lngItem <> -1 Then .Combo_SetType.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式墙支点计算条件", "")
+                If lngItem <> -1 Then .ComboBoxEdit6.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式水平支撑梁与楼板连接", "")
+                If lngItem <> -1 Then .ComboBoxEdit9.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式上部是否钢绳平行", "")
+                If lngItem <> -1 Then .ComboBoxEdit11.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式下部是否支杆平行", "")
+                If lngItem <> -1 Then .ComboBoxEdit12.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式连墙件类型", "")
+                If lngItem <> -1 Then .Combo_WithWallType.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式楼板混凝土号", "")
+                If lngItem <> -1 Then .ComboBoxEdit10.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式钢丝绳卸荷计算", "")
+                If lngItem <> -1 Then .ComboBoxEdit5.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式结构重要性系数", "")
+                If lngItem <> -1 Then .TextEdit41.Text = getdata(lngItem)
+                lngItem = FindValue("钢管强度折减系数", "")
+                If lngItem <> -1 Then .Txt_Coff.Text = getdata(lngItem)
+                lngItem = FindValue("拉环个数或螺栓对数", "")
+                If lngItem <> -1 Then .TextEdit14.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式楼板厚度", "")
+                If lngItem <> -1 Then .TextEdit12.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式保护层厚度", "")
+                If lngItem <> -1 Then .TextEdit13.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式立杆的纵距", "")
+                If lngItem <> -1 Then .Txt_La.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式立杆的横距", "")
+                If lngItem <> -1 Then .Txt_Lb.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式步距", "")
+                If lngItem <> -1 Then .Txt_h.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式脚手架搭设高度", "")
+                If lngItem <> -1 Then .Txt_High.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式小横杆上大横杆根数", "")
+                If lngItem <> -1 Then .Spin_Num.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式基本风压", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式风荷载高度变化系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式风荷载体型系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式脚手板自重标准值", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.PopupContainerEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式栏杆脚手板标准值", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式安全网自重标准值", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.TextEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式脚手板的铺设层数", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.SpinEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式均布荷载标准值", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式同时施工层数", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式横向水平杆外伸长度", "")
+                If lngItem <> -1 Then .Txt_WallDist.Text = getdata(lngItem)
+                lngItem = FindValue("钢筋拉环直径", "")
+                If lngItem <> -1 Then .TextEdit44.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式第一道支撑与墙的距离", "")
+                If lngItem <> -1 Then .TextEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式支撑间距", "")
+                If lngItem <> -1 Then .TextEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式支撑数量", "")
+                If lngItem <> -1 Then .SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式上部拉绳点与墙支点的距离", "")
+                If lngItem <> -1 Then .TextEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式下部支点与墙支点的距离", "")
+                If lngItem <> -1 Then .TextEdit11.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式连接螺栓直径", "")
+                If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式脚手架纵向长度", "")
+                If lngItem <> -1 Then .Num_JSJ1.TextEdit1.Text = getdata(lngItem)
+                If .m_glngSign = 20 Then
+                    lngItem = FindValue("悬挑式截面特征", "")
+                    If lngItem <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式工字钢型号", "")
+                    If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式次梁截面特征", "")
+                    If lngItem <> -1 Then .ComboBoxEdit3.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式次梁工字钢型号", "")
+                    If lngItem <> -1 Then .ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式水平支撑梁悬挑长度", "")
+                    If lngItem <> -1 Then .TextEdit1.Text = getdata(lngItem)
+                    lngItem = FindValue("悬挑式水平支撑梁锚固实际长度", "")
+                    If lngItem <> -1 Then .TextEdit42.Text = getdata(lngItem)
+                    lngItem = FindValue("悬挑式水平支撑梁锚固长度", "")
+                    If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
+                    lngItem = FindValue("悬挑式阳台作为锚固长度", "")
+                    If lngItem <> -1 Then .TextEdit40.Text = getdata(lngItem)
+                    lngItem = FindValue("主梁间距几倍于立杆间距", "")
+                    If lngItem <> -1 Then .TextEdit3.Text = getdata(lngItem)
+                Else
+                    lngItem = FindValue("悬挑式截面特征", "")
+                    If lngItem <> -1 Then .ComboBoxEdit8.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式工字钢型号", "")
+                    If lngItem <> -1 Then .ComboBoxEdit7.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式水平支撑梁悬挑长度", "")
+                    If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
+                    lngItem = FindValue("悬挑式水平支撑梁锚固实际长度", "")
+                    If lngItem <> -1 Then .TextEdit43.Text = getdata(lngItem)
+                    lngItem = FindValue("悬挑式水平支撑梁锚固长度", "")
+                    If lngItem <> -1 Then .TextEdit5.Text = getdata(lngItem)
+                    lngItem = FindValue("悬挑式阳台作为锚固长度", "")
+                    If lngItem <> -1 Then .TextEdit6.Text = getdata(lngItem)
+                End If
+                If .XtraTabPage1.PageVisible Then
+                    lngItem = FindValue("预埋件锚筋级别", "")
+                    If lngItem <> -1 Then .ComboBoxEdit13.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("预埋件混凝土强度等级", "")
+                    If lngItem <> -1 Then .ComboBoxEdit14.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件混凝土养护天数", "")
+                    If lngItem <> -1 Then .TextEdit15.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚板的厚宽高1", "")
+                    If lngItem <> -1 Then .TextEdit18.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚板的厚宽高2", "")
+                    If lngItem <> -1 Then .TextEdit19.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚板的厚宽高3", "")
+                    If lngItem <> -1 Then .TextEdit20.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的直径", "")
+                    If lngItem <> -1 Then .TextEdit21.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的层数", "")
+                    If lngItem <> -1 Then .TextEdit17.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的排距", "")
+                    If lngItem <> -1 Then .TextEdit22.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的层距", "")
+                    If lngItem <> -1 Then .TextEdit23.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚板的厚宽高x1", "")
+                    If lngItem <> -1 Then .TextEdit24.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚板的厚宽高x2", "")
+                    If lngItem <> -1 Then .TextEdit25.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚板的厚宽高x3", "")
+                    If lngItem <> -1 Then .TextEdit26.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的直径x", "")
+                    If lngItem <> -1 Then .TextEdit29.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的层数x", "")
+                    If lngItem <> -1 Then .TextEdit28.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的排距x", "")
+                    If lngItem <> -1 Then .TextEdit30.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的层距x", "")
+                    If lngItem <> -1 Then .TextEdit31.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚板的厚宽高s1", "")
+                    If lngItem <> -1 Then .TextEdit37.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚板的厚宽高s2", "")
+                    If lngItem <> -1 Then .TextEdit38.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚板的厚宽高s3", "")
+                    If lngItem <> -1 Then .TextEdit39.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的直径s", "")
+                    If lngItem <> -1 Then .TextEdit34.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的层数s", "")
+                    If lngItem <> -1 Then .TextEdit35.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的排距s", "")
+                    If lngItem <> -1 Then .TextEdit33.Text = getdata(lngItem)
+                    lngItem = FindValue("预埋件锚固钢筋的层距s", "")
+                    If lngItem <> -1 Then .TextEdit32.Text = getdata(lngItem)
+                End If
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
     ''' The wall-tie panel (连墙件) of frmKouJianJSJ, frmXuanTiaoJSJ, frmPanKouJSJ2021 and
     ''' frmPanKouXT2021: the same L-named controls on each form, read back by
     ''' Jsj_LianQ_JSS.LqjWriteBookFunction in the form's report. Lists are kept as their index and,
@@ -161,20 +450,20 @@ Partial Module Data
         Dim lngItem As Integer
         Dim ctlWind As Wind_JSJ = Nothing
         Dim ctlGamma As Control = Nothing
-        Dim ctlFound() As Control
-        ' Wind_JSJ1 is Private on frmXuanTiaoJSJ and the importance factor Friend on some forms, so
-        ' both are found by name.
-        ctlFound = CType(clsForm, Control).Controls.Find("Wind_JSJ1", True)
-        If ctlFound.Length > 0 Then ctlWind = ctlFound(0)
         Select Case UCase(clsForm.Name)
             Case "FRMKOUJIANJSJ"
-                ctlFound = CType(clsForm, Control).Controls.Find("TextEdit1", True)
-            Case "FRMXUANTIAOJSJ", "FRMPANKOUJSJ2021"
-                ctlFound = CType(clsForm, Control).Controls.Find("TextEdit41", True)
-            Case Else
-                ctlFound = New Control() {}
+                ctlWind = CType(clsForm, frmKouJianJSJ).Wind_JSJ1
+                ctlGamma = CType(clsForm, frmKouJianJSJ).TextEdit1
+            Case "FRMXUANTIAOJSJ"
+                ctlWind = CType(clsForm, frmXuanTiaoJSJ).Wind_JSJ1
+                ctlGamma = CType(clsForm, frmXuanTiaoJSJ).TextEdit41
+            Case "FRMPANKOUJSJ2021"
+                ctlWind = CType(clsForm, frmPanKouJSJ2021).Wind_JSJ1
+                ctlGamma = CType(clsForm, frmPanKouJSJ2021).TextEdit41
+            Case "FRMPANKOUXT2021"
+                ctlWind = CType(clsForm, frmPanKouXT2021).Wind_JSJ1
+                ctlGamma = CType(clsForm, frmPanKouXT2021).TextEdit41
         End Select
-        If ctlFound.Length > 0 Then ctlGamma = ctlFound(0)
         With clsForm
             If blnToData Then
                 SetValue("连墙件布置方式数值", .LComboBoxEdit1.Text, "")

@@ -21,11 +21,11 @@ Partial Class frmXuanTiaoJSJ
     Friend WithEvents L_dynamicLoad As System.Windows.Forms.Label
     Friend WithEvents BtnStructCoff As System.Windows.Forms.Button
     Friend WithEvents Label52 As System.Windows.Forms.Label
-    Private WithEvents HeZhai_JSJ1 As HeZhai_JSJ
+    Public WithEvents HeZhai_JSJ1 As HeZhai_JSJ
     Friend WithEvents GroupControl2 As DevExpress.XtraEditors.GroupControl
-    Private WithEvents Wind_JSJ1 As Wind_JSJ
+    Public WithEvents Wind_JSJ1 As Wind_JSJ
     Friend WithEvents GroupControl5 As DevExpress.XtraEditors.GroupControl
-    Private WithEvents Num_JSJ1 As Num_JSJ
+    Public WithEvents Num_JSJ1 As Num_JSJ
     Friend WithEvents Frame7 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents Button3 As System.Windows.Forms.Button
     Friend WithEvents Label53 As System.Windows.Forms.Label
@@ -103,14 +103,14 @@ Partial Class frmXuanTiaoJSJ
     Friend WithEvents GroupControl6 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents PopupContainerControl2 As DevExpress.XtraEditors.PopupContainerControl
-    Private WithEvents FrmSuportPoleJM1 As frmSuportPoleJM
+    Public WithEvents FrmSuportPoleJM1 As frmSuportPoleJM
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents Label20 As System.Windows.Forms.Label
     Friend WithEvents Label19 As System.Windows.Forms.Label
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents PopupContainerControl1 As DevExpress.XtraEditors.PopupContainerControl
-    Private WithEvents FrmSuportPoleDraw1 As frmSuportPoleDraw
+    Public WithEvents FrmSuportPoleDraw1 As frmSuportPoleDraw
     Friend WithEvents XtraTabPage4 As DevExpress.XtraTab.XtraTabPage
     Friend WithEvents XtraTabPage1 As DevExpress.XtraTab.XtraTabPage
     Friend WithEvents GroupControl9 As DevExpress.XtraEditors.GroupControl

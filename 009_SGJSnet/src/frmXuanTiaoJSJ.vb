@@ -18,7 +18,7 @@ Partial Public Class frmXuanTiaoJSJ
     ''' This is declared Integer, so it only holds the 32-bit range. Arithmetic that goes past
     ''' 2,147,483,647 throws OverflowException while integer overflow checks are on.
     ''' </summary>
-    Dim m_glngSign As Integer
+    Friend m_glngSign As Integer
     Dim L_nType As Integer
     ''' <summary>
     ''' String fields start as Nothing. VB's = operator treats Nothing as equal to "", but calling a
