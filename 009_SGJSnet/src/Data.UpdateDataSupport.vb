@@ -11,8 +11,14 @@ Partial Module Data
         Select Case UCase(clsForm.Name)
             Case "FRMKOUJIANJSJ"
                 Call SetKouJianJSJ(blnToData, clsForm)
+            Case "FRMGGXUANTIAOJSJ"
+                Call SetGGXuanTiaoJSJ(blnToData, clsForm)
             Case "FRMXUANTIAOJSJ"
                 Call SetXuanTiaoJSJ(blnToData, clsForm)
+            Case "FRMXUANTIAOJSJMORE"
+                Call SetXuanTiaoJSJMore(blnToData, clsForm)
+            Case "FRMXUANTIAOXINGANG"
+                Call SetXuanTiaoXinGang(blnToData, clsForm)
             Case Else
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
@@ -147,6 +153,154 @@ Partial Module Data
                 lngItem = FindValue("扣件式内排架距离墙体长度", "")
                 If lngItem <> -1 Then .Txt_WallDist.Text = getdata(lngItem)
                 lngItem = FindValue("扣件式脚手架纵向长度", "")
+                If lngItem <> -1 Then .Num_JSJ1.TextEdit1.Text = getdata(lngItem)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 钢管悬挑脚手架 (frmGGXuanTiaoJSJ, 20030): the values its SaveDataToFile writes to CAL_TXUANTIAO.DAT
+    ''' (钢管悬挑式… for the frame, 悬挑式… for the shared supports). The frame is its JsJ_DS1 panel.
+    ''' </summary>
+    Private Sub SetGGXuanTiaoJSJ(ByVal blnToData As Boolean, ByVal frm As frmGGXuanTiaoJSJ)
+        Dim lngItem As Integer
+        With frm
+            If blnToData Then
+                SetValue("悬挑式规范选择", .ComboBoxEdit1.SelectedIndex, "")
+                SetValue("悬挑式结构重要性系数", .TextEdit41.Text, "")
+                SetValue("钢管强度折减系数", .JsJ_DS1.TextEdit6.Text, "")
+                SetValue("拉环个数或螺栓对数", .TextEdit14.Text, "")
+                SetValue("悬挑式楼板厚度", .TextEdit12.Text, "")
+                SetValue("悬挑式保护层厚度", .TextEdit13.Text, "")
+                SetValue("钢管悬挑式钢管类型", .JsJ_DS1.ComboBoxEdit1.SelectedIndex, "")
+                SetValue("悬挑式单双排脚手架类型", .JsJ_DS1.ComboBoxEdit2.SelectedIndex, "")
+                SetValue("钢管悬挑式立杆的纵距", .JsJ_DS1.TextEdit2.Text, "")
+                SetValue("钢管悬挑式立杆的横距", .JsJ_DS1.TextEdit1.Text, "")
+                SetValue("钢管悬挑式步距", .JsJ_DS1.TextEdit3.Text, "")
+                SetValue("钢管悬挑式连墙件布置", .JsJ_DS1.ComboBoxEdit3.SelectedIndex, "")
+                SetValue("钢管悬挑式连墙件类型", .JsJ_DS1.ComboBoxEdit4.SelectedIndex, "")
+                SetValue("钢管悬挑式脚手架搭设高度", .JsJ_DS1.TextEdit4.Text, "")
+                SetValue("钢管悬挑式横杆布置", .JsJ_DS1.ComboBoxEdit5.SelectedIndex, "")
+                SetValue("钢管悬挑式小横杆上大横杆根数", .JsJ_DS1.SpinEdit1.Text, "")
+                SetValue("钢管悬挑式横向水平杆外伸长度", .JsJ_DS1.TextEdit5.Text, "") ' 内排架距离墙体长度, as on frmXuanTiaoJSJ
+                SetValue("钢管悬挑式是否计算风载", IIf(.Wind_JSJ1.CheckEdit1.Checked, 1, 0), "")
+                SetValue("钢管悬挑式基本风压", .Wind_JSJ1.PopupContainerEdit3.Text, "")
+                SetValue("钢管悬挑式风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
+                SetValue("钢管悬挑式风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
+                SetValue("钢管悬挑式脚手板类型", .HeZhai_JSJ1.ComboBoxEdit2.SelectedIndex, "")
+                SetValue("钢管悬挑式脚手板自重标准值", .HeZhai_JSJ1.PopupContainerEdit3.Text, "")
+                SetValue("钢管悬挑式栏杆档板类型", .HeZhai_JSJ1.ComboBoxEdit1.SelectedIndex, "")
+                SetValue("钢管悬挑式栏杆脚手板标准值", .HeZhai_JSJ1.PopupContainerEdit2.Text, "")
+                SetValue("钢管悬挑式安全网自重标准值", .HeZhai_JSJ1.TextEdit3.Text, "")
+                SetValue("钢管悬挑式脚手板的铺设层数", .HeZhai_JSJ1.SpinEdit2.Text, "")
+                SetValue("钢管悬挑式均布荷载标准值", .HeZhai_JSJ1.PopupContainerEdit1.Text, "")
+                SetValue("钢管悬挑式同时施工层数", .HeZhai_JSJ1.SpinEdit1.Text, "")
+                SetValue("钢管悬挑式水平支撑梁悬挑长度", .TextEdit1.Text, "")
+                SetValue("钢管悬挑式水平支撑梁锚固长度", .TextEdit2.Text, "") ' 锚固长度(含阳台)
+                SetValue("钢管悬挑式第一道支撑与墙的距离", .TextEdit8.Text, "")
+                SetValue("钢管悬挑式上部是否布置拉绳", IIf(.CheckEdit1.Checked, 1, 0), "")
+                SetValue("钢管悬挑式下部是否布置支杆", IIf(.CheckEdit2.Checked, 1, 0), "")
+                SetValue("钢管悬挑式支撑间距", .TextEdit9.Text, "")
+                SetValue("钢管悬挑式支撑数量", .SpinEdit1.Text, "")
+                SetValue("钢管悬挑式上部拉绳共点", .ComboBoxEdit11.SelectedIndex, "") ' 0 共点, 1 平行, as the other cantilever forms write it
+                SetValue("钢管悬挑式上部拉绳点与墙支点的距离", .TextEdit10.Text, "") ' the angle when ComboBoxEdit11 is 平行
+                SetValue("钢管悬挑式下部是否共点", .ComboBoxEdit12.SelectedIndex, "")
+                SetValue("钢管悬挑式下部支点与墙支点的距离", .TextEdit11.Text, "") ' the angle when ComboBoxEdit12 is 平行
+                SetValue("悬挑式连接螺栓直径", .TextEdit7.Text, "")
+                SetValue("悬挑式楼板混凝土号", .ComboBoxEdit10.SelectedIndex, "")
+                SetValue("悬挑式水平支撑梁与楼板连接", .ComboBoxEdit9.SelectedIndex, "")
+                SetValue("钢筋拉环直径", .TextEdit44.Text, "")
+                SetValue("钢管悬挑式脚手架纵向长度", .Num_JSJ1.TextEdit1.Text, "") ' 杆件用量计算: 脚手架总长度
+            Else
+                lngItem = FindValue("钢管悬挑式是否计算风载", "")
+                If lngItem <> -1 Then .Wind_JSJ1.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("钢管悬挑式上部是否布置拉绳", "")
+                If lngItem <> -1 Then .CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("钢管悬挑式下部是否布置支杆", "")
+                If lngItem <> -1 Then .CheckEdit2.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("悬挑式规范选择", "")
+                If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("钢管悬挑式钢管类型", "")
+                If lngItem <> -1 Then .JsJ_DS1.ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式单双排脚手架类型", "")
+                If lngItem <> -1 Then .JsJ_DS1.ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("钢管悬挑式连墙件布置", "")
+                If lngItem <> -1 Then .JsJ_DS1.ComboBoxEdit3.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("钢管悬挑式连墙件类型", "")
+                If lngItem <> -1 Then .JsJ_DS1.ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("钢管悬挑式横杆布置", "")
+                If lngItem <> -1 Then .JsJ_DS1.ComboBoxEdit5.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("钢管悬挑式脚手板类型", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("钢管悬挑式栏杆档板类型", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("钢管悬挑式上部拉绳共点", "")
+                If lngItem <> -1 Then .ComboBoxEdit11.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("钢管悬挑式下部是否共点", "")
+                If lngItem <> -1 Then .ComboBoxEdit12.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式楼板混凝土号", "")
+                If lngItem <> -1 Then .ComboBoxEdit10.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式水平支撑梁与楼板连接", "")
+                If lngItem <> -1 Then .ComboBoxEdit9.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式结构重要性系数", "")
+                If lngItem <> -1 Then .TextEdit41.Text = getdata(lngItem)
+                lngItem = FindValue("钢管强度折减系数", "")
+                If lngItem <> -1 Then .JsJ_DS1.TextEdit6.Text = getdata(lngItem)
+                lngItem = FindValue("拉环个数或螺栓对数", "")
+                If lngItem <> -1 Then .TextEdit14.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式楼板厚度", "")
+                If lngItem <> -1 Then .TextEdit12.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式保护层厚度", "")
+                If lngItem <> -1 Then .TextEdit13.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式立杆的纵距", "")
+                If lngItem <> -1 Then .JsJ_DS1.TextEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式立杆的横距", "")
+                If lngItem <> -1 Then .JsJ_DS1.TextEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式步距", "")
+                If lngItem <> -1 Then .JsJ_DS1.TextEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式脚手架搭设高度", "")
+                If lngItem <> -1 Then .JsJ_DS1.TextEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式小横杆上大横杆根数", "")
+                If lngItem <> -1 Then .JsJ_DS1.SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式横向水平杆外伸长度", "")
+                If lngItem <> -1 Then .JsJ_DS1.TextEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式基本风压", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式风荷载高度变化系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式风荷载体型系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式脚手板自重标准值", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.PopupContainerEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式栏杆脚手板标准值", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式安全网自重标准值", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.TextEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式脚手板的铺设层数", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.SpinEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式均布荷载标准值", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式同时施工层数", "")
+                If lngItem <> -1 Then .HeZhai_JSJ1.SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式水平支撑梁悬挑长度", "")
+                If lngItem <> -1 Then .TextEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式水平支撑梁锚固长度", "")
+                If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式第一道支撑与墙的距离", "")
+                If lngItem <> -1 Then .TextEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式支撑间距", "")
+                If lngItem <> -1 Then .TextEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式支撑数量", "")
+                If lngItem <> -1 Then .SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式上部拉绳点与墙支点的距离", "")
+                If lngItem <> -1 Then .TextEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式下部支点与墙支点的距离", "")
+                If lngItem <> -1 Then .TextEdit11.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式连接螺栓直径", "")
+                If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("钢筋拉环直径", "")
+                If lngItem <> -1 Then .TextEdit44.Text = getdata(lngItem)
+                lngItem = FindValue("钢管悬挑式脚手架纵向长度", "")
                 If lngItem <> -1 Then .Num_JSJ1.TextEdit1.Text = getdata(lngItem)
             End If
         End With
@@ -435,6 +589,178 @@ Partial Module Data
                     lngItem = FindValue("预埋件锚固钢筋的层距s", "")
                     If lngItem <> -1 Then .TextEdit32.Text = getdata(lngItem)
                 End If
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 多排悬挑脚手架主梁 (frmXuanTiaoJSJMore, 14002): the values its SaveDataToFile writes to
+    ''' CAL_TXUANTIAOMORE.DAT. The beam values come from the frame of its glngSign, as SaveDataToFile
+    ''' reads them; the loads of its grid (dt1) are kept as three comma lists, one row a position.
+    ''' </summary>
+    Private Sub SetXuanTiaoJSJMore(ByVal blnToData As Boolean, ByVal frm As frmXuanTiaoJSJMore)
+        Dim lngItem As Integer
+        Dim strNo As String = "", strDist As String = "", strLoad As String = ""
+        Dim i As Integer
+        With frm
+            If blnToData Then
+                SetValue("拉环个数或螺栓对数", .TextEdit14.Text, "")
+                SetValue("悬挑式楼板厚度", .TextEdit12.Text, "")
+                SetValue("悬挑式保护层厚度", .TextEdit13.Text, "")
+                SetValue("悬挑式墙支点计算条件", .ComboBoxEdit6.SelectedIndex, "")
+                SetValue("悬挑式第一道支撑与墙的距离", .TextEdit8.Text, "")
+                SetValue("悬挑式上部是否布置钢绳", IIf(.CheckEdit1.Checked, 1, 0), "")
+                SetValue("悬挑式下部是否布置支杆", IIf(.CheckEdit2.Checked, 1, 0), "")
+                SetValue("悬挑式支撑间距", .TextEdit9.Text, "")
+                SetValue("悬挑式支撑数量", .SpinEdit1.Text, "")
+                SetValue("悬挑式上部是否钢绳平行", .ComboBoxEdit11.SelectedIndex, "")
+                SetValue("悬挑式上部拉绳点与墙支点的距离", .TextEdit10.Text, "")
+                SetValue("悬挑式下部是否支杆平行", .ComboBoxEdit12.SelectedIndex, "")
+                SetValue("悬挑式下部支点与墙支点的距离", .TextEdit11.Text, "")
+                SetValue("悬挑式连接螺栓直径", .TextEdit7.Text, "")
+                SetValue("悬挑式楼板混凝土号", .ComboBoxEdit10.SelectedIndex, "")
+                If glngSign = 20 Then
+                    SetValue("悬挑式截面特征", .ComboBoxEdit2.SelectedIndex, "")
+                    SetValue("悬挑式工字钢型号", .ComboBoxEdit1.SelectedIndex, "")
+                    SetValue("悬挑式次梁截面特征", .ComboBoxEdit3.SelectedIndex, "")
+                    SetValue("悬挑式次梁工字钢型号", .ComboBoxEdit4.SelectedIndex, "")
+                    SetValue("悬挑式水平支撑梁悬挑长度", .TextEdit1.Text, "")
+                    SetValue("悬挑式水平支撑梁锚固长度", .TextEdit2.Text, "") ' Calc: 锚固长度不能为0
+                    SetValue("主梁间距几倍于立杆间距", .TextEdit3.Text, "")
+                Else
+                    SetValue("悬挑式截面特征", .ComboBoxEdit8.SelectedIndex, "")
+                    SetValue("悬挑式工字钢型号", .ComboBoxEdit7.SelectedIndex, "")
+                    SetValue("悬挑式水平支撑梁悬挑长度", .TextEdit4.Text, "")
+                    SetValue("悬挑式水平支撑梁锚固长度", .TextEdit5.Text, "") ' 支承点到锚固中心的长度 (Calc: 锚固长度不能为0)
+                End If
+                For i = 0 To .dt1.Rows.Count - 1
+                    strNo = strNo & IIf(i = 0, "", ",") & .dt1.Rows(i).Item(0)
+                    strDist = strDist & IIf(i = 0, "", ",") & .dt1.Rows(i).Item(1)
+                    strLoad = strLoad & IIf(i = 0, "", ",") & .dt1.Rows(i).Item(2)
+                Next
+                SetValue("多排悬挑荷载序号", strNo, "")
+                SetValue("多排悬挑荷载作用点与墙支点距离", strDist, "")
+                SetValue("多排悬挑荷载大小", strLoad, "")
+            Else
+                lngItem = FindValue("悬挑式上部是否布置钢绳", "")
+                If lngItem <> -1 Then .CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("悬挑式下部是否布置支杆", "")
+                If lngItem <> -1 Then .CheckEdit2.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("悬挑式墙支点计算条件", "")
+                If lngItem <> -1 Then .ComboBoxEdit6.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式上部是否钢绳平行", "")
+                If lngItem <> -1 Then .ComboBoxEdit11.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式下部是否支杆平行", "")
+                If lngItem <> -1 Then .ComboBoxEdit12.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑式楼板混凝土号", "")
+                If lngItem <> -1 Then .ComboBoxEdit10.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("拉环个数或螺栓对数", "")
+                If lngItem <> -1 Then .TextEdit14.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式楼板厚度", "")
+                If lngItem <> -1 Then .TextEdit12.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式保护层厚度", "")
+                If lngItem <> -1 Then .TextEdit13.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式第一道支撑与墙的距离", "")
+                If lngItem <> -1 Then .TextEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式支撑间距", "")
+                If lngItem <> -1 Then .TextEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式支撑数量", "")
+                If lngItem <> -1 Then .SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式上部拉绳点与墙支点的距离", "")
+                If lngItem <> -1 Then .TextEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式下部支点与墙支点的距离", "")
+                If lngItem <> -1 Then .TextEdit11.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑式连接螺栓直径", "")
+                If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
+                If glngSign = 20 Then
+                    lngItem = FindValue("悬挑式截面特征", "")
+                    If lngItem <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式工字钢型号", "")
+                    If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式次梁截面特征", "")
+                    If lngItem <> -1 Then .ComboBoxEdit3.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式次梁工字钢型号", "")
+                    If lngItem <> -1 Then .ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式水平支撑梁悬挑长度", "")
+                    If lngItem <> -1 Then .TextEdit1.Text = getdata(lngItem)
+                    lngItem = FindValue("悬挑式水平支撑梁锚固长度", "")
+                    If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
+                    lngItem = FindValue("主梁间距几倍于立杆间距", "")
+                    If lngItem <> -1 Then .TextEdit3.Text = getdata(lngItem)
+                Else
+                    lngItem = FindValue("悬挑式截面特征", "")
+                    If lngItem <> -1 Then .ComboBoxEdit8.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式工字钢型号", "")
+                    If lngItem <> -1 Then .ComboBoxEdit7.SelectedIndex = Val(getdata(lngItem))
+                    lngItem = FindValue("悬挑式水平支撑梁悬挑长度", "")
+                    If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
+                    lngItem = FindValue("悬挑式水平支撑梁锚固长度", "")
+                    If lngItem <> -1 Then .TextEdit5.Text = getdata(lngItem)
+                End If
+                lngItem = FindValue("多排悬挑荷载序号", "")
+                If lngItem <> -1 Then
+                    strNo = getdata(lngItem)
+                    strDist = getdata(FindValue("多排悬挑荷载作用点与墙支点距离", ""))
+                    strLoad = getdata(FindValue("多排悬挑荷载大小", ""))
+                    ' The count of loads sets the grid's rows (SpinEdit2_EditValueChanged), then each row takes its values.
+                    .SpinEdit2.Text = getNumStr(strNo, ",")
+                    For i = 0 To .dt1.Rows.Count - 1
+                        .dt1.Rows(i).Item(0) = GetSubStr(strNo, i + 1, ",")
+                        .dt1.Rows(i).Item(1) = GetSubStr(strDist, i + 1, ",")
+                        .dt1.Rows(i).Item(2) = GetSubStr(strLoad, i + 1, ",")
+                    Next
+                End If
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 悬挑架阳角型钢 (frmXuanTiaoXinGang, 20034): the values its SaveDataToFile writes to CAL_TXuanYang.DAT.
+    ''' </summary>
+    Private Sub SetXuanTiaoXinGang(ByVal blnToData As Boolean, ByVal frm As frmXuanTiaoXinGang)
+        Dim lngItem As Integer
+        With frm
+            If blnToData Then
+                SetValue("悬挑架阳角型架手架排距离", .TextEdit1.Text, "")
+                SetValue("悬挑架阳角型脚手架联梁传递支座力", .TextEdit2.Text, "") ' 内侧 F1
+                SetValue("悬挑架阳角型脚手架联梁传递支座力外侧", .TextEdit8.Text, "") ' 外侧 F2
+                SetValue("悬挑架阳角型支点P距离建筑角点", .TextEdit3.Text, "")
+                SetValue("悬挑架阳角型点0与Q距离D2", .TextEdit4.Text, "")
+                SetValue("悬挑架阳角型阳角型钢的长度", .TextEdit5.Text, "")
+                SetValue("悬挑架阳角型双排脚手架的内架距离墙", .TextEdit6.Text, "")
+                SetValue("悬挑架阳角型点M与点Q距离D1", .TextEdit7.Text, "")
+                SetValue("悬挑架阳角型型钢支撑形式", .ComboBoxEdit1.SelectedIndex, "")
+                SetValue("悬挑架阳角型型钢截面特征", .ComboBoxEdit2.SelectedIndex, "")
+                SetValue("悬挑架阳角型工字钢型号", .ComboBoxEdit3.SelectedIndex, "")
+                SetValue("悬挑架阳角钢丝绳规格型号", .ComboBoxEdit4.SelectedIndex, "")
+                SetValue("悬挑架阳角钢丝绳公称抗拉强度", .ComboBoxEdit5.SelectedIndex, "")
+            Else
+                lngItem = FindValue("悬挑架阳角型型钢支撑形式", "")
+                If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑架阳角型型钢截面特征", "")
+                If lngItem <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑架阳角型工字钢型号", "")
+                If lngItem <> -1 Then .ComboBoxEdit3.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑架阳角钢丝绳规格型号", "")
+                If lngItem <> -1 Then .ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑架阳角钢丝绳公称抗拉强度", "")
+                If lngItem <> -1 Then .ComboBoxEdit5.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("悬挑架阳角型架手架排距离", "")
+                If lngItem <> -1 Then .TextEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑架阳角型脚手架联梁传递支座力", "")
+                If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑架阳角型脚手架联梁传递支座力外侧", "")
+                If lngItem <> -1 Then .TextEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑架阳角型支点P距离建筑角点", "")
+                If lngItem <> -1 Then .TextEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑架阳角型点0与Q距离D2", "")
+                If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑架阳角型阳角型钢的长度", "")
+                If lngItem <> -1 Then .TextEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑架阳角型双排脚手架的内架距离墙", "")
+                If lngItem <> -1 Then .TextEdit6.Text = getdata(lngItem)
+                lngItem = FindValue("悬挑架阳角型点M与点Q距离D1", "")
+                If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
             End If
         End With
     End Sub

@@ -1469,7 +1469,7 @@ Partial Class frmXuanTiaoJSJMore
     Public WithEvents TextEdit15 As DevExpress.XtraEditors.TextEdit
     Friend WithEvents Label23 As System.Windows.Forms.Label
     Private WithEvents GroupControl1 As DevExpress.XtraEditors.GroupControl
-    Private WithEvents SpinEdit2 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SpinEdit2 As DevExpress.XtraEditors.SpinEdit
     Private WithEvents GridControl1 As DevExpress.XtraGrid.GridControl
     Private WithEvents GridView1 As DevExpress.XtraGrid.Views.Grid.GridView
     Private WithEvents RepositoryItemComboBox1 As DevExpress.XtraEditors.Repository.RepositoryItemComboBox
