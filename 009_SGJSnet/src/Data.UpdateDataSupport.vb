@@ -19,6 +19,8 @@ Partial Module Data
                 Call SetXuanTiaoJSJMore(blnToData, clsForm)
             Case "FRMXUANTIAOXINGANG"
                 Call SetXuanTiaoXinGang(blnToData, clsForm)
+            Case "FRMUNLOADMATTERL"
+                Call SetUnloadMatterL(blnToData, clsForm)
             Case Else
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
@@ -761,6 +763,103 @@ Partial Module Data
                 If lngItem <> -1 Then .TextEdit6.Text = getdata(lngItem)
                 lngItem = FindValue("悬挑架阳角型点M与点Q距离D1", "")
                 If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 落地式卸料平台 and 满堂扣件脚手架 (frmUnloadMatterL, 20027 and 20051): the values its SaveDataToFile
+    ''' writes to CAL_TBAN.DAT and its report reads.
+    ''' </summary>
+    Private Sub SetUnloadMatterL(ByVal blnToData As Boolean, ByVal frm As frmUnloadMatterL)
+        Dim lngItem As Integer
+        With frm
+            If blnToData Then
+                SetValue("钢管强度折减系数", .TextEdit12.Text, "")
+                SetValue("落地式平台横向间距与排距1", .TextEdit7.Text, "")
+                SetValue("落地式平台横立柱纵向间距1", .TextEdit1.Text, "")
+                SetValue("落地式平台脚手架步距1", .TextEdit3.Text, "")
+                SetValue("落地式平台脚手架搭设高度1", .TextEdit4.Text, "")
+                SetValue("落地式平台立杆上端伸出至模板支撑点的长度1", .TextEdit5.Text, "") ' 立杆上端悬臂段长度a
+                SetValue("落地式平台脚手板自重", .TextEdit6.Text, "")
+                SetValue("落地式平台栏杆自重", .TextEdit8.Text, "")
+                SetValue("落地式平台材料最大堆放荷载", .TextEdit9.Text, "")
+                SetValue("落地式平台施工均布荷载标准值", .TextEdit10.Text, "")
+                SetValue("落地式平台钢管外径1", .ComboBoxEdit1.SelectedIndex, "")
+                SetValue("落地式平台底面钢管的距离", .TextEdit11.Text, "")
+                SetValue("横向支撑钢管计算方式", .RadioGroup2.SelectedIndex, "")
+                SetValue("落地式平台是否算地基", IIf(.CheckEdit1.Checked, 1, 0), "")
+                SetValue("落地式平台地基承载力标准值", .ButtonEdit1.Text, "")
+                SetValue("落地式平台基础底面面积", .TextEdit2.Text, "")
+                SetValue("落地式平台脚手架地基承载力调整系数", .PopupContainerEdit1.Text, "")
+                SetValue("是否计算风载", IIf(.Wind_JSJ1.CheckEdit1.Checked, 1, 0), "")
+                SetValue("基本风压", .Wind_JSJ1.PopupContainerEdit3.Text, "")
+                SetValue("风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
+                SetValue("风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
+                SetValue("落地式平台结构重要性系数", .TextEdit34.Text, "")
+                SetValue("落地式平台分项系数选择", .Combo_Load.SelectedIndex, "")
+                SetValue("落地式平台永久荷载分项系数", .TDeadLoad.Text, "")
+                SetValue("落地式平台可变荷载分项系数", .TLiveLoad.Text, "")
+                SetValue("落地式平台扣件选择1", .ComboBoxEdit2.SelectedIndex, "")
+                SetValue("落地式平台单双立杆选择1", .ComboBoxEdit3.SelectedIndex, "")
+                SetValue("双立杆不均匀折减系数", .TextEdit13.Text, "")
+            Else
+                lngItem = FindValue("落地式平台是否算地基", "")
+                If lngItem <> -1 Then .CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("是否计算风载", "")
+                If lngItem <> -1 Then .Wind_JSJ1.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("落地式平台钢管外径1", "")
+                If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("横向支撑钢管计算方式", "")
+                If lngItem <> -1 Then .RadioGroup2.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("落地式平台分项系数选择", "")
+                If lngItem <> -1 Then .Combo_Load.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("落地式平台扣件选择1", "")
+                If lngItem <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("落地式平台单双立杆选择1", "")
+                If lngItem <> -1 Then .ComboBoxEdit3.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("钢管强度折减系数", "")
+                If lngItem <> -1 Then .TextEdit12.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台横向间距与排距1", "")
+                If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台横立柱纵向间距1", "")
+                If lngItem <> -1 Then .TextEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台脚手架步距1", "")
+                If lngItem <> -1 Then .TextEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台脚手架搭设高度1", "")
+                If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台立杆上端伸出至模板支撑点的长度1", "")
+                If lngItem <> -1 Then .TextEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台脚手板自重", "")
+                If lngItem <> -1 Then .TextEdit6.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台栏杆自重", "")
+                If lngItem <> -1 Then .TextEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台材料最大堆放荷载", "")
+                If lngItem <> -1 Then .TextEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台施工均布荷载标准值", "")
+                If lngItem <> -1 Then .TextEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台底面钢管的距离", "")
+                If lngItem <> -1 Then .TextEdit11.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台地基承载力标准值", "")
+                If lngItem <> -1 Then .ButtonEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台基础底面面积", "")
+                If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台脚手架地基承载力调整系数", "")
+                If lngItem <> -1 Then .PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("基本风压", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("风荷载体型系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("风荷载高度变化系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台结构重要性系数", "")
+                If lngItem <> -1 Then .TextEdit34.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台永久荷载分项系数", "")
+                If lngItem <> -1 Then .TDeadLoad.Text = getdata(lngItem)
+                lngItem = FindValue("落地式平台可变荷载分项系数", "")
+                If lngItem <> -1 Then .TLiveLoad.Text = getdata(lngItem)
+                lngItem = FindValue("双立杆不均匀折减系数", "")
+                If lngItem <> -1 Then .TextEdit13.Text = getdata(lngItem)
             End If
         End With
     End Sub
