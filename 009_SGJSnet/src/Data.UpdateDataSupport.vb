@@ -21,6 +21,15 @@ Partial Module Data
                 Call SetXuanTiaoXinGang(blnToData, clsForm)
             Case "FRMUNLOADMATTERL"
                 Call SetUnloadMatterL(blnToData, clsForm)
+            Case "FRMCLINGJSJ"
+                Call SetClingJSJ(blnToData, clsForm)
+                ' Its designer is not in the code (DesignerLayout sets its controls out without labels), so
+                ' only its wind panel is known to carry named values; its other controls keep the generic
+                ' transfer.
+                UpdateFormControls(blnToData, clsForm)
+                Exit Sub
+            Case "FRMCLINGJSJ_YN"
+                Call SetClingJSJ_YN(blnToData, clsForm)
             Case Else
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
@@ -860,6 +869,185 @@ Partial Module Data
                 If lngItem <> -1 Then .TLiveLoad.Text = getdata(lngItem)
                 lngItem = FindValue("双立杆不均匀折减系数", "")
                 If lngItem <> -1 Then .TextEdit13.Text = getdata(lngItem)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 附着式升降脚手架 and 爬架 (frmClingJSJ, 14001 and 20036): the wind values its SaveDataToFile writes to
+    ''' CAL_ToolCling.DAT and its report reads, from its Wind_JSJ1 panel.
+    ''' </summary>
+    Private Sub SetClingJSJ(ByVal blnToData As Boolean, ByVal frm As frmClingJSJ)
+        Dim lngItem As Integer
+        With frm
+            If blnToData Then
+                SetValue("附着式是否计算风载", IIf(.Wind_JSJ1.CheckEdit1.Checked, 1, 0), "")
+                SetValue("附着式基本风压", .Wind_JSJ1.PopupContainerEdit3.Text, "")
+                SetValue("附着式地面粗糙度类别", .Wind_JSJ1.ComboBoxEdit1.SelectedIndex, "")
+                SetValue("附着式脚手架类型", .Wind_JSJ1.ComboBoxEdit4.SelectedIndex, "")
+                SetValue("附着式风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
+                SetValue("附着式风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
+            Else
+                lngItem = FindValue("附着式是否计算风载", "")
+                If lngItem <> -1 Then .Wind_JSJ1.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("附着式地面粗糙度类别", "")
+                If lngItem <> -1 Then .Wind_JSJ1.ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("附着式脚手架类型", "")
+                If lngItem <> -1 Then .Wind_JSJ1.ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("附着式基本风压", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("附着式风荷载高度变化系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("附着式风荷载体型系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 智能爬升平台升降脚手架 (frmClingJSJ_YN): the 平台式… values its report (Jsj_Cling_YN) reads, from the
+    ''' pages its designer pieces hold (frame, truss, wall support, unloading platform) and its wind panel.
+    ''' </summary>
+    Private Sub SetClingJSJ_YN(ByVal blnToData As Boolean, ByVal frm As frmClingJSJ_YN)
+        Dim lngItem As Integer
+        With frm
+            If blnToData Then
+                SetValue("平台式是否计算风载", IIf(.Wind_JSJ2.CheckEdit1.Checked, 1, 0), "")
+                SetValue("平台式基本风压", .Wind_JSJ2.PopupContainerEdit3.Text, "")
+                SetValue("平台式风荷载体型系数", .Wind_JSJ2.PopupContainerEdit1.Text, "")
+                SetValue("平台式风荷载高度变化系数", .Wind_JSJ2.PopupContainerEdit2.Text, "")
+                SetValue("平台式标准导轨长度", .TextEdit33.Text, "")
+                SetValue("平台式导轨框架宽度", .TextEdit34.Text, "")
+                SetValue("平台式导轨框架跨度", .TextEdit35.Text, "")
+                SetValue("导轨双内杆之间距离", .TextEdit9.Text, "")
+                SetValue("平台式立杆截面属性", .ComboBoxEdit1.SelectedIndex, "") ' 导轨内杆截面属性 (the rail's inner bars are the poles)
+                SetValue("平台式导轨杆截面属性", .ComboBoxEdit3.SelectedIndex, "") ' 导轨外杆截面属性
+                SetValue("平台式导轨小横杆截面属性", .ComboBoxEdit5.SelectedIndex, "")
+                SetValue("平台式立杆单位长度自重", .TextEdit4.Text, "")
+                SetValue("平台式立杆长度", .TextEdit7.Text, "")
+                SetValue("平台式桁架宽度", .TextEdit8.Text, "")
+                SetValue("平台式桁架截面属性", .ComboBoxEdit2.SelectedIndex, "")
+                SetValue("平台式小桁架宽度", .TextEdit37.Text, "")
+                SetValue("平台式小桁架截面属性", .ComboBoxEdit4.SelectedIndex, "")
+                SetValue("平台式AB杆长", .TextEdit21.Text, "")
+                SetValue("平台式BC杆长", .TextEdit22.Text, "")
+                SetValue("平台式AD杆长", .TextEdit23.Text, "")
+                SetValue("平台式CD杆长", .TextEdit24.Text, "")
+                SetValue("平台式DE杆长", .TextEdit25.Text, "")
+                SetValue("平台式FB杆长", .TextEdit26.Text, "")
+                SetValue("平台式FG杆长", .TextEdit27.Text, "")
+                SetValue("平台式BH杆长", .TextEdit10.Text, "")
+                SetValue("平台式附墙截面宽度", .TextEdit11.Text, "") ' 侧板计算截面宽
+                SetValue("平台式附墙截面厚度", .TextEdit12.Text, "")
+                SetValue("平台式平台长度", .TextEdit38.Text, "")
+                SetValue("平台式平台宽度", .TextEdit40.Text, "")
+                SetValue("平台式平台主梁槽钢槽口朝向", .ComboBoxEdit18.SelectedIndex, "")
+                SetValue("平台式平台主梁槽钢型号", .ComboBoxEdit19.SelectedIndex, "")
+                SetValue("平台式平台次梁槽钢槽口朝向", .ComboBoxEdit16.SelectedIndex, "")
+                SetValue("平台式平台次梁槽钢型号", .ComboBoxEdit17.SelectedIndex, "")
+                SetValue("平台式平台小梁槽钢槽口朝向", .ComboBoxEdit14.SelectedIndex, "")
+                SetValue("平台式平台小梁槽钢型号", .ComboBoxEdit15.SelectedIndex, "")
+                SetValue("平台式平台次梁型钢平行架体间距", .TextEdit41.Text, "")
+                SetValue("平台式平台次梁型钢垂直架体间距", .TextEdit39.Text, "")
+                SetValue("平台式平台拉杆规格型号", .ComboBoxEdit21.SelectedIndex, "")
+                SetValue("平台式平台拉杆公称抗拉强度", .TextEdit5.Text, "") ' 丝杆抗拉强度
+                SetValue("平台式平台拉杆安全系数", .TextEdit6.Text, "")
+                SetValue("平台式平台拉杆节点与架体节点距离", .TextEdit42.Text, "")
+                SetValue("平台式平台面板自重标准值", .TextEdit43.Text, "")
+                SetValue("平台式平台栏杆挡脚手板自重标准值", .TextEdit44.Text, "")
+                SetValue("平台式平台容许承载力均布荷载", .TextEdit45.Text, "")
+                SetValue("平台式平台堆放集中荷载", .TextEdit46.Text, "")
+            Else
+                lngItem = FindValue("平台式是否计算风载", "")
+                If lngItem <> -1 Then .Wind_JSJ2.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("平台式立杆截面属性", "")
+                If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式导轨杆截面属性", "")
+                If lngItem <> -1 Then .ComboBoxEdit3.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式导轨小横杆截面属性", "")
+                If lngItem <> -1 Then .ComboBoxEdit5.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式桁架截面属性", "")
+                If lngItem <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式小桁架截面属性", "")
+                If lngItem <> -1 Then .ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式平台主梁槽钢槽口朝向", "")
+                If lngItem <> -1 Then .ComboBoxEdit18.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式平台主梁槽钢型号", "")
+                If lngItem <> -1 Then .ComboBoxEdit19.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式平台次梁槽钢槽口朝向", "")
+                If lngItem <> -1 Then .ComboBoxEdit16.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式平台次梁槽钢型号", "")
+                If lngItem <> -1 Then .ComboBoxEdit17.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式平台小梁槽钢槽口朝向", "")
+                If lngItem <> -1 Then .ComboBoxEdit14.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式平台小梁槽钢型号", "")
+                If lngItem <> -1 Then .ComboBoxEdit15.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式平台拉杆规格型号", "")
+                If lngItem <> -1 Then .ComboBoxEdit21.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("平台式基本风压", "")
+                If lngItem <> -1 Then .Wind_JSJ2.PopupContainerEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("平台式风荷载体型系数", "")
+                If lngItem <> -1 Then .Wind_JSJ2.PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("平台式风荷载高度变化系数", "")
+                If lngItem <> -1 Then .Wind_JSJ2.PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("平台式标准导轨长度", "")
+                If lngItem <> -1 Then .TextEdit33.Text = getdata(lngItem)
+                lngItem = FindValue("平台式导轨框架宽度", "")
+                If lngItem <> -1 Then .TextEdit34.Text = getdata(lngItem)
+                lngItem = FindValue("平台式导轨框架跨度", "")
+                If lngItem <> -1 Then .TextEdit35.Text = getdata(lngItem)
+                lngItem = FindValue("导轨双内杆之间距离", "")
+                If lngItem <> -1 Then .TextEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("平台式立杆单位长度自重", "")
+                If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("平台式立杆长度", "")
+                If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("平台式桁架宽度", "")
+                If lngItem <> -1 Then .TextEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("平台式小桁架宽度", "")
+                If lngItem <> -1 Then .TextEdit37.Text = getdata(lngItem)
+                lngItem = FindValue("平台式AB杆长", "")
+                If lngItem <> -1 Then .TextEdit21.Text = getdata(lngItem)
+                lngItem = FindValue("平台式BC杆长", "")
+                If lngItem <> -1 Then .TextEdit22.Text = getdata(lngItem)
+                lngItem = FindValue("平台式AD杆长", "")
+                If lngItem <> -1 Then .TextEdit23.Text = getdata(lngItem)
+                lngItem = FindValue("平台式CD杆长", "")
+                If lngItem <> -1 Then .TextEdit24.Text = getdata(lngItem)
+                lngItem = FindValue("平台式DE杆长", "")
+                If lngItem <> -1 Then .TextEdit25.Text = getdata(lngItem)
+                lngItem = FindValue("平台式FB杆长", "")
+                If lngItem <> -1 Then .TextEdit26.Text = getdata(lngItem)
+                lngItem = FindValue("平台式FG杆长", "")
+                If lngItem <> -1 Then .TextEdit27.Text = getdata(lngItem)
+                lngItem = FindValue("平台式BH杆长", "")
+                If lngItem <> -1 Then .TextEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("平台式附墙截面宽度", "")
+                If lngItem <> -1 Then .TextEdit11.Text = getdata(lngItem)
+                lngItem = FindValue("平台式附墙截面厚度", "")
+                If lngItem <> -1 Then .TextEdit12.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台长度", "")
+                If lngItem <> -1 Then .TextEdit38.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台宽度", "")
+                If lngItem <> -1 Then .TextEdit40.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台次梁型钢平行架体间距", "")
+                If lngItem <> -1 Then .TextEdit41.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台次梁型钢垂直架体间距", "")
+                If lngItem <> -1 Then .TextEdit39.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台拉杆公称抗拉强度", "")
+                If lngItem <> -1 Then .TextEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台拉杆安全系数", "")
+                If lngItem <> -1 Then .TextEdit6.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台拉杆节点与架体节点距离", "")
+                If lngItem <> -1 Then .TextEdit42.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台面板自重标准值", "")
+                If lngItem <> -1 Then .TextEdit43.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台栏杆挡脚手板自重标准值", "")
+                If lngItem <> -1 Then .TextEdit44.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台容许承载力均布荷载", "")
+                If lngItem <> -1 Then .TextEdit45.Text = getdata(lngItem)
+                lngItem = FindValue("平台式平台堆放集中荷载", "")
+                If lngItem <> -1 Then .TextEdit46.Text = getdata(lngItem)
             End If
         End With
     End Sub
