@@ -30,6 +30,19 @@ Partial Module Data
                 Exit Sub
             Case "FRMCLINGJSJ_YN"
                 Call SetClingJSJ_YN(blnToData, clsForm)
+            Case "FRMDOORSPEC"
+                Call SetDoorSpec(blnToData, clsForm)
+                ' Its designer is not in the code (DesignerLayout sets its controls out without labels): the
+                ' controls its own code or its wind panel tell are stored by name, the rest keep the
+                ' generic transfer.
+                UpdateFormControls(blnToData, clsForm)
+                Exit Sub
+            Case "FRMDOORMANTANG"
+                Call SetDoorManTang(blnToData, clsForm)
+                ' Its designer is not in the code (DesignerLayout sets its controls out without labels): the
+                ' controls its own code or names tell are stored by name, the rest keep the generic transfer.
+                UpdateFormControls(blnToData, clsForm)
+                Exit Sub
             Case Else
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
@@ -1048,6 +1061,104 @@ Partial Module Data
                 If lngItem <> -1 Then .TextEdit45.Text = getdata(lngItem)
                 lngItem = FindValue("平台式平台堆放集中荷载", "")
                 If lngItem <> -1 Then .TextEdit46.Text = getdata(lngItem)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 门式钢管脚手架 (frmDoorSpec, 20041): the values of CAL_Door.DAT that its code tells the control of:
+    ''' the frame model (ComboBoxEdit1, which sets ho in TextEdit3 and, for the second model, the two
+    ''' tube lists), the soil factor GetXisu_JSJ writes (PopupContainerEdit2) and the wind panel.
+    ''' </summary>
+    Private Sub SetDoorSpec(ByVal blnToData As Boolean, ByVal frm As frmDoorSpec)
+        Dim lngItem As Integer
+        With frm
+            If blnToData Then
+                SetValue("门架规格型号", .ComboBoxEdit1.SelectedIndex, "")
+                SetValue("门架规格立杆的钢管类型", .ComboBoxEdit2.SelectedIndex, "")
+                SetValue("门架规格加强杆的钢管类型", .ComboBoxEdit3.SelectedIndex, "")
+                SetValue("门架规格的几何尺寸ho", .TextEdit3.Text, "")
+                SetValue("门架荷载参数设置基本风压", .Wind_JSJ1.PopupContainerEdit3.Text, "")
+                SetValue("门架荷载参数设置风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
+                SetValue("门架荷载参数设置风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
+                SetValue("门架地基参数地基承降低系数", .PopupContainerEdit2.Text, "")
+            Else
+                lngItem = FindValue("门架规格型号", "")
+                If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架规格立杆的钢管类型", "")
+                If lngItem <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架规格加强杆的钢管类型", "")
+                If lngItem <> -1 Then .ComboBoxEdit3.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架规格的几何尺寸ho", "")
+                If lngItem <> -1 Then .TextEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置基本风压", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置风荷载高度变化系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置风荷载体型系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("门架地基参数地基承降低系数", "")
+                If lngItem <> -1 Then .PopupContainerEdit2.Text = getdata(lngItem)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 门式满堂脚手架 (frmDoorManTang, 201801002): the values of CAL_DoorManTang.DAT that its code tells the
+    ''' control of: the foundation check (CheckEdit1 enables ButtonEdit3, TextEdit23 and the soil factor
+    ''' GetXisu_MB writes to PopupContainerEdit4), the slab check (CheckFloor and the FL… fields
+    ''' SlabCheckData reads) and the wind panel.
+    ''' </summary>
+    Private Sub SetDoorManTang(ByVal blnToData As Boolean, ByVal frm As frmDoorManTang)
+        Dim lngItem As Integer
+        With frm
+            If blnToData Then
+                SetValue("门架是否验算地基承载力", IIf(.CheckEdit1.Checked, 1, 0), "")
+                SetValue("门架地基参数地基承载力标准值", .ButtonEdit3.Text, "")
+                SetValue("门架地基参数基础底面扩展面积", .TextEdit23.Text, "")
+                SetValue("门架地基参数地基承降低系数", .PopupContainerEdit4.Text, "")
+                SetValue("支架是否算楼板", IIf(.CheckFloor.Checked, 1, 0), "")
+                SetValue("钢筋级别", .FLSteelLevel.SelectedIndex, "")
+                SetValue("楼板的混凝土号", .FLConLevel.SelectedIndex, "")
+                SetValue("每标准层施工天数", .FLDays.Text, "")
+                SetValue("每平方米楼板截面的钢筋面积", .FLSteelRatio.Text, "")
+                SetValue("计算楼板的宽度", .FLWidthRatio.Text, "") ' 短边长度 (SlabCheckData)
+                SetValue("计算楼板的厚度", .FLThickness.Text, "")
+                SetValue("计算楼板的跨度", .FLLength.Text, "") ' 长边长度
+                SetValue("门架荷载参数设置基本风压", .Wind_JSJ1.PopupContainerEdit3.Text, "")
+                SetValue("门架荷载参数设置风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
+                SetValue("门架荷载参数设置风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
+            Else
+                lngItem = FindValue("门架是否验算地基承载力", "")
+                If lngItem <> -1 Then .CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("支架是否算楼板", "")
+                If lngItem <> -1 Then .CheckFloor.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("钢筋级别", "")
+                If lngItem <> -1 Then .FLSteelLevel.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("楼板的混凝土号", "")
+                If lngItem <> -1 Then .FLConLevel.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架地基参数地基承载力标准值", "")
+                If lngItem <> -1 Then .ButtonEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("门架地基参数基础底面扩展面积", "")
+                If lngItem <> -1 Then .TextEdit23.Text = getdata(lngItem)
+                lngItem = FindValue("门架地基参数地基承降低系数", "")
+                If lngItem <> -1 Then .PopupContainerEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("每标准层施工天数", "")
+                If lngItem <> -1 Then .FLDays.Text = getdata(lngItem)
+                lngItem = FindValue("每平方米楼板截面的钢筋面积", "")
+                If lngItem <> -1 Then .FLSteelRatio.Text = getdata(lngItem)
+                lngItem = FindValue("计算楼板的宽度", "")
+                If lngItem <> -1 Then .FLWidthRatio.Text = getdata(lngItem)
+                lngItem = FindValue("计算楼板的厚度", "")
+                If lngItem <> -1 Then .FLThickness.Text = getdata(lngItem)
+                lngItem = FindValue("计算楼板的跨度", "")
+                If lngItem <> -1 Then .FLLength.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置基本风压", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置风荷载高度变化系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置风荷载体型系数", "")
+                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
             End If
         End With
     End Sub
