@@ -23,24 +23,25 @@ Partial Module Data
                 Call SetUnloadMatterL(blnToData, clsForm)
             Case "FRMCLINGJSJ"
                 Call SetClingJSJ(blnToData, clsForm)
-                ' Its designer is not in the code (DesignerLayout sets its controls out without labels), so
-                ' only its wind panel is known to carry named values; its other controls keep the generic
-                ' transfer.
+                ' Its designer is not in the code (DesignerLayout sets its controls out without
+                ' labels), so only its wind panel is known to carry named values; its other controls
+                ' keep the generic transfer.
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
             Case "FRMCLINGJSJ_YN"
                 Call SetClingJSJ_YN(blnToData, clsForm)
             Case "FRMDOORSPEC"
                 Call SetDoorSpec(blnToData, clsForm)
-                ' Its designer is not in the code (DesignerLayout sets its controls out without labels): the
-                ' controls its own code or its wind panel tell are stored by name, the rest keep the
-                ' generic transfer.
+                ' Its designer is not in the code (DesignerLayout sets its controls out without
+                ' labels): what its own code or its wind panel tells is stored by name, the rest keeps
+                ' the generic transfer.
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
             Case "FRMDOORMANTANG"
                 Call SetDoorManTang(blnToData, clsForm)
-                ' Its designer is not in the code (DesignerLayout sets its controls out without labels): the
-                ' controls its own code or names tell are stored by name, the rest keep the generic transfer.
+                ' Its designer is not in the code (DesignerLayout sets its controls out without
+                ' labels): what its own code or its fields' names tell is stored by name, the rest keeps
+                ' the generic transfer.
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
             Case "FRMPANKOUJSJ"
@@ -55,9 +56,15 @@ Partial Module Data
                 Call SetSuportTemplate(blnToData, clsForm)
             Case "FRMSUPPORTBAN"
                 Call SetSupportBan(blnToData, clsForm)
-            Case Else
-                UpdateFormControls(blnToData, clsForm)
-                Exit Sub
+            Case "FRMSUPPORTBEAMGZ"
+                Call SetSupportBeamGZ(blnToData, clsForm)
+            ' The strut, tie and timber-method panels of these forms, when they come on their own.
+            Case "FRMSUPORTPOLEJM"
+                Call SetZhiGan(blnToData, clsForm)
+            Case "FRMSUPORTPOLEDRAW"
+                Call SetLaGan(blnToData, clsForm)
+            Case "FRMMUFANGPARAM"
+                Call SetMuFangParam(blnToData, clsForm)
         End Select
         SetOtherParam(blnToData, clsForm)
         gblnFilishData = True
@@ -78,13 +85,13 @@ Partial Module Data
                 SetValue("扣件式动力荷载系数", .g_dynamicCoeff.Text, "")
                 SetValue("钢管强度折减系数", .Txt_Coff.Text, "")
                 SetValue("扣件式钢管类型", .Combo_TubeType.SelectedIndex, "")
-                SetValue("扣件式立杆的纵距", .Txt_La.Text, "") ' 立杆纵向间距 (la: the wall-tie spacing is la times the spans)
+                SetValue("扣件式立杆的纵距", .Txt_La.Text, "") ' 立杆纵向间距 la (wall-tie spacing = la × spans)
                 SetValue("扣件式立杆的横距", .Txt_Lb.Text, "") ' 立杆横距或排距 (lb)
                 SetValue("扣件式步距", .Txt_h.Text, "")
                 SetValue("扣件式脚手架布置", .Combo_JSJ.SelectedIndex, "")
                 SetValue("扣件式连墙件布置", .Combo_WithWall.SelectedIndex, "")
                 SetValue("扣件式脚手架搭设高度", .Txt_High.Text, "")
-                SetValue("扣件式设置双立杆", IIf(.CheckBox1.Checked, 1, 0), "") ' SaveDataToFile reads the box itself; kept so that it comes back
+                SetValue("扣件式设置双立杆", IIf(.CheckBox1.Checked, 1, 0), "") ' no reader: SaveDataToFile reads the box; kept to reopen it
                 SetValue("扣件式双管的高度", .TextEdit3.Text, "")
                 SetValue("扣件式双钢管计算方法", .ComboBoxEdit2.SelectedIndex, "")
                 SetValue("扣件式小横杆上大横杆根数", .Spin_Num.Text, "")
@@ -108,7 +115,7 @@ Partial Module Data
                 SetValue("扣件式横杆布置", .Combo_SetType.SelectedIndex, "")
                 SetValue("扣件式连墙件类型", .Combo_WithWallType.SelectedIndex, "")
                 SetValue("扣件式内排架距离墙体长度", .Txt_WallDist.Text, "")
-                SetValue("扣件式设置钢丝绳卸荷", IIf(.CheckBox2.Checked, 1, 0), "") ' SaveDataToFile reads the box itself; kept so that it comes back
+                SetValue("扣件式设置钢丝绳卸荷", IIf(.CheckBox2.Checked, 1, 0), "") ' no reader: SaveDataToFile reads the box; kept to reopen it
                 SetValue("扣件式钢丝绳卸荷计算", .ComboBoxEdit1.SelectedIndex, "")
                 SetValue("扣件式脚手架纵向长度", .Num_JSJ1.TextEdit1.Text, "") ' 杆件用量计算: 脚手架总长度
             Else
@@ -2104,6 +2111,99 @@ Partial Module Data
                 If lngItem <> -1 Then .ButtonEdit2.Text = getdata(lngItem)
                 lngItem = FindValue("横立柱纵向间距1", "")
                 If lngItem <> -1 Then .ButtonEdit4.Text = getdata(lngItem)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 扣件式梁模板支架(梁板立杆共用) (frmBeamGZ, named frmSupportBeamGZ, 202006004): the values its scheme
+    ''' data (Data.setCurProData) and its report type 55 read. Beam and slab share the poles, so the slab's
+    ''' height, step and top length are the frame's.
+    ''' </summary>
+    Private Sub SetSupportBeamGZ(ByVal blnToData As Boolean, ByVal frm As frmBeamGZ)
+        Dim lngItem As Integer
+        With frm
+            If blnToData Then
+                SetValue("梁两侧立杆间距", .TextEdit4.Text, "")
+                SetValue("立杆上端伸出至模板支撑点的长度2", .TextEdit10.Text, "")
+                SetValue("梁底木方宽度", .TextEdit2.Text, "")
+                SetValue("梁底木方高度", .TextEdit3.Text, "")
+                SetValue("梁底增加承重立杆根数", .SpinEdit2.Text, "")
+                SetValue("梁底木方根数", .SpinEdit1.Text, "") ' 梁底龙骨根数
+                SetValue("梁高梁底增加承重杆间距调整", .ButtonEdit1.Text, "")
+                SetValue("顶托内托梁材料选择", .PopupContainerEdit1.Text, "") ' the caption of the chosen beam, as Data.setCurProData lists it
+                SetValue("梁底支撑小横杆间距2", .ButtonEdit4.Text, "")
+                SetValue("立柱梁跨度方向间距2", .ButtonEdit2.Text, "")
+                SetValue("楼板现浇厚度1", .TextEdit19.Text, "") ' 梁两侧楼板厚度
+                SetValue("横向间距与排距1", .TextEdit32.Text, "") ' 梁两侧楼板架体横距
+                SetValue("横立柱纵向间距1", .TextEdit33.Text, "") ' 梁侧楼板架体纵距
+                SetValue("扣式板底横距", .TextEdit32.Text, "")
+                SetValue("扣式板底纵距", .TextEdit33.Text, "")
+                SetValue("脚手架搭设高度1", .TextEdit9.Text, "")
+                SetValue("脚手架步距1", .ButtonEdit5.Text, "")
+                SetValue("立杆上端伸出至模板支撑点的长度1", .TextEdit10.Text, "")
+                SetValue("堆放荷载标准值", .TextEdit31.Text, "")
+                SetValue("是否计算风载", IIf(.Wind_JSJ1.CheckEdit1.Checked, 1, 0), "")
+                SetValue("落地式平台扣件选择1", .ComboBoxEdit11.SelectedIndex, "") ' 扣件选择
+            Else
+                lngItem = FindValue("是否计算风载", "")
+                If lngItem <> -1 Then .Wind_JSJ1.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+                lngItem = FindValue("落地式平台扣件选择1", "")
+                If lngItem <> -1 Then .ComboBoxEdit11.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("梁两侧立杆间距", "")
+                If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("立杆上端伸出至模板支撑点的长度2", "")
+                If lngItem <> -1 Then .TextEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("梁底木方宽度", "")
+                If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("梁底木方高度", "")
+                If lngItem <> -1 Then .TextEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("梁底增加承重立杆根数", "")
+                If lngItem <> -1 Then .SpinEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("梁底木方根数", "")
+                If lngItem <> -1 Then .SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("梁高梁底增加承重杆间距调整", "")
+                If lngItem <> -1 Then .ButtonEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("顶托内托梁材料选择", "")
+                If lngItem <> -1 Then .PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("梁底支撑小横杆间距2", "")
+                If lngItem <> -1 Then .ButtonEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("立柱梁跨度方向间距2", "")
+                If lngItem <> -1 Then .ButtonEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("楼板现浇厚度1", "")
+                If lngItem <> -1 Then .TextEdit19.Text = getdata(lngItem)
+                lngItem = FindValue("横向间距与排距1", "")
+                If lngItem <> -1 Then .TextEdit32.Text = getdata(lngItem)
+                lngItem = FindValue("横立柱纵向间距1", "")
+                If lngItem <> -1 Then .TextEdit33.Text = getdata(lngItem)
+                lngItem = FindValue("扣式板底横距", "")
+                If lngItem <> -1 Then .TextEdit32.Text = getdata(lngItem)
+                lngItem = FindValue("扣式板底纵距", "")
+                If lngItem <> -1 Then .TextEdit33.Text = getdata(lngItem)
+                lngItem = FindValue("脚手架搭设高度1", "")
+                If lngItem <> -1 Then .TextEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("脚手架步距1", "")
+                If lngItem <> -1 Then .ButtonEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("立杆上端伸出至模板支撑点的长度1", "")
+                If lngItem <> -1 Then .TextEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("堆放荷载标准值", "")
+                If lngItem <> -1 Then .TextEdit31.Text = getdata(lngItem)
+            End If
+        End With
+    End Sub
+
+    ''' <summary>
+    ''' 木方计算方法 (frmMuFangParam): the choice under the key its host form's SaveDataToFile reads
+    ''' (frmMuFangParam.GetKey), 1 three-span continuous beam or 2 simply supported, as its own OK
+    ''' button stores it.
+    ''' </summary>
+    Private Sub SetMuFangParam(ByVal blnToData As Boolean, ByVal MFControl As frmMuFangParam)
+        With MFControl
+            If .HostName() = "" Then Exit Sub
+            If blnToData Then
+                SetValue(frmMuFangParam.GetKey(.HostName()), IIf(.RadioGroup1.SelectedIndex = 1, "2", "1"), "")
+            Else
+                .LoadValue()
             End If
         End With
     End Sub

@@ -49,7 +49,7 @@ Partial Public Class frmMuFangParam
         Return mHost
     End Function
 
-    Private Function HostName() As String
+    Friend Function HostName() As String
         Dim frm As System.Windows.Forms.Form = HostForm()
         If frm Is Nothing Then Return ""
         Return frm.Name

@@ -313,23 +313,23 @@ Public Class ProjectTreeTests
     End Sub
 
     ' Job 2: reopening an item gives its form back the values it had. The beam support form (named
-    ' frmSupportBeamGZ, as the data and report code name it) holds a list ComboBoxEdit1 of its own
-    ' and material panels (user controls) that hold lists of the same name.
+    ' frmSupportBeamGZ, as the data and report code name it) holds a list of its own (扣件选择,
+    ' ComboBoxEdit11) and material panels (user controls) that hold lists named as the form's.
     <Fact>
     Public Sub ReopenedItemGetsBackItsFormsValues()
         Dim frm As frmMainDev = ShowWithNewProject()
         Using answers As New DialogAnswers()
             Dim ndBeam As TreeListNode = frm.AddProItemFromTool(Change2Key("1", True) & "," & Change2Key("202006004", True) & ",模板工程,扣件式梁模板支撑架计算(梁板立杆共用)", True, False)
             frm.OpenDialog(CStr(ndBeam.Tag))
-            Dim cboOwn As ComboBox = Member(Of ComboBox)(frm.ActiveMdiChild, "ComboBoxEdit1")
+            Dim cboOwn As ComboBox = Member(Of ComboBox)(frm.ActiveMdiChild, "ComboBoxEdit11")   ' 扣件选择
             Dim cboPanel As ComboBox = Member(Of ComboBox)(Member(Of Control)(frm.ActiveMdiChild, "FrmSecondMatterSel1"), "ComboBoxEdit1")
-            cboOwn.SelectedIndex = 2
+            cboOwn.SelectedIndex = 1
             cboPanel.SelectedIndex = 1
             AddWaterItem(frm, "0.25")   ' a module from the tool tree: the beam item is left
 
             Tree(frm).SetFocusedNode(ndBeam)
             Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)
-            Assert.Equal(2, Member(Of ComboBox)(frm.ActiveMdiChild, "ComboBoxEdit1").SelectedIndex)
+            Assert.Equal(1, Member(Of ComboBox)(frm.ActiveMdiChild, "ComboBoxEdit11").SelectedIndex)
             Assert.Equal(1, Member(Of ComboBox)(Member(Of Control)(frm.ActiveMdiChild, "FrmSecondMatterSel1"), "ComboBoxEdit1").SelectedIndex)
         End Using
     End Sub
