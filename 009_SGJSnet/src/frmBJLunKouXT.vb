@@ -71,7 +71,7 @@ Partial Public Class frmBJLunKouXT
     ''' </summary>
     Dim mblnShangHai As Boolean
     ''' <summary>
-    ''' It starts as 0 and is private to this form.
+    ''' It starts as 0; ShowMe sets 19 or 20, and Data's handler reads it to pick the beam frame.
     ''' </summary>
-    Private m_glngSign As Integer
+    Friend m_glngSign As Integer
 End Class
