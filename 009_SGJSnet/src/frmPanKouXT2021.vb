@@ -57,7 +57,7 @@ Partial Public Class frmPanKouXT2021
     ''' Integer is 32-bit in VB.NET, so values must stay within -2147483648 to 2147483647. It starts
     ''' at 0.
     ''' </summary>
-    Private m_glngSign As Integer
+    Friend m_glngSign As Integer
 
 #Region "土钉变量"
     ''' <summary>
