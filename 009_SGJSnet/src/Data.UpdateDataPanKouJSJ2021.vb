@@ -585,7 +585,9 @@ Partial Module Data
     End Sub
 
     ''' <summary>
-    ''' 盘扣式板模板支架计算 (202108007): CAL_TPANKOUZCJ.DAT and its book (Jsj_PanKou_High2021).
+    ''' 盘扣式板模板支架计算 (202108007): CAL_TPANKOUZCJ.DAT and its book (Jsj_PanKou_High2021). The project
+    ''' tree's scheme (Data.setCurProData 202108007) reads this item's slab-support values under their
+    ''' plain names (楼板现浇厚度1 …), so those are stored too.
     ''' </summary>
     Private Sub SetFrmPanKouZCJ2021(ByVal blnToData As Boolean, ByVal frm As frmPanKouZCJ2021)
         Dim lngItem As Integer
@@ -647,6 +649,13 @@ Partial Module Data
                 SetValue("计算楼板的跨度", .FLLength.Text, "")
                 SetValue("盘扣式楼板跨度", .BeamKua.Text, "")
                 SetValue("盘扣式标准型重型", .ComboBoxEdit1.SelectedIndex, "")
+                SetValue("木方的间隔距离", .TextEdit3.Text, "")
+                SetValue("板高顶托内托梁材料选择", .PopupContainerEdit6.Text, "")
+                SetValue("楼板现浇厚度1", .TextEdit14.Text, "")
+                SetValue("立杆上端伸出至模板支撑点的长度1", .TextEdit10.Text, "")
+                SetValue("脚手架搭设高度1", .TextEdit4.Text, "")
+                SetValue("横向间距与排距1", .ComboBoxEdit6.Text, "")
+                SetValue("横立柱纵向间距1", .ComboBoxEdit7.Text, "")
             Else
                 ' Lists and check boxes first: their change handlers fill the fields beside them.
                 lngItem = FindValue("盘扣式规范选择", "")
@@ -766,7 +775,9 @@ Partial Module Data
     End Sub
 
     ''' <summary>
-    ''' 盘扣式梁模板支架计算 (202108008): CAL_TPANKOUBEAMNEW.DAT and its book (Jsj_PanKouBeamNew2021).
+    ''' 盘扣式梁模板支架计算 (202108008): CAL_TPANKOUBEAMNEW.DAT and its book (Jsj_PanKouBeamNew2021). The scheme
+    ''' (Data.setCurProData) reads the beam-bottom support values under their plain names (梁两侧立杆间距 …),
+    ''' so those are stored too.
     ''' </summary>
     Private Sub SetFrmPanKouBeam2021(ByVal blnToData As Boolean, ByVal frm As frmPanKouBeam2021)
         Dim lngItem As Integer
@@ -841,6 +852,13 @@ Partial Module Data
                 SetValue("盘扣式次龙骨选择", .PopupContainerEdit5.Text, "")
                 SetValue("盘扣式托梁选择", .PopupContainerEdit7.Text, "")
                 SetValue("盘扣式节点抗剪承载力", .TextEdit33.Text, "")
+                SetValue("梁两侧立杆间距", .TextEdit30.Text, "")
+                SetValue("立杆上端伸出至模板支撑点的长度2", .TextEdit10.Text, "")
+                SetValue("梁底增加承重立杆根数", .SpinEdit3.Text, "")
+                SetValue("梁底木方根数", .SpinEdit4.Text, "")
+                SetValue("梁高梁底增加承重杆间距调整", .ButtonEdit7.Text, "")
+                SetValue("顶托内托梁材料选择", .PopupContainerEdit7.Text, "")
+                SetValue("梁底支撑小横杆间距2", .ButtonEdit4.Text, "")
             Else
                 ' Lists and check boxes first: their change handlers fill the fields beside them.
                 lngItem = FindValue("盘扣式规范选择", "")
@@ -987,6 +1005,8 @@ Partial Module Data
 
     ''' <summary>
     ''' 盘扣式梁模板支架计算, 梁板立杆共用 (202108009): CAL_TPANKOUBEAMNEW.DAT and its book (Jsj_PanKouBeamGZNew2021).
+    ''' The scheme (Data.setCurProData) reads the beam-bottom support values under their plain names,
+    ''' so those are stored too.
     ''' </summary>
     Private Sub SetFrmPanKouBeamGZ2021(ByVal blnToData As Boolean, ByVal frm As frmPanKouBeamGZ2021)
         Dim lngItem As Integer
@@ -1061,6 +1081,13 @@ Partial Module Data
                 SetValue("盘扣式次龙骨选择", .PopupContainerEdit5.Text, "")
                 SetValue("盘扣式托梁选择", .PopupContainerEdit7.Text, "")
                 SetValue("盘扣式梁两侧非共用板底纵距", .TextEdit30.Text, "")
+                SetValue("梁两侧立杆间距", .TextEdit23.Text, "")
+                SetValue("立杆上端伸出至模板支撑点的长度2", .TextEdit10.Text, "")
+                SetValue("梁底增加承重立杆根数", .SpinEdit3.Text, "")
+                SetValue("梁底木方根数", .SpinEdit4.Text, "")
+                SetValue("梁高梁底增加承重杆间距调整", .ButtonEdit7.Text, "")
+                SetValue("顶托内托梁材料选择", .PopupContainerEdit7.Text, "")
+                SetValue("梁底支撑小横杆间距2", .ButtonEdit4.Text, "")
             Else
                 ' Lists and check boxes first: their change handlers fill the fields beside them.
                 lngItem = FindValue("盘扣式规范选择", "")
