@@ -82,22 +82,6 @@ Partial Module Data
         UpdateFormControls(blnToData, clsForm)
     End Sub
 
-    Private Sub UpdateDataLunKouJSJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataWanKouJSJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataPanKouJSJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataPanKouJSJ2021(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
     Private Sub UpdataDataUnLoadMatter2023(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
