@@ -66,42 +66,11 @@ Partial Module Data
         gblnFilishData = True
     End Sub
 
-    ''' <summary>
-    ''' The wall-tie panel of the scaffold forms: its controls are the ones named L + editor type
-    ''' (LTextEdit5, LComboBoxEdit1 ...).
-    ''' </summary>
-    Private Sub SetLianQiangJian(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        If TypeOf clsForm Is Control Then
-            TransferControls(blnToData, CType(clsForm, Control), "连墙件.",
-                             Function(s As String) s.Length > 1 AndAlso s.StartsWith("L") AndAlso Char.IsUpper(s(1)))
-        End If
-    End Sub
-
     Private Sub UpdateDataSavage(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
 
     Private Sub UpdateDataSavage1(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataSupport(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataLunKouJSJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataWanKouJSJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataPanKouJSJ(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataPanKouJSJ2021(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
 
@@ -114,22 +83,6 @@ Partial Module Data
     End Sub
 
     Private Sub UpdateDataSuspendLoad(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateData_FA(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateData_FA1(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateData_FA2(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
-    Private Sub UpdateDataSH(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
 

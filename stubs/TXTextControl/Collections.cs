@@ -24,12 +24,10 @@ namespace TXTextControl
         internal byte[] Png;
         internal Size Pixels;
 
-        // The file is opened as a stream: GDI+ takes no Windows path ("…\bmp\x.bmp") under Mono,
-        // File does (MONO_IOMAP), as the control's own file reading does on Windows.
         internal void ReadFile()
         {
-            using (var fs = File.OpenRead(FileName))
-            using (var bmp = new Bitmap(fs))
+            // Read through a managed stream: GDI+ under Mono takes no backslash path, File does (MONO_IOMAP).
+            using (var bmp = new Bitmap(new MemoryStream(File.ReadAllBytes(FileName))))
             using (var ms = new MemoryStream())
             {
                 Pixels = bmp.Size;
