@@ -1,7 +1,7 @@
 ''' <summary>
 ''' The tower-crane attachment table of the tower foundation forms: one row per attachment, its
 ''' name and its height h (m). The heights are kept as one comma list under the key the form's
-''' book and drawing read ("各层附着高度hi" for frmShiClingCalcu, "塔吊各层附着高度hi" for the
+''' book and drawing read ("四附着各层附着高度hi" for frmShiClingCalcu, "塔吊各层附着高度hi" for the
 ''' scheme forms frmTowerFA*). The form's SpinEdit1 sets the number of rows.
 ''' </summary>
 Partial Public Class ClingGrid
@@ -42,7 +42,7 @@ Partial Public Class ClingGrid
     End Sub
 
     Public Shared Function GetKey(ByVal strFormName As String) As String
-        If UCase(strFormName) = "FRMSHICLINGCALCU" Then Return "各层附着高度hi"
+        If UCase(strFormName) = "FRMSHICLINGCALCU" Then Return "四附着各层附着高度hi"
         Return "塔吊各层附着高度hi"
     End Function
 
