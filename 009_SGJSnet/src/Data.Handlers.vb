@@ -66,10 +66,6 @@ Partial Module Data
         gblnFilishData = True
     End Sub
 
-    Private Sub UpdataDataUnLoadMatter2023(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
     Private Sub UpdateDataSuspendLoad(ByVal blnToData As Boolean, ByVal clsForm As Object)
         UpdateFormControls(blnToData, clsForm)
     End Sub
