@@ -1,6 +1,8 @@
 Partial Class frmPanKouXT2021
 
-    ' The designer's first part: it makes the controls that InitializeComponentPart2..7 set up, then runs those parts in order.
+    ' The designer's first part: it makes the controls that InitializeComponentPart2..7 set up, sets out the
+    ' ones no part places (the 荷载参数 tab's load and wind groups, the beam frame Frame7 of the 有联梁 variant,
+    ' as the sister form frmPanKouXT has them), then runs those parts in order.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
@@ -307,6 +309,288 @@ Partial Class frmPanKouXT2021
         Me.XtraTabPage8.SuspendLayout()
         Me.LGroupBox1.SuspendLayout()
         Me.SuspendLayout()
+        '
+        'GroupControl3
+        '
+        Me.GroupControl3.Controls.Add(Me.TextEdit44)
+        Me.GroupControl3.Controls.Add(Me.Label61)
+        Me.GroupControl3.Controls.Add(Me.BtnStructCoff)
+        Me.GroupControl3.Controls.Add(Me.TextEdit41)
+        Me.GroupControl3.Controls.Add(Me.Label52)
+        Me.GroupControl3.Controls.Add(Me.HeZhai_JSJ1)
+        Me.GroupControl3.Location = New System.Drawing.Point(5, 5)
+        Me.GroupControl3.Name = "GroupControl3"
+        Me.GroupControl3.Size = New System.Drawing.Size(320, 250)
+        Me.GroupControl3.TabIndex = 28
+        Me.GroupControl3.Text = "荷载参数"
+        '
+        'TextEdit44
+        '
+        Me.TextEdit44.EditValue = "1.0"
+        Me.TextEdit44.EnterMoveNextControl = True
+        Me.TextEdit44.Location = New System.Drawing.Point(206, 214)
+        Me.TextEdit44.Name = "TextEdit44"
+        Me.TextEdit44.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.TextEdit44.Properties.Appearance.Options.UseFont = True
+        Me.TextEdit44.Properties.DisplayFormat.FormatString = "#.00"
+        Me.TextEdit44.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.TextEdit44.Properties.Mask.EditMask = "f"
+        Me.TextEdit44.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.TextEdit44.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.TextEdit44.Size = New System.Drawing.Size(86, 18)
+        Me.TextEdit44.TabIndex = 106
+        Me.TextEdit44.ToolTip = "承载力设计值调整系数，根据脚手架重复使用情况取值，不小于1.0"
+        '
+        'Label61
+        '
+        Me.Label61.AutoSize = True
+        Me.Label61.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label61.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(57, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.Label61.Location = New System.Drawing.Point(11, 220)
+        Me.Label61.Name = "Label61"
+        Me.Label61.Size = New System.Drawing.Size(125, 12)
+        Me.Label61.TabIndex = 107
+        Me.Label61.Text = "承载力设计值调整系数"
+        '
+        'BtnStructCoff
+        '
+        Me.BtnStructCoff.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BtnStructCoff.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(57, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.BtnStructCoff.Location = New System.Drawing.Point(291, 184)
+        Me.BtnStructCoff.Name = "BtnStructCoff"
+        Me.BtnStructCoff.Size = New System.Drawing.Size(19, 23)
+        Me.BtnStructCoff.TabIndex = 218
+        Me.BtnStructCoff.Text = ".."
+        Me.BtnStructCoff.UseVisualStyleBackColor = True
+        '
+        'TextEdit41
+        '
+        Me.TextEdit41.EditValue = My.Resources.Resource1.pkpmcn
+        Me.TextEdit41.EnterMoveNextControl = True
+        Me.TextEdit41.Location = New System.Drawing.Point(206, 187)
+        Me.TextEdit41.Name = "TextEdit41"
+        Me.TextEdit41.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.TextEdit41.Properties.Appearance.Options.UseFont = True
+        Me.TextEdit41.Properties.DisplayFormat.FormatString = "#.00"
+        Me.TextEdit41.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.TextEdit41.Properties.Mask.EditMask = "f"
+        Me.TextEdit41.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.TextEdit41.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.TextEdit41.Size = New System.Drawing.Size(86, 18)
+        Me.TextEdit41.TabIndex = 104
+        Me.TextEdit41.ToolTip = "结构重要性系数，参照选择的规范取值，一般为0.9～1.1"
+        '
+        'Label52
+        '
+        Me.Label52.AutoSize = True
+        Me.Label52.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Label52.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(57, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.Label52.Location = New System.Drawing.Point(11, 193)
+        Me.Label52.Name = "Label52"
+        Me.Label52.Size = New System.Drawing.Size(89, 12)
+        Me.Label52.TabIndex = 105
+        Me.Label52.Text = "结构重要性系数"
+        '
+        'HeZhai_JSJ1
+        '
+        Me.HeZhai_JSJ1.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.HeZhai_JSJ1.Location = New System.Drawing.Point(2, 26)
+        Me.HeZhai_JSJ1.Name = "HeZhai_JSJ1"
+        Me.HeZhai_JSJ1.Size = New System.Drawing.Size(313, 168)
+        Me.HeZhai_JSJ1.TabIndex = 0
+        '
+        'GroupControl2
+        '
+        Me.GroupControl2.Controls.Add(Me.Wind_JSJ1)
+        Me.GroupControl2.Location = New System.Drawing.Point(5, 261)
+        Me.GroupControl2.Name = "GroupControl2"
+        Me.GroupControl2.Size = New System.Drawing.Size(320, 170)
+        Me.GroupControl2.TabIndex = 29
+        Me.GroupControl2.Text = "风荷载参数"
+        '
+        'Wind_JSJ1
+        '
+        Me.Wind_JSJ1.Font = New System.Drawing.Font("宋体", 10.5!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
+        Me.Wind_JSJ1.Location = New System.Drawing.Point(2, 26)
+        Me.Wind_JSJ1.Name = "Wind_JSJ1"
+        Me.Wind_JSJ1.Size = New System.Drawing.Size(302, 139)
+        Me.Wind_JSJ1.TabIndex = 0
+        '
+        'Frame7
+        '
+        Me.Frame7.Controls.Add(Me.TextEdit42)
+        Me.Frame7.Controls.Add(Me.Label53)
+        Me.Frame7.Controls.Add(Me.TextEdit40)
+        Me.Frame7.Controls.Add(Me.Label50)
+        Me.Frame7.Controls.Add(Me.ComboBoxEdit4)
+        Me.Frame7.Controls.Add(Me.ComboBoxEdit3)
+        Me.Frame7.Controls.Add(Me.ComboBoxEdit1)
+        Me.Frame7.Controls.Add(Me.ComboBoxEdit2)
+        Me.Frame7.Controls.Add(Me.TextEdit3)
+        Me.Frame7.Controls.Add(Me.TextEdit2)
+        Me.Frame7.Controls.Add(Me.TextEdit1)
+        Me.Frame7.Controls.Add(Me.Label7)
+        Me.Frame7.Controls.Add(Me.Label6)
+        Me.Frame7.Controls.Add(Me.Label5)
+        Me.Frame7.Controls.Add(Me.Label4)
+        Me.Frame7.Controls.Add(Me.Label3)
+        Me.Frame7.Controls.Add(Me.Label2)
+        Me.Frame7.Controls.Add(Me.Label1)
+        Me.Frame7.Location = New System.Drawing.Point(5, 335)
+        Me.Frame7.Name = "Frame7"
+        Me.Frame7.Size = New System.Drawing.Size(321, 264)
+        Me.Frame7.TabIndex = 1
+        Me.Frame7.Text = "水平悬挑梁参数"
+        '
+        'TextEdit42
+        '
+        Me.TextEdit42.EditValue = My.Resources.Resource1.pkpmcn
+        Me.TextEdit42.EnterMoveNextControl = True
+        Me.TextEdit42.Location = New System.Drawing.Point(229, 155)
+        Me.TextEdit42.Name = "TextEdit42"
+        Me.TextEdit42.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextEdit42.Properties.Appearance.Options.UseFont = True
+        Me.TextEdit42.Properties.DisplayFormat.FormatString = "#.00"
+        Me.TextEdit42.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.TextEdit42.Properties.Mask.EditMask = "f"
+        Me.TextEdit42.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.TextEdit42.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.TextEdit42.Size = New System.Drawing.Size(79, 18)
+        Me.TextEdit42.TabIndex = 14
+        Me.TextEdit42.ToolTip = "锚固长度"
+        '
+        'Label53
+        '
+        Me.Label53.AutoSize = True
+        Me.Label53.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label53.ForeColor = System.Drawing.Color.FromArgb(CType(CType(30, Byte), Integer), CType(CType(57, Byte), Integer), CType(CType(91, Byte), Integer))
+        Me.Label53.Location = New System.Drawing.Point(10, 158)
+        Me.Label53.Name = "Label53"
+        Me.Label53.Size = New System.Drawing.Size(83, 12)
+        Me.Label53.TabIndex = 13
+        Me.Label53.Text = "锚固长度L2(m)"
+        '
+        'TextEdit40
+        '
+        Me.TextEdit40.EditValue = My.Resources.Resource1.pkpmcn
+        Me.TextEdit40.EnterMoveNextControl = True
+        Me.TextEdit40.Location = New System.Drawing.Point(229, 203)
+        Me.TextEdit40.Name = "TextEdit40"
+        Me.TextEdit40.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextEdit40.Properties.Appearance.Options.UseFont = True
+        Me.TextEdit40.Properties.DisplayFormat.FormatString = "#.00"
+        Me.TextEdit40.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.TextEdit40.Properties.Mask.EditMask = "f"
+        Me.TextEdit40.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.TextEdit40.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.TextEdit40.Size = New System.Drawing.Size(79, 18)
+        Me.TextEdit40.TabIndex = 12
+        Me.TextEdit40.ToolTip = "阳台作为锚固段长度"
+        '
+        'Label50
+        '
+        Me.Label50.AutoSize = True
+        Me.Label50.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Label50.Location = New System.Drawing.Point(10, 206)
+        Me.Label50.Name = "Label50"
+        Me.Label50.Size = New System.Drawing.Size(131, 12)
+        Me.Label50.TabIndex = 11
+        Me.Label50.Text = "阳台作为锚固段长度(m)"
+        '
+        'ComboBoxEdit4
+        '
+        Me.ComboBoxEdit4.EditValue = "0"
+        Me.ComboBoxEdit4.Location = New System.Drawing.Point(190, 104)
+        Me.ComboBoxEdit4.Name = "ComboBoxEdit4"
+        Me.ComboBoxEdit4.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ComboBoxEdit4.Properties.Appearance.Options.UseFont = True
+        Me.ComboBoxEdit4.Properties.AppearanceDropDown.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ComboBoxEdit4.Properties.AppearanceDropDown.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ComboBoxEdit4.Properties.AppearanceDropDown.BorderColor = System.Drawing.Color.PaleGoldenrod
+        Me.ComboBoxEdit4.Properties.AppearanceDropDown.Options.UseBackColor = True
+        Me.ComboBoxEdit4.Properties.AppearanceDropDown.Options.UseBorderColor = True
+        Me.ComboBoxEdit4.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ComboBoxEdit4.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.ComboBoxEdit4.Size = New System.Drawing.Size(118, 18)
+        Me.ComboBoxEdit4.TabIndex = 5
+        Me.ComboBoxEdit4.ToolTip = "次梁工字钢型号"
+        '
+        'ComboBoxEdit3
+        '
+        Me.ComboBoxEdit3.EditValue = "工字钢"
+        Me.ComboBoxEdit3.Location = New System.Drawing.Point(190, 77)
+        Me.ComboBoxEdit3.Name = "ComboBoxEdit3"
+        Me.ComboBoxEdit3.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ComboBoxEdit3.Properties.Appearance.Options.UseFont = True
+        Me.ComboBoxEdit3.Properties.AppearanceDropDown.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ComboBoxEdit3.Properties.AppearanceDropDown.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ComboBoxEdit3.Properties.AppearanceDropDown.BorderColor = System.Drawing.Color.PaleGoldenrod
+        Me.ComboBoxEdit3.Properties.AppearanceDropDown.Options.UseBackColor = True
+        Me.ComboBoxEdit3.Properties.AppearanceDropDown.Options.UseBorderColor = True
+        Me.ComboBoxEdit3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ComboBoxEdit3.Properties.Items.AddRange(New Object() {"工字钢", "槽钢-槽口水平[", "槽钢-槽口竖向U"})
+        Me.ComboBoxEdit3.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.ComboBoxEdit3.Size = New System.Drawing.Size(118, 18)
+        Me.ComboBoxEdit3.TabIndex = 4
+        Me.ComboBoxEdit3.ToolTip = "次梁截面特征"
+        '
+        'ComboBoxEdit1
+        '
+        Me.ComboBoxEdit1.EditValue = "0"
+        Me.ComboBoxEdit1.Location = New System.Drawing.Point(190, 50)
+        Me.ComboBoxEdit1.Name = "ComboBoxEdit1"
+        Me.ComboBoxEdit1.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ComboBoxEdit1.Properties.Appearance.Options.UseFont = True
+        Me.ComboBoxEdit1.Properties.AppearanceDropDown.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ComboBoxEdit1.Properties.AppearanceDropDown.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ComboBoxEdit1.Properties.AppearanceDropDown.BorderColor = System.Drawing.Color.PaleGoldenrod
+        Me.ComboBoxEdit1.Properties.AppearanceDropDown.Options.UseBackColor = True
+        Me.ComboBoxEdit1.Properties.AppearanceDropDown.Options.UseBorderColor = True
+        Me.ComboBoxEdit1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ComboBoxEdit1.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.ComboBoxEdit1.Size = New System.Drawing.Size(118, 18)
+        Me.ComboBoxEdit1.TabIndex = 3
+        Me.ComboBoxEdit1.ToolTip = "主梁工字钢型号"
+        '
+        'ComboBoxEdit2
+        '
+        Me.ComboBoxEdit2.EditValue = "工字钢"
+        Me.ComboBoxEdit2.Location = New System.Drawing.Point(190, 23)
+        Me.ComboBoxEdit2.Name = "ComboBoxEdit2"
+        Me.ComboBoxEdit2.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ComboBoxEdit2.Properties.Appearance.Options.UseFont = True
+        Me.ComboBoxEdit2.Properties.AppearanceDropDown.BackColor = System.Drawing.Color.FromArgb(CType(CType(236, Byte), Integer), CType(CType(246, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ComboBoxEdit2.Properties.AppearanceDropDown.BackColor2 = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
+        Me.ComboBoxEdit2.Properties.AppearanceDropDown.BorderColor = System.Drawing.Color.PaleGoldenrod
+        Me.ComboBoxEdit2.Properties.AppearanceDropDown.Options.UseBackColor = True
+        Me.ComboBoxEdit2.Properties.AppearanceDropDown.Options.UseBorderColor = True
+        Me.ComboBoxEdit2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
+        Me.ComboBoxEdit2.Properties.Items.AddRange(New Object() {"工字钢", "槽钢-槽口水平[", "槽钢-槽口竖向U"})
+        Me.ComboBoxEdit2.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me.ComboBoxEdit2.Size = New System.Drawing.Size(118, 18)
+        Me.ComboBoxEdit2.TabIndex = 2
+        Me.ComboBoxEdit2.ToolTip = "主梁截面特征"
+        '
+        'TextEdit3
+        '
+        Me.TextEdit3.EditValue = My.Resources.Resource1.pkpmcn
+        Me.TextEdit3.EnterMoveNextControl = True
+        Me.TextEdit3.Location = New System.Drawing.Point(229, 227)
+        Me.TextEdit3.Name = "TextEdit3"
+        Me.TextEdit3.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TextEdit3.Properties.Appearance.Options.UseFont = True
+        Me.TextEdit3.Properties.DisplayFormat.FormatString = "#.00"
+        Me.TextEdit3.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
+        Me.TextEdit3.Properties.Mask.EditMask = "f"
+        Me.TextEdit3.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
+        Me.TextEdit3.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.TextEdit3.Size = New System.Drawing.Size(79, 18)
+        Me.TextEdit3.TabIndex = 8
+        Me.TextEdit3.ToolTip = "主梁间距几倍于立杆间距"
+        '
+        'TextEdit2
+        '
+        Me.TextEdit2.EditValue = My.Resources.Resource1.pkpmcn
         Me.InitializeComponentPart2()
         Me.InitializeComponentPart3()
         Me.InitializeComponentPart4()
