@@ -95,6 +95,8 @@ Public Class DataLockFormsTests
         frm.ComboBoxEdit6.SelectedIndex = 3
         Dim lines() As String = InputLines(frm, "CAL_TPANKOUZCJ.DAT")
         Assert.Equal({"1", "1.1", "1.2"}, {lines(0), lines(1), lines(7)})
+        ' The handler's cantilever form has its load panel on the form, where it can be typed into.
+        Assert.IsType(Of frmPanKouXT2021)(New frmPanKouXT2021().HeZhai_JSJ1.FindForm())
     End Sub
 
 End Class
