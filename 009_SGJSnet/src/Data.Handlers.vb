@@ -66,8 +66,4 @@ Partial Module Data
         gblnFilishData = True
     End Sub
 
-    Private Sub UpdateDataSuspendLoad(ByVal blnToData As Boolean, ByVal clsForm As Object)
-        UpdateFormControls(blnToData, clsForm)
-    End Sub
-
 End Module
