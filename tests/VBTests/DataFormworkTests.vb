@@ -68,4 +68,34 @@ Public Class DataFormworkTests
         Assert.Contains("F1=22.44kN/m2", Book(frm))
     End Sub
 
+    <Fact>
+    Public Sub PileFoundationBookComputesFromThePileLength()
+        Dim frm As FRMPEGBASE_GF = Open(Of FRMPEGBASE_GF)("10001")
+        With frm.TowerParam1
+            .ComboBoxEdit1.SelectedIndex = 1             ' 按塔吊说明书计算
+            .TextEdit3.Text = "40" : .TextEdit4.Text = "1.6" : .TextEdit1.Text = "450" : .TextEdit2.Text = "60"
+            .PopupContainerEdit1.Text = "630" : .PopupContainerEdit2.Text = "800"
+            .TextEdit5.Text = "1500" : .TextEdit6.Text = "1800" : .TextEdit7.Text = "500"
+            .TextEdit11.Text = "30" : .TextEdit13.Text = "450" : .TextEdit12.Text = "70"
+        End With
+        frm.TextEdit5.Text = "5" : frm.TextEdit11.Text = "1.35" : frm.TextEdit12.Text = "200"
+        frm.TextEdit13.Text = "-1" : frm.TextEdit14.Text = "-3" : frm.TextEdit15.Text = "0.5"
+        frm.ComboBoxEdit4.Text = "C35" : frm.ComboBoxEdit5.Text = "C30"
+        frm.TextEdit16.Text = "0.8" : frm.TextEdit17.Text = "3.2" : frm.PopupContainerEdit1.Text = "0"
+        frm.ComboBoxEdit6.Text = "HRB400" : frm.TextEdit1.Text = "360" : frm.ComboBoxEdit11.Text = "20"
+        frm.ComboBoxEdit12.Text = "12" : frm.PopupContainerEdit3.Text = "0.65"
+        frm.ComboBoxEdit3.Text = "HRB400" : frm.TextEdit2.Text = "360" : frm.ComboBoxEdit2.Text = "25"
+        frm.ComboBoxEdit10.Text = "150" : frm.ComboBoxEdit16.Text = "20" : frm.ComboBoxEdit15.Text = "150"
+        frm.TextEdit19.Text = "50" : frm.ComboBoxEdit13.Text = "20" : frm.ComboBoxEdit14.Text = "8"
+        frm.SpinEdit1.Text = "1"                         ' one soil layer
+        frm.TuGrid1.dt.Rows(0).ItemArray = New Object() {"粘土", "30", "50", "1000"}
+        frm.TextEdit20.Text = "10"
+        Dim strBook As String = Book(frm)
+        Assert.Contains("桩入土深度:10m", strBook)
+        Assert.Contains("Ra=3.20×(10×50)+1000×0.64=2240.00kN", strBook)   ' u·qsa·l + qpa·Ap
+
+        frm.TextEdit20.Text = "20"
+        Assert.Contains("Ra=3.20×(20×50)+1000×0.64=3840.00kN", Book(frm))
+    End Sub
+
 End Class
