@@ -1,5 +1,6 @@
 Imports SGJSnet
 Imports System.Windows.Forms
+Imports System.Linq
 
 ' Issue 25: the formwork, tower-crane foundation and other forms routed to UpdateDataTemplate,
 ' UpdateDataSavage(1), UpdateDataGeneralMJ, UpdateDataJsJ, UpdateDataSuspendLoad and
@@ -120,6 +121,26 @@ Public Class DataFormworkTests
         Finally
             If blnMade Then File.Delete(strPic)
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub PileStabilityInputFileHoldsTheFieldsAndTables()
+        Dim frm As frmPegSteady = Open(Of frmPegSteady)("100031")
+        frm.TextEdit1.Text = "-8" : frm.TextEdit2.Text = "6" : frm.TextEdit7.Text = "1800"
+        frm.ComboBoxEdit1.SelectedIndex = 1              ' 矩形荷载
+        frm.InitData2()                                  ' the support table, as the form's Load makes it
+        frm.SpinEdit3.Text = "2"
+        frm.dt_zc.Rows(0)(1) = "-2" : frm.dt_zc.Rows(0)(2) = "120"
+        frm.dt_zc.Rows(1)(1) = "-5" : frm.dt_zc.Rows(1)(2) = "150"
+        Data.UpdateData(True, frm)
+        Assert.True(CBool(frm.GetType().GetMethod("SaveDataToFile", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, Nothing)))
+        Dim strLines() As String = File.ReadAllLines(getCFGPath() & "CAL_PegSteady.DAT")
+        File.Delete(getCFGPath() & "CAL_PegSteady.DAT")
+        Assert.Equal(New String() {"-8", "6"}, strLines.Take(2).ToArray())
+        Assert.Equal("1800", strLines(6))
+        Assert.Equal("1", strLines(8))
+        ' The support table's rows end the file: their count, then elevation and force of each.
+        Assert.Equal(New String() {"2##############", "-2", "120", "-5", "150"}, strLines.Skip(strLines.Length - 5).ToArray())
     End Sub
 
 End Class
