@@ -143,4 +143,21 @@ Public Class DataFormworkTests
         Assert.Equal(New String() {"2##############", "-2", "120", "-5", "150"}, strLines.Skip(strLines.Length - 5).ToArray())
     End Sub
 
+    <Fact>
+    Public Sub BeamSupportInputFileHoldsTheTypedValues()
+        Dim frm As frmBeamA = Open(Of frmBeamA)("10021")
+        frm.TextEdit14.Text = "0.35" : frm.TextEdit15.Text = "0.9"
+        frm.ComboBoxEdit7.Text = "0.9" : frm.TextEdit9.Text = "8.5"
+        frm.yTubeD.Text = "48.3" : frm.yTubeT.Text = "3.2"
+        Data.UpdateData(True, frm)
+        Assert.True(CBool(frm.GetType().GetMethod("SaveDataToFile", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, Nothing)))
+        Dim strLines() As String = File.ReadAllLines(getCFGPath() & "CAL_TLKBEAMA.DAT")
+        File.Delete(getCFGPath() & "CAL_TLKBEAMA.DAT")
+        ' Beam width and height, the pole spacing along the beam, the height, the pole's tube.
+        Assert.Equal(New String() {"0.35", "0.9"}, strLines.Skip(10).Take(2).ToArray())
+        Assert.Equal("0.9", strLines(13))
+        Assert.Equal("8.5", strLines(18))
+        Assert.Equal(New String() {"48.3", "3.2"}, strLines.Skip(23).Take(2).ToArray())
+    End Sub
+
 End Class
