@@ -58,7 +58,7 @@ Partial Public Class frmKouJianJSJ_SH
         If Strings.Right(PicPath, 1) = "\" Then
             PicPath = PicPath & "bmp\"
         Else
-            PicPath = PicPath & "\bmp\"
+            PicPath = PicPath & "/bmp/"
         End If
 
         ' Image.FromFile throws if the bitmap is missing, and it keeps the file locked while the

@@ -82,7 +82,7 @@ Partial Public Class frmManTangJSJ_SH
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
         PictureEdit1.Image = Image.FromFile(strPath & "JSJ_SH_109.bmp")
         PictureEdit2.Image = Image.FromFile(strPath & "JSJ_SH_110.bmp")

@@ -60,12 +60,12 @@ Partial Public Class frmSmallLargeJSJ_SH
         Dim strPath As String
         strPath = app.path
 
-        ' app.path may or may not end in a backslash. Both branches give a path ending in "bmp\".
+        ' app.path may or may not end in a backslash. Both branches give a path ending in the bmp folder.
         If Strings.Right(strPath, 1) = "\" Then
 
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
 
         End If
 

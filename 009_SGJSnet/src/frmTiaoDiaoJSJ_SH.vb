@@ -15,13 +15,13 @@ Partial Public Class frmTiaoDiaoJSJ_SH
         Dim s1 As String
         s1 = app.path
         If Strings.Right(s1, 1) <> "\" Then
-            s1 = s1 & "\"
+            s1 = s1 & "/"
         Else
             s1 = s1
         End If
         ' FromFile throws if the bitmap is missing, and keeps the file locked while the image is
         ' shown.
-        PictureEdit1.Image = System.Drawing.Image.FromFile(s1 & "bmp\16.05.diao-1.bmp")
+        PictureEdit1.Image = System.Drawing.Image.FromFile(s1 & "bmp/16.05.diao-1.bmp")
 
     End Sub
     Private Sub LoadControl()

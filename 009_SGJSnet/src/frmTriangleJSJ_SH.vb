@@ -40,19 +40,19 @@ Partial Public Class frmTriangleJSJ_SH
 
         Dim strTemp As String = app.path()
 
-        ' Ensure a trailing backslash so the bitmap paths join correctly.
+        ' Ensure a trailing separator so the bitmap paths join correctly.
         If Strings.Right(strTemp, 1) <> "\" Then
-            strTemp = strTemp & "\"
+            strTemp = strTemp & "/"
         Else
             strTemp = strTemp
         End If
         ' Any blnSH other than 0 or 1 leaves both pictures empty.
         If blnSH = 0 Then
-            PictureEdit1.Image = Image.FromFile(strTemp & "bmp\16.01.SmallLargeJSJ-2.bmp")
-            PictureEdit2.Image = Image.FromFile(strTemp & "bmp\16.01.SmallLargeJSJ-3.bmp")
+            PictureEdit1.Image = Image.FromFile(strTemp & "bmp/16.01.SmallLargeJSJ-2.bmp")
+            PictureEdit2.Image = Image.FromFile(strTemp & "bmp/16.01.SmallLargeJSJ-3.bmp")
         ElseIf blnSH = 1 Then
-            PictureEdit1.Image = Image.FromFile(strTemp & "bmp\16.01.tiaodiao-1.bmp")
-            PictureEdit2.Image = Image.FromFile(strTemp & "bmp\16.01.tiaodiao-2.bmp")
+            PictureEdit1.Image = Image.FromFile(strTemp & "bmp/16.01.tiaodiao-1.bmp")
+            PictureEdit2.Image = Image.FromFile(strTemp & "bmp/16.01.tiaodiao-2.bmp")
         End If
 
     End Sub
