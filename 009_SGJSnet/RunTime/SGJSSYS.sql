@@ -3,6 +3,8 @@
 -- MenuTable: the tool tree (IsJS=1) and the scheme tree (IsAddFangan=1 or IsJS=0) of frmMainDev.
 -- mtype 1 is a group, 2 a module; mVersion is the edition filter of frmMainDev.loadTreeNodNew:
 -- 1 general, 2 tower-crane foundation (also the tower edition), 3 winter construction (winter edition only).
+-- The 石化脚手架 group (53, MdiMenu.SetMBMenu_SH, which setMenu gives editions 10, 98, 902 and 903) is
+-- general (1): their gVersion 3 shows 1, 2 and 51; its ids whose forms are not in the project stay out.
 -- Each module row has its form in MenuInterface.mnuInterface; ids and captions follow MdiMenu.
 CREATE TABLE MenuTable (mid TEXT PRIMARY KEY, pmenuid TEXT, mshowtext TEXT, mtype INTEGER, mOrder INTEGER,
   IsVisible INTEGER, IsJS INTEGER, IsAddFangan INTEGER, mVersion INTEGER);
@@ -17,6 +19,7 @@ INSERT INTO MenuTable VALUES('10','','基坑工程',1,8,1,0,1,1);
 INSERT INTO MenuTable VALUES('12','','冬期施工',1,9,1,1,0,3);
 INSERT INTO MenuTable VALUES('23','','市政工程',1,10,1,1,0,1);
 INSERT INTO MenuTable VALUES('27','','降排水工程',1,11,1,1,0,1);
+INSERT INTO MenuTable VALUES('53','','石化脚手架',1,12,1,1,0,1);
 INSERT INTO MenuTable VALUES('20023','0','落地式钢管脚手架计算',2,1,1,1,0,1);
 INSERT INTO MenuTable VALUES('20024','0','型钢悬挑脚手架计算',2,2,1,1,0,1);
 INSERT INTO MenuTable VALUES('20025','0','型钢悬挑脚手架带联梁计算',2,3,1,1,0,1);
@@ -92,6 +95,12 @@ INSERT INTO MenuTable VALUES('S10403','23','牵引索计算',2,3,1,1,0,1);
 INSERT INTO MenuTable VALUES('S10701','23','常用爆破计算一',2,4,1,1,0,1);
 INSERT INTO MenuTable VALUES('S10702','23','常用爆破计算二',2,5,1,1,0,1);
 INSERT INTO MenuTable VALUES('10022','27','基坑涌水量计算',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('SH20111','53','钢管挑支架斜撑计算',2,1,1,1,0,1);
+INSERT INTO MenuTable VALUES('SH20108','53','吊架操作架设计计算',2,2,1,1,0,1);
+INSERT INTO MenuTable VALUES('SH20103','53','石化下小上大变径脚手架规范计算',2,3,1,1,0,1);
+INSERT INTO MenuTable VALUES('SH20104','53','不等直径脚手架斜撑形式计算',2,4,1,1,0,1);
+INSERT INTO MenuTable VALUES('SH20101','53','双排标准扣件脚手架计算',2,5,1,1,0,1);
+INSERT INTO MenuTable VALUES('SH20109','53','石化满堂脚手架设计计算',2,6,1,1,0,1);
 INSERT INTO MenuTable VALUES('A11202','0','落地式脚手架方案',2,1,1,0,0,1);
 INSERT INTO MenuTable VALUES('A11203','0','悬挑式脚手架方案',2,2,1,0,0,1);
 INSERT INTO MenuTable VALUES('A11205','0','悬挑式带联梁脚手架方案',2,3,1,0,0,1);

@@ -62,6 +62,22 @@ Module MenuInterface
             Case "202111004"
                 frm = frmBJLunKouManTang : frmBJLunKouManTang.ShowMe()
 
+            '////////////////石化脚手架//////////////////////
+            ' frmTriangleJSJ_SH and its book (606) take their layout from blnSH: 1 the steel-tube
+            ' cantilever brace, 0 the brace of the unequal-diameter scaffold (异形结构…斜撑形式).
+            Case "SH20111"
+                blnSH = 1 : frm = frmTriangleJSJ_SH : frmTriangleJSJ_SH.ShowMe()
+            Case "SH20104"
+                blnSH = 0 : frm = frmTriangleJSJ_SH : frmTriangleJSJ_SH.ShowMe()
+            Case "SH20108"
+                frm = frmTiaoDiaoJSJ_SH : frmTiaoDiaoJSJ_SH.ShowMe()
+            Case "SH20103"
+                frm = frmSmallLargeJSJ_SH : frmSmallLargeJSJ_SH.ShowMe()
+            Case "SH20101"
+                frm = frmKouJianJSJ_SH : frmKouJianJSJ_SH.ShowMe()
+            Case "SH20109"
+                frm = frmManTangJSJ_SH : frmManTangJSJ_SH.ShowMe()
+
             '////////////////模板//////////////////////
             Case "100181"
                 frm = frmTemplateDesign : frmTemplateDesign.ShowMe()

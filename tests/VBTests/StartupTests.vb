@@ -23,11 +23,13 @@ Public Class StartupTests
             Assert.Equal("落地式卸料平台计算", MenuInterface.mnuInterface("20027").Text)
             Assert.Null(MenuInterface.mnuInterface("no such id"))
 
-            ' Forms whose designer part is not in the code open with the fields their code names.
-            For Each strId As String In New String() {"10095", "A11503", "A11505", "A11506"}
+            ' Forms whose designer part is not in the code open with the fields their code names; so do
+            ' the 石化脚手架 forms (SH…), SH20104 and SH20111 on the one form, whose Load lays it out by blnSH.
+            For Each strId As String In New String() {"10095", "A11503", "A11505", "A11506", "SH20111", "SH20108", "SH20103", "SH20104", "SH20101", "SH20109"}
                 frmMain.OpenNode(Change2Key(strId, True))
                 frm = Array.Find(frmMain.MdiChildren, Function(f) f.Text = MdiMain.gFunName)
                 Assert.NotEmpty(frm.Controls.Find("TextEdit1", True))
+                If strId = "SH20111" Then Assert.Equal(1, mdlPublic.blnSH)
                 frm.Close()
             Next
         Finally
