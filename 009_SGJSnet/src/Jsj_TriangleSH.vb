@@ -142,7 +142,7 @@ Partial Public Class Jsj_TriangleSH
         m_Qt1 = c2dbl(getdata(FindValue("三角架其他荷载", "")))
         m_fStre = c2dbl(getdata(FindValue("三角架钢管强度折减系数", "")))
         H3_Xie = c2dbl(getdata(FindValue("三角架架体总高度", "")))
-        m_nLian = CInt(getdata(FindValue("三角架斜杆与上下立杆连结层数", "")))
+        m_nLian = c2dbl(getdata(FindValue("三角架斜杆与上下立杆连结层数", "")))
 
         m_nCength = CInt(getdata(FindValue("三角架钢管类型", "")))
         m_strType = getdata(FindValue("三角架钢管类型s", ""))

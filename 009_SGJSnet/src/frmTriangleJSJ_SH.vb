@@ -21,13 +21,13 @@ Partial Public Class frmTriangleJSJ_SH
         If Not IsTableJSS(calType) Then gclsOutPut.WriteBook(app.path() & "\bmp\", app.path() & "\", 606, Me, "")
     End Sub
     ''' <summary>
-    ''' Rejects input unless total height (TextEdit13) is strictly greater than upper frame height
+    ''' Unless blnSH is 1 (total height hidden), rejects input unless total height (TextEdit13) is strictly greater than upper frame height
     ''' (TextEdit6). Val gives 0 for empty text, so an empty total fails.
     ''' </summary>
     Private Function CheckData() As Boolean
         Dim Passed As Boolean
         Passed = False
-        If Val(TextEdit13.Text) <= Val(TextEdit6.Text) Then
+        If blnSH <> 1 AndAlso Val(TextEdit13.Text) <= Val(TextEdit6.Text) Then
             MsgBox("上部架体高度与架体总高度数据不合理，请检查!")
             TextEdit13.Focus()
             Exit Function
