@@ -21,13 +21,13 @@ Partial Public Class frmTriangleJSJ_SH
         If Not IsTableJSS(calType) Then gclsOutPut.WriteBook(app.path() & "\bmp\", app.path() & "\", 606, Me, "")
     End Sub
     ''' <summary>
-    ''' Rejects input unless total height (TextEdit13) is strictly greater than upper frame height
+    ''' Unless blnSH is 1 (total height hidden), rejects input unless total height (TextEdit13) is strictly greater than upper frame height
     ''' (TextEdit6). Val gives 0 for empty text, so an empty total fails.
     ''' </summary>
     Private Function CheckData() As Boolean
         Dim Passed As Boolean
         Passed = False
-        If Val(TextEdit13.Text) <= Val(TextEdit6.Text) Then
+        If blnSH <> 1 AndAlso Val(TextEdit13.Text) <= Val(TextEdit6.Text) Then
             MsgBox("上部架体高度与架体总高度数据不合理，请检查!")
             TextEdit13.Focus()
             Exit Function
@@ -40,19 +40,19 @@ Partial Public Class frmTriangleJSJ_SH
 
         Dim strTemp As String = app.path()
 
-        ' Ensure a trailing backslash so the bitmap paths join correctly.
+        ' Ensure a trailing separator so the bitmap paths join correctly.
         If Strings.Right(strTemp, 1) <> "\" Then
-            strTemp = strTemp & "\"
+            strTemp = strTemp & "/"
         Else
             strTemp = strTemp
         End If
         ' Any blnSH other than 0 or 1 leaves both pictures empty.
         If blnSH = 0 Then
-            PictureEdit1.Image = Image.FromFile(strTemp & "bmp\16.01.SmallLargeJSJ-2.bmp")
-            PictureEdit2.Image = Image.FromFile(strTemp & "bmp\16.01.SmallLargeJSJ-3.bmp")
+            PictureEdit1.Image = Image.FromFile(strTemp & "bmp/16.01.SmallLargeJSJ-2.bmp")
+            PictureEdit2.Image = Image.FromFile(strTemp & "bmp/16.01.SmallLargeJSJ-3.bmp")
         ElseIf blnSH = 1 Then
-            PictureEdit1.Image = Image.FromFile(strTemp & "bmp\16.01.tiaodiao-1.bmp")
-            PictureEdit2.Image = Image.FromFile(strTemp & "bmp\16.01.tiaodiao-2.bmp")
+            PictureEdit1.Image = Image.FromFile(strTemp & "bmp/16.01.tiaodiao-1.bmp")
+            PictureEdit2.Image = Image.FromFile(strTemp & "bmp/16.01.tiaodiao-2.bmp")
         End If
 
     End Sub
