@@ -180,7 +180,7 @@ Partial Public Class FRMPEGBASE_Steel
         If Strings.Right(sAppPath, 1) = "\" Then
             sAppPath = sAppPath & "bmp\"
         Else
-            sAppPath = sAppPath & "\bmp\"
+            sAppPath = sAppPath & "/bmp/"
         End If
 
         ' Image.FromFile throws if the file is missing, and GDI+ keeps the file open while the

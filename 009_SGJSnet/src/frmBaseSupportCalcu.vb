@@ -14,7 +14,7 @@ Partial Public Class frmBaseSupportCalcu
         If Strings.Right(pic, 1) = "\" Then
             pic = pic & "bmp\"
         Else
-            pic = pic & "\bmp\"
+            pic = pic & "/bmp/"
         End If
 
         PictureEdit1.Image = Image.FromFile(pic & "1.2.bmp")

@@ -9,7 +9,7 @@ Partial Public Class frmConcreteYLCal
         If Strings.Right(mypath, 1) = "\" Then
             mypath = mypath & "bmp\"
         Else
-            mypath = mypath & "\bmp\"
+            mypath = mypath & "/bmp/"
         End If
         PictureEdit1.Image = System.Drawing.Image.FromFile(mypath & "WLOAD.bmp")
 

@@ -15,7 +15,7 @@ Partial Public Class frmGeGouPeg
         If Strings.Right(s, 1) = "\" Then
             sPath = s & "bmp\"
         Else
-            sPath = s & "\bmp\"
+            sPath = s & "/bmp/"
         End If
 
         ' Image.FromFile throws when the file is missing and keeps the file open while the image

@@ -88,7 +88,7 @@ Partial Public Class frmLianQ
         If Strings.Right(strPath, 1) = "\" Then
             strPath = strPath & "bmp\"
         Else
-            strPath = strPath & "\bmp\"
+            strPath = strPath & "/bmp/"
         End If
 
         Dim strTuPianName As String

@@ -149,7 +149,7 @@ line:
         If Strings.Right(strFile, 1) = "\" Then
             strFile = strFile & "bmp\"
         Else
-            strFile = strFile & "\bmp\"
+            strFile = strFile & "/bmp/"
         End If
 
         ' Image.FromFile throws if the bitmap is missing from the bmp folder.
