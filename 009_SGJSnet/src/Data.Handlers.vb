@@ -1,10 +1,9 @@
 Partial Module Data
 
-    ' The handlers below are the ones Data.2.vb routes to that no piece holds. The code gives no
-    ' table of which control carries which named value for these forms, so each form's input
-    ' controls are stored under "<form name>.<control name>" for the current item and put back
-    ' from there; the panels SetOtherParam knows (materials, struts, ties, wind) keep their named
-    ' values.
+    ' The generic transfer that the Data.UpdateData*.vb handlers call for the few forms whose
+    ' designers are not in the code: for the controls that nothing tells the named value of, each is
+    ' stored under "<form name>.<control name>" for the current item and put back from there, so a
+    ' reopened item shows them again.
 
     ''' <summary>
     ''' Moves the value of every input control inside ctlParent (text boxes and editors, lists,
