@@ -158,9 +158,9 @@ Public Class clsTemplateDesignOutPut
         '----------------------------------------------------------------------------
         If vc混凝土的初凝时间 = 0 Then vc混凝土的初凝时间 = 200 / (Tr混凝土的入模温度 + 15)
         ' With the defaults this is 0.22×24×5.714×1×0.85×√2.5 ≈ 40.55 kN/m². Formula 2 multiplies
-        ' the density by the F2 input.
+        ' the density by the height H from the pressure point to the top of the fresh concrete.
         F1公式1 = 0.22 * GammaC混凝土重力密度 * vc混凝土的初凝时间 * GammaCj近似SELFRFL1 * div1 * V浇筑速度 ^ 0.5 '单位是kN/m2
-        F1公式2 = GammaC混凝土重力密度 * F2倾倒混凝土时产生的载荷
+        F1公式2 = GammaC混凝土重力密度 * Val(Data.getdata(Data.FindValue("柱模板砼侧压力计算位置至新浇砼顶面总高", "")))
 
         WriteT1("柱模板设计计算书", False)
         frmTestMyControl.MyRechTxt1.InsertLineString("", False)

@@ -49,11 +49,12 @@ Public Class DataFormworkTests
         frm.TextEdit1.Text = "600" : frm.TextEdit2.Text = "500"
         frm.TextEdit4.Text = "50" : frm.TextEdit5.Text = "100" : frm.TextEdit6.Text = "250"
         frm.ButtonEdit1.Text = "30" : frm.ButtonEdit2.Text = "2"
+        glngSign = 18   ' as the form's Load sets it for the dialog
         ' The lateral pressure dialog (新浇混凝土侧压力) keeps its values as it closes.
         Dim pour = Sub(ByVal strSpeed As String)
                        Using dlg As New frmConcreteYLCal
                            dlg.TextEdit1.Text = "24" : dlg.TextEdit2.Text = "5" : dlg.TextEdit3.Text = "20"
-                           dlg.TextEdit4.Text = strSpeed : dlg.TextEdit7.Text = "0.85"
+                           dlg.TextEdit4.Text = strSpeed : dlg.TextEdit7.Text = "0.85" : dlg.TextEdit5.Text = "3"
                            Data.UpdateData(True, dlg)
                        End Using
                    End Sub
@@ -64,6 +65,7 @@ Public Class DataFormworkTests
         Assert.Contains("木方间距l=250mm", strBook)
         Assert.Contains("V──混凝土的浇筑速度，取4m/h", strBook)
         Assert.Contains("F1=44.88kN/m2", strBook)   ' 0.22×24×5×0.85×√4
+        Assert.Contains("依据公式2可得  F1=72.00kN/m2", strBook)   ' γc×H = 24×3
 
         pour("1")
         Assert.Contains("F1=22.44kN/m2", Book(frm))
