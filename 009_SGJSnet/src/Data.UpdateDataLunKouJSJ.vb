@@ -20,7 +20,7 @@ Partial Module Data
                 SetFrmLunKouBeamA(blnToData, clsForm)
             Case "FRMLUNKOUBEAMGZ"
                 SetFrmLunKouBeamGZ(blnToData, clsForm)
-            Case "FRMBJLUNKOUJSJ"
+            Case "FRMBJLUNKOUJSJ", "FRMDBPANKOUJSJ2021"
                 SetFrmBJLunKouJSJ(blnToData, clsForm)
             Case "FRMBJLUNKOUXT"
                 SetFrmBJLunKouXT(blnToData, clsForm)
@@ -32,8 +32,6 @@ Partial Module Data
                 SetFrmBJLunKouBeamA(blnToData, clsForm)
             Case "FRMBJLUNKOUBEAMGZ"
                 SetFrmBJLunKouBeamGZ(blnToData, clsForm)
-            Case "FRMDBPANKOUJSJ2021"
-                SetFrmDbPanKouJSJ2021(blnToData, clsForm)
             Case "FRMDBPANKOUZCJ2021"
                 SetFrmDbPanKouZCJ2021(blnToData, clsForm)
             Case "FRMDBPANKOUBEAM2021"
@@ -981,9 +979,11 @@ Partial Module Data
     End Sub
 
     ''' <summary>
-    ''' 双排落地脚手架, 轮扣BJ (202111001): CAL_BJLKJsj.DAT and its book (Jsj_LunKou_BJ).
+    ''' 双排落地脚手架, 轮扣BJ (202111001): CAL_BJLKJsj.DAT and its book (Jsj_LunKou_BJ); also
+    ''' 插卡型钢管脚手架计算 (frmDbPanKouJSJ2021: CAL_JSJ.DAT and its book Jsj_LunKou_DB), which has the
+    ''' same controls and named values.
     ''' </summary>
-    Private Sub SetFrmBJLunKouJSJ(ByVal blnToData As Boolean, ByVal frm As frmBJLunKouJSJ)
+    Private Sub SetFrmBJLunKouJSJ(ByVal blnToData As Boolean, ByVal frm As Object)
         Dim lngItem As Integer
         With frm
             If blnToData Then
@@ -2102,122 +2102,6 @@ Partial Module Data
                 If lngItem <> -1 Then .ComboBoxEdit4.Text = getdata(lngItem)
                 lngItem = FindValue("BJLKBZ立杆板底纵向间距数值", "")
                 If lngItem <> -1 Then .ComboBoxEdit3.Text = getdata(lngItem)
-            End If
-        End With
-    End Sub
-
-    ''' <summary>
-    ''' 插卡型钢管脚手架计算: CAL_JSJ.DAT and its book (Jsj_LunKou_DB); the same controls and named values as
-    ''' frmBJLunKouJSJ.
-    ''' </summary>
-    Private Sub SetFrmDbPanKouJSJ2021(ByVal blnToData As Boolean, ByVal frm As frmDbPanKouJSJ2021)
-        Dim lngItem As Integer
-        With frm
-            If blnToData Then
-                SetValue("BJLKJ结构重要性系数", .TextEdit41.Text, "")
-                SetValue("BJLKJ钢管强度折减系数", .TextEdit6.Text, "")
-                SetValue("BJLKJ立杆的横距数值", .ComboBoxEdit6.Text, "")
-                SetValue("BJLKJ立杆的纵距数值", .ComboBoxEdit7.Text, "")
-                SetValue("BJLKJ步距数值", .ComboBoxEdit8.Text, "")
-                SetValue("BJLKJ立杆钢管直径", .Y_Fai.Text, "")
-                SetValue("BJLKJ立杆钢管壁厚", .Y_t.Text, "")
-                SetValue("BJLKJ水平杆钢管直径", .X_Fai.Text, "")
-                SetValue("BJLKJ水平杆钢管壁厚", .X_t.Text, "")
-                SetValue("BJLKJ立杆钢管材质", .Y_Mat.SelectedIndex, "")
-                SetValue("BJLKJ立杆钢管材质数值", .Y_Mat.Text, "")
-                SetValue("BJLKJ水平杆钢管材质", .X_Mat.SelectedIndex, "")
-                SetValue("BJLKJ水平杆钢管材质数值", .X_Mat.Text, "")
-                SetValue("BJLKJ自定义架体自重选择", IIf(.CheckEdit1.Checked, 1, 0), "")
-                SetValue("BJLKJ立杆每米结构自重标准值", .TextEdit3.Text, "")
-                SetValue("BJLKJ连墙件布置", .ComboBoxEdit10.SelectedIndex, "")
-                SetValue("BJLKJ连墙件布置s", .ComboBoxEdit10.Text, "")
-                SetValue("BJLKJ连墙件类型", .ComboBoxEdit9.SelectedIndex, "")
-                SetValue("BJLKJ脚手架搭设高度", .TextEdit1.Text, "")
-                SetValue("BJLKJ是否计算风载", IIf(.Wind_JSJ1.CheckEdit1.Checked, 1, 0), "")
-                SetValue("BJLKJ基本风压", .Wind_JSJ1.PopupContainerEdit3.Text, "")
-                SetValue("BJLKJ地面粗糙度类别", .Wind_JSJ1.ComboBoxEdit1.SelectedIndex, "")
-                SetValue("BJLKJ风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
-                SetValue("BJLKJ风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
-                SetValue("BJLKJ脚手板类型", .ComboBoxEdit4.SelectedIndex, "")
-                SetValue("BJLKJ脚手板自重标准值", .PopupContainerEdit4.Text, "")
-                SetValue("BJLKJ栏杆档板类型", .ComboBoxEdit14.SelectedIndex, "")
-                SetValue("BJLKJ栏杆脚手板标准值", .PopupContainerEdit2.Text, "")
-                SetValue("BJLKJ安全网自重标准值", .TextEdit5.Text, "")
-                SetValue("BJLKJ脚手板的铺设层数", .SpinEdit2.Text, "")
-                SetValue("BJLKJ均布荷载标准值", .PopupContainerEdit3.Text, "")
-                SetValue("BJLKJ同时施工层数", .SpinEdit3.Text, "")
-                SetValue("BJLKJ脚手架地基承载力调整系数", .PopupContainerEdit1.Text, "")
-                SetValue("BJLKJ基础底面面积", .TextEdit2.Text, "")
-                SetValue("BJLKJ地基承载力标准值", .ButtonEdit1.Text, "")
-                SetValue("BJLKJ内排架距离墙体长度", .TextEdit4.Text, "")
-            Else
-                ' Lists and check boxes first: their change handlers fill the fields beside them.
-                lngItem = FindValue("BJLKJ立杆钢管材质", "")
-                If lngItem <> -1 Then .Y_Mat.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("BJLKJ水平杆钢管材质", "")
-                If lngItem <> -1 Then .X_Mat.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("BJLKJ自定义架体自重选择", "")
-                If lngItem <> -1 Then .CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
-                lngItem = FindValue("BJLKJ连墙件布置", "")
-                If lngItem <> -1 Then .ComboBoxEdit10.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("BJLKJ连墙件类型", "")
-                If lngItem <> -1 Then .ComboBoxEdit9.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("BJLKJ是否计算风载", "")
-                If lngItem <> -1 Then .Wind_JSJ1.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
-                lngItem = FindValue("BJLKJ地面粗糙度类别", "")
-                If lngItem <> -1 Then .Wind_JSJ1.ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("BJLKJ脚手板类型", "")
-                If lngItem <> -1 Then .ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("BJLKJ栏杆档板类型", "")
-                If lngItem <> -1 Then .ComboBoxEdit14.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("BJLKJ结构重要性系数", "")
-                If lngItem <> -1 Then .TextEdit41.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ钢管强度折减系数", "")
-                If lngItem <> -1 Then .TextEdit6.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ立杆的横距数值", "")
-                If lngItem <> -1 Then .ComboBoxEdit6.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ立杆的纵距数值", "")
-                If lngItem <> -1 Then .ComboBoxEdit7.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ步距数值", "")
-                If lngItem <> -1 Then .ComboBoxEdit8.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ立杆钢管直径", "")
-                If lngItem <> -1 Then .Y_Fai.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ立杆钢管壁厚", "")
-                If lngItem <> -1 Then .Y_t.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ水平杆钢管直径", "")
-                If lngItem <> -1 Then .X_Fai.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ水平杆钢管壁厚", "")
-                If lngItem <> -1 Then .X_t.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ立杆每米结构自重标准值", "")
-                If lngItem <> -1 Then .TextEdit3.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ脚手架搭设高度", "")
-                If lngItem <> -1 Then .TextEdit1.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ基本风压", "")
-                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit3.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ风荷载高度变化系数", "")
-                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ风荷载体型系数", "")
-                If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ脚手板自重标准值", "")
-                If lngItem <> -1 Then .PopupContainerEdit4.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ栏杆脚手板标准值", "")
-                If lngItem <> -1 Then .PopupContainerEdit2.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ安全网自重标准值", "")
-                If lngItem <> -1 Then .TextEdit5.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ脚手板的铺设层数", "")
-                If lngItem <> -1 Then .SpinEdit2.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ均布荷载标准值", "")
-                If lngItem <> -1 Then .PopupContainerEdit3.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ同时施工层数", "")
-                If lngItem <> -1 Then .SpinEdit3.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ脚手架地基承载力调整系数", "")
-                If lngItem <> -1 Then .PopupContainerEdit1.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ基础底面面积", "")
-                If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ地基承载力标准值", "")
-                If lngItem <> -1 Then .ButtonEdit1.Text = getdata(lngItem)
-                lngItem = FindValue("BJLKJ内排架距离墙体长度", "")
-                If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
             End If
         End With
     End Sub
