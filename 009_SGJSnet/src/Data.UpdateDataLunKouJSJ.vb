@@ -2108,9 +2108,9 @@ Partial Module Data
 
     ''' <summary>
     ''' 轮扣式楼板模板支架计算, 山东版: CAL_TPANKOUZCJ.DAT and its book (Jsj_PanKou_High2021); the controls and named
-    ''' values of frmPanKouZCJ2021 that this form has.
+    ''' values of frmPanKouZCJ2021 that this form has (SetFrmPanKouZCJ2021 hands that form here for them).
     ''' </summary>
-    Private Sub SetFrmDbPanKouZCJ2021(ByVal blnToData As Boolean, ByVal frm As frmDbPanKouZCJ2021)
+    Private Sub SetFrmDbPanKouZCJ2021(ByVal blnToData As Boolean, ByVal frm As Object)
         Dim lngItem As Integer
         With frm
             If blnToData Then
