@@ -9,7 +9,8 @@ Module DesignerLayout
                                           "XtraTabPage", "TabPage", "SplitContainer", "SplitContainerControl", "XtraScrollableControl",
                                           "FlowLayoutPanel", "TableLayoutPanel", "PopupContainerControl"}
 
-    Public Sub Arrange(ByVal host As Control, ByVal parts As Object(), ByVal names As String())
+    ''' <summary>captions, where given, are the labels set before their inputs (Nothing or "" for none).</summary>
+    Public Sub Arrange(ByVal host As Control, ByVal parts As Object(), ByVal names As String(), Optional ByVal captions As String() = Nothing)
         Dim flow As New FlowLayoutPanel()
         flow.Name = "DesignerFlow"
         flow.Dock = DockStyle.Fill
@@ -25,6 +26,9 @@ Module DesignerLayout
                 ctl.Visible = False
                 host.Controls.Add(ctl)
             ElseIf Array.IndexOf(Boxes, strKind) < 0 AndAlso Not TypeOf ctl Is TabPage Then
+                If captions IsNot Nothing AndAlso i < captions.Length AndAlso Not String.IsNullOrEmpty(captions(i)) Then
+                    flow.Controls.Add(New Label() With {.Text = captions(i), .AutoSize = True})
+                End If
                 flow.Controls.Add(ctl)
             End If
         Next
