@@ -27,9 +27,14 @@ Module DesignerLayout
                 host.Controls.Add(ctl)
             ElseIf Array.IndexOf(Boxes, strKind) < 0 AndAlso Not TypeOf ctl Is TabPage Then
                 If captions IsNot Nothing AndAlso i < captions.Length AndAlso Not String.IsNullOrEmpty(captions(i)) Then
-                    flow.Controls.Add(New Label() With {.Text = captions(i), .AutoSize = True})
+                    ' The caption and its input stay side by side in one row, whatever column it falls in.
+                    Dim row As New FlowLayoutPanel() With {.AutoSize = True, .WrapContents = False}
+                    row.Controls.Add(New Label() With {.Text = captions(i), .AutoSize = True, .Anchor = AnchorStyles.Left})
+                    row.Controls.Add(ctl)
+                    flow.Controls.Add(row)
+                Else
+                    flow.Controls.Add(ctl)
                 End If
-                flow.Controls.Add(ctl)
             End If
         Next
         host.Controls.Add(flow)
