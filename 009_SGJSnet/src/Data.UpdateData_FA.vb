@@ -118,6 +118,10 @@ Partial Module Data
                             SetValue("悬挑式次梁截面特征", .ComboBoxEdit11.SelectedIndex, "")
                             SetValue("悬挑式次梁工字钢型号", .ComboBoxEdit10.SelectedIndex, "")
                         End If
+                        ' No reader names the tie connection (ComboBoxEdit2, its figure is the scheme's
+                        ' 连墙件的布置图) nor what TextEdit14 holds: they keep the generic transfer's names.
+                        SetValue("FRMXUANTIAOJSJ_FA.ComboBoxEdit2", .ComboBoxEdit2.SelectedIndex, "")
+                        SetValue("FRMXUANTIAOJSJ_FA.TextEdit14", .TextEdit14.Text, "")
                 End Select
             Else
                 Select Case UCase(.Name)
@@ -296,6 +300,10 @@ Partial Module Data
                             index = FindValue("悬挑式次梁工字钢型号", "")
                             If index <> -1 Then .ComboBoxEdit10.SelectedIndex = Val(getdata(index))
                         End If
+                        index = FindValue("FRMXUANTIAOJSJ_FA.ComboBoxEdit2", "")
+                        If index <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(index))
+                        index = FindValue("FRMXUANTIAOJSJ_FA.TextEdit14", "")
+                        If index <> -1 Then .TextEdit14.Text = getdata(index)
                 End Select
             End If
         End With
