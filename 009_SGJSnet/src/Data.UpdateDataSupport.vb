@@ -32,16 +32,18 @@ Partial Module Data
                 Call SetClingJSJ_YN(blnToData, clsForm)
             Case "FRMDOORSPEC"
                 Call SetDoorSpec(blnToData, clsForm)
-                ' Its designer is not in the code (DesignerLayout sets its controls out without
-                ' labels): what its own code or its wind panel tells is stored by name, the rest keeps
-                ' the generic transfer.
+                ' Its designer is not in the code (DesignerLayout sets its controls out, labelling the
+                ' mapped ones): what its own code, its wind panel or the sibling forms tell is stored by name,
+                ' the rest (the load group's counts and lists, the other frame sizes) keeps the generic
+                ' transfer.
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
             Case "FRMDOORMANTANG"
                 Call SetDoorManTang(blnToData, clsForm)
-                ' Its designer is not in the code (DesignerLayout sets its controls out without
-                ' labels): what its own code or its fields' names tell is stored by name, the rest keeps
-                ' the generic transfer.
+                ' Its designer is not in the code (DesignerLayout sets its controls out, labelling the
+                ' mapped ones): what its own code, its fields' names or the sibling forms tell is stored by
+                ' name, the rest (the load group's counts and lists, the frame spacing, total and rail
+                ' height) keeps the generic transfer.
                 UpdateFormControls(blnToData, clsForm)
                 Exit Sub
             Case "FRMPANKOUJSJ"
@@ -1087,7 +1089,9 @@ Partial Module Data
     ''' <summary>
     ''' 门式钢管脚手架 (frmDoorSpec, 20041): the values of CAL_Door.DAT that its code tells the control of:
     ''' the frame model (ComboBoxEdit1, which sets ho in TextEdit3 and, for the second model, the two
-    ''' tube lists), the soil factor GetXisu_JSJ writes (PopupContainerEdit2) and the wind panel.
+    ''' tube lists), the soil factor GetXisu_JSJ writes (PopupContainerEdit2), the bearing value its
+    ''' frmTable button fills (ButtonEdit1), the factor its button tells of (PopupContainerEdit1) and the
+    ''' wind panel; the foundation area, height, live load and storeys go as the sibling forms hold them.
     ''' </summary>
     Private Sub SetDoorSpec(ByVal blnToData As Boolean, ByVal frm As frmDoorSpec)
         Dim lngItem As Integer
@@ -1101,6 +1105,12 @@ Partial Module Data
                 SetValue("门架荷载参数设置风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
                 SetValue("门架荷载参数设置风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
                 SetValue("门架地基参数地基承降低系数", .PopupContainerEdit2.Text, "")
+                SetValue("门架地基参数基础底面扩展面积", .TextEdit2.Text, "") ' frmKouJianJSJ's TextEdit2 beside the same ButtonEdit1
+                SetValue("门架地基参数地基承载力标准值", .ButtonEdit1.Text, "")
+                SetValue("门架规格一榀门架承载力修正系数", .PopupContainerEdit1.Text, "")
+                SetValue("门架规格脚手架的搭设高度", .TextEdit1.Text, "") ' frmDoorManTang's TextEdit1 (gstrJSJdata height)
+                SetValue("门架荷载参数设置活荷载施工荷载均布标准", .TextEdit12.Text, "") ' Label45's field, as in frmDoorManTang
+                SetValue("门架荷载参数设置同时施工层数", .SpinEdit21.Text, "") ' the one count beside the loads
             Else
                 lngItem = FindValue("门架规格型号", "")
                 If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
@@ -1118,6 +1128,18 @@ Partial Module Data
                 If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
                 lngItem = FindValue("门架地基参数地基承降低系数", "")
                 If lngItem <> -1 Then .PopupContainerEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("门架地基参数基础底面扩展面积", "")
+                If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("门架地基参数地基承载力标准值", "")
+                If lngItem <> -1 Then .ButtonEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("门架规格一榀门架承载力修正系数", "")
+                If lngItem <> -1 Then .PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("门架规格脚手架的搭设高度", "")
+                If lngItem <> -1 Then .TextEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置活荷载施工荷载均布标准", "")
+                If lngItem <> -1 Then .TextEdit12.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置同时施工层数", "")
+                If lngItem <> -1 Then .SpinEdit21.Text = getdata(lngItem)
             End If
         End With
     End Sub
@@ -1126,7 +1148,10 @@ Partial Module Data
     ''' 门式满堂脚手架 (frmDoorManTang, 201801002): the values of CAL_DoorManTang.DAT that its code tells the
     ''' control of: the foundation check (CheckEdit1 enables ButtonEdit3, TextEdit23 and the soil factor
     ''' GetXisu_MB writes to PopupContainerEdit4), the slab check (CheckFloor and the FL… fields
-    ''' SlabCheckData reads) and the wind panel.
+    ''' SlabCheckData reads), the code list (ComboBoxEdit1, which locks the importance factor TextEdit8
+    ''' at 1 as frmPanKouManTang's list does), the frame type (ComboBoxEdit8, which fills ho, b, h1, b1
+    ''' and h2 in TextEdit14-18 in the file's order and the two tube lists), the height, span and step it
+    ''' hands the wind panel (TextEdit1, 2, 3) and the wind panel.
     ''' </summary>
     Private Sub SetDoorManTang(ByVal blnToData As Boolean, ByVal frm As frmDoorManTang)
         Dim lngItem As Integer
@@ -1147,6 +1172,23 @@ Partial Module Data
                 SetValue("门架荷载参数设置基本风压", .Wind_JSJ1.PopupContainerEdit3.Text, "")
                 SetValue("门架荷载参数设置风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
                 SetValue("门架荷载参数设置风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
+                SetValue("满堂架门架规范选择", .ComboBoxEdit1.SelectedIndex, "")
+                SetValue("满堂架门架门架支撑形式", .ComboBoxEdit4.SelectedIndex, "") ' the frame group's one list left
+                SetValue("满堂架门架门架类型", .ComboBoxEdit8.SelectedIndex, "")
+                SetValue("满堂架门架立杆钢管类型", .ComboBoxEdit2.SelectedIndex, "")
+                SetValue("满堂架门架加强杆的钢管类型", .ComboBoxEdit3.SelectedIndex, "")
+                SetValue("满堂架门架门架的几何尺寸ho", .TextEdit14.Text, "")
+                SetValue("满堂架门架门架的几何尺寸b", .TextEdit15.Text, "")
+                SetValue("满堂架门架门架的几何尺寸h1", .TextEdit16.Text, "")
+                SetValue("满堂架门架门架的几何尺寸b1", .TextEdit17.Text, "")
+                SetValue("满堂架门架门架的几何尺寸h2", .TextEdit18.Text, "")
+                SetValue("满堂架门架步距", .TextEdit3.Text, "") ' gstrJSJdata: height, la, step as the wind panel reads them
+                SetValue("满堂架门架跨距", .TextEdit2.Text, "")
+                SetValue("满堂架门架脚手架的搭设高度", .TextEdit1.Text, "")
+                SetValue("满堂架门架一榀门架承载力修正系数", .PopupContainerEdit1.Text, "") ' as frmDoorSpec's PopupContainerEdit1
+                SetValue("满堂架门架结构重要性系数", .TextEdit8.Text, "")
+                SetValue("门架荷载参数设置活荷载施工荷载均布标准", .TextEdit12.Text, "") ' Label45's field beside SpinEdit21
+                SetValue("门架荷载参数设置同时施工层数", .SpinEdit21.Text, "")
             Else
                 lngItem = FindValue("门架是否验算地基承载力", "")
                 If lngItem <> -1 Then .CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
@@ -1156,6 +1198,40 @@ Partial Module Data
                 If lngItem <> -1 Then .FLSteelLevel.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("楼板的混凝土号", "")
                 If lngItem <> -1 Then .FLConLevel.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("满堂架门架规范选择", "")
+                If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("满堂架门架门架支撑形式", "")
+                If lngItem <> -1 Then .ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("满堂架门架门架类型", "")
+                If lngItem <> -1 Then .ComboBoxEdit8.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("满堂架门架立杆钢管类型", "")
+                If lngItem <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("满堂架门架加强杆的钢管类型", "")
+                If lngItem <> -1 Then .ComboBoxEdit3.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("满堂架门架门架的几何尺寸ho", "")
+                If lngItem <> -1 Then .TextEdit14.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架门架的几何尺寸b", "")
+                If lngItem <> -1 Then .TextEdit15.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架门架的几何尺寸h1", "")
+                If lngItem <> -1 Then .TextEdit16.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架门架的几何尺寸b1", "")
+                If lngItem <> -1 Then .TextEdit17.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架门架的几何尺寸h2", "")
+                If lngItem <> -1 Then .TextEdit18.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架步距", "")
+                If lngItem <> -1 Then .TextEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架跨距", "")
+                If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架脚手架的搭设高度", "")
+                If lngItem <> -1 Then .TextEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架一榀门架承载力修正系数", "")
+                If lngItem <> -1 Then .PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架结构重要性系数", "")
+                If lngItem <> -1 Then .TextEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置活荷载施工荷载均布标准", "")
+                If lngItem <> -1 Then .TextEdit12.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置同时施工层数", "")
+                If lngItem <> -1 Then .SpinEdit21.Text = getdata(lngItem)
                 lngItem = FindValue("门架地基参数地基承载力标准值", "")
                 If lngItem <> -1 Then .ButtonEdit3.Text = getdata(lngItem)
                 lngItem = FindValue("门架地基参数基础底面扩展面积", "")
