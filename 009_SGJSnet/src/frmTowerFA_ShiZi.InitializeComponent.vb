@@ -3,8 +3,9 @@ Partial Class frmTowerFA_ShiZi
     ' The designer part of this form is not in the code: this makes the controls its pieces declare
     ' and sets them out (DesignerLayout) on the tabs of the sister forms frmTowerFA and frmTowerFA_Sa:
     ' 附着 (the attachment fields, labelled as there), 基础 and 绘图 (the drawing bar over the picture).
-    ' Of the 基础 boxes the code names only TextEdit15 (D) and TextEdit21 (d, CheckData(3)); the others
-    ' take WriteProFile's values in the order it writes them.
+    ' Of the 基础 boxes the code names only TextEdit15 (D) and TextEdit21 (d, CheckData(3)); those that
+    ' frmTowerFA (whose boxes 12-21 this form's pieces declare alike) gives a quantity of this form keep
+    ' it (b, t, h, d1, l1, l), the others take WriteProFile's values in the order it writes them.
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -144,21 +145,21 @@ Partial Class frmTowerFA_ShiZi
         Me.Label16.AutoSize = True
         Me.Label16.Text = "梁长度b(mm)"
         Me.Label17.AutoSize = True
-        Me.Label17.Text = "桩中心距离a(mm)"
+        Me.Label17.Text = "交叉梁宽度t(mm)"
         Me.Label18.AutoSize = True
-        Me.Label18.Text = "塔机柱脚间距c(mm)"
+        Me.Label18.Text = "交叉梁高度h(mm)"
         Me.Label19.AutoSize = True
         Me.Label19.Text = "扩孔孔径D(mm)"
         Me.Label20.AutoSize = True
-        Me.Label20.Text = "交叉梁宽度t(mm)"
+        Me.Label20.Text = "桩中心距离a(mm)"
         Me.Label21.AutoSize = True
-        Me.Label21.Text = "交叉梁高度h(mm)"
+        Me.Label21.Text = "塔机柱脚间距c(mm)"
         Me.Label24.AutoSize = True
         Me.Label24.Text = "钢垫板宽度d1(mm)"
         Me.Label25.AutoSize = True
-        Me.Label25.Text = "地脚螺栓总长度l(mm)"
+        Me.Label25.Text = "地脚螺栓外露长度l1(mm)"
         Me.Label26.AutoSize = True
-        Me.Label26.Text = "地脚螺栓外露长度l1(mm)"
+        Me.Label26.Text = "地脚螺栓总长度l(mm)"
         Me.Label28.AutoSize = True
         Me.Label28.Text = "桩直径d(mm)"
         Me.Label30.AutoSize = True

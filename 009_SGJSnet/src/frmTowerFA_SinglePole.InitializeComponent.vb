@@ -3,8 +3,9 @@ Partial Class frmTowerFA_SinglePole
     ' The designer part of this form is not in the code: this makes the controls its pieces declare
     ' and sets them out (DesignerLayout) on the tabs of the sister forms frmTowerFA and frmTowerFA_Sa:
     ' 附着 (the attachment fields, labelled as there), 基础 and 绘图 (the drawing bar over the picture).
-    ' Of the 基础 boxes the code names only TextEdit14 (D) and TextEdit20 (d, CheckData(3)); the others
-    ' take WriteProFile's values in the order it writes them.
+    ' Of the 基础 boxes the code names only TextEdit14 (D) and TextEdit20 (d, CheckData(3)); those that
+    ' frmTowerFA gives a quantity of this form keep it (b, c, d1, l1, l2), the others take WriteProFile's
+    ' values in the order it writes them.
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -142,9 +143,9 @@ Partial Class frmTowerFA_SinglePole
         Me.Label20.AutoSize = True
         Me.Label20.Text = "梁高度h(mm)"
         Me.Label21.AutoSize = True
-        Me.Label21.Text = "钢垫板宽度d1(mm)"
+        Me.Label21.Text = "地脚螺栓总长度l(mm)"
         Me.Label24.AutoSize = True
-        Me.Label24.Text = "地脚螺栓总长度l(mm)"
+        Me.Label24.Text = "钢垫板宽度d1(mm)"
         Me.Label25.AutoSize = True
         Me.Label25.Text = "地脚螺栓外露长度l1(mm)"
         Me.Label28.AutoSize = True
