@@ -22,11 +22,11 @@ Partial Module Data
             Case "FRMUNLOADMATTERL"
                 Call SetUnloadMatterL(blnToData, clsForm)
             Case "FRMCLINGJSJ"
-                Call SetClingJSJ(blnToData, clsForm)
-                ' Its designer is not in the code (DesignerLayout sets its controls out without
-                ' labels), so only its wind panel is known to carry named values; its other controls
-                ' keep the generic transfer.
+                ' Its designer is not in the code: the fields that its code does not tie to a named
+                ' value (the wall-support lengths, counts and bolts, the loads) keep the generic
+                ' transfer, which goes first so that the named values are the ones a reopened item shows.
                 UpdateFormControls(blnToData, clsForm)
+                Call SetClingJSJ(blnToData, clsForm)
                 Exit Sub
             Case "FRMCLINGJSJ_YN"
                 Call SetClingJSJ_YN(blnToData, clsForm)
@@ -906,8 +906,11 @@ Partial Module Data
     End Sub
 
     ''' <summary>
-    ''' 附着式升降脚手架 and 爬架 (frmClingJSJ, 14001 and 20036): the wind values its SaveDataToFile writes to
-    ''' CAL_ToolCling.DAT and its report reads, from its Wind_JSJ1 panel.
+    ''' 附着式升降脚手架 and 爬架 (frmClingJSJ, 14001 and 20036): the values its report (Jsj_Cling) and its frame
+    ''' drawing (SaveDataToFile_M, CAL_ToolJSJ_SP_Frame.DAT) read. SetD hands the wind panel TextEdit2, 7, 4
+    ''' and ComboBoxEdit5 as height, 横距, 步距 and tube (as Wind_JSJ reads gstrJSJdata; the report calls
+    ''' 主框架宽度 横距 and 主框架跨度 步高); SpinEdit1, TextEdit5, SpinEdit2 and TextEdit8 redraw the frame
+    ''' with TextEdit4 and 7; SetCombo fills the sizes of ComboBoxEdit9 (AB, read first) and 7 (AC).
     ''' </summary>
     Private Sub SetClingJSJ(ByVal blnToData As Boolean, ByVal frm As frmClingJSJ)
         Dim lngItem As Integer
@@ -919,6 +922,18 @@ Partial Module Data
                 SetValue("附着式脚手架类型", .Wind_JSJ1.ComboBoxEdit4.SelectedIndex, "")
                 SetValue("附着式风荷载高度变化系数", .Wind_JSJ1.PopupContainerEdit2.Text, "")
                 SetValue("附着式风荷载体型系数", .Wind_JSJ1.PopupContainerEdit1.Text, "")
+                SetValue("附着式建筑物高度", .TextEdit2.Text, "")
+                SetValue("附着式主框架跨度", .TextEdit4.Text, "")
+                SetValue("附着式主框架宽度", .TextEdit7.Text, "")
+                SetValue("附着式主框架跨数", .SpinEdit2.Text, "")
+                SetValue("附着式水平架跨数", .SpinEdit1.Text, "")
+                SetValue("附着式水平架跨度", .TextEdit5.Text, "")
+                SetValue("附着式水平架宽度", .TextEdit8.Text, "")
+                SetValue("附着式架体钢管型号", .ComboBoxEdit5.SelectedIndex, "")
+                SetValue("附着式架体钢管型号s", .ComboBoxEdit5.Text, "")
+                SetValue("附着式AB杆型号s", .ComboBoxEdit9.Text, "")
+                SetValue("附着式AC杆型号s", .ComboBoxEdit7.Text, "")
+                SetValue("附着式混凝土强度等级s", .ComboBoxEdit10.Text, "") ' the one list among the wall-support fields
             Else
                 lngItem = FindValue("附着式是否计算风载", "")
                 If lngItem <> -1 Then .Wind_JSJ1.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
@@ -932,6 +947,30 @@ Partial Module Data
                 If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
                 lngItem = FindValue("附着式风荷载体型系数", "")
                 If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("附着式建筑物高度", "")
+                If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("附着式主框架跨度", "")
+                If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("附着式主框架宽度", "")
+                If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("附着式主框架跨数", "")
+                If lngItem <> -1 Then .SpinEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("附着式水平架跨数", "")
+                If lngItem <> -1 Then .SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("附着式水平架跨度", "")
+                If lngItem <> -1 Then .TextEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("附着式水平架宽度", "")
+                If lngItem <> -1 Then .TextEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("附着式架体钢管型号", "")
+                If lngItem <> -1 Then .ComboBoxEdit5.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("附着式架体钢管型号s", "")
+                If lngItem <> -1 Then .ComboBoxEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("附着式AB杆型号s", "")
+                If lngItem <> -1 Then .ComboBoxEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("附着式AC杆型号s", "")
+                If lngItem <> -1 Then .ComboBoxEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("附着式混凝土强度等级s", "")
+                If lngItem <> -1 Then .ComboBoxEdit10.Text = getdata(lngItem)
             End If
         End With
     End Sub
