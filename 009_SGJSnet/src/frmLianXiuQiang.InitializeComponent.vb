@@ -1,9 +1,14 @@
 Partial Class frmLianXiuQiang
 
+    ' The scheme button that the strut scheme form of the same menu has (方案).
+    Friend WithEvents SimpleButton1 As DevExpress.XtraEditors.SimpleButton
+
     ' The designer part of this form is not in the code: this makes the controls its pieces declare,
-    ' joins the grid to its view and cell editors, and sets them out (DesignerLayout).
+    ' joins the grid to its view and cell editors, and sets them out (DesignerLayout); the soil table
+    ' is made with the form, so that its values can be stored before the form is shown.
     Public Sub New()
         InitializeComponent()
+        InitData()
     End Sub
 
     <System.Diagnostics.DebuggerStepThrough()> _
@@ -85,11 +90,14 @@ Partial Class frmLianXiuQiang
         Me.Label32 = New System.Windows.Forms.Label()
         Me.TextEdit20 = New DevExpress.XtraEditors.TextEdit()
         Me.Label31 = New System.Windows.Forms.Label()
+        Me.SimpleButton1 = New DevExpress.XtraEditors.SimpleButton()
         Me.SuspendLayout()
         Me.GridControl1.MainView = Me.GridView1
         Me.GridControl1.RepositoryItems.AddRange(New DevExpress.XtraEditors.Repository.RepositoryItem() {Me.RepositoryItemComboBox1, Me.RepositoryItemTextEdit1, Me.RepositoryItemTextEdit2, Me.RepositoryItemButtonEdit1, Me.RepositoryItemPopupContainerEdit1, Me.RepositoryItemComboBox2, Me.RepositoryItemButtonEdit2})
-        DesignerLayout.Arrange(Me, New Object() {Me.Panel1, Me.XtraTabControl1, Me.XtraTabPage1, Me.XtraTabPage2, Me.ComboBoxEdit1, Me.Label2, Me.Label1, Me.XtraTabPage3, Me.TextEdit5, Me.TextEdit4, Me.TextEdit3, Me.TextEdit6, Me.TextEdit2, Me.Label7, Me.TextEdit1, Me.Label6, Me.ComboBoxEdit2, Me.Label5, Me.Label4, Me.Label3, Me.TextEdit8, Me.TextEdit7, Me.Label9, Me.Label8, Me.GridControl1, Me.Label10, Me.Label11, Me.SpinEdit1, Me.GroupControl1, Me.GroupControl3, Me.GroupControl2, Me.TextEdit12, Me.Label18, Me.TextEdit11, Me.Label17, Me.TextEdit10, Me.Label16, Me.TextEdit9, Me.Label15, Me.Label14, Me.Label13, Me.Label12, Me.ComboBoxEdit4, Me.ComboBoxEdit3, Me.SpinEdit3, Me.SpinEdit2, Me.ComboBoxEdit5, Me.Label20, Me.Label19, Me.Label21, Me.TextEdit15, Me.Label24, Me.TextEdit14, Me.Label23, Me.TextEdit13, Me.Label22, Me.TextEdit18, Me.Label27, Me.TextEdit17, Me.Label26, Me.TextEdit16, Me.Label25, Me.GroupControl4, Me.Label28, Me.ComboBoxEdit6, Me.TextEdit21, Me.Label32, Me.TextEdit20, Me.Label31}, _
-            New String() {"Panel1", "XtraTabControl1", "XtraTabPage1", "XtraTabPage2", "ComboBoxEdit1", "Label2", "Label1", "XtraTabPage3", "TextEdit5", "TextEdit4", "TextEdit3", "TextEdit6", "TextEdit2", "Label7", "TextEdit1", "Label6", "ComboBoxEdit2", "Label5", "Label4", "Label3", "TextEdit8", "TextEdit7", "Label9", "Label8", "GridControl1", "Label10", "Label11", "SpinEdit1", "GroupControl1", "GroupControl3", "GroupControl2", "TextEdit12", "Label18", "TextEdit11", "Label17", "TextEdit10", "Label16", "TextEdit9", "Label15", "Label14", "Label13", "Label12", "ComboBoxEdit4", "ComboBoxEdit3", "SpinEdit3", "SpinEdit2", "ComboBoxEdit5", "Label20", "Label19", "Label21", "TextEdit15", "Label24", "TextEdit14", "Label23", "TextEdit13", "Label22", "TextEdit18", "Label27", "TextEdit17", "Label26", "TextEdit16", "Label25", "GroupControl4", "Label28", "ComboBoxEdit6", "TextEdit21", "Label32", "TextEdit20", "Label31"})
+        DesignerLayout.Arrange(Me, New Object() {Me.Panel1, Me.XtraTabControl1, Me.XtraTabPage1, Me.XtraTabPage2, Me.ComboBoxEdit1, Me.Label2, Me.Label1, Me.XtraTabPage3, Me.TextEdit1, Me.TextEdit2, Me.TextEdit3, Me.ComboBoxEdit2, Me.TextEdit4, Me.TextEdit5, Me.TextEdit6, Me.TextEdit7, Me.TextEdit8, Me.Label3, Me.Label4, Me.Label5, Me.Label6, Me.Label7, Me.Label8, Me.Label9, Me.SpinEdit1, Me.GridControl1, Me.Label10, Me.Label11, Me.GroupControl1, Me.GroupControl3, Me.GroupControl2, Me.TextEdit12, Me.Label18, Me.TextEdit11, Me.Label17, Me.TextEdit10, Me.Label16, Me.TextEdit9, Me.Label15, Me.Label14, Me.Label13, Me.Label12, Me.ComboBoxEdit4, Me.ComboBoxEdit3, Me.SpinEdit3, Me.SpinEdit2, Me.ComboBoxEdit5, Me.Label20, Me.Label19, Me.Label21, Me.TextEdit15, Me.Label24, Me.TextEdit14, Me.Label23, Me.TextEdit13, Me.Label22, Me.TextEdit18, Me.Label27, Me.TextEdit17, Me.Label26, Me.TextEdit16, Me.Label25, Me.GroupControl4, Me.Label28, Me.ComboBoxEdit6, Me.TextEdit21, Me.Label32, Me.TextEdit20, Me.Label31, Me.SimpleButton1}, _
+            New String() {"Panel1", "XtraTabControl1", "XtraTabPage1", "XtraTabPage2", "ComboBoxEdit1", "Label2", "Label1", "XtraTabPage3", "TextEdit1", "TextEdit2", "TextEdit3", "ComboBoxEdit2", "TextEdit4", "TextEdit5", "TextEdit6", "TextEdit7", "TextEdit8", "Label3", "Label4", "Label5", "Label6", "Label7", "Label8", "Label9", "SpinEdit1", "GridControl1", "Label10", "Label11", "GroupControl1", "GroupControl3", "GroupControl2", "TextEdit12", "Label18", "TextEdit11", "Label17", "TextEdit10", "Label16", "TextEdit9", "Label15", "Label14", "Label13", "Label12", "ComboBoxEdit4", "ComboBoxEdit3", "SpinEdit3", "SpinEdit2", "ComboBoxEdit5", "Label20", "Label19", "Label21", "TextEdit15", "Label24", "TextEdit14", "Label23", "TextEdit13", "Label22", "TextEdit18", "Label27", "TextEdit17", "Label26", "TextEdit16", "Label25", "GroupControl4", "Label28", "ComboBoxEdit6", "TextEdit21", "Label32", "TextEdit20", "Label31", "SimpleButton1"}, _
+            New String() {"", "", "", "", "", "", "", "", "连续墙总长度(m)", "连续墙厚度(m)", "连续墙深度(m)", "连续墙混凝土强度等级", "地面标高(m)", "基坑坑底标高(m)", "地下连续墙顶标高(m)", "嵌入深度(m)", "地下水标高(m)", "", "", "", "", "", "", "", "土层数", "地质勘探数据表", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", ""})
+        Me.SimpleButton1.Text = "方案"
         Me.ClientSize = New System.Drawing.Size(800, 560)
         Me.Name = "frmLianXiuQiang"
         Me.ResumeLayout(False)
