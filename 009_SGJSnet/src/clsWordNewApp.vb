@@ -110,9 +110,10 @@ Public Class clsWordNewApp
 
     Public Sub WritCellText(ByVal TableIndex As Short, ByVal row As Short, ByVal col As Short, ByVal Text As String)
         Try
-            ' Paragraphs(col) matches the column only while each cell in the row holds exactly one
+            ' The writers count tables, rows and columns from 1, as Word (clsWordApp) does.
+            ' Paragraphs(col - 1) matches the column only while each cell in the row holds exactly one
             ' paragraph.
-            mDOC.Tables(TableIndex).Rows(row).Paragraphs(col).Append(Text).FontSize(9)
+            mDOC.Tables(TableIndex - 1).Rows(row - 1).Paragraphs(col - 1).Append(Text).FontSize(9)
         Catch ex As Exception
 
         End Try

@@ -79,6 +79,14 @@ Public Class DataSchemeFormsTests
         Assert.Contains("水平纵横支撑连接形式为：重叠连接", strText)
     End Sub
 
+    ' The writers name a table's cells from (1, 1, 1), as Word does; the .docx writer took them from 0.
+    <Fact>
+    Public Sub DiaphragmWallSchemeFillsItsSoilTable()
+        Dim strText As String = SchemeText("A11101", "TextEdit1", "101")
+        Assert.Contains("连续墙总长度:101m", strText)
+        Assert.Contains("序号土名称土层厚度(m)", strText)
+    End Sub
+
     <Fact>
     Public Sub TowerCraneSchemeHoldsTheNumberOfAttachments()
         Assert.Contains("附墙道数：3", SchemeText("A11501", "SpinEdit1", "3"))
