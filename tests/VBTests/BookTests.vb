@@ -99,7 +99,7 @@ Public Class BookTests
         w.SetDefault()
         w.InsertLineString("立杆轴力设计值 N=12.50kN")
         w.InsertTable(2, 6)
-        w.WritCellText(0, 1, 5, "8.50")
+        w.WritCellText(1, 2, 6, "8.50")
         gstrSelected = ""
         w.SaveDoc("测试方案")
 
