@@ -115,7 +115,6 @@ Partial Class Wind_JSJ
         Me.PopupContainerEdit3.Name = "PopupContainerEdit3"
         Me.PopupContainerEdit3.Location = New System.Drawing.Point(180, 27)
         Me.PopupContainerEdit3.Size = New System.Drawing.Size(125, 20)
-        Me.PopupContainerEdit3.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.Controls.Add(Me.PopupContainerEdit3)
         Me.Label2.Name = "Label2"
         Me.Label2.Location = New System.Drawing.Point(3, 55)
@@ -125,7 +124,6 @@ Partial Class Wind_JSJ
         Me.PopupContainerEdit2.Name = "PopupContainerEdit2"
         Me.PopupContainerEdit2.Location = New System.Drawing.Point(180, 52)
         Me.PopupContainerEdit2.Size = New System.Drawing.Size(125, 20)
-        Me.PopupContainerEdit2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.Controls.Add(Me.PopupContainerEdit2)
         Me.Label3.Name = "Label3"
         Me.Label3.Location = New System.Drawing.Point(3, 80)
@@ -135,7 +133,6 @@ Partial Class Wind_JSJ
         Me.PopupContainerEdit1.Name = "PopupContainerEdit1"
         Me.PopupContainerEdit1.Location = New System.Drawing.Point(180, 77)
         Me.PopupContainerEdit1.Size = New System.Drawing.Size(125, 20)
-        Me.PopupContainerEdit1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
         Me.Controls.Add(Me.PopupContainerEdit1)
         Me.PopupContainerControl1.Name = "PopupContainerControl1"
         Me.PopupContainerEdit3.Properties.PopupControl = Me.PopupContainerControl1
@@ -290,7 +287,6 @@ Partial Class Wind_JSJ
         Me.ButtonEdit1.Name = "ButtonEdit1"
         Me.ButtonEdit1.Location = New System.Drawing.Point(150, 80)
         Me.ButtonEdit1.Size = New System.Drawing.Size(140, 24)
-        Me.ButtonEdit1.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis)})
         Me.GroupControl2.Controls.Add(Me.ButtonEdit1)
         Me.Label22.Name = "Label22"
         Me.Label22.AutoSize = True
@@ -451,7 +447,6 @@ Partial Class Wind_JSJ
         Me.ButtonEdit2.Name = "ButtonEdit2"
         Me.ButtonEdit2.Location = New System.Drawing.Point(150, 33)
         Me.ButtonEdit2.Size = New System.Drawing.Size(140, 24)
-        Me.ButtonEdit2.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Ellipsis)})
         Me.PopupContainerControl6.Controls.Add(Me.ButtonEdit2)
         Me.SimpleButton7.Name = "SimpleButton7"
         Me.SimpleButton7.Location = New System.Drawing.Point(5, 61)

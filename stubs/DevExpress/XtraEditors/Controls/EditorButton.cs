@@ -61,6 +61,7 @@ namespace DevExpress.XtraEditors.Controls
         public bool Enabled { get => enabled; set { enabled = value; Change(); } }
         public bool Visible { get => visible; set { visible = value; Change(); } }
         public bool IsLeft { get; set; }
+        public bool IsDefaultButton { get; set; }
         public string ToolTip { get; set; }
         public object Tag { get; set; }
         public EditorButtonImageOptions ImageOptions { get; private set; } = new EditorButtonImageOptions();
@@ -71,7 +72,11 @@ namespace DevExpress.XtraEditors.Controls
         internal event EventHandler Changed;
         void Raise(object s, EventArgs e) => Changed?.Invoke(this, EventArgs.Empty);
 
-        public void AddRange(EditorButton[] buttons) { foreach (var b in buttons) Add(b); }
+        public void AddRange(EditorButton[] buttons)
+        {
+            if (Count == 1 && this[0].IsDefaultButton) RemoveAt(0);
+            foreach (var b in buttons) Add(b);
+        }
         protected override void InsertItem(int index, EditorButton item) { base.InsertItem(index, item); item.Owner = this; item.Changed += Raise; Raise(this, null); }
         protected override void SetItem(int index, EditorButton item) { this[index].Changed -= Raise; base.SetItem(index, item); item.Owner = this; item.Changed += Raise; Raise(this, null); }
         protected override void RemoveItem(int index) { this[index].Changed -= Raise; base.RemoveItem(index); Raise(this, null); }

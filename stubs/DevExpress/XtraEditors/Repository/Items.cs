@@ -25,7 +25,10 @@ namespace DevExpress.XtraEditors.Repository
     public partial class RepositoryItemButtonEdit : RepositoryItemTextEdit
     {
         TextEditStyles textEditStyle;
-        public RepositoryItemButtonEdit() { Buttons.Changed += (s, e) => OnPropertiesChanged(); }
+        public RepositoryItemButtonEdit() { CreateDefaultButton(); Buttons.Changed += (s, e) => OnPropertiesChanged(); }
+
+        /// <summary>The button a new editor has (an ellipsis; a drop-down one for the popup editors); a designer's AddRange replaces it.</summary>
+        public virtual void CreateDefaultButton() => Buttons.Add(new EditorButton { IsDefaultButton = true });
 
         public event ButtonPressedEventHandler ButtonClick;
         public event ButtonPressedEventHandler ButtonPressed;
@@ -38,6 +41,7 @@ namespace DevExpress.XtraEditors.Repository
 
     public partial class RepositoryItemComboBox : RepositoryItemButtonEdit
     {
+        public override void CreateDefaultButton() => Buttons.Add(new EditorButton(ButtonPredefines.Combo) { IsDefaultButton = true });
         int dropDownRows = 7;
         public event EventHandler SelectedIndexChanged;
         internal void RaiseSelectedIndexChanged(object editor, EventArgs e) => SelectedIndexChanged?.Invoke(editor, e);
@@ -53,6 +57,7 @@ namespace DevExpress.XtraEditors.Repository
 
     public partial class RepositoryItemImageComboBox : RepositoryItemButtonEdit
     {
+        public override void CreateDefaultButton() => Buttons.Add(new EditorButton(ButtonPredefines.Combo) { IsDefaultButton = true });
         public ImageComboBoxItemCollection Items { get; } = new ImageComboBoxItemCollection();
     }
 
@@ -75,12 +80,16 @@ namespace DevExpress.XtraEditors.Repository
 
     public partial class RepositoryItemPopupContainerEdit : RepositoryItemButtonEdit
     {
+        public override void CreateDefaultButton() => Buttons.Add(new EditorButton(ButtonPredefines.Combo) { IsDefaultButton = true });
         public PopupContainerControl PopupControl { get; set; }
         public bool CloseOnOuterMouseClick { get; set; } = true;
         public bool CloseOnLostFocus { get; set; } = true;
     }
 
-    public partial class RepositoryItemColorEdit : RepositoryItemButtonEdit { }
+    public partial class RepositoryItemColorEdit : RepositoryItemButtonEdit
+    {
+        public override void CreateDefaultButton() => Buttons.Add(new EditorButton(ButtonPredefines.Combo) { IsDefaultButton = true });
+    }
 
     public partial class RepositoryItemCheckEdit : RepositoryItem
     {
