@@ -1101,32 +1101,43 @@ Partial Module Data
     ''' (m_glngSign); the strut and tie panels are SetOtherParam's.
     ''' </summary>
     Private Sub SetFrmBJLunKouXT(ByVal blnToData As Boolean, ByVal frm As frmBJLunKouXT)
+        If blnToData Then
+            SetValue("盘扣式结构重要性系数", frm.TextEdit41.Text, "")
+            SetValue("悬挑式连墙件布置s", frm.ComboBoxEdit17.Text, "")
+        End If
+        SetXuanTiaoLockXT(blnToData, frm, frm.m_glngSign, frm.Y_Fai, frm.Y_t, frm.X_Fai, frm.X_t, frm.Y_Mat, frm.X_Mat)
+    End Sub
+
+    ''' <summary>
+    ''' What the two cantilever lock-scaffold forms, frmBJLunKouXT and frmPanKouXT2021, share: the same
+    ''' controls carry the same named values, but for the tube diameters, thicknesses and materials of
+    ''' the poles and the bars, which each form hands in.
+    ''' </summary>
+    Private Sub SetXuanTiaoLockXT(ByVal blnToData As Boolean, ByVal frm As Object, ByVal lngSign As Integer, ByVal ctlPoleDia As System.Windows.Forms.Control, ByVal ctlPoleT As System.Windows.Forms.Control, ByVal ctlBarDia As System.Windows.Forms.Control, ByVal ctlBarT As System.Windows.Forms.Control, ByVal cboPoleMat As DevExpress.XtraEditors.ComboBoxEdit, ByVal cboBarMat As DevExpress.XtraEditors.ComboBoxEdit)
         Dim lngItem As Integer
         With frm
             If blnToData Then
                 SetValue("悬挑式结构重要性系数", .TextEdit41.Text, "")
-                SetValue("盘扣式结构重要性系数", .TextEdit41.Text, "")
                 SetValue("钢管强度折减系数", .TextEdit50.Text, "")
                 SetValue("拉环个数或螺栓对数", .TextEdit14.Text, "")
                 SetValue("钢筋拉环直径", .TextEdit53.Text, "")
                 SetValue("悬挑式水平支撑梁与楼板连接", .ComboBoxEdit9.SelectedIndex, "")
                 SetValue("悬挑式楼板厚度", .TextEdit12.Text, "")
                 SetValue("悬挑式保护层厚度", .TextEdit13.Text, "")
-                SetValue("盘扣式立杆钢管直径", .Y_Fai.Text, "")
-                SetValue("盘扣式立杆钢管壁厚", .Y_t.Text, "")
-                SetValue("盘扣式水平杆钢管直径", .X_Fai.Text, "")
-                SetValue("盘扣式水平杆钢管壁厚", .X_t.Text, "")
-                SetValue("盘扣式立杆钢管材质", .Y_Mat.SelectedIndex, "")
-                SetValue("盘扣式立杆钢管材质数值", .Y_Mat.Text, "")
-                SetValue("盘扣式水平杆钢管材质", .X_Mat.SelectedIndex, "")
-                SetValue("盘扣式水平杆钢管材质数值", .X_Mat.Text, "")
+                SetValue("盘扣式立杆钢管直径", ctlPoleDia.Text, "")
+                SetValue("盘扣式立杆钢管壁厚", ctlPoleT.Text, "")
+                SetValue("盘扣式水平杆钢管直径", ctlBarDia.Text, "")
+                SetValue("盘扣式水平杆钢管壁厚", ctlBarT.Text, "")
+                SetValue("盘扣式立杆钢管材质", cboPoleMat.SelectedIndex, "")
+                SetValue("盘扣式立杆钢管材质数值", cboPoleMat.Text, "")
+                SetValue("盘扣式水平杆钢管材质", cboBarMat.SelectedIndex, "")
+                SetValue("盘扣式水平杆钢管材质数值", cboBarMat.Text, "")
                 SetValue("盘扣式自定义架体自重选择", IIf(.CheckEdit4.Checked, 1, 0), "")
                 SetValue("盘扣式立杆每米结构自重标准值", .TextEdit45.Text, "")
                 SetValue("悬挑式立杆的纵距数值", .ComboBoxEdit20.Text, "")
                 SetValue("悬挑式立杆的横距数值", .ComboBoxEdit21.Text, "")
                 SetValue("悬挑式步距数值", .ComboBoxEdit19.Text, "")
                 SetValue("悬挑式连墙件布置", .ComboBoxEdit17.SelectedIndex, "")
-                SetValue("悬挑式连墙件布置s", .ComboBoxEdit17.Text, "")
                 SetValue("悬挑式脚手架搭设高度", .TextEdit52.Text, "")
                 SetValue("悬挑式是否计算风载", IIf(.Wind_JSJ1.CheckEdit1.Checked, 1, 0), "")
                 SetValue("悬挑式基本风压", .Wind_JSJ1.PopupContainerEdit3.Text, "")
@@ -1157,8 +1168,8 @@ Partial Module Data
                 SetValue("悬挑式连墙件类型", .ComboBoxEdit16.SelectedIndex, "")
                 SetValue("悬挑式连接螺栓直径", .TextEdit7.Text, "")
                 SetValue("悬挑式楼板混凝土号", .ComboBoxEdit10.SelectedIndex, "")
-                ' 有联梁 (202111003): the beam values are those of Frame7.
-                If .m_glngSign = 20 Then
+                ' 有联梁 (202111003, 202108010): the beam values are those of Frame7.
+                If lngSign = 20 Then
                     SetValue("悬挑式水平支撑梁锚固长度", .TextEdit2.Text, "")
                     SetValue("悬挑式水平支撑梁锚固实际长度", .TextEdit42.Text, "")
                     SetValue("悬挑式水平支撑梁悬挑长度", .TextEdit1.Text, "")
@@ -1205,9 +1216,9 @@ Partial Module Data
                 lngItem = FindValue("悬挑式水平支撑梁与楼板连接", "")
                 If lngItem <> -1 Then .ComboBoxEdit9.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("盘扣式立杆钢管材质", "")
-                If lngItem <> -1 Then .Y_Mat.SelectedIndex = Val(getdata(lngItem))
+                If lngItem <> -1 Then cboPoleMat.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("盘扣式水平杆钢管材质", "")
-                If lngItem <> -1 Then .X_Mat.SelectedIndex = Val(getdata(lngItem))
+                If lngItem <> -1 Then cboBarMat.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("盘扣式自定义架体自重选择", "")
                 If lngItem <> -1 Then .CheckEdit4.Checked = (Val(getdata(lngItem)) = 1)
                 lngItem = FindValue("悬挑式连墙件布置", "")
@@ -1238,8 +1249,8 @@ Partial Module Data
                 If lngItem <> -1 Then .ComboBoxEdit16.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("悬挑式楼板混凝土号", "")
                 If lngItem <> -1 Then .ComboBoxEdit10.SelectedIndex = Val(getdata(lngItem))
-                ' 有联梁 (202111003): the beam values are those of Frame7.
-                If .m_glngSign = 20 Then
+                ' 有联梁 (202111003, 202108010): the beam values are those of Frame7.
+                If lngSign = 20 Then
                     lngItem = FindValue("悬挑式截面特征", "")
                     If lngItem <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(lngItem))
                     lngItem = FindValue("悬挑式工字钢型号", "")
@@ -1269,13 +1280,13 @@ Partial Module Data
                 lngItem = FindValue("悬挑式保护层厚度", "")
                 If lngItem <> -1 Then .TextEdit13.Text = getdata(lngItem)
                 lngItem = FindValue("盘扣式立杆钢管直径", "")
-                If lngItem <> -1 Then .Y_Fai.Text = getdata(lngItem)
+                If lngItem <> -1 Then ctlPoleDia.Text = getdata(lngItem)
                 lngItem = FindValue("盘扣式立杆钢管壁厚", "")
-                If lngItem <> -1 Then .Y_t.Text = getdata(lngItem)
+                If lngItem <> -1 Then ctlPoleT.Text = getdata(lngItem)
                 lngItem = FindValue("盘扣式水平杆钢管直径", "")
-                If lngItem <> -1 Then .X_Fai.Text = getdata(lngItem)
+                If lngItem <> -1 Then ctlBarDia.Text = getdata(lngItem)
                 lngItem = FindValue("盘扣式水平杆钢管壁厚", "")
-                If lngItem <> -1 Then .X_t.Text = getdata(lngItem)
+                If lngItem <> -1 Then ctlBarT.Text = getdata(lngItem)
                 lngItem = FindValue("盘扣式立杆每米结构自重标准值", "")
                 If lngItem <> -1 Then .TextEdit45.Text = getdata(lngItem)
                 lngItem = FindValue("悬挑式立杆的纵距数值", "")
@@ -1318,8 +1329,8 @@ Partial Module Data
                 If lngItem <> -1 Then .TextEdit11.Text = getdata(lngItem)
                 lngItem = FindValue("悬挑式连接螺栓直径", "")
                 If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
-                ' 有联梁 (202111003): the beam values are those of Frame7.
-                If .m_glngSign = 20 Then
+                ' 有联梁 (202111003, 202108010): the beam values are those of Frame7.
+                If lngSign = 20 Then
                     lngItem = FindValue("悬挑式水平支撑梁锚固长度", "")
                     If lngItem <> -1 Then .TextEdit2.Text = getdata(lngItem)
                     lngItem = FindValue("悬挑式水平支撑梁锚固实际长度", "")
