@@ -1406,6 +1406,38 @@ Partial Module Data
     ''' </summary>
     Private Sub SetFrmBJLunKouManTang(ByVal blnToData As Boolean, ByVal frm As frmBJLunKouManTang)
         Dim lngItem As Integer
+        If blnToData Then
+            SetValue("盘扣式立杆钢管直径", frm.Y_Fai.Text, "")
+            SetValue("盘扣式立杆钢管壁厚", frm.Y_t.Text, "")
+            SetValue("盘扣式水平杆钢管直径", frm.X_Fai.Text, "")
+            SetValue("盘扣式水平杆钢管壁厚", frm.X_t.Text, "")
+            SetValue("盘扣式立杆钢管材质", frm.Y_Mat.SelectedIndex, "")
+            SetValue("盘扣式水平杆钢管材质", frm.X_Mat.SelectedIndex, "")
+        Else
+            lngItem = FindValue("盘扣式立杆钢管材质", "")
+            If lngItem <> -1 Then frm.Y_Mat.SelectedIndex = Val(getdata(lngItem))
+            lngItem = FindValue("盘扣式水平杆钢管材质", "")
+            If lngItem <> -1 Then frm.X_Mat.SelectedIndex = Val(getdata(lngItem))
+        End If
+        SetLockManTang(blnToData, frm)
+        If Not blnToData Then
+            lngItem = FindValue("盘扣式立杆钢管直径", "")
+            If lngItem <> -1 Then frm.Y_Fai.Text = getdata(lngItem)
+            lngItem = FindValue("盘扣式立杆钢管壁厚", "")
+            If lngItem <> -1 Then frm.Y_t.Text = getdata(lngItem)
+            lngItem = FindValue("盘扣式水平杆钢管直径", "")
+            If lngItem <> -1 Then frm.X_Fai.Text = getdata(lngItem)
+            lngItem = FindValue("盘扣式水平杆钢管壁厚", "")
+            If lngItem <> -1 Then frm.X_t.Text = getdata(lngItem)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' What the two lock-scaffold 满堂 forms (frmBJLunKouManTang, frmPanKouManTang2021) share: the same
+    ''' controls carry the same named values; each form's own Sub stores the fields that differ.
+    ''' </summary>
+    Private Sub SetLockManTang(ByVal blnToData As Boolean, ByVal frm As Object)
+        Dim lngItem As Integer
         With frm
             If blnToData Then
                 SetValue("盘扣式结构重要性系数", .TextEdit41.Text, "")
@@ -1413,12 +1445,6 @@ Partial Module Data
                 SetValue("盘扣式立杆的横距s", .ComboBoxEdit24.Text, "")
                 SetValue("盘扣式立杆的纵距s", .ComboBoxEdit23.Text, "")
                 SetValue("盘扣式步距s", .ComboBoxEdit22.Text, "")
-                SetValue("盘扣式立杆钢管直径", .Y_Fai.Text, "")
-                SetValue("盘扣式立杆钢管壁厚", .Y_t.Text, "")
-                SetValue("盘扣式水平杆钢管直径", .X_Fai.Text, "")
-                SetValue("盘扣式水平杆钢管壁厚", .X_t.Text, "")
-                SetValue("盘扣式立杆钢管材质", .Y_Mat.SelectedIndex, "")
-                SetValue("盘扣式水平杆钢管材质", .X_Mat.SelectedIndex, "")
                 SetValue("盘扣式自定义架体自重选择", IIf(.CheckEdit4.Checked, 1, 0), "")
                 SetValue("盘扣式立杆每米结构自重标准值", .TextEdit3.Text, "")
                 SetValue("盘扣式脚手架搭设高度", .TextEdit11.Text, "")
@@ -1447,10 +1473,6 @@ Partial Module Data
                 SetValue("计算楼板的跨度", .FLLength.Text, "")
             Else
                 ' Lists and check boxes first: their change handlers fill the fields beside them.
-                lngItem = FindValue("盘扣式立杆钢管材质", "")
-                If lngItem <> -1 Then .Y_Mat.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("盘扣式水平杆钢管材质", "")
-                If lngItem <> -1 Then .X_Mat.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("盘扣式自定义架体自重选择", "")
                 If lngItem <> -1 Then .CheckEdit4.Checked = (Val(getdata(lngItem)) = 1)
                 lngItem = FindValue("盘扣式是否计算风载", "")
@@ -1473,14 +1495,6 @@ Partial Module Data
                 If lngItem <> -1 Then .ComboBoxEdit23.Text = getdata(lngItem)
                 lngItem = FindValue("盘扣式步距s", "")
                 If lngItem <> -1 Then .ComboBoxEdit22.Text = getdata(lngItem)
-                lngItem = FindValue("盘扣式立杆钢管直径", "")
-                If lngItem <> -1 Then .Y_Fai.Text = getdata(lngItem)
-                lngItem = FindValue("盘扣式立杆钢管壁厚", "")
-                If lngItem <> -1 Then .Y_t.Text = getdata(lngItem)
-                lngItem = FindValue("盘扣式水平杆钢管直径", "")
-                If lngItem <> -1 Then .X_Fai.Text = getdata(lngItem)
-                lngItem = FindValue("盘扣式水平杆钢管壁厚", "")
-                If lngItem <> -1 Then .X_t.Text = getdata(lngItem)
                 lngItem = FindValue("盘扣式立杆每米结构自重标准值", "")
                 If lngItem <> -1 Then .TextEdit3.Text = getdata(lngItem)
                 lngItem = FindValue("盘扣式脚手架搭设高度", "")
