@@ -1303,10 +1303,30 @@ Partial Module Data
     ''' </summary>
     Private Sub SetPanKouJSJ(ByVal blnToData As Boolean, ByVal frm As frmPanKouJSJ)
         Dim lngItem As Integer
+        If blnToData Then
+            SetValue("盘扣式规范选择", frm.ComboBoxEdit1.SelectedIndex, "")
+            SetValue("盘扣式结构重要性系数", frm.TextEdit41.Text, "")
+        Else
+            lngItem = FindValue("盘扣式是否计算风载", "")
+            If lngItem <> -1 Then frm.Wind_JSJ1.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+            lngItem = FindValue("盘扣式规范选择", "")
+            If lngItem <> -1 Then frm.ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
+        End If
+        SetLockScaffold(blnToData, frm)
+        If Not blnToData Then
+            lngItem = FindValue("盘扣式结构重要性系数", "")
+            If lngItem <> -1 Then frm.TextEdit41.Text = getdata(lngItem)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' What the two lock-scaffold forms that write CAL_TPANKOU.DAT (frmPanKouJSJ 14006, frmLunKouJSJ) share: the
+    ''' same controls carry the same named values; each form's own Sub stores the fields that differ.
+    ''' </summary>
+    Private Sub SetLockScaffold(ByVal blnToData As Boolean, ByVal frm As Object)
+        Dim lngItem As Integer
         With frm
             If blnToData Then
-                SetValue("盘扣式规范选择", .ComboBoxEdit1.SelectedIndex, "")
-                SetValue("盘扣式结构重要性系数", .TextEdit41.Text, "")
                 SetValue("钢管强度折减系数", .TextEdit6.Text, "")
                 SetValue("盘扣式立杆的横距", .ComboBoxEdit6.SelectedIndex, "")
                 SetValue("盘扣式立杆的纵距", .ComboBoxEdit7.SelectedIndex, "")
@@ -1337,10 +1357,6 @@ Partial Module Data
                 SetValue("盘扣式地基承载力标准值", .ButtonEdit1.Text, "")
                 SetValue("盘扣式内排架距离墙体长度", .TextEdit4.Text, "")
             Else
-                lngItem = FindValue("盘扣式是否计算风载", "")
-                If lngItem <> -1 Then .Wind_JSJ1.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
-                lngItem = FindValue("盘扣式规范选择", "")
-                If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("盘扣式立杆的横距", "")
                 If lngItem <> -1 Then .ComboBoxEdit6.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("盘扣式立杆的纵距", "")
@@ -1365,8 +1381,6 @@ Partial Module Data
                 If lngItem <> -1 Then .ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("盘扣式栏杆档板类型", "")
                 If lngItem <> -1 Then .ComboBoxEdit14.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("盘扣式结构重要性系数", "")
-                If lngItem <> -1 Then .TextEdit41.Text = getdata(lngItem)
                 lngItem = FindValue("钢管强度折减系数", "")
                 If lngItem <> -1 Then .TextEdit6.Text = getdata(lngItem)
                 lngItem = FindValue("盘扣式单跨间横杆根数", "")
@@ -1554,18 +1568,54 @@ Partial Module Data
     ''' </summary>
     Private Sub SetPanKouZCJ(ByVal blnToData As Boolean, ByVal frm As frmPanKouZCJ)
         Dim lngItem As Integer
+        If blnToData Then
+            SetValue("盘扣式支架跨数", frm.TextEdit25.Text, "") ' 顺风方向支架跨数
+            SetValue("盘扣式横向间距与排距2", frm.ComboBoxEdit6.SelectedIndex, "")
+            SetValue("盘扣式立柱纵向间距2", frm.ComboBoxEdit7.SelectedIndex, "")
+            SetValue("盘扣式脚手架步距2", frm.ComboBoxEdit8.SelectedIndex, "")
+            SetValue("盘扣式脚手架顶层步距2", frm.ComboBoxEdit15.SelectedIndex, "")
+            SetValue("盘扣式脚手架搭设宽度2", frm.TextEdit1.Text, "") ' 模板支架宽度
+            SetValue("盘扣式面板计算方法2", frm.RadioGroup2.SelectedIndex + 1, "") ' 1 三跨连续梁, 2 简支梁: SaveDataToFile writes 1 when none is stored
+            SetValue("盘扣式木方的间隔距离2", frm.TextEdit3.Text, "") ' 次龙骨的间隔距离
+            SetValue("盘扣式倾倒混凝土的荷载标准值2", frm.ButtonEdit8.Text, "") ' 振捣混凝土的荷载标准值, the form's only concrete load
+            SetValue("每平方米楼板截面的钢筋面积", frm.FLSteelRatio.Text, "") ' 楼板截面配筋率
+            SetValue("计算楼板的宽度", frm.FLWidthRatio.Text, "") ' 短边长度
+            SetValue("计算楼板的跨度", frm.FLLength.Text, "") ' 长边长度
+        Else
+            lngItem = FindValue("是否计算风载2", "")
+            If lngItem <> -1 Then frm.Wind_JSJ2.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+            lngItem = FindValue("支架是否算地基2", "")
+            If lngItem <> -1 Then frm.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
+            lngItem = FindValue("支架是否算楼板", "")
+            If lngItem <> -1 Then frm.CheckFloor.Checked = (Val(getdata(lngItem)) = 1)
+            lngItem = FindValue("盘扣式横向间距与排距2", "")
+            If lngItem <> -1 Then frm.ComboBoxEdit6.SelectedIndex = Val(getdata(lngItem))
+            lngItem = FindValue("盘扣式立柱纵向间距2", "")
+            If lngItem <> -1 Then frm.ComboBoxEdit7.SelectedIndex = Val(getdata(lngItem))
+            lngItem = FindValue("盘扣式脚手架步距2", "")
+            If lngItem <> -1 Then frm.ComboBoxEdit8.SelectedIndex = Val(getdata(lngItem))
+            lngItem = FindValue("盘扣式脚手架顶层步距2", "")
+            If lngItem <> -1 Then frm.ComboBoxEdit15.SelectedIndex = Val(getdata(lngItem))
+            lngItem = FindValue("盘扣式面板计算方法2", "")
+            If lngItem <> -1 Then frm.RadioGroup2.SelectedIndex = Val(getdata(lngItem)) - 1
+        End If
+        SetPanKouSlabSupport(blnToData, frm)
+    End Sub
+
+    ''' <summary>
+    ''' What the slab-support forms that write CAL_TPANKOUZCJ.DAT (frmPanKouZCJ 14008, frmDbPanKouZCJ2021 and
+    ''' frmPanKouZCJ2021, which goes through the latter) share: the same controls carry the same named
+    ''' values; each form's own Sub stores the fields that differ.
+    ''' </summary>
+    Private Sub SetPanKouSlabSupport(ByVal blnToData As Boolean, ByVal frm As Object)
+        Dim lngItem As Integer
         With frm
             If blnToData Then
                 SetValue("盘扣式规范选择", .ComboBoxEdit9.SelectedIndex, "")
                 SetValue("盘扣式结构重要性系数", .TextEdit28.Text, "")
-                SetValue("盘扣式支架跨数", .TextEdit25.Text, "") ' 顺风方向支架跨数
                 SetValue("盘扣式顶部竖向栏杆围挡的高度", .TextEdit26.Text, "")
                 SetValue("盘扣式堆放荷载", .TextEdit27.Text, "")
                 SetValue("盘扣式钢管强度折减系数2", .TCoff.Text, "")
-                SetValue("盘扣式横向间距与排距2", .ComboBoxEdit6.SelectedIndex, "")
-                SetValue("盘扣式立柱纵向间距2", .ComboBoxEdit7.SelectedIndex, "")
-                SetValue("盘扣式脚手架步距2", .ComboBoxEdit8.SelectedIndex, "")
-                SetValue("盘扣式脚手架顶层步距2", .ComboBoxEdit15.SelectedIndex, "")
                 SetValue("盘扣式立杆钢管直径2", .Y_Fai.Text, "")
                 SetValue("盘扣式立杆钢管壁厚2", .Y_t.Text, "")
                 SetValue("盘扣式立杆钢管材质2", .Y_Mat.SelectedIndex, "")
@@ -1573,7 +1623,6 @@ Partial Module Data
                 SetValue("盘扣式水平杆钢管壁厚2", .X_t.Text, "")
                 SetValue("盘扣式水平杆钢管材质2", .X_Mat.SelectedIndex, "")
                 SetValue("盘扣式脚手架搭设高度2", .TextEdit4.Text, "")
-                SetValue("盘扣式脚手架搭设宽度2", .TextEdit1.Text, "") ' 模板支架宽度
                 SetValue("是否计算风载2", IIf(.Wind_JSJ2.CheckEdit1.Checked, 1, 0), "")
                 SetValue("基本风压2", .Wind_JSJ2.PopupContainerEdit3.Text, "")
                 SetValue("风荷载体型系数2", .Wind_JSJ2.PopupContainerEdit1.Text, "")
@@ -1582,15 +1631,12 @@ Partial Module Data
                 SetValue("支架地基承载力标准值2", .ButtonEdit3.Text, "")
                 SetValue("支架基础底面面积2", .TextEdit13.Text, "")
                 SetValue("支架脚手架地基承载力调整系数2", .PopupContainerEdit3.Text, "")
-                SetValue("盘扣式面板计算方法2", .RadioGroup2.SelectedIndex + 1, "") ' 1 三跨连续梁, 2 简支梁: SaveDataToFile writes 1 when none is stored
                 SetValue("盘扣式立杆伸出长度2", .TextEdit10.Text, "")
                 SetValue("盘扣式立杆计算长度修正系数", .TextEdit8.Text, "")
-                SetValue("盘扣式木方的间隔距离2", .TextEdit3.Text, "") ' 次龙骨的间隔距离
                 SetValue("盘扣式面板计算宽度2", .TextEdit5.Text, "")
                 SetValue("盘扣式模板自重2", .TextEdit16.Text, "")
                 SetValue("盘扣式混凝土和钢筋自重2", .TextEdit15.Text, "")
                 SetValue("盘扣式楼板现浇厚度2", .TextEdit14.Text, "")
-                SetValue("盘扣式倾倒混凝土的荷载标准值2", .ButtonEdit8.Text, "") ' 振捣混凝土的荷载标准值, the form's only concrete load
                 SetValue("盘扣式施工均布荷载标准值2", .TextEdit17.Text, "")
                 SetValue("盘扣式面板厚度", .TextEdit21.Text, "")
                 SetValue("盘扣式面板剪切强度", .TextEdit20.Text, "")
@@ -1603,33 +1649,14 @@ Partial Module Data
                 SetValue("钢筋级别", .FLSteelLevel.SelectedIndex, "")
                 SetValue("楼板的混凝土号", .FLConLevel.SelectedIndex, "")
                 SetValue("每标准层施工天数", .FLDays.Text, "")
-                SetValue("每平方米楼板截面的钢筋面积", .FLSteelRatio.Text, "") ' 楼板截面配筋率
-                SetValue("计算楼板的宽度", .FLWidthRatio.Text, "") ' 短边长度
                 SetValue("计算楼板的厚度", .FLThickness.Text, "")
-                SetValue("计算楼板的跨度", .FLLength.Text, "") ' 长边长度
             Else
-                lngItem = FindValue("是否计算风载2", "")
-                If lngItem <> -1 Then .Wind_JSJ2.CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
-                lngItem = FindValue("支架是否算地基2", "")
-                If lngItem <> -1 Then .CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
-                lngItem = FindValue("支架是否算楼板", "")
-                If lngItem <> -1 Then .CheckFloor.Checked = (Val(getdata(lngItem)) = 1)
                 lngItem = FindValue("盘扣式规范选择", "")
                 If lngItem <> -1 Then .ComboBoxEdit9.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("盘扣式横向间距与排距2", "")
-                If lngItem <> -1 Then .ComboBoxEdit6.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("盘扣式立柱纵向间距2", "")
-                If lngItem <> -1 Then .ComboBoxEdit7.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("盘扣式脚手架步距2", "")
-                If lngItem <> -1 Then .ComboBoxEdit8.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("盘扣式脚手架顶层步距2", "")
-                If lngItem <> -1 Then .ComboBoxEdit15.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("盘扣式立杆钢管材质2", "")
                 If lngItem <> -1 Then .Y_Mat.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("盘扣式水平杆钢管材质2", "")
                 If lngItem <> -1 Then .X_Mat.SelectedIndex = Val(getdata(lngItem))
-                lngItem = FindValue("盘扣式面板计算方法2", "")
-                If lngItem <> -1 Then .RadioGroup2.SelectedIndex = Val(getdata(lngItem)) - 1
                 lngItem = FindValue("钢筋级别", "")
                 If lngItem <> -1 Then .FLSteelLevel.SelectedIndex = Val(getdata(lngItem))
                 lngItem = FindValue("楼板的混凝土号", "")
