@@ -40,12 +40,6 @@ Partial Module Data
                 Exit Sub
             Case "FRMDOORMANTANG"
                 Call SetDoorManTang(blnToData, clsForm)
-                ' Its designer is not in the code (DesignerLayout sets its controls out, labelling the
-                ' mapped ones): what its own code, its fields' names or the sibling forms tell is stored by
-                ' name, the rest (the load group's counts and lists, the frame spacing, total and rail
-                ' height) keeps the generic transfer.
-                UpdateFormControls(blnToData, clsForm)
-                Exit Sub
             Case "FRMPANKOUJSJ"
                 Call SetPanKouJSJ(blnToData, clsForm)
             Case "FRMPANKOUBEAM"
@@ -1190,7 +1184,9 @@ Partial Module Data
     ''' SlabCheckData reads), the code list (ComboBoxEdit1, which locks the importance factor TextEdit8
     ''' at 1 as frmPanKouManTang's list does), the frame type (ComboBoxEdit8, which fills ho, b, h1, b1
     ''' and h2 in TextEdit14-18 in the file's order and the two tube lists), the height, span and step it
-    ''' hands the wind panel (TextEdit1, 2, 3) and the wind panel.
+    ''' hands the wind panel (TextEdit1, 2, 3) and the wind panel; its other fields by kind, declared group
+    ''' and number, as their captions say. ComboBoxEdit7/9 only pick the soil factor, and ComboBoxEdit10
+    ''' carries none of the file's values.
     ''' </summary>
     Private Sub SetDoorManTang(ByVal blnToData As Boolean, ByVal frm As frmDoorManTang)
         Dim lngItem As Integer
@@ -1228,6 +1224,38 @@ Partial Module Data
                 SetValue("满堂架门架结构重要性系数", .TextEdit8.Text, "")
                 SetValue("门架荷载参数设置活荷载施工荷载均布标准", .TextEdit12.Text, "") ' Label45's field beside SpinEdit21
                 SetValue("门架荷载参数设置同时施工层数", .SpinEdit21.Text, "")
+                ' The frame's other text boxes (TextEdit4 declared beside the span, 6 and 7 beside the importance
+                ' factor) in their numbers' order, as the file writes after the span: spacing, total, rail height.
+                SetValue("满堂架门架每榀门架之间的距离", .TextEdit4.Text, "")
+                SetValue("满堂架门架总榀数", .TextEdit6.Text, "")
+                SetValue("满堂架门架栏杆围挡高度", .TextEdit7.Text, "")
+                ' GroupControl11 holds the file's four lines before the factors: the two weights, live load, storeys.
+                SetValue("门架荷载参数设置附件安全网重量", .TextEdit5.Text, "")
+                SetValue("门架荷载参数设置栏杆重量", .TextEdit10.Text, "")
+                ' The counts: the one declared group (SpinEdit1-6, 9-12) takes the file's ten single counts of
+                ' each span and step, the other (SpinEdit7-8, 13-20, with the two tube lists) its five pairs.
+                SetValue("门架荷载参数设置交叉支撑", .SpinEdit1.Text, "")
+                SetValue("门架荷载参数设置连接棒", .SpinEdit2.Text, "")
+                SetValue("门架荷载参数设置锁臂", .SpinEdit3.Text, "")
+                SetValue("门架荷载参数设置固定底座", .SpinEdit4.Text, "")
+                SetValue("门架荷载参数设置可调底座", .SpinEdit5.Text, "")
+                SetValue("门架荷载参数设置可调托座", .SpinEdit6.Text, "")
+                SetValue("门架荷载参数设置梯型架", .SpinEdit9.Text, "")
+                SetValue("门架荷载参数设置窄型架", .SpinEdit10.Text, "")
+                SetValue("门架荷载参数设置承托架", .SpinEdit11.Text, "")
+                SetValue("门架荷载参数设置梯子", .SpinEdit12.Text, "")
+                SetValue("门架荷载参数设置水平架设置步", .SpinEdit7.Text, "")
+                SetValue("门架荷载参数设置水平架设置设", .SpinEdit8.Text, "")
+                SetValue("门架荷载参数设置脚手板设置步", .SpinEdit13.Text, "")
+                SetValue("门架荷载参数设置脚手板设置设", .SpinEdit14.Text, "")
+                SetValue("门架荷载参数设置剪刀撑外径壁厚", .ComboBoxEdit5.SelectedIndex, "")
+                SetValue("门架荷载参数设置剪刀撑设置步", .SpinEdit15.Text, "")
+                SetValue("门架荷载参数设置剪刀撑设置设", .SpinEdit16.Text, "")
+                SetValue("门架荷载参数设置水平加固杆类型", .ComboBoxEdit6.SelectedIndex, "")
+                SetValue("门架荷载参数设置水平加固杆设置步", .SpinEdit17.Text, "")
+                SetValue("门架荷载参数设置水平加固杆设置设", .SpinEdit18.Text, "")
+                SetValue("门架荷载参数设置每跨内直角扣件", .SpinEdit19.Text, "")
+                SetValue("门架荷载参数设置每跨内旋转扣件", .SpinEdit20.Text, "")
             Else
                 lngItem = FindValue("门架是否验算地基承载力", "")
                 If lngItem <> -1 Then .CheckEdit1.Checked = (Val(getdata(lngItem)) = 1)
@@ -1293,6 +1321,60 @@ Partial Module Data
                 If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit2.Text = getdata(lngItem)
                 lngItem = FindValue("门架荷载参数设置风荷载体型系数", "")
                 If lngItem <> -1 Then .Wind_JSJ1.PopupContainerEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架每榀门架之间的距离", "")
+                If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架总榀数", "")
+                If lngItem <> -1 Then .TextEdit6.Text = getdata(lngItem)
+                lngItem = FindValue("满堂架门架栏杆围挡高度", "")
+                If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置附件安全网重量", "")
+                If lngItem <> -1 Then .TextEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置栏杆重量", "")
+                If lngItem <> -1 Then .TextEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置交叉支撑", "")
+                If lngItem <> -1 Then .SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置连接棒", "")
+                If lngItem <> -1 Then .SpinEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置锁臂", "")
+                If lngItem <> -1 Then .SpinEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置固定底座", "")
+                If lngItem <> -1 Then .SpinEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置可调底座", "")
+                If lngItem <> -1 Then .SpinEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置可调托座", "")
+                If lngItem <> -1 Then .SpinEdit6.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置梯型架", "")
+                If lngItem <> -1 Then .SpinEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置窄型架", "")
+                If lngItem <> -1 Then .SpinEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置承托架", "")
+                If lngItem <> -1 Then .SpinEdit11.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置梯子", "")
+                If lngItem <> -1 Then .SpinEdit12.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置水平架设置步", "")
+                If lngItem <> -1 Then .SpinEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置水平架设置设", "")
+                If lngItem <> -1 Then .SpinEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置脚手板设置步", "")
+                If lngItem <> -1 Then .SpinEdit13.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置脚手板设置设", "")
+                If lngItem <> -1 Then .SpinEdit14.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置剪刀撑外径壁厚", "")
+                If lngItem <> -1 Then .ComboBoxEdit5.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架荷载参数设置剪刀撑设置步", "")
+                If lngItem <> -1 Then .SpinEdit15.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置剪刀撑设置设", "")
+                If lngItem <> -1 Then .SpinEdit16.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置水平加固杆类型", "")
+                If lngItem <> -1 Then .ComboBoxEdit6.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架荷载参数设置水平加固杆设置步", "")
+                If lngItem <> -1 Then .SpinEdit17.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置水平加固杆设置设", "")
+                If lngItem <> -1 Then .SpinEdit18.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置每跨内直角扣件", "")
+                If lngItem <> -1 Then .SpinEdit19.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置每跨内旋转扣件", "")
+                If lngItem <> -1 Then .SpinEdit20.Text = getdata(lngItem)
             End If
         End With
     End Sub
