@@ -31,12 +31,11 @@ Partial Module Data
             Case "FRMCLINGJSJ_YN"
                 Call SetClingJSJ_YN(blnToData, clsForm)
             Case "FRMDOORSPEC"
-                Call SetDoorSpec(blnToData, clsForm)
-                ' Its designer is not in the code (DesignerLayout sets its controls out, labelling the
-                ' mapped ones): what its own code, its wind panel or the sibling forms tell is stored by name,
-                ' the rest (the load group's counts and lists, the other frame sizes) keeps the generic
-                ' transfer.
+                ' Its designer is not in the code: every field that a line of CAL_Door.DAT reads is stored
+                ' by name; TextEdit11 and the lists ComboBoxEdit8/9, which no line is left for, keep the
+                ' generic transfer, which goes first so that the named values are the ones a reopened item shows.
                 UpdateFormControls(blnToData, clsForm)
+                Call SetDoorSpec(blnToData, clsForm)
                 Exit Sub
             Case "FRMDOORMANTANG"
                 Call SetDoorManTang(blnToData, clsForm)
@@ -1130,7 +1129,9 @@ Partial Module Data
     ''' the frame model (ComboBoxEdit1, which sets ho in TextEdit3 and, for the second model, the two
     ''' tube lists), the soil factor GetXisu_JSJ writes (PopupContainerEdit2), the bearing value its
     ''' frmTable button fills (ButtonEdit1), the factor its button tells of (PopupContainerEdit1) and the
-    ''' wind panel; the foundation area, height, live load and storeys go as the sibling forms hold them.
+    ''' wind panel; the foundation area, height, live load and storeys go as the sibling forms hold them;
+    ''' the other frame sizes, the component counts, bracing lists, weights and tie layouts go by the
+    ''' file's line order.
     ''' </summary>
     Private Sub SetDoorSpec(ByVal blnToData As Boolean, ByVal frm As frmDoorSpec)
         Dim lngItem As Integer
@@ -1150,6 +1151,47 @@ Partial Module Data
                 SetValue("门架规格脚手架的搭设高度", .TextEdit1.Text, "") ' frmDoorManTang's TextEdit1 (gstrJSJdata height)
                 SetValue("门架荷载参数设置活荷载施工荷载均布标准", .TextEdit12.Text, "") ' Label45's field, as in frmDoorManTang
                 SetValue("门架荷载参数设置同时施工层数", .SpinEdit21.Text, "") ' the one count beside the loads
+                ' The first commit declares TextEdit6..3 and TextEdit9..7 as two groups, as the book prints
+                ' b, ho, 步距, 跨距 and then h1, h2, b1; TextEdit3 is ho (SetControl), the rest in line order.
+                SetValue("门架规格的几何尺寸b", .TextEdit4.Text, "")
+                SetValue("门架规格的几何尺寸步距", .TextEdit5.Text, "")
+                SetValue("门架规格的几何尺寸跨距", .TextEdit6.Text, "")
+                SetValue("门架规格的几何尺寸h1", .TextEdit7.Text, "")
+                SetValue("门架规格的几何尺寸h2", .TextEdit8.Text, "")
+                SetValue("门架规格的几何尺寸b1", .TextEdit9.Text, "")
+                ' The 20 counts: SpinEdit1-20 in the order of the file's 20 count lines; no group the first
+                ' commit declares them in (1-3, 4-6, 7, 8, 9-12, 13-16, 17-18, 19-20) parts a 步/设 pair.
+                SetValue("门架荷载参数设置交叉支撑", .SpinEdit1.Text, "")
+                SetValue("门架荷载参数设置水平架设置步", .SpinEdit2.Text, "")
+                SetValue("门架荷载参数设置水平架设置设", .SpinEdit3.Text, "")
+                SetValue("门架荷载参数设置脚手板设置步", .SpinEdit4.Text, "")
+                SetValue("门架荷载参数设置脚手板设置设", .SpinEdit5.Text, "")
+                SetValue("门架荷载参数设置连接棒", .SpinEdit6.Text, "")
+                SetValue("门架荷载参数设置锁臂", .SpinEdit7.Text, "")
+                SetValue("门架荷载参数设置固定底座", .SpinEdit8.Text, "")
+                SetValue("门架荷载参数设置可调底座", .SpinEdit9.Text, "")
+                SetValue("门架荷载参数设置可调托座", .SpinEdit10.Text, "")
+                SetValue("门架荷载参数设置梯型架", .SpinEdit11.Text, "")
+                SetValue("门架荷载参数设置窄型架", .SpinEdit12.Text, "")
+                SetValue("门架荷载参数设置承托架", .SpinEdit13.Text, "")
+                SetValue("门架荷载参数设置梯子", .SpinEdit14.Text, "")
+                SetValue("门架荷载参数设置剪刀撑设置步", .SpinEdit15.Text, "")
+                SetValue("门架荷载参数设置剪刀撑设置设", .SpinEdit16.Text, "")
+                SetValue("门架荷载参数设置水平加固杆设置步", .SpinEdit17.Text, "")
+                SetValue("门架荷载参数设置水平加固杆设置设", .SpinEdit18.Text, "")
+                SetValue("门架荷载参数设置每跨内直角扣件", .SpinEdit19.Text, "")
+                SetValue("门架荷载参数设置每跨内旋转扣件", .SpinEdit20.Text, "")
+                ' The lists after ComboBoxEdit1-3 in line order: the pair declared with the load group's
+                ' counts carries the two bracing tubes, the pair declared with the frame fields the tie layouts
+                ' (1 and 2, the book's 竖向 and 水平 spacing of the ties).
+                SetValue("门架荷载参数设置剪刀撑外径壁厚", .ComboBoxEdit4.SelectedIndex, "")
+                SetValue("门架荷载参数设置水平加固杆类型", .ComboBoxEdit5.SelectedIndex, "")
+                SetValue("门架规格连墙件布置1", .ComboBoxEdit6.SelectedIndex, "")
+                SetValue("门架规格连墙件布置2", .ComboBoxEdit7.SelectedIndex, "")
+                ' The two weights before the live load: TextEdit13 declared with the live load, TextEdit10 as
+                ' in frmDoorManTang's live-load group.
+                SetValue("门架荷载参数设置附件安全网重量", .TextEdit10.Text, "")
+                SetValue("门架荷载参数设置栏杆重量", .TextEdit13.Text, "")
             Else
                 lngItem = FindValue("门架规格型号", "")
                 If lngItem <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(lngItem))
@@ -1179,6 +1221,70 @@ Partial Module Data
                 If lngItem <> -1 Then .TextEdit12.Text = getdata(lngItem)
                 lngItem = FindValue("门架荷载参数设置同时施工层数", "")
                 If lngItem <> -1 Then .SpinEdit21.Text = getdata(lngItem)
+                lngItem = FindValue("门架规格的几何尺寸b", "")
+                If lngItem <> -1 Then .TextEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("门架规格的几何尺寸步距", "")
+                If lngItem <> -1 Then .TextEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("门架规格的几何尺寸跨距", "")
+                If lngItem <> -1 Then .TextEdit6.Text = getdata(lngItem)
+                lngItem = FindValue("门架规格的几何尺寸h1", "")
+                If lngItem <> -1 Then .TextEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("门架规格的几何尺寸h2", "")
+                If lngItem <> -1 Then .TextEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("门架规格的几何尺寸b1", "")
+                If lngItem <> -1 Then .TextEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置交叉支撑", "")
+                If lngItem <> -1 Then .SpinEdit1.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置水平架设置步", "")
+                If lngItem <> -1 Then .SpinEdit2.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置水平架设置设", "")
+                If lngItem <> -1 Then .SpinEdit3.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置脚手板设置步", "")
+                If lngItem <> -1 Then .SpinEdit4.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置脚手板设置设", "")
+                If lngItem <> -1 Then .SpinEdit5.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置连接棒", "")
+                If lngItem <> -1 Then .SpinEdit6.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置锁臂", "")
+                If lngItem <> -1 Then .SpinEdit7.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置固定底座", "")
+                If lngItem <> -1 Then .SpinEdit8.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置可调底座", "")
+                If lngItem <> -1 Then .SpinEdit9.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置可调托座", "")
+                If lngItem <> -1 Then .SpinEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置梯型架", "")
+                If lngItem <> -1 Then .SpinEdit11.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置窄型架", "")
+                If lngItem <> -1 Then .SpinEdit12.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置承托架", "")
+                If lngItem <> -1 Then .SpinEdit13.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置梯子", "")
+                If lngItem <> -1 Then .SpinEdit14.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置剪刀撑设置步", "")
+                If lngItem <> -1 Then .SpinEdit15.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置剪刀撑设置设", "")
+                If lngItem <> -1 Then .SpinEdit16.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置水平加固杆设置步", "")
+                If lngItem <> -1 Then .SpinEdit17.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置水平加固杆设置设", "")
+                If lngItem <> -1 Then .SpinEdit18.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置每跨内直角扣件", "")
+                If lngItem <> -1 Then .SpinEdit19.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置每跨内旋转扣件", "")
+                If lngItem <> -1 Then .SpinEdit20.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置剪刀撑外径壁厚", "")
+                If lngItem <> -1 Then .ComboBoxEdit4.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架荷载参数设置水平加固杆类型", "")
+                If lngItem <> -1 Then .ComboBoxEdit5.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架规格连墙件布置1", "")
+                If lngItem <> -1 Then .ComboBoxEdit6.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架规格连墙件布置2", "")
+                If lngItem <> -1 Then .ComboBoxEdit7.SelectedIndex = Val(getdata(lngItem))
+                lngItem = FindValue("门架荷载参数设置附件安全网重量", "")
+                If lngItem <> -1 Then .TextEdit10.Text = getdata(lngItem)
+                lngItem = FindValue("门架荷载参数设置栏杆重量", "")
+                If lngItem <> -1 Then .TextEdit13.Text = getdata(lngItem)
             End If
         End With
     End Sub
