@@ -1,5 +1,20 @@
 Partial Class frmClingJSJ
 
+    ' The inputs of its book's values that none of its pieces declares (Jsj_Cling reads them), and
+    ' its 计算书 buttons, which were in the missing designer.
+    Friend WithEvents TextEdit28 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SpinEdit7 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SpinEdit8 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SpinEdit9 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SpinEdit10 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SpinEdit11 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SpinEdit12 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SpinEdit13 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents SpinEdit14 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents ComboBoxEdit11 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit12 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents OkCancel1 As OkCancel
+
     ' The designer part of this form is not in the code: this makes the controls its pieces declare
     ' and sets them out (DesignerLayout).
     Public Sub New()
@@ -50,10 +65,22 @@ Partial Class frmClingJSJ
         Me.Wind_JSJ1 = New Wind_JSJ()
         Me.ComboBoxEdit4 = New DevExpress.XtraEditors.ComboBoxEdit()
         Me.ComboBoxEdit3 = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.TextEdit28 = New DevExpress.XtraEditors.TextEdit()
+        Me.SpinEdit7 = New DevExpress.XtraEditors.SpinEdit()
+        Me.SpinEdit8 = New DevExpress.XtraEditors.SpinEdit()
+        Me.SpinEdit9 = New DevExpress.XtraEditors.SpinEdit()
+        Me.SpinEdit10 = New DevExpress.XtraEditors.SpinEdit()
+        Me.SpinEdit11 = New DevExpress.XtraEditors.SpinEdit()
+        Me.SpinEdit12 = New DevExpress.XtraEditors.SpinEdit()
+        Me.SpinEdit13 = New DevExpress.XtraEditors.SpinEdit()
+        Me.SpinEdit14 = New DevExpress.XtraEditors.SpinEdit()
+        Me.ComboBoxEdit11 = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.ComboBoxEdit12 = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me.OkCancel1 = New OkCancel()
         Me.SuspendLayout()
-        DesignerLayout.Arrange(Me, New Object() {Me.SpinEdit1, Me.TextEdit5, Me.TextEdit8, Me.PictureEdit1, Me.PictureEdit2, Me.PictureEdit3, Me.TextEdit2, Me.TextEdit4, Me.TextEdit7, Me.SpinEdit2, Me.TextEdit9, Me.ComboBoxEdit5, Me.TextEdit10, Me.SpinEdit3, Me.TextEdit11, Me.TextEdit12, Me.TextEdit20, Me.TextEdit19, Me.TextEdit18, Me.TextEdit17, Me.TextEdit16, Me.TextEdit15, Me.TextEdit14, Me.TextEdit13, Me.TextEdit25, Me.TextEdit24, Me.TextEdit23, Me.TextEdit22, Me.TextEdit21, Me.ComboBoxEdit10, Me.TextEdit27, Me.TextEdit26, Me.SpinEdit4, Me.ComboBoxEdit6, Me.ComboBoxEdit9, Me.ComboBoxEdit8, Me.ComboBoxEdit7, Me.SpinEdit6, Me.SpinEdit5, Me.Wind_JSJ1, Me.ComboBoxEdit4, Me.ComboBoxEdit3}, _
-            New String() {"SpinEdit1", "TextEdit5", "TextEdit8", "PictureEdit1", "PictureEdit2", "PictureEdit3", "TextEdit2", "TextEdit4", "TextEdit7", "SpinEdit2", "TextEdit9", "ComboBoxEdit5", "TextEdit10", "SpinEdit3", "TextEdit11", "TextEdit12", "TextEdit20", "TextEdit19", "TextEdit18", "TextEdit17", "TextEdit16", "TextEdit15", "TextEdit14", "TextEdit13", "TextEdit25", "TextEdit24", "TextEdit23", "TextEdit22", "TextEdit21", "ComboBoxEdit10", "TextEdit27", "TextEdit26", "SpinEdit4", "ComboBoxEdit6", "ComboBoxEdit9", "ComboBoxEdit8", "ComboBoxEdit7", "SpinEdit6", "SpinEdit5", "Wind_JSJ1", "ComboBoxEdit4", "ComboBoxEdit3"}, _
-            New String() {"水平架跨数", "水平架跨度(m)", "水平架宽度(m)", "", "", "", "建筑物高度(m)", "主框架跨度(步高)(m)", "主框架宽度(横距)(m)", "主框架跨数(步数)", "", "架体钢管型号", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "", "混凝土强度等级", "", "", "", "AB杆型钢类型", "AB杆型号", "AC杆型钢类型", "AC杆型号", "", "", "", "", ""})
+        DesignerLayout.Arrange(Me, New Object() {Me.SpinEdit1, Me.TextEdit5, Me.TextEdit8, Me.ComboBoxEdit11, Me.PictureEdit1, Me.PictureEdit2, Me.PictureEdit3, Me.TextEdit2, Me.TextEdit28, Me.TextEdit4, Me.TextEdit7, Me.SpinEdit2, Me.ComboBoxEdit12, Me.TextEdit9, Me.ComboBoxEdit5, Me.TextEdit10, Me.SpinEdit3, Me.SpinEdit7, Me.SpinEdit8, Me.TextEdit11, Me.TextEdit12, Me.SpinEdit9, Me.SpinEdit10, Me.TextEdit13, Me.SpinEdit11, Me.SpinEdit12, Me.TextEdit14, Me.SpinEdit13, Me.SpinEdit14, Me.TextEdit15, Me.TextEdit16, Me.TextEdit17, Me.TextEdit18, Me.TextEdit19, Me.TextEdit20, Me.TextEdit21, Me.TextEdit22, Me.TextEdit23, Me.TextEdit24, Me.TextEdit25, Me.TextEdit26, Me.ComboBoxEdit10, Me.TextEdit27, Me.ComboBoxEdit6, Me.ComboBoxEdit9, Me.SpinEdit4, Me.ComboBoxEdit8, Me.ComboBoxEdit7, Me.SpinEdit5, Me.SpinEdit6, Me.Wind_JSJ1, Me.ComboBoxEdit4, Me.ComboBoxEdit3, Me.OkCancel1}, _
+            New String() {"SpinEdit1", "TextEdit5", "TextEdit8", "ComboBoxEdit11", "PictureEdit1", "PictureEdit2", "PictureEdit3", "TextEdit2", "TextEdit28", "TextEdit4", "TextEdit7", "SpinEdit2", "ComboBoxEdit12", "TextEdit9", "ComboBoxEdit5", "TextEdit10", "SpinEdit3", "SpinEdit7", "SpinEdit8", "TextEdit11", "TextEdit12", "SpinEdit9", "SpinEdit10", "TextEdit13", "SpinEdit11", "SpinEdit12", "TextEdit14", "SpinEdit13", "SpinEdit14", "TextEdit15", "TextEdit16", "TextEdit17", "TextEdit18", "TextEdit19", "TextEdit20", "TextEdit21", "TextEdit22", "TextEdit23", "TextEdit24", "TextEdit25", "TextEdit26", "ComboBoxEdit10", "TextEdit27", "ComboBoxEdit6", "ComboBoxEdit9", "SpinEdit4", "ComboBoxEdit8", "ComboBoxEdit7", "SpinEdit5", "SpinEdit6", "Wind_JSJ1", "ComboBoxEdit4", "ComboBoxEdit3", "OkCancel1"}, _
+            New String() {"水平架跨数", "水平架跨度(m)", "水平架宽度(m)", "水平架钢管型号", "", "", "", "建筑物高度(m)", "建筑物层高(m)", "主框架跨度(步高)(m)", "主框架宽度(横距)(m)", "主框架跨数(步数)", "主框架钢管型号", "小横杆伸出长度(m)", "架体钢管型号", "防护栏杆高度(m)", "一步内防护栏数量", "脚手板的铺设层数", "同时施工层数", "剪刀撑总长(m)", "主框架自重(kN)", "外排直角扣件个数", "内排直角扣件个数", "内排直角扣件自重(N)", "外排对接扣件个数", "内排对接扣件个数", "内排对接扣件自重(N)", "外排旋转扣件个数", "内排旋转扣件个数", "内排旋转扣件自重(N)", "均布荷载标准值(kN/m2)", "升降工况荷载(kN/m2)", "脚手板自重标准值(kN/m2)", "栏杆脚手板标准值(kN/m)", "安全网自重标准值(kN/m2)", "a杆长(m)", "b杆长(m)", "BC杆长(m)", "螺栓直径(mm)", "螺栓有效直径(mm)", "高度h(m)", "混凝土强度等级", "外墙厚度(mm)", "AB杆型钢类型", "AB杆型号", "AB杆组合数量", "AC杆型钢类型", "AC杆型号", "AC杆组合数量", "螺栓数量", "", "", "", ""})
         ' The form's own wind lists, which its Wind_JSJ1 panel took over, are hidden as on the other
         ' scaffold forms with that panel.
         Me.ComboBoxEdit3.Visible = False
