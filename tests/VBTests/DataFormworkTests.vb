@@ -11,6 +11,7 @@ Public Class DataFormworkTests
     Private ReadOnly frmMain As frmMainDev
 
     Public Sub New()
+        PlaceRunTimePictures()
         mdlPublic.app = New App1
         frmMain = New frmMainDev
         MdiMain.frmM = frmMain
@@ -103,26 +104,13 @@ Public Class DataFormworkTests
 
     <Fact>
     Public Sub LiftingPointBookComputesFromTheColumnLength()
-        ' The kind of lift shows its picture (the test host has no bmp folder of its own).
-        Dim strPic As String = Path.Combine(Application.StartupPath, "bmp", "20.5.10.bmp")
-        Dim blnMade As Boolean = Not File.Exists(strPic)
-        If blnMade Then
-            Directory.CreateDirectory(Path.GetDirectoryName(strPic))
-            Using bmp As New Drawing.Bitmap(40, 20)
-                bmp.Save(strPic)
-            End Using
-        End If
-        Try
-            Dim frm As frmDiaoDian = Open(Of frmDiaoDian)("10095")
-            frm.ComboBoxEdit1.SelectedIndex = 0              ' 一点绑扎起吊
-            frm.TextEdit1.Text = "6100" : frm.TextEdit2.Text = "400" : frm.TextEdit3.Text = "500"
-            Dim strBook As String = Book(frm)
-            Assert.Contains("柱截面高度 h=500mm", strBook)
-            Assert.Contains("0.3l=0.3×6100=1830mm", strBook)
-            Assert.Contains("故吊点位置在离柱一端1900mm 处", strBook)
-        Finally
-            If blnMade Then File.Delete(strPic)
-        End Try
+        Dim frm As frmDiaoDian = Open(Of frmDiaoDian)("10095")
+        frm.ComboBoxEdit1.SelectedIndex = 0              ' 一点绑扎起吊
+        frm.TextEdit1.Text = "6100" : frm.TextEdit2.Text = "400" : frm.TextEdit3.Text = "500"
+        Dim strBook As String = Book(frm)
+        Assert.Contains("柱截面高度 h=500mm", strBook)
+        Assert.Contains("0.3l=0.3×6100=1830mm", strBook)
+        Assert.Contains("故吊点位置在离柱一端1900mm 处", strBook)
     End Sub
 
     <Fact>

@@ -1,5 +1,4 @@
 Imports SGJSnet
-Imports System.Drawing
 Imports System.Linq
 Imports System.Reflection
 Imports System.Windows.Forms
@@ -16,6 +15,7 @@ Public Class DataLockFormsTests
     Private ReadOnly lstFiles As New List(Of String)
 
     Public Sub New()
+        PlaceRunTimePictures()   ' the pictures the forms' Load shows
         mdlPublic.app = New App1
         ReDim Data.mstrdata(0)
         frmMain = New frmMainDev
@@ -30,21 +30,10 @@ Public Class DataLockFormsTests
         For Each strFile As String In lstFiles
             If File.Exists(strFile) Then File.Delete(strFile)
         Next
-        Dim strBmp As String = Path.Combine(Application.StartupPath, "bmp")
-        If Directory.Exists(strBmp) AndAlso Directory.GetFileSystemEntries(strBmp).Length = 0 Then Directory.Delete(strBmp)
     End Sub
 
-    ' The form of a menu id, opened by the main window; the pictures its Load shows are made first
-    ' (the test host has no bmp folder).
-    Private Function Open(Of T As Form)(ByVal strId As String, ParamArray strPictures() As String) As T
-        Dim strBmp As String = Path.Combine(Application.StartupPath, "bmp")
-        Directory.CreateDirectory(strBmp)
-        For Each strName As String In strPictures
-            lstFiles.Add(Path.Combine(strBmp, strName))
-            Using bmp As New Bitmap(40, 20)
-                bmp.Save(lstFiles(lstFiles.Count - 1))
-            End Using
-        Next
+    ' The form of a menu id, opened by the main window.
+    Private Function Open(Of T As Form)(ByVal strId As String) As T
         frmMain.OpenNode(Change2Key(strId, True))
         Return CType(Array.Find(frmMain.MdiChildren, Function(f) TypeOf f Is T), T)
     End Function
@@ -59,7 +48,7 @@ Public Class DataLockFormsTests
 
     <Fact>
     Public Sub WheelLockScaffoldWritesTypedValuesToItsInputFile()
-        Dim frm As frmBJLunKouJSJ = Open(Of frmBJLunKouJSJ)("202111001", "Lun.J.bmp", "Lun.J2.bmp")
+        Dim frm As frmBJLunKouJSJ = Open(Of frmBJLunKouJSJ)("202111001")
         frm.ComboBoxEdit6.SelectedIndex = 3
         frm.TextEdit1.Text = "24.5"
         frm.Wind_JSJ1.PopupContainerEdit3.Text = "0.45"
@@ -69,7 +58,7 @@ Public Class DataLockFormsTests
 
     <Fact>
     Public Sub BowlLockScaffoldWritesTheSpacingOfItsListAndTypedValues()
-        Dim frm As frmWanKouJSJ = Open(Of frmWanKouJSJ)("201706001", "WK-JSJ-1.bmp", "WK-JSJ-2.bmp", "WankouParts.jpg")
+        Dim frm As frmWanKouJSJ = Open(Of frmWanKouJSJ)("201706001")
         frm.ComboBoxEdit6.SelectedIndex = 2
         frm.TextEdit1.Text = "30"
         frm.Wind_JSJ1.PopupContainerEdit3.Text = "0.45"
@@ -89,7 +78,7 @@ Public Class DataLockFormsTests
 
     <Fact>
     Public Sub DiscLockSlabSupport2021WritesTypedValuesToItsInputFile()
-        Dim frm As frmPanKouZCJ2021 = Open(Of frmPanKouZCJ2021)("202108007", "SlabPK.bmp")
+        Dim frm As frmPanKouZCJ2021 = Open(Of frmPanKouZCJ2021)("202108007")
         frm.ComboBoxEdit9.SelectedIndex = 1
         frm.TextEdit28.Text = "1.1"
         frm.ComboBoxEdit6.SelectedIndex = 3

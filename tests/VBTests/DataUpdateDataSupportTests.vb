@@ -12,14 +12,7 @@ Public Class DataUpdateDataSupportTests
         mdlPublic.app = New App1
         ReDim Data.mstrdata(0)
         Data.CurSubPro = "20023&1&P1&工程一"
-        ' The form's Load shows its pictures: blank ones stand in the test host's bmp folder.
-        Dim strBmp As String = Path.Combine(app.path(), "bmp")
-        Directory.CreateDirectory(strBmp)
-        For Each strName As String In New String() {"小横杆在上", "大横杆在上", "koujian.19.2", "Lian_KouJ", "Lian_HanF", "Lian_LuoS", "Lian_LaJie", "Lian_LaCheng", "Lian_LaChengK1", "Lian_LaChengP1"}
-            Using bmp As New Drawing.Bitmap(1, 1)
-                bmp.Save(Path.Combine(strBmp, strName & ".jpg"))
-            End Using
-        Next
+        PlaceRunTimePictures()   ' the pictures the form's Load shows
         Dim frmMain As New frmMainDev
         MdiMain.frmM = frmMain
         Try

@@ -1,12 +1,31 @@
 Imports System.Runtime.CompilerServices
 
 ' The program's SQLite databases as the build makes them (SGJSSYS.dll, SYSDATAAQ.dll, SGJSAQ.dll),
-' made for a test from their run-time scripts.
+' made for a test from their run-time scripts; and the placeholder pictures that the build places
+' beside the program, placed beside the test host.
 Module RunTimeDatabases
 
-    Private Function RunTimeScript(ByVal strName As String, <CallerFilePath> Optional ByVal strHere As String = "") As String
-        Return File.ReadAllText(Path.Combine(Path.GetDirectoryName(strHere), "../../009_SGJSnet/RunTime", strName))
+    Private Function RunTimeFile(ByVal strName As String, <CallerFilePath> Optional ByVal strHere As String = "") As String
+        Return Path.Combine(Path.GetDirectoryName(strHere), "../../009_SGJSnet/RunTime", strName)
     End Function
+
+    Private Function RunTimeScript(ByVal strName As String) As String
+        Return File.ReadAllText(RunTimeFile(strName))
+    End Function
+
+    ' The forms and book writers read their pictures from app.path's bmp folder (the book writers
+    ' name it BMP), which the test host's folder lacks: the blank picture under each name of
+    ' RunTime/bmp.txt in both, as RunTime.targets places them beside SGJSnet.exe.
+    Public Sub PlaceRunTimePictures()
+        Dim strBlank As String = RunTimeFile("blank.bmp")
+        For Each strDir As String In New String() {"bmp", "BMP"}
+            Dim strBmp As String = Path.Combine(System.Windows.Forms.Application.StartupPath, strDir)
+            Directory.CreateDirectory(strBmp)
+            For Each strName As String In File.ReadAllLines(RunTimeFile("bmp.txt"))
+                If strName <> "" AndAlso Not File.Exists(Path.Combine(strBmp, strName)) Then File.Copy(strBlank, Path.Combine(strBmp, strName))
+            Next
+        Next
+    End Sub
 
     ' A database made in strFile (a new file in the temporary folder when none is given) from the
     ' script strScript, opened.
