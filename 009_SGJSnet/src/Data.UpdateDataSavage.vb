@@ -89,6 +89,8 @@ Partial Module Data
                         If index <> -1 Then .PoleLamd.Text = getdata(index)
                         index = FindValue("附着杆钢材强度", "")
                         If index <> -1 Then .SteelStrength.Text = getdata(index)
+                        ' The attachment table as in SetTowerFA: filled for this item before its count.
+                        .ClingGrid1.InitData()
                         index = FindValue("四附着附着节点数", "")
                         If index <> -1 Then .SpinEdit1.Text = getdata(index)
                         index = FindValue("四附着回转扭矩", "")

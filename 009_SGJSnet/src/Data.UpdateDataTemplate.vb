@@ -25,6 +25,8 @@ Partial Module Data
                         SetValue("柱模板模板分项系数选择", .Combo_Load.SelectedIndex, "")
                         SetValue("柱模板模板永久荷载分项系数", .TDeadLoad.Text, "")
                         SetValue("柱模板模板可变荷载分项系数", .TLiveLoad.Text, "")
+                        ' No reader names the column's length L: it keeps the generic transfer's name.
+                        SetValue("FRMTEMPLATEDESIGN.TextEdit3", .TextEdit3.Text, "")
                     Case "FRMCONCRETEYLCAL"
                         SetValue("混凝土的重力密度", .TextEdit1.Text, "")
                         SetValue("混凝土的初凝时间", .TextEdit2.Text, "")
@@ -139,6 +141,8 @@ Partial Module Data
                         If index <> -1 Then .TDeadLoad.Text = getdata(index)
                         index = FindValue("柱模板模板可变荷载分项系数", "")
                         If index <> -1 Then .TLiveLoad.Text = getdata(index)
+                        index = FindValue("FRMTEMPLATEDESIGN.TextEdit3", "")
+                        If index <> -1 Then .TextEdit3.Text = getdata(index)
                     Case "FRMCONCRETEYLCAL"
                         index = FindValue("混凝土的重力密度", "")
                         If index <> -1 Then .TextEdit1.Text = getdata(index)

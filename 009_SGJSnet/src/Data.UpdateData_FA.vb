@@ -34,6 +34,9 @@ Partial Module Data
                         ' as the scheme and the drawing file (blnSuanPai) read it.
                         SetValue("扣件式脚手架布置", IIf(.RadioGroup1.SelectedIndex = 0, 1, 0), "")
                         SetValue("扣件式水平杆接长采用", .ComboBoxEdit6.SelectedIndex, "")
+                        ' No reader names the tie connection (the form hands on its picture): it keeps
+                        ' the generic transfer's name, as frmXuanTiaoJSJ_FA's does.
+                        SetValue("FRMDKOUJIANJSJ.ComboBoxEdit2", .ComboBoxEdit2.SelectedIndex, "")
                     Case "FRMSUPPORTBEAM_FA"
                         SetValue("大梁侧模断面宽度", .TextEdit14.Text, "")
                         SetValue("大梁侧模断面高度", .TextEdit15.Text, "")
@@ -158,6 +161,8 @@ Partial Module Data
                         If index <> -1 Then .RadioGroup1.SelectedIndex = IIf(Val(getdata(index)) = 1, 0, 1)
                         index = FindValue("扣件式水平杆接长采用", "")
                         If index <> -1 Then .ComboBoxEdit6.SelectedIndex = Val(getdata(index))
+                        index = FindValue("FRMDKOUJIANJSJ.ComboBoxEdit2", "")
+                        If index <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(index))
                     Case "FRMSUPPORTBEAM_FA"
                         index = FindValue("大梁侧模断面宽度", "")
                         If index <> -1 Then .TextEdit14.Text = getdata(index)

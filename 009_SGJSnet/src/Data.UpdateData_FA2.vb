@@ -253,9 +253,9 @@ Partial Module Data
     End Sub
 
     ''' <summary>
-    ''' 塔吊附着: the attachment sizes a, b, b1 … e, type, section, total height, depth and the number
-    ''' of attachments, the same controls on each tower scheme form (their CheckData compares them
-    ''' alike).
+    ''' 塔吊附着: the attachment sizes a, b, b1 … e, type, section, model, total height, depth, the number
+    ''' of attachments and their heights' table, and the concrete grade: the same controls on each
+    ''' tower scheme form (their CheckData compares them alike).
     ''' </summary>
     Private Sub SetTowerFA(ByVal blnToData As Boolean, ByVal clsForm As Object)
         Dim index As Integer
@@ -275,6 +275,10 @@ Partial Module Data
                 SetValue("塔吊总高度", .TextEdit1.Text, "")
                 SetValue("塔吊埋深", .TextEdit2.Text, "")
                 SetValue("塔吊附着节点数", .SpinEdit1.Text, "")
+                ' No reader names the model (型号) or the concrete grade: they keep the generic
+                ' transfer's names.
+                SetValue(UCase(.Name) & ".ComboBoxEdit3", .ComboBoxEdit3.SelectedIndex, "")
+                SetValue(UCase(.Name) & ".ComboBoxEdit4", .ComboBoxEdit4.SelectedIndex, "")
             Else
                 index = FindValue("塔吊附着尺寸a", "")
                 If index <> -1 Then .TextEdit3.Text = getdata(index)
@@ -298,10 +302,18 @@ Partial Module Data
                 If index <> -1 Then .ComboBoxEdit1.SelectedIndex = Val(getdata(index))
                 index = FindValue("塔吊附着截面特征", "")
                 If index <> -1 Then .ComboBoxEdit2.SelectedIndex = Val(getdata(index))
+                ' The section fills the model list, so the model goes after it.
+                index = FindValue(UCase(.Name) & ".ComboBoxEdit3", "")
+                If index <> -1 Then .ComboBoxEdit3.SelectedIndex = Val(getdata(index))
+                index = FindValue(UCase(.Name) & ".ComboBoxEdit4", "")
+                If index <> -1 Then .ComboBoxEdit4.SelectedIndex = Val(getdata(index))
                 index = FindValue("塔吊总高度", "")
                 If index <> -1 Then .TextEdit1.Text = getdata(index)
                 index = FindValue("塔吊埋深", "")
                 If index <> -1 Then .TextEdit2.Text = getdata(index)
+                ' The form's Load filled the table before this item was the current one; it is
+                ' filled again before the count, whose change would keep its rows and store them.
+                .ClingGrid1.InitData()
                 index = FindValue("塔吊附着节点数", "")
                 If index <> -1 Then .SpinEdit1.Text = getdata(index)
             End If

@@ -314,7 +314,9 @@ Public Class ProjectTreeTests
 
     ' Job 2: reopening an item gives its form back the values it had. The beam support form (named
     ' frmSupportBeamGZ, as the data and report code name it) holds a list of its own (扣件选择,
-    ' ComboBoxEdit11) and material panels (user controls) that hold lists named as the form's.
+    ' ComboBoxEdit11) and material panels (user controls) that hold lists named as the form's. The
+    ' tower-crane scheme's attachment table is filled by its form's Load, before the item reopened is
+    ' the current one, and its model list by its section list.
     <Fact>
     Public Sub ReopenedItemGetsBackItsFormsValues()
         Dim frm As frmMainDev = ShowWithNewProject()
@@ -325,12 +327,26 @@ Public Class ProjectTreeTests
             Dim cboPanel As ComboBox = Member(Of ComboBox)(Member(Of Control)(frm.ActiveMdiChild, "FrmSecondMatterSel1"), "ComboBoxEdit1")
             cboOwn.SelectedIndex = 1
             cboPanel.SelectedIndex = 1
-            AddWaterItem(frm, "0.25")   ' a module from the tool tree: the beam item is left
+            Dim ndTower As TreeListNode = frm.AddProItemFromTool(Change2Key("2", True) & "," & Change2Key("A11506", True) & ",塔吊基础工程,单桩与承台基础", True, True)
+            frm.OpenDialog(CStr(ndTower.Tag))
+            Dim frmTower As frmTowerFA_SinglePole = CType(frm.ActiveMdiChild, frmTowerFA_SinglePole)
+            frmTower.ComboBoxEdit2.SelectedIndex = 1   ' 槽钢
+            frmTower.ComboBoxEdit3.SelectedIndex = 11  ' [20a
+            frmTower.SpinEdit1.Text = "3"
+            For i As Integer = 0 To 2
+                frmTower.ClingGrid1.DataGridView1.Rows(i).Cells(1).Value = CStr(10 * (i + 1))
+            Next
+            AddWaterItem(frm, "0.25")   ' a module from the tool tree: the items are left
 
             Tree(frm).SetFocusedNode(ndBeam)
             Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)
             Assert.Equal(1, Member(Of ComboBox)(frm.ActiveMdiChild, "ComboBoxEdit11").SelectedIndex)
             Assert.Equal(1, Member(Of ComboBox)(Member(Of Control)(frm.ActiveMdiChild, "FrmSecondMatterSel1"), "ComboBoxEdit1").SelectedIndex)
+            Tree(frm).SetFocusedNode(ndTower)
+            Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)
+            frmTower = CType(frm.ActiveMdiChild, frmTowerFA_SinglePole)
+            Assert.Equal(11, frmTower.ComboBoxEdit3.SelectedIndex)
+            Assert.Equal({"10", "20", "30"}, frmTower.ClingGrid1.dt.Rows.Cast(Of System.Data.DataRow).Select(Function(r) CStr(r(1))).ToArray())
         End Using
     End Sub
 
