@@ -128,6 +128,8 @@ Partial Public Class frmMainDev
         End Select
 
         If strNodeName = "I" Then
+            ' The book window takes its title from the item opened, as when an item is added.
+            gstrCaption = Me.lstPro.FocusedNode(0).ToString
             If Me.ActiveMdiChild IsNot Nothing Then
                 ' If a tab already holds this item, it is activated instead of opening the item
                 ' again. This relies on MdiChildren(i) and Pages(i) being in the same order.

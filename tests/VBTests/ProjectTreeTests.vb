@@ -350,6 +350,35 @@ Public Class ProjectTreeTests
         End Using
     End Sub
 
+    ' Issue 35: after a restart, an item opened from the tree writes its book under its own name (the
+    ' book window's title, which names the saved book).
+    <Fact>
+    Public Sub ReopenedItemsBookIsTitledAfterTheItem()
+        PlaceRunTimePictures()
+        Dim frm As frmMainDev = ShowWithNewProject()
+        Dim nd As TreeListNode = frm.AddProItemFromTool(Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算", True, False)
+        frm.OpenDialog(CStr(nd.Tag))
+        Member(Of Control)(frm.ActiveMdiChild, "TextEdit1").Text = "10"
+        Member(Of Control)(frm.ActiveMdiChild, "ButtonEdit1").Text = "1.5"
+        AddWaterItem(frm, "0.25")
+        Run(frm, "iSave_ItemClick", frm, Nothing)
+
+        ShowMainWindow(WizardAnswer(2))
+        Tree(frmMain).SetFocusedNode(ItemNodes(Tree(frmMain).Nodes).Single(Function(n) n(0).ToString = "供水管径计算1"))
+        Run(frmMain, "lstPro_DoubleClick", frmMain, EventArgs.Empty)
+        Dim strTitle As String = Nothing
+        Using answers As New DialogAnswers(Function(f)
+                                               If Not TypeOf f Is frmBook Then Return False
+                                               strTitle = f.Text
+                                               f.Close()
+                                               Return True
+                                           End Function)
+            Press(frmMain.ActiveMdiChild, "计算书")
+            answers.WaitDone()
+        End Using
+        Assert.Equal("供水管径计算1", strTitle)
+    End Sub
+
     ' Job 2: with two items open in tabs, Save stores the form of the tab chosen as that item's.
     <Fact>
     Public Sub SaveStoresTheChosenTabsItem()
