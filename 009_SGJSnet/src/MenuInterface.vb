@@ -227,6 +227,11 @@ Module MenuInterface
             Return Nothing
         End If
 
+        ' A book saved from here is filed as gstrCurPro & gstrModType (AddCalcuBook): the project,
+        ' then the id as its second field, which a scheme's book list (frmSelectBookOut) reads to
+        ' take the project's books and leave out the schemes' own ("A…").
+        gstrModType = "," & strKey
+
         ' The status bar shows the function (the window's caption, which ShowMe sets for the id's
         ' layout) and the project item that OpenNode recorded before the call.
         gFunName = frm.Text
