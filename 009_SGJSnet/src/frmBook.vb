@@ -4,8 +4,8 @@ Imports System.IO
 ''' writes the report through gclsOutPut.WriteJSS into the book panel (a BookCon, whose writers
 ''' this form hands on to), so ClsBK, MyRechTxt2 and InsertBmp reach the same text as frmBk.
 ''' In word-book mode (blnWordBook) the book is saved to Tmp\Tmp.rtf and the window closes
-''' without being shown; otherwise the user saves it as an .rtf that is listed in the main
-''' window's book list and BookSetting.xml.
+''' without being shown; otherwise the user saves it as an .rtf or a .docx (the kind the schemes
+''' take in) that is listed in the main window's book list and BookSetting.xml.
 ''' </summary>
 Public Class frmBook
     ''' <summary>False: close as soon as the report is written (word-book mode).</summary>
@@ -143,8 +143,9 @@ Public Class frmBook
     End Sub
 
     ''' <summary>
-    ''' Saves the book as RTF to strFile, or to a file the user picks when strFile is empty, and
-    ''' lists it in the main window's book list (BookSetting.xml). False when the user cancels.
+    ''' Saves the book to strFile (.docx as WordprocessingML, else RTF), or to a file the user picks
+    ''' (.rtf or .docx) when strFile is empty, and lists it in the main window's book list
+    ''' (BookSetting.xml). False when the user cancels.
     ''' </summary>
     Public Function SaveBook(ByVal strFile As String) As Boolean
         If strFile = "" Then
@@ -154,15 +155,20 @@ Public Class frmBook
             For Each ch In System.IO.Path.GetInvalidFileNameChars()
                 strName = strName.Replace(ch, "_"c)
             Next
-            dlg.Filter = "计算书(*.rtf)|*.rtf"
+            dlg.Filter = "计算书(*.rtf)|*.rtf|计算书(*.docx)|*.docx"
             dlg.InitialDirectory = app.path()
-            dlg.FileName = strName & ".rtf"
+            ' No extension: the chosen type adds its own.
+            dlg.FileName = strName
             If dlg.ShowDialog(Me) <> DialogResult.OK Then
                 Return False
             End If
             strFile = dlg.FileName
         End If
-        frmBookOut.Save(strFile, TXTextControl.StreamType.RichTextFormat)
+        If LCase(System.IO.Path.GetExtension(strFile)) = ".docx" Then
+            frmBookOut.Save(strFile, TXTextControl.StreamType.WordprocessingML)
+        Else
+            frmBookOut.Save(strFile, TXTextControl.StreamType.RichTextFormat)
+        End If
         mstrFile = strFile
         If MdiMain.frmM IsNot Nothing Then
             MdiMain.frmM.AddCalcuBook(Me.Text, strFile)

@@ -7,7 +7,8 @@
 // where Mono's RichTextBox cannot. The control's own binary formats
 // (StreamType/BinaryStreamType InternalFormat and InternalUnicodeFormat) are kept as RTF.
 // Tables are shown as text (a row per line, cells split by tabs) and saved as RTF tables.
-// WordprocessingML (.docx) is read as its paragraphs' text only.
+// WordprocessingML (.docx) is read as its paragraphs' text only, and written with its paragraphs and
+// tables (Docx.cs).
 using System;
 using System.Collections.Generic;
 using System.Drawing;
@@ -450,8 +451,10 @@ namespace TXTextControl
                     return Encoding.Default.GetBytes(Doc.ToString().Replace("\n", "\r\n"));
                 case StreamType.HTMLFormat:
                     return Encoding.UTF8.GetBytes(HtmlText());
+                case StreamType.WordprocessingML:
+                    return DocxWriter.Write(this);
                 default:
-                    throw new NotSupportedException("This text control saves RTF, plain text and HTML only, not " + t + ".");
+                    throw new NotSupportedException("This text control saves RTF, plain text, HTML and WordprocessingML only, not " + t + ".");
             }
         }
 
