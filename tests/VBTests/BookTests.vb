@@ -5,8 +5,8 @@ Imports System.Windows.Forms
 Imports DocumentFormat.OpenXml.Packaging
 
 ' Calculation books: a report writer run from clsOutPut.WriteBook fills the book window frmBook,
-' whose .rtf reopens with the same text; and a scheme written through clsWordNewApp is a .docx
-' whose text holds what the writer put in.
+' whose .rtf reopens with the same text; a scheme written through clsWordNewApp is a .docx whose
+' text holds what the writer put in; and a book saved as .docx reaches a scheme of its project.
 Public Class BookTests
 
     <Fact>
@@ -116,6 +116,77 @@ Public Class BookTests
             End Using
         Finally
             File.Delete(gFangAnFileName)
+        End Try
+    End Sub
+
+    ' Issue 36: 基坑涌水量计算 (10022) opened through the menu and its book saved as .docx in the book
+    ' window; then 落地式脚手架方案 (A11202) opened, and a book saved from there (the scheme's own): the
+    ' book list that the scheme button opens (frmSelectBookOut, from clsCalcuOutPut.WriteBook) offers
+    ' the calculation book alone, and the scheme's merge of the chosen book (clsWordNewApp.SaveDoc)
+    ' holds its text. The scheme writer between them is not run: it finds its templates through
+    ' My.Application.Info.DirectoryPath, which in the test host is not app.path.
+    <Fact>
+    Public Sub CalculationBookSavedAsDocxReachesTheSchemeOfItsProject()
+        Dim strDir As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(strDir)
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        app = New App1
+        frmTestMyControl = New frmTestMyControl1
+        gclsOutPut = New clsOutPut
+        gblnSigleCalc = False
+        blnWordBook = True
+        gstrCurPro = "工程一"
+        Dim frmMain As New frmMainDev
+        MdiMain.frmM = frmMain
+        Dim other As New Form
+        other.Show()
+        Try
+            Data.CurSubPro = "10022&1&P1&工程一"
+            Dim water As Form = MenuInterface.mnuInterface("10022")
+            ' R, ro, H, Sd, k of a 均质含水层潜水完整井 (the list's first type), and the greyed h, l, M
+            ' as the window shows them
+            CType(water.Controls.Find("ComboBoxEdit1", True)(0), ComboBox).SelectedIndex = 0
+            For Each pair As String() In {({"ButtonEdit1", "10"}), ({"ButtonEdit2", "6"}), ({"TextEdit6", "15"}), ({"TextEdit7", "6"}), ({"TextEdit8", "0.5"}),
+                                          ({"TextEdit1", "3"}), ({"TextEdit2", "5"}), ({"TextEdit3", "8"})}
+                water.Controls.Find(pair(0), True)(0).Text = pair(1)
+            Next
+            CType(water, BaseForm).Calc(1)
+            Assert.True(frmBk.SaveBook(Path.Combine(strDir, "基坑涌水量计算1.docx")))
+
+            MenuInterface.mnuInterface("A11202")
+            Using own As New frmBook
+                Assert.True(own.SaveBook(Path.Combine(strDir, "落地式脚手架方案1.docx")))
+            End Using
+            RibbonToolTests.WhileShown(Of frmSelectBookOut)(
+                Sub()
+                    Dim dlgBooks As New frmSelectBookOut
+                    dlgBooks.ShowMe()
+                End Sub,
+                Sub(dlg)
+                    Dim lst As ListBox = CType(dlg.Controls.Find("lstSelect", True)(0), ListBox)
+                    Assert.Equal(New String() {"基坑涌水量计算1.docx"}, lst.Items.Cast(Of Object).Select(Function(o) Trim(Left(o.ToString(), 100))).ToArray())
+                    CType(dlg.Controls.Find("SimpleButton3", True)(0), Button).PerformClick()   ' >
+                    CType(dlg.Controls.Find("SimpleButton1", True)(0), Button).PerformClick()   ' 继续
+                End Sub)
+            ' the windows the dialog disabled are given back
+            Assert.True(other.Enabled)
+            Dim w As New clsWordNewApp
+            w.initDoc()
+            w.SaveDoc("落地式扣件脚手架设计方案")
+            Using doc As WordprocessingDocument = WordprocessingDocument.Open(gFangAnFileName, False)
+                Assert.Contains(doc.MainDocumentPart.Document.Body.Descendants(Of DocumentFormat.OpenXml.Wordprocessing.Paragraph)(),
+                                Function(p) p.InnerText.Trim() = "基坑涌水量 Q=230.62m3/d")
+            End Using
+            File.Delete(gFangAnFileName)
+        Finally
+            other.Dispose()
+            For Each f As Form In frmMain.MdiChildren
+                f.Close()
+            Next
+            frmMain.Dispose()
+            MdiMain.frmM = Nothing
+            Directory.Delete(strDir, True)
         End Try
     End Sub
 

@@ -10,7 +10,7 @@ Public Class RibbonToolTests
 
     ' Runs the opener; while the modal window of type T is open, checks it and closes it, unless
     ' the check has closed it already.
-    Private Shared Sub WhileShown(Of T As Form)(ByVal opener As Action, ByVal check As Action(Of T))
+    Friend Shared Sub WhileShown(Of T As Form)(ByVal opener As Action, ByVal check As Action(Of T))
         Dim tmr As New Timer With {.Interval = 50}
         Dim blnSeen As Boolean = False
         Dim exCheck As Exception = Nothing
