@@ -19,6 +19,7 @@ namespace DevExpress.XtraEditors
         {
             Item = properties;
             properties.Attach(this);
+            properties.Appearance.ShowOn(this, System.Drawing.SystemColors.WindowText);
             properties.PropertiesChanged += (s, e) => OnPropertiesChanged();
         }
 

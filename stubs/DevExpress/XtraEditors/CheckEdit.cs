@@ -19,6 +19,7 @@ namespace DevExpress.XtraEditors
         public CheckEdit()
         {
             Properties.Attach(this);
+            Properties.Appearance.ShowOn(this, SystemColors.ControlText);
             Properties.PropertiesChanged += (s, e) => { Text = Properties.Caption; AutoCheck = !Properties.ReadOnly; };
         }
 
@@ -62,6 +63,7 @@ namespace DevExpress.XtraEditors
         public RadioGroup()
         {
             Properties.Attach(this);
+            Properties.Appearance.ShowOn(this, SystemColors.ControlText);
             Properties.PropertiesChanged += (s, e) => Rebuild();
         }
 

@@ -9,7 +9,9 @@ using DevExpress.XtraEditors.Repository;
 namespace DevExpress.XtraEditors
 {
     /// <summary>A drop-down list editor. EditValue is the chosen item or, for a value not in the list, shows as text.
-    /// TextEditStyle other than Standard (or ReadOnly) keeps the text from being typed.</summary>
+    /// TextEditStyle other than Standard (or ReadOnly) keeps the text from being typed. The list draws its items itself,
+    /// each a line of Chinese text tall: Mono's list leaves out an item taller than its font's height (every Chinese item
+    /// at 9 points).</summary>
     public partial class ComboBoxEdit : ComboBox
     {
         object editValue;
@@ -20,7 +22,9 @@ namespace DevExpress.XtraEditors
         public ComboBoxEdit()
         {
             DropDownStyle = ComboBoxStyle.DropDown;
+            DrawMode = DrawMode.OwnerDrawFixed;
             Properties.Attach(this);
+            Properties.Appearance.ShowOn(this, System.Drawing.SystemColors.WindowText);
             // A change of the list keeps EditValue and shows it again (its item may have come or gone);
             // the value has not changed, so no SelectedIndexChanged is raised.
             Properties.Items.MirrorTo(Items, change =>
@@ -142,6 +146,22 @@ namespace DevExpress.XtraEditors
         {
             if (SelectedIndex < 0) Show(editValue);
             base.OnLeave(e);
+        }
+
+        protected override void OnFontChanged(EventArgs e)
+        {
+            base.OnFontChanged(e);
+            ItemHeight = Math.Max(FontHeight, TextRenderer.MeasureText("Ag国", Font).Height) + 1;
+        }
+
+        protected override void OnDrawItem(DrawItemEventArgs e)
+        {
+            e.DrawBackground();
+            if (e.Index >= 0)
+                TextRenderer.DrawText(e.Graphics, GetItemText(Items[e.Index]), e.Font, e.Bounds, e.ForeColor,
+                    TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine | TextFormatFlags.NoPrefix);
+            e.DrawFocusRectangle();
+            base.OnDrawItem(e);
         }
 
         protected override void OnDropDownClosed(EventArgs e)

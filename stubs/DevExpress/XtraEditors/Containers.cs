@@ -10,8 +10,10 @@ using DevExpress.XtraEditors.Controls;
 
 namespace DevExpress.XtraEditors
 {
+    /// <summary>A group box; it and the Windows Forms controls in it take its appearance's text colour (not its container's).</summary>
     public partial class GroupControl : GroupBox, ISupportInitialize
     {
+        public GroupControl() { Appearance.ShowOn(this, SystemColors.ControlText, false); }
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public BorderStyles BorderStyle { get; set; }
@@ -19,11 +21,12 @@ namespace DevExpress.XtraEditors
         public void EndInit() { }
     }
 
-    /// <summary>A panel with a border unless BorderStyle is NoBorder.</summary>
+    /// <summary>A panel with a border unless BorderStyle is NoBorder; the Windows Forms controls in it take its appearance's
+    /// text colour (not its container's).</summary>
     public partial class PanelControl : Panel, ISupportInitialize
     {
         BorderStyles borderStyle;
-        public PanelControl() { base.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle; }
+        public PanelControl() { base.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle; Appearance.ShowOn(this, SystemColors.ControlText, false); }
         public UserLookAndFeel LookAndFeel { get; } = new UserLookAndFeel();
         public AppearanceObject Appearance { get; } = new AppearanceObject();
 

@@ -92,7 +92,7 @@ namespace DevExpress.XtraEditors
         string text = "";
         LabelAutoSizeMode autoSizeMode;
 
-        public LabelControl() { AutoSize = true; }
+        public LabelControl() { AutoSize = true; Appearance.ShowOn(this, SystemColors.ControlText); }
 
         public AppearanceObject Appearance { get; } = new AppearanceObject();
         public bool AllowHtmlString { get; set; }
@@ -121,13 +121,33 @@ namespace DevExpress.XtraEditors
         }
     }
 
-    /// <summary>A button; ImageLocation places its image, AllowFocus = False keeps it from taking the focus.</summary>
+    /// <summary>A button; ImageLocation places its image, AllowFocus = False keeps it from taking the focus. It draws its
+    /// caption itself, centred beside its image and clipped to the button, as the real button paints its own: Mono's
+    /// button leaves out a line of text taller than its text area (a Chinese caption in a button under 25 pixels).</summary>
     public partial class SimpleButton : Button
     {
         ImageLocation imageLocation;
         object imageList;
         int imageIndex = -1;
+        bool painting;
+        public SimpleButton() { Appearance.ShowOn(this, SystemColors.ControlText); }
         public AppearanceObject Appearance { get; } = new AppearanceObject();
+
+        /// <summary>Mono's button paints with no caption; OnPaint draws it.</summary>
+        public override string Text { get => painting ? "" : base.Text; set => base.Text = value; }
+
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            painting = true;
+            try { base.OnPaint(e); } finally { painting = false; }
+            var r = Rectangle.Inflate(ClientRectangle, -3, -3);
+            var image = Image ?? (base.ImageList != null && base.ImageIndex >= 0 && base.ImageIndex < base.ImageList.Images.Count ? base.ImageList.Images[base.ImageIndex] : null);
+            if (image != null && TextImageRelation == TextImageRelation.ImageBeforeText) { r.X += image.Width + 2; r.Width -= image.Width + 2; }
+            else if (image != null && TextImageRelation == TextImageRelation.TextBeforeImage) r.Width -= image.Width + 2;
+            else if (image != null && TextImageRelation == TextImageRelation.ImageAboveText) { r.Y += image.Height; r.Height -= image.Height; }
+            TextRenderer.DrawText(e.Graphics, Text, Font, r, Enabled ? ForeColor : SystemColors.GrayText,
+                TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.WordBreak);
+        }
 
         /// <summary>The images ImageIndex picks from: an ImageList or an ImageCollection.</summary>
         public new object ImageList
