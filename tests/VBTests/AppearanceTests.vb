@@ -1,11 +1,13 @@
 Imports SGJSnet
 Imports System.Drawing
+Imports System.Linq
 Imports System.Windows.Forms
 
 ' Issue 34: the module forms opened from the main window showed blank and faint captions and
 ' drop-downs with no items. A DevExpress control paints in its own appearance, not in its form's
 ' (the forms' white Appearance.ForeColor, their 10.5-point font), and its captions and list items
-' show even where Mono's own controls would leave out a line of Chinese text taller than their box.
+' show even where Mono's own controls would leave out a line of Chinese text taller than their box;
+' a value box's text does not run under the button on its left.
 Public Class AppearanceTests
     Implements IDisposable
 
@@ -62,6 +64,18 @@ Public Class AppearanceTests
         ' 碗扣式板模板支架: the 钢筋级别 list's items are each as tall as their text.
         Dim lst As DevExpress.XtraEditors.ComboBoxEdit = Open(Of frmWanKouZCJ)("201706003").FLSteelLevel
         Assert.True(lst.ItemHeight >= TextRenderer.MeasureText("Ⅰ级钢筋", lst.Font).Height)
+    End Sub
+
+    <Fact>
+    Public Sub ValueBoxTextStartsBesideItsLeftButton()
+        ' 爆破: 钻孔深度 has a button on its left; once shown, it stands beside the box, not over its text.
+        Dim edit As DevExpress.XtraEditors.PopupContainerEdit = Open(Of frmBaoPoGeneral)("S10701").PopupContainerEdit1
+        Dim right As Integer = edit.Right
+        Dim handle As IntPtr = edit.Handle
+        Dim btn As Control = edit.Parent.Controls.Cast(Of Control)().Single(Function(c) c IsNot edit AndAlso c.Right = edit.Left AndAlso c.Top = edit.Top)
+        Assert.True(btn.Width >= 16)
+        Assert.Equal(right, edit.Right)
+        Assert.Empty(edit.Controls.Cast(Of Control)().Where(Function(c) c.Left < btn.Width))
     End Sub
 
 End Class
