@@ -7,7 +7,7 @@ Imports System.Windows.Forms
 ' drop-downs with no items. A DevExpress control paints in its own appearance, not in its form's
 ' (the forms' white Appearance.ForeColor, their 10.5-point font), and its captions and list items
 ' show even where Mono's own controls would leave out a line of Chinese text taller than their box;
-' a value box's text does not run under the button on its left.
+' a value box's text does not run under the button on its left; a radio group's choices stay inside it.
 Public Class AppearanceTests
     Implements IDisposable
 
@@ -76,6 +76,16 @@ Public Class AppearanceTests
         Assert.True(btn.Width >= 16)
         Assert.Equal(right, edit.Right)
         Assert.Empty(edit.Controls.Cast(Of Control)().Where(Function(c) c.Left < btn.Width))
+    End Sub
+
+    <Fact>
+    Public Sub RadioGroupKeepsItsChoicesInsideOnceScaled()
+        ' 大断面柱模板: the section picker, scaled to Mono's fonts, still shows all ten kinds (自定义类型 last).
+        Dim grp As DevExpress.XtraEditors.RadioGroup = Open(Of frmPoleKCal)("10016").FrmSecondMatterSel1.RadioGroup1
+        Assert.Equal(10, grp.Controls.Count)
+        For Each rb As Control In grp.Controls
+            Assert.True(grp.ClientRectangle.Contains(rb.Bounds), rb.Text & " " & rb.Bounds.ToString())
+        Next
     End Sub
 
 End Class

@@ -136,6 +136,7 @@ namespace DevExpress.XtraEditors
                 Controls[i].Bounds = new Rectangle(area.X + i % cols * w, area.Y + i / cols * h, w, h);
         }
 
-        protected override void OnResize(EventArgs e) { base.OnResize(e); Arrange(); }
+        /// <summary>Sets the buttons out again on each layout: after a resize, and after Mono has scaled them with the group.</summary>
+        protected override void OnLayout(LayoutEventArgs e) { base.OnLayout(e); Arrange(); }
     }
 }
