@@ -15,40 +15,19 @@ namespace TXTextControl
         public static byte[] Write(TextControl tx)
         {
             var body = new W.Body();
-            string text = tx.Doc.ToString();
-            var tables = tx.Tables.Items.OrderBy(t => t.Start).ToList();
-            int pos = 0;
-            // the same walk as RtfWriter: a paragraph per line, a table where one starts
-            while (pos < text.Length)
-            {
-                var table = tables.FirstOrDefault(t => t.Start == pos);
-                if (table != null)
-                {
-                    body.Append(Table(tx, table));
-                    pos = table.Start + table.Length;
-                    continue;
-                }
-                int end = text.IndexOf('\n', pos);
-                var next = tables.FirstOrDefault(t => t.Start > pos);
-                bool par = true;
-                if (end < 0) { end = text.Length; par = false; }
-                if (next != null && next.Start <= end) { end = next.Start; par = false; }
-                body.Append(Paragraph(tx, pos, end, tx.Formats[System.Math.Min(par ? end : System.Math.Max(pos, end - 1), tx.Formats.Count - 1)]));
-                pos = par ? end + 1 : end;
-            }
+            RtfWriter.WalkBody(tx, tx.Tables.Items.OrderBy(t => t.Start).ToList(),
+                table => body.Append(Table(tx, table)),
+                (start, end, pf, par) => body.Append(Paragraph(tx, start, end, pf)));
             body.Append(new W.SectionProperties(
                 new W.PageSize { Width = (uint)tx.PageSize.Width, Height = (uint)tx.PageSize.Height },
-                new W.PageMargin { Top = Twips(tx.PageMargins.Top), Bottom = Twips(tx.PageMargins.Bottom),
-                    Left = (uint)Twips(tx.PageMargins.Left), Right = (uint)Twips(tx.PageMargins.Right) }));
+                new W.PageMargin { Top = RtfWriter.Twips(tx.PageMargins.Top), Bottom = RtfWriter.Twips(tx.PageMargins.Bottom),
+                    Left = (uint)RtfWriter.Twips(tx.PageMargins.Left), Right = (uint)RtfWriter.Twips(tx.PageMargins.Right) }));
 
             var ms = new MemoryStream();
             using (var doc = WordprocessingDocument.Create(ms, WordprocessingDocumentType.Document))
                 doc.AddMainDocumentPart().Document = new W.Document(body);
             return ms.ToArray();
         }
-
-        // Page margins are kept in hundredths of an inch (79 = 2 cm).
-        private static int Twips(double hundredthsInch) => (int)System.Math.Round(hundredthsInch * 14.4);
 
         private static W.Paragraph Paragraph(TextControl tx, int start, int end, CharFormat pf)
         {

@@ -53,20 +53,21 @@ namespace TXTextControl
         }
 
         // Page margins are kept in hundredths of an inch (79 = 2 cm).
-        private static int Twips(double hundredthsInch) => (int)Math.Round(hundredthsInch * 14.4);
+        internal static int Twips(double hundredthsInch) => (int)Math.Round(hundredthsInch * 14.4);
 
-        private static void WriteBody(TextControl tx, StringBuilder sb, List<string> fonts, List<int> colors, bool view)
+        /// <summary>The document in order, for both writers: each table where it starts, and a paragraph
+        /// (start, end, its paragraph format, whether a paragraph mark ends it) per line between.</summary>
+        internal static void WalkBody(TextControl tx, List<Table> tables, Action<Table> table, Action<int, int, CharFormat, bool> paragraph)
         {
             string text = tx.Doc.ToString();
-            var tables = view ? new List<Table>() : tx.Tables.Items.OrderBy(t => t.Start).ToList();
             int pos = 0;
             while (pos < text.Length)
             {
-                var table = tables.FirstOrDefault(t => t.Start == pos);
-                if (table != null)
+                var at = tables.FirstOrDefault(t => t.Start == pos);
+                if (at != null)
                 {
-                    WriteTable(tx, table, sb, fonts, colors);
-                    pos = table.Start + table.Length;
+                    table(at);
+                    pos = at.Start + at.Length;
                     continue;
                 }
                 int end = text.IndexOf('\n', pos);
@@ -74,12 +75,21 @@ namespace TXTextControl
                 bool par = true;
                 if (end < 0) { end = text.Length; par = false; }
                 if (next != null && next.Start <= end) { end = next.Start; par = false; }
-                var pf = tx.Formats[Math.Min(par ? end : Math.Max(pos, end - 1), tx.Formats.Count - 1)];
-                sb.Append("\\pard").Append(ParaProps(pf));
-                WriteRuns(tx, pos, end, sb, fonts, colors, view);
-                if (par) sb.Append("\\par\r\n"); else sb.Append("\r\n");
+                paragraph(pos, end, tx.Formats[Math.Min(par ? end : Math.Max(pos, end - 1), tx.Formats.Count - 1)], par);
                 pos = par ? end + 1 : end;
             }
+        }
+
+        private static void WriteBody(TextControl tx, StringBuilder sb, List<string> fonts, List<int> colors, bool view)
+        {
+            WalkBody(tx, view ? new List<Table>() : tx.Tables.Items.OrderBy(t => t.Start).ToList(),
+                table => WriteTable(tx, table, sb, fonts, colors),
+                (start, end, pf, par) =>
+                {
+                    sb.Append("\\pard").Append(ParaProps(pf));
+                    WriteRuns(tx, start, end, sb, fonts, colors, view);
+                    sb.Append(par ? "\\par\r\n" : "\r\n");
+                });
         }
 
         private static void WriteTable(TextControl tx, Table t, StringBuilder sb, List<string> fonts, List<int> colors)
