@@ -18,10 +18,11 @@ Module RunTimeDatabases
     ' RunTime/bmp.txt in both, as RunTime.targets places them beside SGJSnet.exe.
     Public Sub PlaceRunTimePictures()
         Dim strBlank As String = RunTimeFile("blank.bmp")
+        Dim strNames() As String = File.ReadAllLines(RunTimeFile("bmp.txt"))
         For Each strDir As String In New String() {"bmp", "BMP"}
             Dim strBmp As String = Path.Combine(System.Windows.Forms.Application.StartupPath, strDir)
             Directory.CreateDirectory(strBmp)
-            For Each strName As String In File.ReadAllLines(RunTimeFile("bmp.txt"))
+            For Each strName As String In strNames
                 If strName <> "" AndAlso Not File.Exists(Path.Combine(strBmp, strName)) Then File.Copy(strBlank, Path.Combine(strBmp, strName))
             Next
         Next
