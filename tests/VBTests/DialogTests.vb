@@ -58,6 +58,21 @@ Public Class DialogTests
         Assert.Equal(10 * 4 * Math.Sqrt(2), frmCalcuR.GetR(1, 4, 2, 0), 6)
     End Sub
 
+    ' Issue 40: the dialog ends by disposing itself inside its ShowDialog (here its 取消); the
+    ' windows that ShowDialog disabled, the main window among them, are enabled again.
+    <Fact>
+    Public Sub ClosedDialogGivesTheMainWindowBack()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "10022&1&P1&工程一"
+        MdiMain.frmM = Nothing
+        Using main As New Form, frm As New frmYongWater
+            main.Show()
+            RibbonToolTests.WhileShown(Of frmCalcuR)(Sub() frm.GetType().GetMethod("ButtonEdit1_ButtonClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm, {frm, Nothing}),
+                                                     Sub(dlg) dlg.SimpleButton2.PerformClick())
+            Assert.True(main.Enabled)
+        End Using
+    End Sub
+
     <Fact>
     Public Sub SiteLivingWaterComesBackIntoTheTemporaryWaterForm()
         ReDim Data.mstrdata(0)

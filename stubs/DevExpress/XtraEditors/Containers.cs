@@ -115,7 +115,7 @@ namespace DevExpress.XtraEditors
 
     public enum FormBorderEffect { Default, None, Shadow, Glow }
 
-    /// <summary>A form; the colours its Appearance uses become its own when it loads.</summary>
+    /// <summary>A form; the colours its Appearance uses become its own when it loads, and disposing it inside its ShowDialog closes it.</summary>
     public partial class XtraForm : Form
     {
         public FormBorderEffect FormBorderEffect { get; set; }
@@ -127,6 +127,15 @@ namespace DevExpress.XtraEditors
             if (Appearance.Options.UseBackColor) BackColor = Appearance.BackColor;
             if (Appearance.Options.UseForeColor) ForeColor = Appearance.ForeColor;
             base.OnLoad(e);
+        }
+
+        // The program's dialogs end by disposing themselves inside ShowDialog, which on Windows ends the dialog and gives
+        // back the windows it disabled. Mono gives them back in OnFormClosed, which a dialog disposed with no DialogResult
+        // never reaches, so such a dialog is closed first.
+        protected override void Dispose(bool disposing)
+        {
+            if (disposing && Modal) Close();
+            base.Dispose(disposing);
         }
     }
 
