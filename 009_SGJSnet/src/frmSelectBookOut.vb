@@ -22,9 +22,6 @@ Partial Public Class frmSelectBookOut
         Else
             Me.ShowDialog(MdiMain.frmM)
             gstrSelected = strSelectResult
-            ' Its buttons close it (under Mono a Dispose inside ShowDialog left the main window and
-            ' the book window disabled); disposed here, so the next scheme gets a new dialog.
-            Me.Dispose()
         End If
     End Sub
     Private Sub frmSelectBookOut_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -147,12 +144,12 @@ Partial Public Class frmSelectBookOut
                 strSelectResult = ""
             End If
         End With
-        Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
         strSelectResult = "-00"
-        Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton3.Click
