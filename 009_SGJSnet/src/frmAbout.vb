@@ -10,7 +10,6 @@ Partial Public Class frmAbout
                       "程序位置 " & app.path
     End Sub
 
-    ' Close ends the dialog; under Mono a Dispose inside ShowDialog left the main window disabled.
     Private Sub SimpleButton1_Click(sender As System.Object, e As System.EventArgs) Handles SimpleButton1.Click
         Me.Close()
     End Sub
