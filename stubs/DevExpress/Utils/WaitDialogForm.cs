@@ -22,6 +22,10 @@ namespace DevExpress.Utils
             Refresh();
         }
 
+        // Mono's Form.Close does nothing while another modal form is active, as the book window is
+        // while its Load writes the book; the real dialog closes then, so this one is disposed.
+        public new void Close() => Dispose();
+
         public string Caption
         {
             get => label.Text;
