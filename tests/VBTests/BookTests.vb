@@ -190,4 +190,41 @@ Public Class BookTests
         End Try
     End Sub
 
+    ' Issue 41: the wait window (Waitdlg) that 基坑涌水量计算 (10022) opens is closed after its 试算 and
+    ' while its 计算书 is shown. The book is written in the Load of the modal book window, which a
+    ' window manager makes the active form; without one (plain xvfb-run) Mono sees no active form.
+    <Fact>
+    Public Sub TrialAndBookLeaveNoWaitWindowOpen()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        app = New App1
+        frmTestMyControl = New frmTestMyControl1
+        gclsOutPut = New clsOutPut
+        Dim frmMain As New frmMainDev
+        MdiMain.frmM = frmMain
+        Try
+            Data.CurSubPro = "10022&1&P1&工程一"
+            Dim water As BaseForm = MenuInterface.mnuInterface("10022")
+            CType(water.Controls.Find("ComboBoxEdit1", True)(0), ComboBox).SelectedIndex = 0
+            For Each pair As String() In {({"ButtonEdit1", "10"}), ({"ButtonEdit2", "6"}), ({"TextEdit6", "15"}), ({"TextEdit7", "6"}), ({"TextEdit8", "0.5"}),
+                                          ({"TextEdit1", "3"}), ({"TextEdit2", "5"}), ({"TextEdit3", "8"})}
+                water.Controls.Find(pair(0), True)(0).Text = pair(1)
+            Next
+            blnWordBook = False
+            gblnSigleCalc = True    ' 试算
+            water.Calc(0)
+            Assert.Contains("Q=230.62m3/d", frmMain.BookFast.frmBookOut.Text)
+            Assert.Empty(Application.OpenForms.OfType(Of DevExpress.Utils.WaitDialogForm)())
+            gblnSigleCalc = False   ' 计算书
+            RibbonToolTests.WhileShown(Of frmBook)(Sub() water.Calc(1),
+                Sub(book) Assert.Empty(Application.OpenForms.OfType(Of DevExpress.Utils.WaitDialogForm)()))
+        Finally
+            For Each f As Form In frmMain.MdiChildren
+                f.Close()
+            Next
+            frmMain.Dispose()
+            MdiMain.frmM = Nothing
+        End Try
+    End Sub
+
 End Class
