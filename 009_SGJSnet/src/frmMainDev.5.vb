@@ -307,9 +307,10 @@ Partial Public Class frmMainDev
 
                 ' Nothing means no dialog opens. The wait dialog is still closed.
                 If pNode Is Nothing = False Then
-                    ' The caption is taken from the first column of the returned node.
-                    gstrCaption = pNode(0).ToString()
                     OpenDialog(pNode.Tag)
+                    ' The caption is taken from the first column of the returned node, after
+                    ' OpenDialog: each tab it closes chooses another, whose item sets the caption.
+                    gstrCaption = pNode(0).ToString()
                 End If
                 Waitdlg.Close()
             End If
@@ -385,8 +386,8 @@ Partial Public Class frmMainDev
                 pNode = AddProItemFromTool(tarStr, True, True)
 
                 If pNode Is Nothing = False Then
-                    gstrCaption = pNode(0).ToString()
                     OpenDialog(pNode.Tag)
+                    gstrCaption = pNode(0).ToString()
                 End If
                 Waitdlg.Close()
             End If

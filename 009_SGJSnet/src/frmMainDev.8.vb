@@ -79,6 +79,8 @@ Partial Public Class frmMainDev
             m_CurTab = XtraTabbedMdiManager1.SelectedPage.MdiChild.Tag.ToString()
             ' The item shown is the current one: Save and the next opening store its form's values.
             CurSubPro = m_CurTab
+            ' Its books are filed under its id, as opening it sets it.
+            gstrModType = "," & Change2Key(GetSubStr(m_CurTab, 1, "&"), False)
         End If
         If lstPro.FocusedNode Is Nothing Then
             gFunName = ""
@@ -96,6 +98,8 @@ Partial Public Class frmMainDev
                     gFunName = fNode(0).ToString
                 End If
                 gFunWinName = lstPro.FocusedNode(0).ToString
+                ' The book window takes its title from the item, as when the item is opened.
+                gstrCaption = gFunWinName
             Else
                 gFunName = lstPro.FocusedNode(0).ToString
                 gFunWinName = ""

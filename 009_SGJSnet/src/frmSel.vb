@@ -106,8 +106,8 @@ Partial Public Class frmSel
         Dim tarStr As String = Change2Key(it.RootMid, True) & "," & Change2Key(it.Mid, True) & "," & it.RootName & "," & it.Name
         Dim pNode As DevExpress.XtraTreeList.Nodes.TreeListNode = frmM.AddProItemFromTool(tarStr, True, False)
         If pNode IsNot Nothing Then
-            gstrCaption = pNode(0).ToString()
             frmM.OpenDialog(pNode.Tag)
+            gstrCaption = pNode(0).ToString()
         End If
     End Sub
 

@@ -396,6 +396,35 @@ Public Class ProjectTreeTests
         Assert.Equal(-1, Data.FindValue(WaterValue, ItemKey(ndRope)))
     End Sub
 
+    ' Issue 42: with 基坑涌水量计算 and 落地式脚手架方案 open in tabs, the scheme opened last, the
+    ' calculation's tab chosen writes a book titled after it and filed under its id.
+    <Fact>
+    Public Sub ChosenTabsItemTitlesAndFilesItsBook()
+        PlaceRunTimePictures()
+        Dim frm As frmMainDev = ShowWithNewProject()
+        frm.OpenDialog(CStr(frm.AddProItemFromTool(Change2Key("27", True) & "," & Change2Key("10022", True) & ",降排水工程,基坑涌水量计算", True, False).Tag))
+        Tree(frm).SetFocusedNode(frm.AddProItemFromTool(Change2Key("0", True) & "," & Change2Key("A11202", True) & ",脚手架工程,落地式脚手架方案", True, True))
+        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' the calculation's tab stays open
+
+        Dim mgr As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager = Member(Of DevExpress.XtraTabbedMdi.XtraTabbedMdiManager)(frm, "XtraTabbedMdiManager1")
+        mgr.SelectedPage = mgr.Pages.Cast(Of DevExpress.XtraTabbedMdi.XtraMdiTabPage).Single(Function(p) TypeOf p.MdiChild Is frmYongWater)
+        For Each pair As String() In {({"ButtonEdit1", "10"}), ({"ButtonEdit2", "6"}), ({"TextEdit6", "15"}), ({"TextEdit7", "6"}), ({"TextEdit8", "0.5"})}
+            frm.ActiveMdiChild.Controls.Find(pair(0), True)(0).Text = pair(1)
+        Next
+        Dim strTitle As String = Nothing
+        Using answers As New DialogAnswers(Function(f)
+                                               If Not TypeOf f Is frmBook Then Return False
+                                               strTitle = f.Text
+                                               f.Close()
+                                               Return True
+                                           End Function)
+            Press(frm.ActiveMdiChild, "计算书")
+            answers.WaitDone()
+        End Using
+        Assert.Equal("基坑涌水量计算1", strTitle)
+        Assert.Equal(",10022", gstrModType)
+    End Sub
+
     ' Job 2: a deleted item leaves the tree with its stored values, the other item keeps its own;
     ' a deleted folder takes its items along.
     <Fact>
