@@ -9,6 +9,18 @@ Public Class clsWordNewApp
     Private mDOC As DocX
     Private mdc As Document
     Private mFormat As Formatting
+    Private mWordApp As Object
+
+    ''' <summary>Word with the scheme last saved (gFangAnFileName) open, which the scheme writers bring forward.</summary>
+    Public ReadOnly Property WordApp As Object
+        Get
+            If mWordApp Is Nothing Then
+                mWordApp = CreateObject("Word.Application")
+                mWordApp.Documents.Open(gFangAnFileName)
+            End If
+            Return mWordApp
+        End Get
+    End Property
 
 
     Public Sub InsertTemplateFile(ByRef strFileName As String)

@@ -178,6 +178,12 @@ Public Class BookTests
                 Assert.Contains(doc.MainDocumentPart.Document.Body.Descendants(Of DocumentFormat.OpenXml.Wordprocessing.Paragraph)(),
                                 Function(p) p.InnerText.Trim() = "基坑涌水量 Q=230.62m3/d")
             End Using
+            ' the scheme writers then bring Word forward with the saved scheme (MdiMain.gObj.WordApp)
+            MdiMain.gObj = w
+            MdiMain.gObj.WordApp.visible = 1
+            Dim word As Form = Application.OpenForms.Cast(Of Form)().Single(Function(f) f.Text.StartsWith(Path.GetFileName(gFangAnFileName)))
+            Assert.Contains("基坑涌水量 Q=230.62m3/d", word.Controls(0).Text)
+            MdiMain.gObj.WordApp.Quit()
             File.Delete(gFangAnFileName)
         Finally
             other.Dispose()
