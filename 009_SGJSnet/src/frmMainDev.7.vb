@@ -373,6 +373,8 @@ aaa:
         Next
 
         If strType = "I" Then
+            ' Each tab closed above chose another, whose item the tree went to: it goes back to this item.
+            SelTreeNode(lstPro, Nothing, strTag)
 
             Dim strBack As String = Data.CurSubPro
             Dim frms As Object = Me.ActiveMdiChild

@@ -425,6 +425,27 @@ Public Class ProjectTreeTests
         Assert.Equal(",10022", gstrModType)
     End Sub
 
+    ' An item added while another 工程's items are open in tabs: the tabs it closes choose others, and
+    ' the tree stays on the item added, so the next item goes into the same 工程.
+    <Fact>
+    Public Sub AddedItemKeepsTheTreeOnItsProject()
+        PlaceRunTimePictures()
+        Dim frm As frmMainDev = ShowWithNewProject()
+        Dim nd As TreeListNode = AddWaterItem(frm, "0.25")
+        Dim strTool As String = Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算"
+        frm.OpenDialog(CStr(frm.AddProItemFromTool(strTool, True, False).Tag))
+        Tree(frm).SetFocusedNode(nd)
+        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 供水管径计算1's tab stays open
+        Dim mgr As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager = Member(Of DevExpress.XtraTabbedMdi.XtraTabbedMdiManager)(frm, "XtraTabbedMdiManager1")
+        mgr.SelectedPage = mgr.Pages.Cast(Of DevExpress.XtraTabbedMdi.XtraMdiTabPage).Single(Function(p) TypeOf p.MdiChild Is frmPoleDicCalcu)
+        Using answers As New DialogAnswers(ProjectAnswer("二号楼"))
+            Run(frm, "iAdd_ItemClick", frm, Nothing)   ' the tree goes to the new 工程
+        End Using
+
+        frm.OpenDialog(CStr(frm.AddProItemFromTool(strTool, True, False).Tag))
+        Assert.Equal("二号楼", frm.AddProItemFromTool(strTool, True, False).RootNode(0).ToString)
+    End Sub
+
     ' Job 2: a deleted item leaves the tree with its stored values, the other item keeps its own;
     ' a deleted folder takes its items along.
     <Fact>
