@@ -98,8 +98,10 @@ Partial Public Class frmMainDev
                     gFunName = fNode(0).ToString
                 End If
                 gFunWinName = lstPro.FocusedNode(0).ToString
-                ' The book window takes its title from the item, as when the item is opened.
+                ' The book window takes its title from the item, and its books are filed under the
+                ' item's 工程, as when the item is opened.
                 gstrCaption = gFunWinName
+                gstrCurPro = GetSubStr(lstPro.FocusedNode.RootNode.Tag, 2, ",")
             Else
                 gFunName = lstPro.FocusedNode(0).ToString
                 gFunWinName = ""

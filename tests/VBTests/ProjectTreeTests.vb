@@ -443,7 +443,31 @@ Public Class ProjectTreeTests
         End Using
 
         frm.OpenDialog(CStr(frm.AddProItemFromTool(strTool, True, False).Tag))
+        Assert.Equal("〗二号楼", gstrCurPro)   ' its books are filed under 二号楼
         Assert.Equal("二号楼", frm.AddProItemFromTool(strTool, True, False).RootNode(0).ToString)
+    End Sub
+
+    ' With items of two 工程 open in tabs, the tab chosen makes its item's 工程 the current one, under
+    ' which its books are filed (frmBook.SaveBook) and a scheme's book list (frmSelectBookOut) takes them.
+    <Fact>
+    Public Sub ChosenTabsItemFilesItsBookUnderItsProject()
+        PlaceRunTimePictures()
+        Dim frm As frmMainDev = ShowWithNewProject()
+        Dim nd As TreeListNode = AddWaterItem(frm, "0.25")
+        Using answers As New DialogAnswers(ProjectAnswer("二号楼"))
+            Run(frm, "iAdd_ItemClick", frm, Nothing)   ' the tree goes to the new 工程
+        End Using
+        nd = ItemNodes(Tree(frm).Nodes).Single()   ' the tree was filled anew
+        Dim ndTwo As TreeListNode = frm.AddProItemFromTool(Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算", True, False)
+        frm.OpenDialog(CStr(ndTwo.Tag))
+        Tree(frm).SetFocusedNode(nd)
+        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 二号楼's item keeps its tab
+        Tree(frm).SetFocusedNode(ndTwo)
+        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' its tab is chosen: 二号楼 is current
+
+        Dim mgr As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager = Member(Of DevExpress.XtraTabbedMdi.XtraTabbedMdiManager)(frm, "XtraTabbedMdiManager1")
+        mgr.SelectedPage = mgr.Pages.Cast(Of DevExpress.XtraTabbedMdi.XtraMdiTabPage).Single(Function(p) TypeOf p.MdiChild Is frmTempWater)
+        Assert.Equal("〗一号楼", gstrCurPro)
     End Sub
 
     ' Job 2: a deleted item leaves the tree with its stored values, the other item keeps its own;
