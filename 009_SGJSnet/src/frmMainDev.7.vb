@@ -24,7 +24,7 @@ Partial Public Class frmMainDev
                         GoTo aaa
                     End If
                     If Me.MdiChildren(i).Tag.ToString = GetSubStr(strParam, 2, ",") + "&" + pKey Then
-                        Me.ActiveMdiChild.Close()
+                        Me.MdiChildren(i).Close()
                         Exit For
                     End If
 aaa:

@@ -501,6 +501,22 @@ Public Class ProjectTreeTests
         Assert.Equal(-1, Data.FindValue(WaterValue, strKey2))
     End Sub
 
+    ' A deleted item's window closes, not the window of the tab chosen.
+    <Fact>
+    Public Sub DeletedItemClosesItsOwnWindow()
+        PlaceRunTimePictures()
+        Dim frm As frmMainDev = ShowWithNewProject()
+        Dim nd As TreeListNode = AddWaterItem(frm, "0.25")
+        Dim ndPipe As TreeListNode = frm.AddProItemFromTool(Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算", True, False)
+        frm.OpenDialog(CStr(ndPipe.Tag))
+        Tree(frm).SetFocusedNode(nd)
+        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 供水管径计算1's tab stays open
+        Using answers As New DialogAnswers(Answer("OK"))
+            PopupOn(frm, ndPipe, "iPopDelProj_ItemClick")
+        End Using
+        Assert.Equal({"frmDefaultNew", "frmTempWater"}, frm.MdiChildren.Select(Function(c) c.Name).ToArray())
+    End Sub
+
     ' Job 2: a copied item pasted on its project becomes a new item with the copy's values, and
     ' its form opens with them.
     <Fact>
