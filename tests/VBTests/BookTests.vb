@@ -119,6 +119,19 @@ Public Class BookTests
         End Try
     End Sub
 
+    ' 基坑涌水量计算 (10022) opened through the menu for the item 10022&1&P1&工程一, filled with R, ro, H,
+    ' Sd, k of a 均质含水层潜水完整井 (the list's first type), and the greyed h, l, M as the window shows them.
+    Private Shared Function OpenFilledWaterForm() As BaseForm
+        Data.CurSubPro = "10022&1&P1&工程一"
+        Dim water As BaseForm = MenuInterface.mnuInterface("10022")
+        CType(water.Controls.Find("ComboBoxEdit1", True)(0), ComboBox).SelectedIndex = 0
+        For Each pair As String() In {({"ButtonEdit1", "10"}), ({"ButtonEdit2", "6"}), ({"TextEdit6", "15"}), ({"TextEdit7", "6"}), ({"TextEdit8", "0.5"}),
+                                      ({"TextEdit1", "3"}), ({"TextEdit2", "5"}), ({"TextEdit3", "8"})}
+            water.Controls.Find(pair(0), True)(0).Text = pair(1)
+        Next
+        Return water
+    End Function
+
     ' Issue 36: 基坑涌水量计算 (10022) opened through the menu and its book saved as .docx in the book
     ' window; then 落地式脚手架方案 (A11202) opened, and a book saved from there (the scheme's own): the
     ' book list that the scheme button opens (frmSelectBookOut, from clsCalcuOutPut.WriteBook) offers
@@ -142,16 +155,8 @@ Public Class BookTests
         Dim other As New Form
         other.Show()
         Try
-            Data.CurSubPro = "10022&1&P1&工程一"
-            Dim water As Form = MenuInterface.mnuInterface("10022")
-            ' R, ro, H, Sd, k of a 均质含水层潜水完整井 (the list's first type), and the greyed h, l, M
-            ' as the window shows them
-            CType(water.Controls.Find("ComboBoxEdit1", True)(0), ComboBox).SelectedIndex = 0
-            For Each pair As String() In {({"ButtonEdit1", "10"}), ({"ButtonEdit2", "6"}), ({"TextEdit6", "15"}), ({"TextEdit7", "6"}), ({"TextEdit8", "0.5"}),
-                                          ({"TextEdit1", "3"}), ({"TextEdit2", "5"}), ({"TextEdit3", "8"})}
-                water.Controls.Find(pair(0), True)(0).Text = pair(1)
-            Next
-            CType(water, BaseForm).Calc(1)
+            Dim water As BaseForm = OpenFilledWaterForm()
+            water.Calc(1)
             Assert.True(frmBk.SaveBook(Path.Combine(strDir, "基坑涌水量计算1.docx")))
 
             MenuInterface.mnuInterface("A11202")
@@ -209,13 +214,7 @@ Public Class BookTests
         Dim frmMain As New frmMainDev
         MdiMain.frmM = frmMain
         Try
-            Data.CurSubPro = "10022&1&P1&工程一"
-            Dim water As BaseForm = MenuInterface.mnuInterface("10022")
-            CType(water.Controls.Find("ComboBoxEdit1", True)(0), ComboBox).SelectedIndex = 0
-            For Each pair As String() In {({"ButtonEdit1", "10"}), ({"ButtonEdit2", "6"}), ({"TextEdit6", "15"}), ({"TextEdit7", "6"}), ({"TextEdit8", "0.5"}),
-                                          ({"TextEdit1", "3"}), ({"TextEdit2", "5"}), ({"TextEdit3", "8"})}
-                water.Controls.Find(pair(0), True)(0).Text = pair(1)
-            Next
+            Dim water As BaseForm = OpenFilledWaterForm()
             blnWordBook = False
             gblnSigleCalc = True    ' 试算
             water.Calc(0)

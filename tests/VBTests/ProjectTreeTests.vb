@@ -53,6 +53,12 @@ Public Class ProjectTreeTests
         Return Member(Of TreeList)(frm, "lstPro")
     End Function
 
+    ' The tab of the open form of type T chosen, as a click on it chooses it.
+    Private Shared Sub ChooseTab(Of T As Form)(ByVal frm As frmMainDev)
+        Dim mgr As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager = Member(Of DevExpress.XtraTabbedMdi.XtraTabbedMdiManager)(frm, "XtraTabbedMdiManager1")
+        mgr.SelectedPage = mgr.Pages.Cast(Of DevExpress.XtraTabbedMdi.XtraMdiTabPage).Single(Function(p) TypeOf p.MdiChild Is T)
+    End Sub
+
     ' The "I" nodes of the project tree, top to bottom.
     Private Shared Function ItemNodes(ByVal nodes As TreeListNodes) As List(Of TreeListNode)
         Dim lst As New List(Of TreeListNode)
@@ -388,8 +394,7 @@ Public Class ProjectTreeTests
         Tree(frm).SetFocusedNode(ndRope)
         Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' the water item's tab stays open
 
-        Dim mgr As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager = Member(Of DevExpress.XtraTabbedMdi.XtraTabbedMdiManager)(frm, "XtraTabbedMdiManager1")
-        mgr.SelectedPage = mgr.Pages.Cast(Of DevExpress.XtraTabbedMdi.XtraMdiTabPage).Single(Function(p) TypeOf p.MdiChild Is frmTempWater)
+        ChooseTab(Of frmTempWater)(frm)
         CType(frm.ActiveMdiChild, frmTempWater).ButtonEdit1.Text = "0.3"
         Run(frm, "iSave_ItemClick", frm, Nothing)
         Assert.Equal("0.3", Data.getdata(Data.FindValue(WaterValue, ItemKey(ndWater))))
@@ -406,8 +411,7 @@ Public Class ProjectTreeTests
         Tree(frm).SetFocusedNode(frm.AddProItemFromTool(Change2Key("0", True) & "," & Change2Key("A11202", True) & ",脚手架工程,落地式脚手架方案", True, True))
         Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' the calculation's tab stays open
 
-        Dim mgr As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager = Member(Of DevExpress.XtraTabbedMdi.XtraTabbedMdiManager)(frm, "XtraTabbedMdiManager1")
-        mgr.SelectedPage = mgr.Pages.Cast(Of DevExpress.XtraTabbedMdi.XtraMdiTabPage).Single(Function(p) TypeOf p.MdiChild Is frmYongWater)
+        ChooseTab(Of frmYongWater)(frm)
         For Each pair As String() In {({"ButtonEdit1", "10"}), ({"ButtonEdit2", "6"}), ({"TextEdit6", "15"}), ({"TextEdit7", "6"}), ({"TextEdit8", "0.5"})}
             frm.ActiveMdiChild.Controls.Find(pair(0), True)(0).Text = pair(1)
         Next
@@ -436,8 +440,7 @@ Public Class ProjectTreeTests
         frm.OpenDialog(CStr(frm.AddProItemFromTool(strTool, True, False).Tag))
         Tree(frm).SetFocusedNode(nd)
         Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 供水管径计算1's tab stays open
-        Dim mgr As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager = Member(Of DevExpress.XtraTabbedMdi.XtraTabbedMdiManager)(frm, "XtraTabbedMdiManager1")
-        mgr.SelectedPage = mgr.Pages.Cast(Of DevExpress.XtraTabbedMdi.XtraMdiTabPage).Single(Function(p) TypeOf p.MdiChild Is frmPoleDicCalcu)
+        ChooseTab(Of frmPoleDicCalcu)(frm)
         Using answers As New DialogAnswers(ProjectAnswer("二号楼"))
             Run(frm, "iAdd_ItemClick", frm, Nothing)   ' the tree goes to the new 工程
         End Using
@@ -465,8 +468,7 @@ Public Class ProjectTreeTests
         Tree(frm).SetFocusedNode(ndTwo)
         Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' its tab is chosen: 二号楼 is current
 
-        Dim mgr As DevExpress.XtraTabbedMdi.XtraTabbedMdiManager = Member(Of DevExpress.XtraTabbedMdi.XtraTabbedMdiManager)(frm, "XtraTabbedMdiManager1")
-        mgr.SelectedPage = mgr.Pages.Cast(Of DevExpress.XtraTabbedMdi.XtraMdiTabPage).Single(Function(p) TypeOf p.MdiChild Is frmTempWater)
+        ChooseTab(Of frmTempWater)(frm)
         Assert.Equal("〗一号楼", gstrCurPro)
     End Sub
 
