@@ -336,8 +336,7 @@ Partial Public Class frmMainDev
             For i = 0 To Me.MdiChildren.Length - 1
                 If UCase(Me.MdiChildren(i).Name) <> "FRMDEFAULTNEW" Then
                     If GetSubStr(Me.MdiChildren(i).Tag.ToString, 2, "〗") = GetSubStr(oldPro, 2, "〗") Then
-                        Me.ActiveMdiChild.Tag = GetSubStr(Me.MdiChildren(i).Tag.ToString, 1, "〗") & newPro
-                        Exit For
+                        Me.MdiChildren(i).Tag = GetSubStr(Me.MdiChildren(i).Tag.ToString, 1, "〗") & newPro
                     End If
                 End If
             Next i

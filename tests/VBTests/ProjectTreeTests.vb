@@ -564,4 +564,23 @@ Public Class ProjectTreeTests
         Assert.Equal("0.25", CType(frmMain.ActiveMdiChild, frmTempWater).ButtonEdit1.Text)
     End Sub
 
+    ' Issue 45: with two items of the 工程 open in tabs, renaming it leaves each window tagged with
+    ' its own item under the new name.
+    <Fact>
+    Public Sub RenamedProjectKeepsEachOpenWindowsItem()
+        PlaceRunTimePictures()
+        Dim frm As frmMainDev = ShowWithNewProject()
+        Dim nd As TreeListNode = AddWaterItem(frm, "0.25")
+        frm.OpenDialog(CStr(frm.AddProItemFromTool(Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算", True, False).Tag))
+        Tree(frm).SetFocusedNode(nd)
+        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 供水管径计算1's tab stays open
+        Using answers As New DialogAnswers(ProjectAnswer("二号楼"))
+            PopupOn(frm, nd.RootNode, "iPopEditProj_ItemClick")
+        End Using
+
+        Dim lst As List(Of TreeListNode) = ItemNodes(Tree(frm).Nodes)
+        Assert.Equal(ItemKey(lst.Single(Function(n) n(0).ToString = "工地临时供水计算1")), CStr(frm.MdiChildren.OfType(Of frmTempWater).Single().Tag))
+        Assert.Equal(ItemKey(lst.Single(Function(n) n(0).ToString = "供水管径计算1")), CStr(frm.MdiChildren.OfType(Of frmPoleDicCalcu).Single().Tag))
+    End Sub
+
 End Class
