@@ -118,6 +118,24 @@ Public Class ProjectTreeTests
         Return nd
     End Function
 
+    ' A double click on 临时设施 / 供水管径计算 in the tool tree: the item joins the project tree (the
+    ' caller opens it).
+    Private Shared Function PipeItemFromTool(ByVal frm As frmMainDev) As TreeListNode
+        Return frm.AddProItemFromTool(Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算", True, False)
+    End Function
+
+    ' 工地临时供水计算1 and 供水管径计算1 in tabs, the water item's chosen: opening the pipe item closes
+    ' the water item's tab, and a double click on it in the project tree opens it again. Gives back
+    ' the pipe item's node.
+    Private Shared Function WaterAndPipeInTabs(ByVal frm As frmMainDev) As TreeListNode
+        Dim nd As TreeListNode = AddWaterItem(frm, "0.25")
+        Dim ndPipe As TreeListNode = PipeItemFromTool(frm)
+        frm.OpenDialog(CStr(ndPipe.Tag))
+        Tree(frm).SetFocusedNode(nd)
+        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 供水管径计算1's tab stays open
+        Return ndPipe
+    End Function
+
     Private Shared Function ItemKey(ByVal nd As TreeListNode) As String
         Return GetSubStr(CStr(nd.Tag), 2, ",")
     End Function
@@ -362,7 +380,7 @@ Public Class ProjectTreeTests
     Public Sub ReopenedItemsBookIsTitledAfterTheItem()
         PlaceRunTimePictures()
         Dim frm As frmMainDev = ShowWithNewProject()
-        Dim nd As TreeListNode = frm.AddProItemFromTool(Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算", True, False)
+        Dim nd As TreeListNode = PipeItemFromTool(frm)
         frm.OpenDialog(CStr(nd.Tag))
         Member(Of Control)(frm.ActiveMdiChild, "TextEdit1").Text = "10"
         Member(Of Control)(frm.ActiveMdiChild, "ButtonEdit1").Text = "1.5"
@@ -435,19 +453,15 @@ Public Class ProjectTreeTests
     Public Sub AddedItemKeepsTheTreeOnItsProject()
         PlaceRunTimePictures()
         Dim frm As frmMainDev = ShowWithNewProject()
-        Dim nd As TreeListNode = AddWaterItem(frm, "0.25")
-        Dim strTool As String = Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算"
-        frm.OpenDialog(CStr(frm.AddProItemFromTool(strTool, True, False).Tag))
-        Tree(frm).SetFocusedNode(nd)
-        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 供水管径计算1's tab stays open
+        WaterAndPipeInTabs(frm)
         ChooseTab(Of frmPoleDicCalcu)(frm)
         Using answers As New DialogAnswers(ProjectAnswer("二号楼"))
             Run(frm, "iAdd_ItemClick", frm, Nothing)   ' the tree goes to the new 工程
         End Using
 
-        frm.OpenDialog(CStr(frm.AddProItemFromTool(strTool, True, False).Tag))
+        frm.OpenDialog(CStr(PipeItemFromTool(frm).Tag))
         Assert.Equal("〗二号楼", gstrCurPro)   ' its books are filed under 二号楼
-        Assert.Equal("二号楼", frm.AddProItemFromTool(strTool, True, False).RootNode(0).ToString)
+        Assert.Equal("二号楼", PipeItemFromTool(frm).RootNode(0).ToString)
     End Sub
 
     ' With items of two 工程 open in tabs, the tab chosen makes its item's 工程 the current one, under
@@ -461,7 +475,7 @@ Public Class ProjectTreeTests
             Run(frm, "iAdd_ItemClick", frm, Nothing)   ' the tree goes to the new 工程
         End Using
         nd = ItemNodes(Tree(frm).Nodes).Single()   ' the tree was filled anew
-        Dim ndTwo As TreeListNode = frm.AddProItemFromTool(Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算", True, False)
+        Dim ndTwo As TreeListNode = PipeItemFromTool(frm)
         frm.OpenDialog(CStr(ndTwo.Tag))
         Tree(frm).SetFocusedNode(nd)
         Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 二号楼's item keeps its tab
@@ -508,11 +522,7 @@ Public Class ProjectTreeTests
     Public Sub DeletedItemClosesItsOwnWindow()
         PlaceRunTimePictures()
         Dim frm As frmMainDev = ShowWithNewProject()
-        Dim nd As TreeListNode = AddWaterItem(frm, "0.25")
-        Dim ndPipe As TreeListNode = frm.AddProItemFromTool(Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算", True, False)
-        frm.OpenDialog(CStr(ndPipe.Tag))
-        Tree(frm).SetFocusedNode(nd)
-        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 供水管径计算1's tab stays open
+        Dim ndPipe As TreeListNode = WaterAndPipeInTabs(frm)
         Using answers As New DialogAnswers(Answer("OK"))
             PopupOn(frm, ndPipe, "iPopDelProj_ItemClick")
         End Using
@@ -570,12 +580,9 @@ Public Class ProjectTreeTests
     Public Sub RenamedProjectKeepsEachOpenWindowsItem()
         PlaceRunTimePictures()
         Dim frm As frmMainDev = ShowWithNewProject()
-        Dim nd As TreeListNode = AddWaterItem(frm, "0.25")
-        frm.OpenDialog(CStr(frm.AddProItemFromTool(Change2Key("7", True) & "," & Change2Key("10061", True) & ",临时设施,供水管径计算", True, False).Tag))
-        Tree(frm).SetFocusedNode(nd)
-        Run(frm, "lstPro_DoubleClick", frm, EventArgs.Empty)   ' 供水管径计算1's tab stays open
+        Dim ndPipe As TreeListNode = WaterAndPipeInTabs(frm)
         Using answers As New DialogAnswers(ProjectAnswer("二号楼"))
-            PopupOn(frm, nd.RootNode, "iPopEditProj_ItemClick")
+            PopupOn(frm, ndPipe.RootNode, "iPopEditProj_ItemClick")
         End Using
 
         Dim lst As List(Of TreeListNode) = ItemNodes(Tree(frm).Nodes)
