@@ -38,28 +38,4 @@ namespace ShowImg
         public virtual extern event __ImageShow_MouseDownEventHandler MouseDown;
         public virtual extern event __ImageShow_MouseUpEventHandler MouseUp;
     }
-
-    internal sealed partial class __ImageShow_EventProvider
-    {
-        /// <summary>
-        /// Unadvises every sink helper still connected and releases the connection point.
-        /// </summary>
-        private void Finalize()
-        {
-            lock (this)
-            {
-                if (m_ConnectionPoint == null)
-                {
-                    return;
-                }
-                foreach (__ImageShow_SinkHelper oSinkHelper in m_aEventSinkHelpers)
-                {
-                    m_ConnectionPoint.Unadvise(oSinkHelper.m_dwCookie);
-                }
-                Marshal.ReleaseComObject(m_ConnectionPoint);
-                m_ConnectionPoint = null;
-                m_aEventSinkHelpers = null;
-            }
-        }
-    }
 }

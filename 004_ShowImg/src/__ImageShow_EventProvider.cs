@@ -529,8 +529,26 @@ namespace ShowImg
 		{
 			// Runs the cleanup explicitly. The GC is then told not to finalize this object, so the
 			// cleanup is not repeated on the finalizer thread.
-			Finalize();
+			ReleaseAllSinkHelpers();
 			GC.SuppressFinalize(this);
+		}
+		private void ReleaseAllSinkHelpers()
+		{
+			lock (this)
+			{
+				if (m_ConnectionPoint != null)
+				{
+					int cnt = m_aEventSinkHelpers.Count;
+					for (int i = 0; i < cnt; i++)
+					{
+						__ImageShow_SinkHelper oSinkHelper = (__ImageShow_SinkHelper)m_aEventSinkHelpers[i];
+						m_ConnectionPoint.Unadvise(oSinkHelper.m_dwCookie);
+					}
+					Marshal.ReleaseComObject(m_ConnectionPoint);
+					m_ConnectionPoint = null;
+					m_aEventSinkHelpers = null;
+				}
+			}
 		}
 		#endregion
 	}
