@@ -19,17 +19,14 @@ namespace ZalvaNo.Core
         protected override void DataPortal_Fetch(SingleCriteria<ClientCanDownloadVersion, string> Criteria)
         {
             Microsoft.Practices.EnterpriseLibrary.Data.Database myDataBase = Microsoft.Practices.EnterpriseLibrary.Data.DatabaseFactory.CreateDatabase("DBConnect");
-            string sqlstr = string.Empty;
-            // SQLite has no TOP, so there the newest row is taken with LIMIT 1.
-            if (Database.DataBaseType == DataBaseType.SQLite)
-                sqlstr = "Select S_ID,S_ClientVersion,S_UpdateDate,S_UpdateLog,S_Remo FROM PSYS_Client_Version ORDER BY S_ClientVersion DESC  LIMIT 1";
-            else
-                sqlstr = "Select TOP 1 S_ID,S_ClientVersion,S_UpdateDate,S_UpdateLog,S_Remo FROM PSYS_Client_Version ORDER BY S_ClientVersion DESC";
+            string sqlstr = "Select S_ID,S_ClientVersion,S_UpdateDate,S_UpdateLog,S_Remo FROM PSYS_Client_Version ORDER BY S_ClientVersion DESC";
             SafeDataReader dr = new SafeDataReader(myDataBase.ExecuteReader(System.Data.CommandType.Text, sqlstr));
-            // At most one row is read; with an empty table the fields keep their defaults and
-            // Version stays null.
+            // Every row is read and the greatest version is kept; with an empty table the fields
+            // keep their defaults and Version stays null.
             while (dr.Read())
             {
+                if (BaseVersion<ClientCanDownloadVersion>.CompareVersion(this.Version, dr.GetString("S_ClientVersion")))
+                    continue;
                 this.Id = dr.GetString("S_ID");
                 this.Version = dr.GetString("S_ClientVersion");
                 this.VerUpdateDate = dr.GetSmartDate("S_UpdateDate");
