@@ -122,7 +122,7 @@ namespace ZalvaNo.Platform
                 this.Wbs,
                 this.Pwbs,
                 (int)this.Catalog,
-                DateTime.Now,
+                this.CreateDate.IsEmpty ? DateTime.Now : this.CreateDate.Date,
                 this.Remark
             };
 
