@@ -2,6 +2,7 @@ using System;
 using System.Security.Cryptography;
 using System.IO;
 using System.Text;
+using System.Linq;
 
 namespace ZalvaNo.Platform
 {
@@ -51,7 +52,7 @@ namespace ZalvaNo.Platform
             try
             {
                 key = GetKey(username);
-                _key = Encoding.UTF8.GetBytes(key.Substring(0,8));
+                _key = Encoding.UTF8.GetBytes(key).Take(8).ToArray();
                 DESCryptoServiceProvider desCryptoServiceProvider = new DESCryptoServiceProvider();
 
                 byte[] output = Encoding.UTF8.GetBytes(strText);
@@ -97,7 +98,7 @@ namespace ZalvaNo.Platform
             try
             {
                 key = GetKey(username);
-                _key = Encoding.UTF8.GetBytes(key.Substring(0, 8));
+                _key = Encoding.UTF8.GetBytes(key).Take(8).ToArray();
                 DESCryptoServiceProvider desCryptoServiceProvider = new DESCryptoServiceProvider();
 
                 input = Convert.FromBase64String(strText.Replace("ü", "+"));
@@ -234,7 +235,7 @@ namespace ZalvaNo.Platform
 
             if (endIndex - startIndex > 0)
             {
-                tempStr = originalStr.Substring(startIndex + startStr.Length, endIndex - startIndex + endStr.Length - startStr.Length);
+                tempStr = originalStr.Substring(startIndex + startStr.Length, endIndex - startIndex - startStr.Length);
             }
             else
             {
