@@ -1,4 +1,5 @@
 using System;
+using System.Collections.Generic;
 using System.Security.Principal;
 using System.Text;
 
@@ -34,24 +35,32 @@ namespace ZalvaNo.Platform
             string employeeId = (ApplicationContext.User.Identity as CIdentity).Id;
 
             string strFilter = string.Empty;
-            string wbsPattern = null;
+            List<string> wbsPatterns = new List<string>();
             if (!(ApplicationContext.User.Identity as CIdentity).LoginId.Equals("admin"))
             {
                 //获取用户所在部门的wbs，并附加条件
                 string sql1 = string.Format("SELECT [T_WBS] FROM [T_E_Department] a Left Join T_E_Sys_DeptEmployee b ON a.T_ID=b.[DeptID] where EmployeeID={0}", db.BuildParameterName("EmployeeID"));
                 DbCommand wbsCommand = db.GetSqlStringCommand(sql1);
                 db.AddInParameter(wbsCommand, "EmployeeID", DbType.String, employeeId);
-                string strWBS = db.ExecuteScalar(wbsCommand) as string;
-                if (!string.IsNullOrEmpty(strWBS))
+                StringBuilder wbsFilter = new StringBuilder();
+                using (IDataReader wbsReader = db.ExecuteReader(wbsCommand))
                 {
-                    strFilter = string.Format(" AND T_WBS LIKE ({0}) ", db.BuildParameterName("WBS"));
-                    wbsPattern = strWBS + "%";
+                    while (wbsReader.Read())
+                    {
+                        string strWBS = wbsReader[0] as string;
+                        if (!string.IsNullOrEmpty(strWBS))
+                        {
+                            wbsFilter.Append(wbsFilter.Length == 0 ? "" : " OR ").AppendFormat("T_WBS LIKE ({0})", db.BuildParameterName("WBS" + wbsPatterns.Count));
+                            wbsPatterns.Add(strWBS + "%");
+                        }
+                    }
                 }
+                strFilter = wbsFilter.Length == 0 ? " AND 1=0 " : string.Format(" AND ({0}) ", wbsFilter);
             }
             string sql = string.Format(@"SELECT T_ID, T_Code, T_Name, T_WBS, T_PWBS, T_Catalog, T_CreateDate, T_Remark FROM T_E_Department WHERE T_IsDel <>1 AND T_Catalog <> 40 {0} ORDER BY T_WBS", strFilter);
             DbCommand command = db.GetSqlStringCommand(sql);
-            if (wbsPattern != null)
-                db.AddInParameter(command, "WBS", DbType.String, wbsPattern);
+            for (int i = 0; i < wbsPatterns.Count; i++)
+                db.AddInParameter(command, "WBS" + i, DbType.String, wbsPatterns[i]);
             SafeDataReader dr = new SafeDataReader(db.ExecuteReader(command));
 
             this.RaiseListChangedEvents = false;
