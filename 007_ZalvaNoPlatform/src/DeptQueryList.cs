@@ -61,9 +61,9 @@ namespace ZalvaNo.Platform
                         {
                             string wbsName = "WBS" + i;
                             if (i == 0)
-                                sql += string.Format("WHERE  (T_IsDel <>1 AND T_WBS LIKE({0})) ", db.BuildParameterName(wbsName));
+                                sql += string.Format("WHERE  (T_IsDel <>1 AND T_Catalog <> 40 AND T_WBS LIKE({0})) ", db.BuildParameterName(wbsName));
                             else
-                                sql += string.Format("OR (T_WBS LIKE({0}) AND T_IsDel <>1) ", db.BuildParameterName(wbsName));
+                                sql += string.Format("OR (T_WBS LIKE({0}) AND T_IsDel <>1 AND T_Catalog <> 40) ", db.BuildParameterName(wbsName));
                             parameters.Add(wbsName, drWbs.GetString("T_WBS") + "%");
                             i++;
                         }
