@@ -52,7 +52,7 @@ namespace ZalvaNo.Platform.PermissionBiz {
         #region Override
         protected override void DataPortal_Fetch(string Criteria) {
             Database _DBdatabase = DatabaseFactory.CreateDatabase("DBConnect");
-            string strSelect = @"SELECT RoleID,RoleName,RoleState,RoleNodes,CalageID, IsDel,OrderID,CreateDate,UserName FROM T_E_Sys_Role WHERE RoleID=@RoleID";
+            string strSelect = @"SELECT RoleID,RoleName,RoleState,RoleNotes,CatalogID, IsDel,OrderID,CreateDate,UserName FROM T_E_Sys_Role WHERE RoleID=@RoleID";
             DbCommand dbCommand = _DBdatabase.GetSqlStringCommand(strSelect);
             _DBdatabase.AddInParameter(dbCommand, "@RoleID", DbType.String, Criteria ?? string.Empty);
             using (SafeDataReader dataReader = new SafeDataReader(_DBdatabase.ExecuteReader(dbCommand))) {
@@ -60,7 +60,7 @@ namespace ZalvaNo.Platform.PermissionBiz {
                 if (dataReader.Read()) {
                     Name = dataReader.GetString("RoleName");
                     RoleState = dataReader.GetInt32("RoleState");
-                    IsCatalog = dataReader.GetBoolean("IsCatalog");
+                    IsCatalog = false;
                     OrderID = dataReader.GetInt32("OrderID");
                     CreateDate = dataReader.GetSmartDate("CreateDate");
                     UserName = dataReader.GetString("UserName");
@@ -179,6 +179,7 @@ namespace ZalvaNo.Platform.PermissionBiz {
                     RoleInfo biz = new RoleInfo();
                     biz.Id = dataReader.GetString("RoleID");
                     biz.Name = dataReader.GetString("RoleName");
+                    biz.RoleState = dataReader.GetInt32("RoleState");
                     biz.IsDel = dataReader.GetInt32("IsDel");
                     biz.OrderID = dataReader.GetInt32("OrderID");
                     biz.CreateDate = dataReader.GetSmartDate("CreateDate");
