@@ -91,6 +91,13 @@ namespace SGJS.CSharpTests
             Assert.Equal("pw1", read.PassWord);
             Assert.Equal("CPU1", read.CpuID);
             Assert.Equal(new DateTime(2026, 1, 2), read.LoginTime.Date);
+
+            // A ticket that no longer reads leaves no decrypted copy beside it.
+            byte[] damaged = File.ReadAllBytes(file);
+            damaged[0] ^= 0xFF;
+            File.WriteAllBytes(file, damaged);
+            Assert.ThrowsAny<Exception>(() => GarlaVik.LoginBiz.GetLoginBiz(file));
+            Assert.False(File.Exists(file + ".dat"));
         }
 
         [Fact]

@@ -63,9 +63,16 @@ namespace GarlaVik
             DESFile.DESFileClass.DecryptFile(LoginFile, strDESFile, "REPLACE_WITH_FILE_KEY");//解密文件
             IFormatter serializer = new BinaryFormatter();
             Stream st = new FileStream(strDESFile, FileMode.Open, FileAccess.Read, FileShare.Read);
-            LoginBiz Obj = (LoginBiz)serializer.Deserialize(st);
-            st.Close();
-            File.Delete(strDESFile);//删除解密文件
+            LoginBiz Obj;
+            try
+            {
+                Obj = (LoginBiz)serializer.Deserialize(st);
+            }
+            finally
+            {
+                st.Close();
+                File.Delete(strDESFile);//删除解密文件
+            }
             return Obj;
 		}
 		/// <summary>
