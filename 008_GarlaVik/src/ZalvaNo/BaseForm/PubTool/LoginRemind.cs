@@ -204,7 +204,7 @@ namespace ZalvaNo.BaseForm.PubTool
                                     Namehash.Add(str2, str3);
                                 }
                             }
-                            NameList.Add(str1, Namehash);
+                            NameList[str1] = Namehash;
 
                         }
                     }
