@@ -71,12 +71,13 @@ namespace ZalvaNo.BaseForm.PubTool
             }
             try
             {
-                if (!File.Exists(RemindFileNew))
+                if (!File.Exists(RemindFileNew) || File.Exists(RemindFile))
                 {
                     //转换旧文本文件
                     if (File.Exists(RemindFile))
                     {
                         string[] strs = System.IO.File.ReadAllLines(RemindFile, System.Text.Encoding.Default);
+                        ArrayList rest = new ArrayList();
                         foreach (string str in strs)
                         {
                             if (str.StartsWith(CharactValue))
@@ -87,8 +88,19 @@ namespace ZalvaNo.BaseForm.PubTool
                                     array.Add(s);
                                 }
                             }
+                            else
+                            {
+                                rest.Add(str);
+                            }
                         }
-                        File.Delete(RemindFile);
+                        if (rest.Count == 0)
+                        {
+                            File.Delete(RemindFile);
+                        }
+                        else
+                        {
+                            File.WriteAllLines(RemindFile, (string[])rest.ToArray(typeof(string)), System.Text.Encoding.Default);
+                        }
                     }
                 }
                 else
@@ -130,6 +142,31 @@ namespace ZalvaNo.BaseForm.PubTool
                     return null;
                 }
                 XmlNode xn = root.SelectSingleNode(CharactValue);
+                if (array.Count > 0)
+                {
+                    if (xn == null)
+                    {
+                        xn = root.AppendChild(doc.CreateElement(CharactValue));
+                    }
+                    foreach (string value in array)
+                    {
+                        bool found = false;
+                        foreach (XmlNode child in xn.ChildNodes)
+                        {
+                            if (child.InnerText.Equals(value))
+                            {
+                                found = true;
+                            }
+                        }
+                        if (!found)
+                        {
+                            XmlElement Child = doc.CreateElement("Remind");
+                            Child.InnerText = value;
+                            xn.AppendChild(Child);
+                        }
+                    }
+                    doc.Save(RemindFileNew);
+                }
                 if (xn != null)
                 {
                     XmlNodeList childs = xn.ChildNodes;
