@@ -82,9 +82,10 @@ namespace ZalvaNo.Platform.PermissionBiz {
             if (ApplicationContext.User.Identity != null) {
                 if (ApplicationContext.User.Identity is ZalvaNo.Platform.Security.CIdentity) { User = (ApplicationContext.User.Identity as ZalvaNo.Platform.Security.CIdentity).LoginId; }
             }
-            // Every save, insert or update, writes IsDel 0, OrderID 0, the current time and the
-            // current login. An update therefore replaces the stored creation date and creator.
-            object[] values = { this.Id, this.Name, this.RoleState, this.Remark, 0, 0, DateTime.Now,User,this.PID };
+            // Every save, insert or update, writes IsDel 0, OrderID 0 and the current login, so an
+            // update replaces the stored creator. The creation date is stamped only on insert.
+            if (!Exist) CreateDate = DateTime.Now;
+            object[] values = { this.Id, this.Name, this.RoleState, this.Remark, 0, 0, this.CreateDate,User,this.PID };
             string strSql = string.Empty;
             if (Exist) {
                 strSql = ZalvaNo.Core.Database.GetUpdateSQLString("[T_E_Sys_Role]", columnNames, columnNames[0], values[0] as string);
