@@ -1,6 +1,8 @@
 using System;
+using System.Collections.Generic;
 using System.Data;
 using System.Data.Common;
+using System.Text;
 using Microsoft.Practices.EnterpriseLibrary.Data;
 using ZalvaNo.Core;
 using static ZalvaNo.Core.EnumClass;
@@ -88,24 +90,33 @@ namespace ZalvaNo.Platform.PermissionBiz
             string proStr = @"Select a.UserName as LoginName,a.MacAddress, a.LoginPass,a.IsLock,a.LockReason,a.TestAccount,a.CanMultiLogin,b.EmployeeID,b.EmployeeName,b.Sex,b.birthday,b.Address,b.Nationality,b.CellPhone,b.Remark,b.CreateDate,a.ValidatedDate From T_E_Sys_Employee b,T_E_Sys_User a  where a.EmployeeID=b.EmployeeID ";
             //查询机构下级的人员
             string id = (ApplicationContext.User.Identity as CIdentity).Id;
-            string sWBS = null;
+            List<string> wbsPatterns = new List<string>();
             // The "admin" login skips the department filter and sees every employee.
             if (!(ApplicationContext.User.Identity as CIdentity).LoginId.Equals("admin"))
             {
                 string sql = "SELECT [T_WBS] FROM [T_E_Department] a Left Join T_E_Sys_DeptEmployee b ON a.T_ID=b.[DeptID] where EmployeeID=@EmployeeID";
                 DbCommand cmd = acc.GetSqlStringCommand(sql);
                 acc.AddInParameter(cmd, "@EmployeeID", DbType.String, id);
-                sWBS = acc.ExecuteScalar(cmd) as string;
-                if (sWBS != null)
+                StringBuilder wbsFilter = new StringBuilder();
+                using (IDataReader wbsReader = acc.ExecuteReader(cmd))
                 {
-                    // Non-admin users see staff of their own department and of every department
-                    // below it in the WBS tree.
-                    proStr += " and b.EmployeeID in (Select EmployeeID from T_E_Department a JOIN T_E_Sys_DeptEmployee b ON a.T_ID=b.DeptID WHERE T_WBS Like(@WBS))";
+                    while (wbsReader.Read())
+                    {
+                        string sWBS = wbsReader[0] as string;
+                        if (!string.IsNullOrEmpty(sWBS))
+                        {
+                            wbsFilter.Append(wbsFilter.Length == 0 ? "" : " OR ").AppendFormat("T_WBS Like(@WBS{0})", wbsPatterns.Count);
+                            wbsPatterns.Add(sWBS + "%");
+                        }
+                    }
                 }
+                // Non-admin users see staff of their own departments and of every department
+                // below them in the WBS tree; a user in no department sees none.
+                proStr += string.Format(" and b.EmployeeID in (Select EmployeeID from T_E_Department a JOIN T_E_Sys_DeptEmployee b ON a.T_ID=b.DeptID WHERE {0})", wbsFilter.Length == 0 ? "1=0" : wbsFilter.ToString());
             }
             DbCommand listCmd = acc.GetSqlStringCommand(proStr);
-            if (sWBS != null)
-                acc.AddInParameter(listCmd, "@WBS", DbType.String, sWBS + "%");
+            for (int i = 0; i < wbsPatterns.Count; i++)
+                acc.AddInParameter(listCmd, "@WBS" + i, DbType.String, wbsPatterns[i]);
             SafeDataReader dr = new SafeDataReader(acc.ExecuteReader(listCmd));
             RaiseListChangedEvents = false;
             while (dr.Read())
