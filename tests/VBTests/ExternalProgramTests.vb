@@ -47,10 +47,10 @@ Public Class ExternalProgramTests
         End Using
     End Sub
 
-    ' 009's build folder: tests/VBTests/bin/<Config> → 009_SGJSnet/src/bin/<Config>.
+    ' 009's build folder: tests/VBTests/bin/<Config> → SGJSnet/src/bin/<Config>.
     Friend Shared Function MainProgramFolder() As String
         Dim strTestBin As String = TestFolder()
-        Return Path.GetFullPath(Path.Combine(strTestBin, "../../../../009_SGJSnet/src/bin", Path.GetFileName(strTestBin)))
+        Return Path.GetFullPath(Path.Combine(strTestBin, "../../../../SGJSnet/src/bin", Path.GetFileName(strTestBin)))
     End Function
 
     Private Shared Function TestFolder() As String

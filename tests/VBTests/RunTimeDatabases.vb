@@ -6,7 +6,7 @@ Imports System.Runtime.CompilerServices
 Module RunTimeDatabases
 
     Private Function RunTimeFile(ByVal strName As String, <CallerFilePath> Optional ByVal strHere As String = "") As String
-        Return Path.Combine(Path.GetDirectoryName(strHere), "../../009_SGJSnet/RunTime", strName)
+        Return Path.Combine(Path.GetDirectoryName(strHere), "../../SGJSnet/RunTime", strName)
     End Function
 
     Private Function RunTimeScript(ByVal strName As String) As String
