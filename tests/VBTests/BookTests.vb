@@ -132,7 +132,7 @@ Public Class BookTests
         Return water
     End Function
 
-    ' Issue 36: 基坑涌水量计算 (10022) opened through the menu and its book saved as .docx in the book
+    ' 基坑涌水量计算 (10022) opened through the menu and its book saved as .docx in the book
     ' window; then 落地式脚手架方案 (A11202) opened, and a book saved from there (the scheme's own): the
     ' book list that the scheme button opens (frmSelectBookOut, from clsCalcuOutPut.WriteBook) offers
     ' the calculation book alone, and the scheme's merge of the chosen book (clsWordNewApp.SaveDoc)
@@ -201,7 +201,7 @@ Public Class BookTests
         End Try
     End Sub
 
-    ' Issue 41: the wait window (Waitdlg) that 基坑涌水量计算 (10022) opens is closed after its 试算 and
+    ' The wait window (Waitdlg) that 基坑涌水量计算 (10022) opens is closed after its 试算 and
     ' while its 计算书 is shown. The book is written in the Load of the modal book window, which a
     ' window manager makes the active form; without one (plain xvfb-run) Mono sees no active form.
     <Fact>

@@ -2,7 +2,7 @@ Imports SGJSnet
 Imports System.Windows.Forms
 Imports System.Linq
 
-' Issue 25: the formwork, tower-crane foundation and other forms routed to UpdateDataTemplate,
+' The formwork, tower-crane foundation and other forms routed to UpdateDataTemplate,
 ' UpdateDataSavage(1), UpdateDataGeneralMJ, UpdateDataJsJ, UpdateDataSuspendLoad and
 ' UpdataDataUnLoadMatter2023 keep what is typed under the names their input files and books read.
 Public Class DataFormworkTests

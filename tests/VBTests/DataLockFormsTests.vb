@@ -3,7 +3,7 @@ Imports System.Linq
 Imports System.Reflection
 Imports System.Windows.Forms
 
-' Issue 24: the wheel-, bowl- and disc-lock forms keep what is typed into them under the named
+' The wheel-, bowl- and disc-lock forms keep what is typed into them under the named
 ' values that their solver input files read (UpdateDataLunKouJSJ, UpdateDataWanKouJSJ,
 ' UpdateDataPanKouJSJ, UpdateDataPanKouJSJ2021). Each test opens one form of a handler as the main
 ' window opens a menu id, types values, stores them as the form's Calc does (Data.UpdateData) and

@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports System.Windows.Forms
 Imports DocumentFormat.OpenXml.Packaging
 
-' Issue 26: the scheme forms (UpdateData_FA, _FA1, _FA2) and the petrochemical forms (UpdateDataSH)
+' The scheme forms (UpdateData_FA, _FA1, _FA2) and the petrochemical forms (UpdateDataSH)
 ' keep their fields under the names that the scheme writers and the solver's input file read. A
 ' scheme form opens from the scheme tree's id as 009's main window opens it, its fields are typed
 ' in and its 方案 button writes the .docx; the scheme's questions (no saved book to add, a template

@@ -1,7 +1,7 @@
 Imports SGJSnet
 Imports System.Reflection
 
-' Issue 23: the scaffold and support forms on Data.UpdateDataSupport keep their values under the
+' The scaffold and support forms on Data.UpdateDataSupport keep their values under the
 ' names their input files and reports read. 落地式钢管脚手架 (20023) is opened as the tool tree
 ' opens it, values are typed, and the first steps of its Calc run: UpdateData, then SaveDataToFile,
 ' which writes CAL_TKOUJIAN.DAT for JS.exe (the test host has no JS.exe to start after it).

@@ -58,7 +58,7 @@ Public Class DialogTests
         Assert.Equal(10 * 4 * Math.Sqrt(2), frmCalcuR.GetR(1, 4, 2, 0), 6)
     End Sub
 
-    ' Issue 40: the dialog ends by disposing itself inside its ShowDialog (here its 取消); the
+    ' The dialog ends by disposing itself inside its ShowDialog (here its 取消); the
     ' windows that ShowDialog disabled, the main window among them, are enabled again.
     <Fact>
     Public Sub ClosedDialogGivesTheMainWindowBack()

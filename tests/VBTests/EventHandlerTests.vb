@@ -1,7 +1,7 @@
 Imports SGJSnet
 Imports System.Windows.Forms
 
-' Events of 009's forms that had no handler joined (issue 17): each test raises one through its
+' Events of 009's forms that had no handler joined: each test raises one through its
 ' control and sees the handler's effect.
 Public Class EventHandlerTests
 

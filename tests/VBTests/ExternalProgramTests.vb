@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Reflection.Emit
 Imports System.Windows.Forms
 
-' The main window's commands that start other programs (issue 13, job 4). frmMainDev's handlers
+' The main window's commands that start other programs. frmMainDev's handlers
 ' join the started program's path to Application.StartupPath, the folder of the process's own
 ' program; in the test host that is the test host's folder. So the ribbon item is clicked in a child
 ' process whose program is a one-call program written for the test into 009's build folder, where

@@ -1,10 +1,10 @@
 Imports SGJSnet
 Imports System.Windows.Forms
 
-' The main window's own jobs (issue 13), run through their own forms' code.
+' The main window's own jobs, run through their own forms' code.
 Public Class MainWindowJobsTests
 
-    ' Job 3: the ribbon's 法规 and 危险源 open the reference viewer on the 资料表 records of their book.
+    ' The ribbon's 法规 and 危险源 open the reference viewer on the 资料表 records of their book.
     <Fact>
     Public Sub ReferenceViewerListsTheBooksRecords()
         MdiMain.sysConn = OpenRunTimeDatabase("SGJSSYS.sql")

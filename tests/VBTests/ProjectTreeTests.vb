@@ -4,7 +4,7 @@ Imports System.Windows.Forms
 Imports DevExpress.XtraTreeList
 Imports DevExpress.XtraTreeList.Nodes
 
-' Issue 13, jobs 1 and 2: the project file (Open, Save As, the recent files of the application menu
+' The project file (Open, Save As, the recent files of the application menu
 ' and of the start wizard) and the project tree (rename, delete, copy and paste, the project's
 ' information), run through 009's main window as a user's clicks run them. The window is shown, so
 ' its Load fills the trees and its Shown runs the start wizard; the dialogs are answered as a user
@@ -268,7 +268,7 @@ Public Class ProjectTreeTests
 
     ' ---- the jobs ----
 
-    ' Job 1: Save As writes a copy under the name typed into the save dialog, Open loads a file
+    ' Save As writes a copy under the name typed into the save dialog, Open loads a file
     ' chosen in the open dialog, a click on a recent file of the application menu opens it, and
     ' the start wizard lists the recent files, newest first, and opens the one chosen.
     <Fact>
@@ -313,7 +313,7 @@ Public Class ProjectTreeTests
         Assert.Equal("一号楼", Tree(frmMain).Nodes(0)(0).ToString)
     End Sub
 
-    ' Job 2: an item renamed from the tree's popup keeps its new name and its form's values when
+    ' An item renamed from the tree's popup keeps its new name and its form's values when
     ' the project is saved and reopened with the start wizard's 打开已有工程文件.
     <Fact>
     Public Sub RenamedItemStaysRenamedAfterSaveAndReopen()
@@ -336,7 +336,7 @@ Public Class ProjectTreeTests
         Assert.Equal("0.25", CType(frmMain.ActiveMdiChild, frmTempWater).ButtonEdit1.Text)
     End Sub
 
-    ' Job 2: reopening an item gives its form back the values it had. The beam support form (named
+    ' Reopening an item gives its form back the values it had. The beam support form (named
     ' frmSupportBeamGZ, as the data and report code name it) holds a list of its own (扣件选择,
     ' ComboBoxEdit11) and material panels (user controls) that hold lists named as the form's. The
     ' tower-crane scheme's attachment table is filled by its form's Load, before the item reopened is
@@ -374,7 +374,7 @@ Public Class ProjectTreeTests
         End Using
     End Sub
 
-    ' Issue 35: after a restart, an item opened from the tree writes its book under its own name (the
+    ' After a restart, an item opened from the tree writes its book under its own name (the
     ' book window's title, which names the saved book).
     <Fact>
     Public Sub ReopenedItemsBookIsTitledAfterTheItem()
@@ -403,7 +403,7 @@ Public Class ProjectTreeTests
         Assert.Equal("供水管径计算1", strTitle)
     End Sub
 
-    ' Job 2: with two items open in tabs, Save stores the form of the tab chosen as that item's.
+    ' With two items open in tabs, Save stores the form of the tab chosen as that item's.
     <Fact>
     Public Sub SaveStoresTheChosenTabsItem()
         Dim frm As frmMainDev = ShowWithNewProject()
@@ -419,7 +419,7 @@ Public Class ProjectTreeTests
         Assert.Equal(-1, Data.FindValue(WaterValue, ItemKey(ndRope)))
     End Sub
 
-    ' Issue 42: with 基坑涌水量计算 and 落地式脚手架方案 open in tabs, the scheme opened last, the
+    ' With 基坑涌水量计算 and 落地式脚手架方案 open in tabs, the scheme opened last, the
     ' calculation's tab chosen writes a book titled after it and filed under its id.
     <Fact>
     Public Sub ChosenTabsItemTitlesAndFilesItsBook()
@@ -486,7 +486,7 @@ Public Class ProjectTreeTests
         Assert.Equal("〗一号楼", gstrCurPro)
     End Sub
 
-    ' Job 2: a deleted item leaves the tree with its stored values, the other item keeps its own;
+    ' A deleted item leaves the tree with its stored values, the other item keeps its own;
     ' a deleted folder takes its items along.
     <Fact>
     Public Sub DeletedItemLeavesTreeAndValues()
@@ -529,7 +529,7 @@ Public Class ProjectTreeTests
         Assert.Equal({"frmDefaultNew", "frmTempWater"}, frm.MdiChildren.Select(Function(c) c.Name).ToArray())
     End Sub
 
-    ' Job 2: a copied item pasted on its project becomes a new item with the copy's values, and
+    ' A copied item pasted on its project becomes a new item with the copy's values, and
     ' its form opens with them.
     <Fact>
     Public Sub PastedItemTakesTheCopiedValues()
@@ -550,7 +550,7 @@ Public Class ProjectTreeTests
         Assert.Equal("0.25", Data.getdata(Data.FindValue(WaterValue, ItemKey(ndNew))))
     End Sub
 
-    ' Job 2: the project's information (name and address) is edited from the tree's popup; the
+    ' The project's information (name and address) is edited from the tree's popup; the
     ' renamed project keeps its items and their values through save and reopen.
     <Fact>
     Public Sub ProjectInformationRenamesTheProjectWithItsItems()
@@ -574,7 +574,7 @@ Public Class ProjectTreeTests
         Assert.Equal("0.25", CType(frmMain.ActiveMdiChild, frmTempWater).ButtonEdit1.Text)
     End Sub
 
-    ' Issue 45: with two items of the 工程 open in tabs, renaming it leaves each window tagged with
+    ' With two items of the 工程 open in tabs, renaming it leaves each window tagged with
     ' its own item under the new name.
     <Fact>
     Public Sub RenamedProjectKeepsEachOpenWindowsItem()

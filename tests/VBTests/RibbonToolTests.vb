@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Drawing
 Imports System.Windows.Forms
 
-' The main window's ribbon tools (issue 13): the appendix and parameter tables, the safety
+' The main window's ribbon tools: the appendix and parameter tables, the safety
 ' checklist, the book styles, version notes and news, skins, dock toggles and About, each run
 ' through its own form's code as the ribbon item (or tool-tree item) opens it.
 Public Class RibbonToolTests
