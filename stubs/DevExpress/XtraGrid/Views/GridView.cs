@@ -16,12 +16,16 @@ using DevExpress.XtraGrid.Views.Grid.ViewInfo;
 
 namespace DevExpress.XtraGrid.Views.Grid
 {
-    public partial class GridView : BaseView
+    public partial class GridView : BaseView, ISupportInitialize
     {
         /// <summary>The handle of no row.</summary>
         const int InvalidRowHandle = int.MinValue;
 
         bool building, settingValue, committing;
+
+        /// <summary>The designer files call these through ISupportInitialize.</summary>
+        public void BeginInit() { }
+        public void EndInit() { }
 
         public GridView()
         {

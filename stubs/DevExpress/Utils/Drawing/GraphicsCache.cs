@@ -1,10 +1,5 @@
-// Stand-in for DevExpress DevExpress.XtraEditors.Controls and DevExpress.Utils.Drawing: members the bars need before their owner (DX1) writes them; the owner may move them.
+// Stand-in for DevExpress DevExpress.Utils.Drawing: the drawing cache of custom-draw handlers.
 using System.Drawing;
-
-namespace DevExpress.XtraEditors.Controls
-{
-    public enum BorderStyles { Default, NoBorder, Simple, Flat, HotFlat, UltraFlat, Style3D, Office2003 }
-}
 
 namespace DevExpress.Utils.Drawing
 {

@@ -1,4 +1,4 @@
-// Stand-in for DevExpress DevExpress.Data: enums the grid's sort and summary settings use (borrowed for DX1's namespace).
+// Stand-in for DevExpress DevExpress.Data: enums the grid's sort and summary settings use.
 namespace DevExpress.Data
 {
     public enum ColumnSortOrder { None, Ascending, Descending }

@@ -1,4 +1,4 @@
-// Stand-in for DevExpress DevExpress.XtraEditors.Controls: the editor validation arguments a tree list raises (borrowed for DX1's namespace).
+// Stand-in for DevExpress DevExpress.XtraEditors.Controls: the arguments of an in-cell editor's validation (a tree list raises it).
 using System;
 
 namespace DevExpress.XtraEditors.Controls
