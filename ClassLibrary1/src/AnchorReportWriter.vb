@@ -51,6 +51,7 @@ Public Class AnchorReportWriter
         strFile = strWork & "DangXXXX.TXT"
         nFileNum = FreeFile()
         FileOpen(nFileNum, strFile, OpenMode.Input)
+        Try
 
         Input(nFileNum, Temp_Int)
         ' The code number is also stored in MdiPublic.m_JKGuiFan, so code outside this class sees
@@ -92,7 +93,9 @@ Public Class AnchorReportWriter
             Call Write_LaMao1(nFileNum, i, strPath)
 
         Next i
+        Finally
         FileClose(nFileNum)
+        End Try
 
     End Sub
 
@@ -939,7 +942,7 @@ Public Class AnchorReportWriter
             Call WriteSpace(4)
             ' kN × 1000 gives N, and N divided by N/mm² gives mm².
             strTu = "所需钢筋面积As =1.6×" & Format(GuJZhi * 1000, "#########0.00") & "/" & Format(fptk, "####0.00") & " = "
-            strTu = strTu & Format(GuJZhi * 1000 / fptk, "####0.00") & " mm"
+            strTu = strTu & Format(1.6 * GuJZhi * 1000 / fptk, "####0.00") & " mm"
             Call WriteZW(strTu, False)
             Call WriteUpNote("2")
             Call WriteZWL("", True)
