@@ -367,6 +367,13 @@ Public Class FileHandler
                 End If
 
 
+            Else
+                m_DocumentFileName = SaveSettings.SavedFile
+                m_DocumentStreamType = SaveSettings.SavedStreamType
+                m_DocumentDirty = False
+                ' set the caption using the main window's text property as a base
+                m_mainForm.Text = m_mainForm.ProductName.ToString() & " - " & m_DocumentFileName
+                AddRecentFile(m_DocumentFileName)
             End If
         End If
     End Sub
@@ -440,7 +447,11 @@ Public Class FileHandler
         Catch ex
 
             Console.WriteLine(ex.ToString)
+            MessageBox.Show(ex.Message, "Error when exporting document", _
+                MessageBoxButtons.OK, MessageBoxIcon.Error)
 
+        Finally
+            openDialog.Dispose()
         End Try
 
 
@@ -483,12 +494,14 @@ Public Class FileHandler
 
         'Provide a user with the option of saving changes before the document is replaced with a recently opened document
         If m_DocumentDirty Then
-            ' Only Yes triggers a save. Any other answer goes on to open the chosen file with the
+            ' Only Yes triggers a save. Cancel stops here, and No goes on to open the chosen file with the
             ' unsaved changes dropped.
             Dim result As DialogResult = MessageBox.Show("Save changes to " & m_DocumentFileName & "?", "Question", MessageBoxButtons.YesNoCancel)
             If result = DialogResult.Yes Then
                 ' call the save function
                 FileSave()
+            ElseIf result = DialogResult.Cancel Then
+                Return
             End If
         End If
         Dim mnuItm As System.Windows.Forms.ToolStripMenuItem = CType(sender, System.Windows.Forms.ToolStripMenuItem)
@@ -498,8 +511,11 @@ Public Class FileHandler
         Dim io As Integer = mnuItm.GetCurrentParent().Items.IndexOf(mnuItm)
 
         If io >= 0 AndAlso io < FileList.Count Then
+            Dim previousFileName As String = m_DocumentFileName
             m_DocumentFileName = mnuItm.Tag.ToString()
-            FileOpen()
+            If Not FileOpen() Then
+                m_DocumentFileName = previousFileName
+            End If
         End If
     End Sub
 
