@@ -32,6 +32,7 @@ Public Class Jkzh_2DSteelSec
         strFile = strWork & "DangXXXX.TXT"
         FileNum = FreeFile()
         FileOpen(FileNum, strFile, OpenMode.Input)
+        Try
         Input(FileNum, N1)
         ' Only 0 selects sheet pile; every other value means steel beam.
         If N1 = 0 Then
@@ -103,7 +104,7 @@ Public Class Jkzh_2DSteelSec
         WriteZWL("", True)
         WriteSpace(4)
 
-        value = cgc & "弯曲应力 Sigma=" + "M/W=" & OutStr1 & "*100000/" & OutStr3
+        value = cgc & "弯曲应力 Sigma=" + "M/W=" & OutStr1 & "*1000000/" & OutStr3
         WriteZW(value, False)
         WriteZWL("", True)
         WriteSpace(4)
@@ -134,7 +135,9 @@ Public Class Jkzh_2DSteelSec
         WriteZW(value, False)
         WriteZWL("", True)
 
+        Finally
         FileClose(FileNum)
+        End Try
 
     End Sub
 
