@@ -45,6 +45,7 @@ Public Class Jkzh_2DTDing
         DataName = strWork & "TDXXXX.TXT"
         nFileNum = FreeFile()
         FileOpen(nFileNum, DataName, OpenMode.Input)
+        Try
         ' The first field selects the design code. Values 0 to 6 and 8 print a source sentence; 7
         ' or any other value prints nothing here but still drives the branches below.
         Input(nFileNum, strGuiFan)
@@ -125,11 +126,13 @@ Public Class Jkzh_2DTDing
 
         Call WriteZWL("", True)
 
+        Finally
         Dim strm(0 To 0) As Integer
         strm(0) = nFileNum
         ' FileClose takes an array of file numbers; this one-element array closes only the number
         ' opened above.
         FileClose(strm)
+        End Try
     End Sub
     Private Sub Write_All_Data(ByRef nFileNum As Integer, ByRef strPath As String)
         Dim strTemp As String
@@ -461,9 +464,9 @@ Public Class Jkzh_2DTDing
         NN = 0
         For Ni = 1 To SHL_L1
             Call Input(nFileNum, L1)
-            ' This is overwritten for every group. After the loop it holds the nail count of the
-            ' last group only, not the running total NN.
-            TotalNailNum = L1
+            ' This is overwritten for every group. After the loop it holds the running total of
+            ' nails across all groups.
+            TotalNailNum = NN + L1
             For Nj = 1 To L1
                 Call WriteSpace(4)
                 Call Input(nFileNum, TD_N1)
@@ -917,7 +920,7 @@ Public Class Jkzh_2DTDing
                     Call Input(nFileNum, Nowheight)
                     Call Input(nFileNum, Press_pressout)
 
-                    If Press_WeiZhi <> 1 Then
+                    If Dk <> 1 Then
                         Call WriteZW("+", False)
                     End If
                     Call WriteZW(Format(Press_pressout, "###0.00") & "×", False)
