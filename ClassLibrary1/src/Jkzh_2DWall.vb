@@ -37,6 +37,7 @@ Public Class Jkzh_2DWall
         ' fields in a fixed order, so reordering the calls or a single Input desynchronises
         ' everything read after it.
         FileOpen(nFileNum, strFileName, OpenMode.Input)
+        Try
         Input(nFileNum, nCode) '排桩规范号
         Input(nFileNum, nStep) '第几步
         Input(nFileNum, nYesNo) '设计与验算
@@ -126,7 +127,9 @@ Public Class Jkzh_2DWall
             '6.最大弯矩的计算
             Write_Wmax(nFileNum, strPath)
         Next nStep
+        Finally
         FileClose(nFileNum)
+        End Try
 
 
     End Sub
@@ -668,7 +671,7 @@ Public Class Jkzh_2DWall
                 For tr = 1 To nvLayerFrom
                     Input(nFileNum, nPl)  '间距
                     Input(nFileNum, Ze)  '梯形宽
-                    If i <> 1 Then
+                    If tr <> 1 Then
                         WriteZW("+", False)
                     End If
                     WriteZW(Format(Ze, "###0.00") + "×", False)
@@ -1373,7 +1376,8 @@ Public Class Jkzh_2DWall
             WriteZW("+2×" + Format(Cn, "###0.00") + "×" + "tg", False)
             WriteZW("(45+" + Format(yv, "###0.00") + "/2)", False)
             If ny = 1 Then
-                WriteZW("+" + Format(Qi / 10.0, "###0.00"), False)
+                WriteZW("+" + Format(Cw, "###0.00"), False)
+                WriteZW("×" + Format(Qi / 10.0, "###0.00"), False)
                 WriteZW("×10.0", False)
             End If
 
@@ -1466,8 +1470,8 @@ Public Class Jkzh_2DWall
             WriteZW(")/" + Format(C, "###0.00"), False)
             WriteUpNote("2")
 
-            ' C0 is divided by QW twice, the same as C1.
-            h = -(6.0 * Fj * K1 * (C2 - C3) + 4 * Fj * Fj) / QW / QW
+            ' C0 is divided by C twice, as the printed formula shows.
+            h = -(6.0 * Fj * K1 * (C2 - C3) + 4 * Fj * Fj) / C / C
 
             WriteZW(" = " + Format(h, "###0.00"), False)
             WriteZWL("", True)
