@@ -69,6 +69,7 @@ Public Class Jkzh_PileRein
         Exit Sub
 Merr:
 100:
+        FileClose(nFileNum)
         MsgBox("未产生配筋数据,请先点'计算内力'和'自动配筋'菜单!")
     End Sub
     Private Sub WritePileReinResult(ByRef nFileNum As Integer, ByRef strPath As String)
@@ -327,7 +328,7 @@ Merr:
 
                 WriteZW("cos(3.14159×" + n1 + ")≥1-(1+" + nTemp1 + "/" + nTemp2 + "×cos(3.14159×" + nTemp3 + ")×" + nTemp, False)
                 cosA = Math.Cos(Pai * r_area)
-                cosLimit = 1 - (1 + (d_fc_p - Ag) / d_fc_p * Math.Cos(Pai * r_area)) * b_coef
+                cosLimit = 1 - (1 + (d_fc_p - Ag) / d_fc_p * Math.Cos(Pai * nR_SpaceR)) * b_coef
                 n1 = Format(cosA, "###0.00")
                 nTemp = Format(cosLimit, "###0.00")
                 WriteZWL("", True)
