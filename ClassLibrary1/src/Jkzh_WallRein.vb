@@ -35,7 +35,8 @@ Public Class Jkzh_WallRein
 
         FileClose(nFileNum)
         Exit Sub
-101:    MsgBox("未产生配筋数据,请先点'计算内力'和'自动配筋'菜单!")
+101:    FileClose(nFileNum)
+        MsgBox("未产生配筋数据,请先点'计算内力'和'自动配筋'菜单!")
         Exit Sub
     End Sub
 
@@ -167,7 +168,7 @@ Public Class Jkzh_WallRein
         tmpstr = Format(Vg, "###0")
         tmpstr1 = Format(Vg1, "###0.00")
         stmp = Format(S_b, "###0")
-        WriteZW("剪力计算值为" & tmpstr & "kN-m,剪力放大系数为" & tmpstr1 & ",故剪力设计值=" & tmpstr & " x " & tmpstr1 & "=" & stmp & " kN-m.", False)
+        WriteZW("剪力计算值为" & tmpstr & "kN,剪力放大系数为" & tmpstr1 & ",故剪力设计值=" & tmpstr & " x " & tmpstr1 & "=" & stmp & " kN.", False)
         WriteZWL("", True)
 
         WriteZWL("", True)
