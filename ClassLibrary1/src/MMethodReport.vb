@@ -80,9 +80,10 @@ Public Class MMethodReport
         ' sequential Input calls. Each field is found only by how many reads came before it.
         ' Adding, removing or reordering any Input in these three methods shifts every later
         ' value, so the file must be written in exactly this order. If a read fails, the
-        ' exception leaves this method before FileClose runs.
+        ' exception leaves this method after FileClose runs.
         iFileNum = FreeFile()
         FileOpen(iFileNum, iSavePath, OpenMode.Input)
+        Try
         ' VeriResult(0) is never filled; slots 1 to 100 come from the file in order. The
         ' report reaches them by fixed index: 1–7 overturning, 21–28 seepage, 41–45 confined
         ' water, 51–60 heave amount, 61–80 and 97 heave, 81–96 slip-arc heave.
@@ -177,7 +178,9 @@ Public Class MMethodReport
         Call Write_All_Data(iFileNum, strPath)
 
         Call Write_M_CalResult(iFileNum, strPath)
+        Finally
         FileClose(iFileNum)
+        End Try
     End Sub
 
     '工况数及文件中数据顺序要与冲DangXXXX.TXT取时的顺序一致
@@ -743,7 +746,7 @@ Public Class MMethodReport
                         WriteZW("地面至基坑最底层支撑之间土层的加权重度为 ", False)
                         Call PowerBmp.InsertLaDing(strPath, 3, False)
                         WriteZW("=" & Format(DViewF1, "###0.00") & "(kN/m", False) : WriteUpNote("3") : WriteZW(")", False) : WriteZWL("", True) : WriteSpace(4)
-                        WriteZW("地面至基坑最底层支撑的深度为 h1=" & Format(am, "###0.00") & "(m)", False) : WriteZWL("", True) : WriteSpace(4)
+                        WriteZW("地面至基坑最底层支撑的深度为 h1=" & Format(Paninstop, "###0.00") & "(m)", False) : WriteZWL("", True) : WriteSpace(4)
                     End If
                     WriteZW("支护结构底部滑裂面上地基土的粘聚力c=" & Format(Pc, "###0.00") & "(kPa)", False) : WriteZWL("", True) : WriteSpace(4)
                     WriteZW("支护结构底部滑裂面上地基土的内摩擦角", False)
@@ -1223,7 +1226,7 @@ Public Class MMethodReport
             strTmp = Format(HTu, "###0.00")
             WriteZW("基坑底最大隆起量", False)
             Call PowerBmp.InsertLaDing(strPath, 103, False)
-            WriteZW("=-291.67" & Format(VeriResult(58), "###0.00") & "+" & Format(VeriResult(59), "###0.00") & "+" & Format(VeriResult(60), "###0.00") & "=" & strTmp & "(mm)", False)
+            WriteZW("=-291.67+" & Format(VeriResult(58), "###0.00") & "+" & Format(VeriResult(59), "###0.00") & "+" & Format(VeriResult(60), "###0.00") & "=" & strTmp & "(mm)", False)
 
         End If
 
