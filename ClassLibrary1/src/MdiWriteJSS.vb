@@ -10,6 +10,7 @@ Module MdiWriteJSS
         Dim dialog As WaitDialogForm = New WaitDialogForm("请稍候，正在组织数据...", "PKPM深基坑支护设计软件")
         dialog.BackColor = Color.LightPink
         dialog.Caption = "正在计算..."
+        Try
         ' 999 selects the built-in sample report; any other type goes to BookService.
         If gnType = 999 Then
             JKZH.WriteJiSuanShu(gstrPath, gstrWork, blnWordBook)
@@ -22,6 +23,9 @@ Module MdiWriteJSS
             frmBk.OpenFileByWord()
         End If
 
-        dialog.Close()
+        Finally
+            dialog.Close()
+            dialog.Dispose()
+        End Try
     End Sub
 End Module
