@@ -38,6 +38,7 @@ Public Class PileFoundationReport
 
         I = FreeFile()
         FileOpen(I, StrPiaoTi, OpenMode.Input)
+        Try
 
         Input(I, mytxtJiSuanFanFa)
         ' 以下说明计算依据
@@ -100,7 +101,9 @@ Public Class PileFoundationReport
         SetDefault()
         Write_Stablity_Cal(I, strPath)
 
+        Finally
         FileClose(I)
+        End Try
     End Sub
     Private Sub Write_All_Data(ByRef nFileNum As Integer, ByRef strPath As String)
         Dim mystr As String
@@ -422,7 +425,7 @@ Public Class PileFoundationReport
                 For nLoop = 1 To CShort(I)
                     Input(nFileNum, BB)
                     Input(nFileNum, bExtr)
-                    If M <> 1 Then WriteZW("+", False)
+                    If nLoop <> 1 Then WriteZW("+", False)
                     ' Each pair is printed as bExtr×BB, with the second field read shown
                     ' first.
                     WriteZW(Format(bExtr, "###0.00") & "×", False)
@@ -774,6 +777,7 @@ Public Class PileFoundationReport
             For I = 1 To nRow
                 Input(nFileNum, BB)
                 Input(nFileNum, aExcs)
+                If I <> 1 Then WriteZW("+", False)
                 WriteZW(Format(BB, "###0.00") & "×", False)
                 WriteZW(Format(aExcs, "###0.00"), False)
 
