@@ -255,7 +255,7 @@ Public Class RetainingWallFormulaWriter
         Call WriteZWL("", True)
         Call WriteSpace(8)
         Call WriteZW("1.计算板桩墙后主动土压力E", False)
-        Call WriteDownNote("n")
+        Call WriteDownNote("a")
         Call WriteUpNote("(3)")
         Call WriteZW(",板桩墙前被动土压力E", False)
         Call WriteDownNote("p")
