@@ -47,6 +47,7 @@ Public Class SmwCalculationReport
         ' All later reads are sequential Input calls on this handle, so the file layout must match
         ' the read order exactly.
         FileOpen(filenum, strwj, OpenMode.Input)    ' 打开数据文件
+        Try
 
         WriteSpace(4)
         WriteZW("SMW工法的相关验算按上海规范和设计手册，", False)
@@ -75,7 +76,9 @@ Public Class SmwCalculationReport
         ' the results, and swapping these calls would read every value into the wrong field.
         Write_All_Data(filenum, strPath)
         Write_SMW_CalResult(filenum, strPath)
+        Finally
         FileClose(filenum)
+        End Try
 
     End Sub
 
@@ -580,7 +583,7 @@ Public Class SmwCalculationReport
         WriteZWL("", True)
         WriteSpace(4)
         WriteZW("所以，水泥土桩的入土深度Dc取：", False)
-        dfSNTRTSD = MaxValue(dfSNTBCSD, dfGXHSDHH)
+        dfSNTRTSD = dfSNTBCSD
         ' Folding Dh into the maximum keeps Dc from ever being less than Dh, which is the rule
         ' printed just above.
         dfSNTRTSD = MaxValue(dfSNTRTSD, dfPi)
@@ -732,7 +735,7 @@ Public Class SmwCalculationReport
 
         WriteZWL("", True)
         WriteSpace(4)
-        If (dfq * dZHLJBH / dfhj) <= (dfTaou / 6) Then
+        If (dfq * dZHLJBH / (2 * dfhj)) <= (dfTaou / 6) Then
             WriteZW("tao1<=taos,验算合格！", False)
         Else
             WriteZW("tao1>taos,验算不合格！", False)
