@@ -83,6 +83,7 @@ Public Class clsWriteJSS
     Public Sub ShowBookSet()
         Dim bfm As New frmBKSet
         bfm.ShowDialog()
+        bfm.Dispose()
     End Sub
 
     Public Function show(ByVal strPath As String, ByVal strWork As String, ByVal nType As Integer, Optional ByVal blnWord As Boolean = False) As Object
@@ -100,6 +101,7 @@ Public Class clsWriteJSS
             OpenWord()
         Else
             frmBk.ShowDialog()
+            frmBk.Dispose()
         End If
         ' Always returns Nothing.
         Return Nothing
