@@ -152,7 +152,8 @@ Public Class frmBKSet
 
 
     Private Sub TextEdit2_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextEdit2.EditValueChanged
-        Title2Indent = TextEdit2.Text
+        Dim dblIndent As Double
+        If Double.TryParse(TextEdit2.Text, dblIndent) Then Title2Indent = dblIndent
         WriteText()
     End Sub
 
@@ -199,10 +200,6 @@ Public Class frmBKSet
         mZWFont = FontDialog4.Font
 
 
-        '缩进字符数
-        Title2Indent = TextEdit2.Text
-        Title3Indent = TextEdit3.Text
-        BodyIndent = TextEdit4.Text
         WriteText()
 
     End Sub
@@ -251,13 +248,15 @@ Public Class frmBKSet
     End Sub
 
     Private Sub TextEdit3_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextEdit3.EditValueChanged
-        Title3Indent = TextEdit3.Text
+        Dim dblIndent As Double
+        If Double.TryParse(TextEdit3.Text, dblIndent) Then Title3Indent = dblIndent
         WriteText()
     End Sub
 
 
     Private Sub TextEdit4_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextEdit4.EditValueChanged
-        BodyIndent = TextEdit4.Text
+        Dim dblIndent As Double
+        If Double.TryParse(TextEdit4.Text, dblIndent) Then BodyIndent = dblIndent
         WriteText()
     End Sub
     Public Sub WriteT1(ByVal strT As String)
@@ -350,9 +349,13 @@ Public Class frmBKSet
         CE1.Color = mW1Color
         CE2.Color = mW2Color
 
-        ' The Font objects are the dialogs' own fonts, not the size and name loaded from the file.
-        ' SaveDataToXml writes these, while the preview uses the separate size, bold, name and
-        ' italic fields.
+        ' The dialogs' fonts are built from the size, name, bold and italic loaded from the file,
+        ' and the Font objects take them. SaveDataToXml writes these, while the preview uses the
+        ' separate size, bold, name and italic fields.
+        FontDialog1.Font = MakeFont(mT1FontN, mT1FontZ, mT1FontB, mT1FontI)
+        FontDialog2.Font = MakeFont(mT2FontN, mT2FontZ, mT2FontB, mT2FontI)
+        FontDialog3.Font = MakeFont(mT3FontN, mT3FontZ, mT3FontB, mT3FontI)
+        FontDialog4.Font = MakeFont(mZWFontN, mZWFontZ, mZWFontB, mZWFontI)
         mT1Font = FontDialog1.Font
 
         mT2Font = FontDialog2.Font
@@ -362,6 +365,13 @@ Public Class frmBKSet
 
     End Sub
 
+
+    Private Function MakeFont(ByVal FontN As String, ByVal FontZ As Double, ByVal FontB As Boolean, ByVal FontI As Boolean) As Font
+        Dim style As FontStyle = FontStyle.Regular
+        If FontB Then style = style Or FontStyle.Bold
+        If FontI Then style = style Or FontStyle.Italic
+        Return New Font(FontN, CSng(FontZ), style)
+    End Function
 
     Private Sub FontDialog3_Apply(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FontDialog3.Apply
 
