@@ -624,7 +624,7 @@ Partial Public Class jkzh_2DShui
 
         WriteSpace(8)
         WriteZW("经过计算得到 s = " + Format(s1, "###0.00"), False)
-        WriteZW("~" + Format(s2, "###0.00") + "L", False) : WriteDownNote("max") : WriteZW(" (mm)。", False)
+        WriteZW("~" + Format(s2, "###0.00") + "L", False) : WriteDownNote("max") : WriteZW(" (cm)。", False)
         WriteZWL("", True)
         WriteZWL("", True)
 
