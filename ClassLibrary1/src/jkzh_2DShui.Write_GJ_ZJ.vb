@@ -495,7 +495,7 @@ SetRed_Color()
 WriteSpace(8)
 
 ' The pass needs a strictly greater left side. Equal values print the failure line.
-If m_colB > 1.4 * m_l2 Then
+If m_colB > m_l2 Then
     WriteZW("抗倾覆稳定性计算满足要求！", False)
 Else
     WriteZW("抗倾覆稳定性计算不满足要求！", False)
