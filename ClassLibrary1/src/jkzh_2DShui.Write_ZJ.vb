@@ -224,7 +224,7 @@ Partial Public Class jkzh_2DShui
 
         SetRed_Color()
         WriteSpace(8)
-        If f_B3 > (1.2 * f_B5) Then
+        If f_B3 > f_B5 Then
             WriteZW("抗滑移稳定性计算满足要求！", False)
         Else
             WriteZW("抗滑移稳定性计算不满足要求！", False)
