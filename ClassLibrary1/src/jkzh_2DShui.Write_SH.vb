@@ -17,6 +17,7 @@ Partial Public Class jkzh_2DShui
         Dim i, i1, jishu As Short
         Dim zhongdu, njcj, niemocaj, gaodu, q, ka, j1, j3, j4, j5, D As Single
         Dim C1 As Single
+        Dim youxiang As Boolean
 
         WriteZWL("", True)
         WriteSpace(4)
@@ -122,15 +123,17 @@ Partial Public Class jkzh_2DShui
             ' With a count of zero the sum prints as "()" but the total and the result are still
             ' read, so the file stays in step.
             Input(nFileNum, jishu)
+            youxiang = False
             For i1 = 1 To jishu
                 Input(nFileNum, j1)
                 Input(nFileNum, j5)
                 ' Terms whose product is 0.01 or less are left out of the printed sum, but both
                 ' values are still read. For example, 3.00 × 0.00 is skipped.
                 If j1 * j5 > 0.01 Then
-                    If i1 <> 1 Then
+                    If youxiang Then
                         WriteZW("+", False)
                     End If
+                    youxiang = True
                     ' Format "###0.00" always shows two decimals: 3.456 prints as "3.46" and 0.5
                     ' as "0.50".
                     WriteZW(Format(j1, "###0.00") & "×", False)
