@@ -350,12 +350,12 @@ Partial Public Class jkzh_2DShui
         WriteSpace(8)
         WriteZW("K", False)
         WriteDownNote("L")
-        WriteZW("=(" & Format(Dbl(3), "###0.00") & "×", False)
+        WriteZW("=(" & Format(Dbl(9), "###0.00") & "×", False)
         WriteZW(Format(Dbl(4), "###0.00") & "×", False)
         WriteZW(Format(Dbl(1), "###0.00") & "+", False)
         WriteZW(Format(Dbl(6), "###0.00") & "×", False)
         WriteZW(Format(Dbl(2), "###0.00") & ")/(", False)
-        WriteZW(Format(Dbl(9), "###0.00") & "×", False)
+        WriteZW(Format(Dbl(3), "###0.00") & "×", False)
         ' D+H is summed here from the two Single values before formatting. For example, D=5.00 and
         ' H=6.00 print 11.00. The sum of two rounded values may differ from the rounded sum in the
         ' last digit.
