@@ -497,7 +497,7 @@ Partial Public Class jkzh_2DShui
         WriteSpace(8)
         WriteZW("墙顶位移Y", False)
         WriteDownNote("top")
-        WriteZW(Format(Q, "###0.00"), False)
+        WriteZW("=" & Format(Q, "###0.00"), False)
         ' A "+" is written only for positive values. A negative value already carries its own
         ' minus sign from Format, so the expression still reads correctly.
         If B1 > 0 Then
