@@ -36,6 +36,7 @@ Public Class jkzh_ZW_Simple
 
         nFileNum = FreeFile()
         FileOpen(nFileNum, strFileName, OpenMode.Input)
+        Try
         Input(nFileNum, MsgType)
         Input(nFileNum, nDesignCal)
         Input(nFileNum, nDesignCode)
@@ -97,7 +98,9 @@ Public Class jkzh_ZW_Simple
         WriteZWL("二、计算结果", True)
         SetDefault()
         Write_Cal_Data(nFileNum) '将结果写入WORD文件
-        FileClose(nFileNum)
+        Finally
+            FileClose(nFileNum)
+        End Try
     End Sub
 
     ' 将所有原始数据部分写入WORD文件
