@@ -45,7 +45,7 @@ Partial Public Class MDIMain
             '忽略当前实例
             If process.Id <> current.Id Then
                 '确认文件在同一位置，在运行的实例的进行匹配。
-                If Assembly.GetExecutingAssembly().Location.Replace("/", "\") = current.MainModule.FileName Then
+                If Assembly.GetExecutingAssembly().Location.Replace("/", "\") = process.MainModule.FileName Then
                     '返回另一个实例
                     Return process
                 End If
@@ -186,9 +186,6 @@ Partial Public Class MDIMain
             objprocess.StartInfo.UseShellExecute = False    ' 是否使用系统外壳程序启动
             objprocess.StartInfo.WindowStyle = ProcessWindowStyle.Normal
             objprocess.Start()
-            If objprocess.HasExited Then
-                objprocess.Kill()
-            End If
         End If
         '最封近打开的文件菜单初始化
         arMRUList = New MRUArrayList(pcAppMenuFileLabels, imageCollection3.Images(0), imageCollection3.Images(1))
