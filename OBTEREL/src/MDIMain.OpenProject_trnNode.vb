@@ -287,6 +287,12 @@ Partial Public Class MDIMain
             End If
         End If
 
+        ' The project that is open cannot be copied onto itself.
+        If Not (IsProjDirty) AndAlso String.Equals(Filename, sCur_DB_Name, StringComparison.OrdinalIgnoreCase) Then
+            MsgBox("该工程已经打开，不能覆盖 !", MsgBoxStyle.OkOnly, AppTitle)
+            Exit Function
+        End If
+
 
         ' An unchanged project is copied file for file. Otherwise the new file starts from the
         ' template.
@@ -379,10 +385,14 @@ Partial Public Class MDIMain
 
         strDBName = CommonDialog1Open.FileName
 
-        If Trim(strDBName) = "" Then Exit Sub
+        If Trim(strDBName) = "" Then
+            FileExt = test
+            Exit Sub
+        End If
 
         ' On a failed import nothing on screen is refreshed.
         If Not (UpDataBase(strDBName)) Then
+            FileExt = test
             Exit Sub
         End If
 
@@ -448,8 +458,10 @@ Partial Public Class MDIMain
         Dim NewFont As New System.Drawing.Font(trnNode.Font, System.Drawing.FontStyle.Bold)
         'restore last node selection
         If Not (mnod Is Nothing) Then
+            Dim OldFont As System.Drawing.Font = mnod.NodeFont
             mnod.NodeFont = trnNode.Font
             mnod.BackColor = trnNode.BackColor
+            If OldFont IsNot Nothing AndAlso OldFont IsNot trnNode.Font Then OldFont.Dispose()
         End If
         'show current selection
         e.Node.NodeFont = NewFont
