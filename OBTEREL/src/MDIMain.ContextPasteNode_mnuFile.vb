@@ -34,7 +34,7 @@ Partial Public Class MDIMain
                 ' ZPX.Count is the index the appended copy receives.
                 iTmp = mduData.ZPX.Count
                 iTmpInd = CopyZPX(iTmpInd, iTmp, iParentInd, curNode)
-                trnNode.SelectedNode = trnNode.Nodes.Find("ZPX" & iTmpInd, True)(0)
+                If iTmpInd >= 0 Then trnNode.SelectedNode = trnNode.Nodes.Find("ZPX" & iTmpInd, True)(0)
             Case "G"
                 iTmpInd = Val(sCopyKey.Substring(2))
                 ' Pasted onto a GX node, the copy becomes a sibling under the same ZPX. Pasted
@@ -48,7 +48,7 @@ Partial Public Class MDIMain
                 End If
                 iTmp = mduData.iCur_Num_GX
                 iTmpInd = CopyGX(iTmpInd, iTmp, iParentInd, curNode)
-                trnNode.SelectedNode = trnNode.Nodes.Find("GX" & iTmpInd, True)(0)
+                If iTmpInd >= 0 Then trnNode.SelectedNode = trnNode.Nodes.Find("GX" & iTmpInd, True)(0)
             Case "F"
                 iTmpInd = Val(sCopyKey.Substring(3))
                 ' Pasted onto an FPX node, the copy becomes a sibling under the same GX. Pasted
@@ -62,7 +62,7 @@ Partial Public Class MDIMain
                 End If
                 iTmp = mduData.iCur_Num_FPX
                 iTmpInd = CopyFPX(iTmpInd, iTmp, iParentInd, curNode)
-                trnNode.SelectedNode = trnNode.Nodes.Find("FPX" & iTmpInd, True)(0)
+                If iTmpInd >= 0 Then trnNode.SelectedNode = trnNode.Nodes.Find("FPX" & iTmpInd, True)(0)
             Case "E"
                 iTmpInd = Val(sCopyKey.Substring(2))
 
@@ -131,6 +131,7 @@ Partial Public Class MDIMain
                     mduData.ZPX.Insert(iCopyID, tmpZPX)
                     ' Called after the Insert, with the index the new box now holds.
                     Call mduCommon.MoveDownZPXID(iCopyID)
+                    If sID >= iCopyID Then sID += 1
                     tmpNod = ccNod.Parent.Nodes.Insert(tmpNod.Index, "ZPX" & iCopyID, tmpZPX.Name)
                 End If
 
@@ -219,6 +220,7 @@ Partial Public Class MDIMain
 
                     mduData.GX.Insert(iCopyID, tmpGX)
                     Call mduCommon.MoveDownGXID(iCopyID)
+                    If sID >= iCopyID Then sID += 1
                     mduData.iCur_Num_GX += 1
                     mduData.ZPX(ZPXID).Num_GX += 1
                     tmpNod = ccNod.Parent.Nodes.Insert(tmpNod.Index, "GX" & iCopyID, tmpGX.Name)
@@ -304,6 +306,7 @@ Partial Public Class MDIMain
 
                     mduData.FPX.Insert(iCopyID, tmpFPX)
                     Call mduCommon.MoveDownFPXID(iCopyID)
+                    If sID >= iCopyID Then sID += 1
                     mduData.iCur_Num_FPX += 1
                     mduData.GX(GXID).Num_FPX += 1
                     tmpNod = ccNod.Parent.Nodes.Insert(tmpNod.Index, "FPX" & iCopyID, tmpFPX.Name)
