@@ -29,7 +29,11 @@ Partial Public Class MDIMain
             System.IO.File.Copy(sCur_DB_Name, sDBName, True)
             ' From here on the project keeps its own path and works on the copied data.
             sCur_DB_Name = sDBName
-            If ConnectDatabase() <> True Then Exit Sub
+            If ConnectDatabase() <> True Then
+                FileExt = lOldExt
+                DialogFilter = lOldFilter
+                Exit Sub
+            End If
             Me.Text = AppTitle & " " & sCur_DB_Name '显示工程名
             setItemEnable(True) '菜单有效
             '工程参数初始化
