@@ -810,7 +810,7 @@ Partial Class MDIMain
         Me.mnuFileExit.Hint = "关闭工程、退出软件"
         Me.mnuFileExit.Id = 6
         Me.mnuFileExit.ImageIndex = 22
-        Me.mnuFileExit.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.X), System.Windows.Forms.Keys))
+        Me.mnuFileExit.ItemShortcut = New DevExpress.XtraBars.BarShortcut(CType((System.Windows.Forms.Keys.Alt Or System.Windows.Forms.Keys.F4), System.Windows.Forms.Keys))
         Me.mnuFileExit.LargeImageIndex = 1
         Me.mnuFileExit.Name = "mnuFileExit"
         '
