@@ -50,6 +50,7 @@ Public Class PKPMFPX
         iCurrentCol = 0
         iCurrentRow = 0
         IsChange = False
+        copyRow = -1
         tblEG.Clear()
         m_FPXID = mFPXID
 
@@ -165,6 +166,7 @@ Public Class PKPMFPX
     ''' <remarks></remarks>
     Private Sub cmdDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdDelete.Click, tsMenuItemDel.Click
         Me.grdEG.DeleteSelectedRows()
+        copyRow = -1
         ' Marks the whole project as modified, not just this panel.
         MDIMain.setDirty(True)
         IsChange = True
@@ -232,18 +234,20 @@ Public Class PKPMFPX
         If grdEG.FocusedColumn.Caption = "导线类型" Then
 
             ' The laying and insulation lists differ between ordinary wire and cable, so changing
-            ' the wire type swaps both column editors. It also resets the insulation cell to the
-            ' first item of the new list, because the old value belongs to the other list.
+            ' the wire type swaps both column editors. It also resets the laying and insulation cells to the
+            ' first item of the new list, because the old values belong to the other list.
             If grdEG.GetFocusedValue = "普通导线" Then
                 grdEG.Columns("FSTypeEG").ColumnEdit = cmbWireFSTypeEG
                 grdEG.Columns("InsuTypeEG").ColumnEdit = cmbInsuTypeEG
                 ' The focused row handle is used directly as the DataTable row index. This holds
                 ' only while the grid shows tblEG unsorted and unfiltered.
                 tblEG.Rows.Item(grdEG.FocusedRowHandle).Item("InsuTypeEG") = cmbInsuTypeEG.Items.Item(0).ToString
+                tblEG.Rows.Item(grdEG.FocusedRowHandle).Item("FSTypeEG") = cmbWireFSTypeEG.Items.Item(0).ToString
             Else
                 grdEG.Columns("FSTypeEG").ColumnEdit = cmbCableFSTypeEG
                 grdEG.Columns("InsuTypeEG").ColumnEdit = cmbCableInsuTypeEG
                 tblEG.Rows.Item(grdEG.FocusedRowHandle).Item("InsuTypeEG") = cmbCableInsuTypeEG.Items.Item(0).ToString
+                tblEG.Rows.Item(grdEG.FocusedRowHandle).Item("FSTypeEG") = cmbCableFSTypeEG.Items.Item(0).ToString
 
             End If
         End If
@@ -351,12 +355,15 @@ Public Class PKPMFPX
                 If Char.IsDigit(e.KeyChar()) Then
                     ' A digit is refused while the group editor holds 0, so a group number cannot
                     ' grow from a leading zero.
-                    If Convert.ToInt16(grdEG.ActiveEditor.Text) = 0 Then
+                    If grdEG.ActiveEditor.Text <> "" AndAlso Convert.ToInt16(grdEG.ActiveEditor.Text) = 0 Then
                         e.Handled = True
                     Else
                         e.Handled = False
                         IsChange = True
                     End If
+                ElseIf e.KeyChar = ChrW(8) Then
+                    e.Handled = False
+                    IsChange = True
                 Else
                     e.Handled = True
 
