@@ -187,18 +187,20 @@ Public Class PKPMGX
         Application.DoEvents()
         ' Excel is late bound, so a template must exist at Doc\EXCELTEMP.xls under the program
         ' folder; the exported data is written into that copy.
-        Dim xls As Object = CreateObject("Excel.Application")
+        Dim xls As Object = Nothing
+        Dim xlBook As Object
+        Dim FileName As String, FileNames As String, iCount As Integer
+        Dim i As Short, j As Short
+        Try
+        xls = CreateObject("Excel.Application")
         Dim xlBooks As Object = xls.Workbooks
         xlBooks.Open(FileName:=My.Application.Info.DirectoryPath & "\Doc\EXCELTEMP.xls")
-        Dim xlBook As Object
         ' Only for version 8 and later are the cells written on the active sheet of the template.
         If Val(xls.Application.Version) >= 8.0 Then
             xlBook = xls.ActiveSheet
         Else
             xlBook = xls
         End If
-        Dim FileName As String, FileNames As String, iCount As Integer
-        Dim i As Short, j As Short
         If Me.XtraTabControl1.SelectedTabPageIndex = 0 Then
             ' The sheet column is the column's position in Columns, hidden columns included. The
             ' hidden transformer column is fourth, so sheet column D stays empty and later columns
@@ -221,7 +223,7 @@ Public Class PKPMGX
             Next
             ' The suggested file name joins the project database name without extension, the line
             ' name and the table title.
-            FileNames = System.IO.Path.GetFileNameWithoutExtension(sCur_DB_Name) & " " & GX(m_GXID).Name & " 用电统计表.xls"
+            FileNames = System.IO.Path.GetFileNameWithoutExtension(sCur_DB_Name) & " " & If(m_GXID < 0, Trim(txtName.Text), GX(m_GXID).Name) & " 用电统计表.xls"
         Else
             For i = 0 To Me.grdCal.Columns.Count - 1
                 If Me.grdCal.Columns(i).Visible = True Then
@@ -237,8 +239,17 @@ Public Class PKPMGX
                     End If
                 Next
             Next
-            FileNames = System.IO.Path.GetFileNameWithoutExtension(sCur_DB_Name) & " " & GX(m_GXID).Name & " 采购统计表.xls"
+            FileNames = System.IO.Path.GetFileNameWithoutExtension(sCur_DB_Name) & " " & If(m_GXID < 0, Trim(txtName.Text), GX(m_GXID).Name) & " 采购统计表.xls"
         End If
+        Catch ex As Exception
+            If Not xls Is Nothing Then
+                If Not xls.ActiveWorkbook Is Nothing Then xls.ActiveWorkbook.Close(False)
+                xls.Quit()
+            End If
+            System.Windows.Forms.Cursor.Current = Cursors.Default
+            MessageBox.Show("导出失败！" & ex.Message)
+            Exit Sub
+        End Try
 
         SaveDialog1.Filter = "Excel文件|*.xls"
         SaveDialog1.InitialDirectory = System.IO.Path.GetDirectoryName(sCur_DB_Name)
@@ -255,9 +266,21 @@ Public Class PKPMGX
                 xls = Nothing
                 System.Windows.Forms.Cursor.Current = Cursors.Default
                 MessageBox.Show("导出成功！")
-                iCount = ShellExecute(MDIMain.Handle.ToInt32, "Open", sCur_EXCEL_Name, 0, 0, 1)
+                iCount = ShellExecute(MDIMain.Handle.ToInt32, "Open", FName, 0, 0, 1)
             Catch ex As Exception
+                If Not xls Is Nothing Then
+                    If Not xls.ActiveWorkbook Is Nothing Then xls.ActiveWorkbook.Close(False)
+                    xls.Quit()
+                    xls = Nothing
+                End If
+                System.Windows.Forms.Cursor.Current = Cursors.Default
+                MessageBox.Show("导出失败！" & ex.Message)
             End Try
+        Else
+            xls.ActiveWorkbook.Close(False)
+            xls.Quit()
+            xls = Nothing
+            System.Windows.Forms.Cursor.Current = Cursors.Default
         End If
     End Sub
     '检查输入是否有效
@@ -490,7 +513,7 @@ Public Class PKPMGX
                     ' "3,1", which Split turns into {"3","1"} for Convert.ToInt16 below.
                     Str_Result = Str_Result.Replace("'", "")
                     SubItem = Split(Str_Result, ",")
-                    If Not (SubItem Is Nothing) Then
+                    If Not (SubItem Is Nothing) AndAlso Str_Result.Length > 0 Then
                         For k = 0 To SubItem.Length - 1
                             '初始化变量
                             InitVariable()
@@ -607,6 +630,7 @@ Public Class PKPMGX
         Catch ex As Exception
             Dim err As String
             err = ex.Message
+            MsgBox(err, , AppTitle)
         End Try
 
     End Sub
@@ -707,6 +731,7 @@ Public Class PKPMGX
 
                     Str_Result = ""
                     k = 0
+                    ergx = Nothing
                     For j = 0 To iCur_Num_EG - 1
                         If EG(j).FPXID = i _
                             AndAlso Not Str_Result.Contains("'" & EG(j).GroupID & "'") _
