@@ -196,6 +196,7 @@ Public Class PKPMZPX
       Application.DoEvents()
 
       '创建工作簿
+      Try
       objExcel = CreateObject("Excel.Application")    ' 创建EXCEL工作簿
       objExcel.Workbooks.Open(FileName:=My.Application.Info.DirectoryPath + "\Doc\EXCELTEMP.xls")   ' 调入EXCEL数据表模板
       ' For version 8 and later cells are written to the active worksheet; for earlier versions
@@ -225,8 +226,8 @@ Public Class PKPMZPX
                End If
             Next
          Next
-         ' The file name uses ZPX.Item(m_ZPXID), so the box must already be saved.
-         fName = IO.Path.GetFileNameWithoutExtension(mduData.sCur_DB_Name) & " " & mduData.ZPX.Item(m_ZPXID).Name & " 用电统计表.xls"
+         ' The file name uses ZPX.Item(m_ZPXID), or the typed name while the box is not yet saved.
+         fName = IO.Path.GetFileNameWithoutExtension(mduData.sCur_DB_Name) & " " & If(m_ZPXID < 0, Trim(txtZPXName.Text), mduData.ZPX.Item(m_ZPXID).Name) & " 用电统计表.xls"
 
          '采购统计表 - 当前激活选项页
       Else
@@ -245,8 +246,14 @@ Public Class PKPMZPX
                End If
             Next
          Next
-         fName = IO.Path.GetFileNameWithoutExtension(mduData.sCur_DB_Name) & " " & mduData.ZPX.Item(m_ZPXID).Name & " 采购统计表.xls"
+         fName = IO.Path.GetFileNameWithoutExtension(mduData.sCur_DB_Name) & " " & If(m_ZPXID < 0, Trim(txtZPXName.Text), mduData.ZPX.Item(m_ZPXID).Name) & " 采购统计表.xls"
       End If
+      Catch ex As Exception
+         QuitExcel(objExcel)
+         Cursor.Current = Cursors.Default
+         System.Windows.Forms.MessageBox.Show("导出失败：" & ex.Message)
+         Exit Sub
+      End Try
 
       fileDialog.Filter = "Excel文件|*.xls"
       fileDialog.InitialDirectory = IO.Path.GetDirectoryName(mduData.sCur_DB_Name)
@@ -267,9 +274,12 @@ Public Class PKPMZPX
             Cursor.Current = Cursors.Default
             System.Windows.Forms.MessageBox.Show("导出成功！")
 
-            intVar = ShellExecute(MDIMain.Handle.ToInt32, "Open", mduData.sCur_EXCEL_Name, 0, 0, 1)
+            intVar = ShellExecute(MDIMain.Handle.ToInt32, "Open", strFileName, 0, 0, 1)
          Catch ex As Exception
             strMessage = ex.Message
+            QuitExcel(objExcel)
+            Cursor.Current = Cursors.Default
+            System.Windows.Forms.MessageBox.Show("导出失败：" & strMessage)
          End Try
       Else
          ' 取消保存时关闭EXCEL
@@ -277,6 +287,15 @@ Public Class PKPMZPX
          objExcel.Quit()
       End If
 
+   End Sub
+
+   ''' <summary>
+   ''' Closes a late-bound Excel instance without prompting for unsaved workbooks.
+   ''' </summary>
+   Private Sub QuitExcel(ByVal objExcel As Object)
+      If objExcel Is Nothing Then Exit Sub
+      If Not objExcel.ActiveWorkbook Is Nothing Then objExcel.ActiveWorkbook.Close(False)
+      objExcel.Quit()
    End Sub
 
 #Region "函数 - txtTaoDia_KeyPress - 检验输入是否数字"
@@ -639,7 +658,7 @@ Public Class PKPMZPX
                      sGroupID = sGroupID.Replace("'", "")
                      arySN = Split(sGroupID, ",")
 
-                     If arySN Is Nothing Then Continue For
+                     If arySN Is Nothing OrElse sGroupID.Length = 0 Then Continue For
                      For k = 0 To arySN.Length - 1
                         InitVariable()
                         i = 0
@@ -726,6 +745,7 @@ Public Class PKPMZPX
       Catch ex As Exception
          Dim f As String
          f = ex.Message
+         System.Windows.Forms.MessageBox.Show("用电统计表载入失败：" & f)
       End Try
    End Sub
 #End Region
