@@ -19,7 +19,13 @@ Public Class clsWordApp
         WordApp = CreateObject("Word.Application")
         bnNewApp = True
         WordApp.Visible = False
-        wordDoc = WordApp.Documents.Open(fileName)
+        Try
+            wordDoc = WordApp.Documents.Open(fileName)
+        Catch
+            WordApp.Quit(Word.WdSaveOptions.wdDoNotSaveChanges)
+            WordApp = Nothing
+            Throw
+        End Try
         wordSelection = WordApp.Selection
     End Sub
 
@@ -30,7 +36,9 @@ Public Class clsWordApp
     Public Sub Terminate()
         ' Format 6 is wdFormatRTF, so the document is written as RTF before closing. The close
         ' below can then discard changes without losing anything.
+        Try
         wordDoc.SaveAs(sCur_RTF_Name, 6)
+        Finally
         '处于测试情况下，不关闭，这样看到内容
         If Not IsWord Then
             Try
@@ -60,6 +68,7 @@ Public Class clsWordApp
             wordArange = Nothing
             wordSelection = Nothing
         End If
+        End Try
 
     End Sub
 
