@@ -20,7 +20,9 @@ Friend Class dlgK
         On Error GoTo L0
         ' K = sqrt((θm - θ2) / (θm - θ1)); the defaults 65, 25, 25 give sqrt(40/40) = 1. Text CDbl
         ' cannot convert jumps to L0, leaving mK unchanged.
-        mK = Math.Sqrt((CDbl(tText0.Text) - CDbl(tText2.Text)) / (CDbl(tText0.Text) - CDbl(tText1.Text)))
+        Dim k As Double = Math.Sqrt((CDbl(tText0.Text) - CDbl(tText2.Text)) / (CDbl(tText0.Text) - CDbl(tText1.Text)))
+        If Double.IsNaN(k) OrElse Double.IsInfinity(k) Then GoTo L0
+        mK = k
         Me.Close()
         Exit Sub
 L0:
