@@ -1,6 +1,9 @@
 Public Class dlgK0
     Inherits DevExpress.XtraEditors.XtraForm
 
+    Private mValueIcon As System.Drawing.Icon
+    Private mValueCursor As System.Windows.Forms.Cursor
+
     Function ShowMe() As Boolean
         Me.ShowDialog()
 
@@ -49,7 +52,12 @@ Public Class dlgK0
         areawid = Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsX(LabValue1(Index).Width)
         areahei = Microsoft.VisualBasic.Compatibility.VB6.Support.PixelsToTwipsY(LabValue1(Index).Height)
 
-        LabValue1(Index).Cursor = New System.Windows.Forms.Cursor(My.Resources.cur2001.Handle)
+        ' The cursor borrows the icon's handle, so the icon is kept with it.
+        If mValueCursor Is Nothing Then
+            mValueIcon = My.Resources.cur2001
+            mValueCursor = New System.Windows.Forms.Cursor(mValueIcon.Handle)
+        End If
+        LabValue1(Index).Cursor = mValueCursor
 
     End Sub
 
