@@ -7,7 +7,7 @@ Public Class dlgMessage
         '考虑到要在不同的过程中显示提示框，且提示信息不同，所以改为参数，但默认为'正在组织数据，请稍候．．．'字符串，以此保证兼容旧版本
         If WaitInfo = "" Then WaitInfo = "正在组织数据，请稍候．．．"
         lblPrompt.Text = WaitInfo
-        Me.ShowDialog(MDIMain)
+        Me.Show(MDIMain)
         Me.Refresh()
         Application.DoEvents()
     End Sub
