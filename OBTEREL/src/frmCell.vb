@@ -17,6 +17,7 @@ Friend Class frmCell
 	''' </summary>
 	Dim lngT1 As Short
 	Dim lngT2 As Short
+	Dim mblnSaved As Boolean
     Public Sub ShowMe()
         Me.Show()
     End Sub
@@ -87,7 +88,7 @@ Friend Class frmCell
         On Error GoTo ErrHandler '错误处理程序
         If blnRet Then
             SaveFile(True)
-            Cancel = False
+            Cancel = Not mblnSaved
         End If
         ' Response is still 0 only when nothing was modified, and the next check sets Cancel back
         ' to False, so an unmodified sheet always closes.
@@ -97,10 +98,10 @@ Friend Class frmCell
         If blnNotModified = True Then Cancel = False
         eventArgs.Cancel = Cancel
         Exit Sub
-' Only errors raised while saving reach here; Cancel keeps the value chosen above.
+' Only errors raised while saving reach here; the form then stays open.
 ErrHandler:
         MsgBox("存储文件时错误。", MsgBoxStyle.OkOnly, AppTitle)
-        eventArgs.Cancel = Cancel
+        eventArgs.Cancel = True
     End Sub
 
     ''' <summary>
@@ -111,8 +112,11 @@ ErrHandler:
         Dim AlignValueTotal As Integer
         Select Case Button.Name
             Case "保存"
-                SaveFile(False)
-                Cell1.SaveFile(mstrFileName, 0)
+                If Trim(mstrFileName) = "" Then
+                    SaveFile(False)
+                Else
+                    Cell1.SaveFile(mstrFileName, 0)
+                End If
             Case "打开"
                 If OpenFile() = True Then
                     Cell1.OpenFile(mstrFileName, "")
@@ -167,9 +171,9 @@ ErrHandler:
             Dim nEndCol As Integer
             Dim mP1 As Integer
             Dim mP2 As Integer
-            ' nSheet is never assigned, so every cell read and write here uses sheet 0.
             Dim nSheet As Integer
             .GetSelectRange(nStartCol, nStartRow, nEndCol, nEndRow)
+            nSheet = .GetCurSheet()
             .GetFirstSelectedCell(mP1, mP2)
             ' The body runs before the first GetNextSelectedCell, so a single selected cell is
             ' handled too; a return of 1 ends the walk.
@@ -203,6 +207,7 @@ ErrHandler:
                 Exit Sub
             End If
             .GetSelectRange(nStartCol, nStartRow, nEndCol, nEndRow)
+            nSheet = .GetCurSheet()
             ' The dialog is preset only from the top-left cell of the selection range.
             nFontIndex = .GetCellFont(nStartCol, nStartRow, nSheet)
             fsize = CInt(.GetCellFontSize(nStartCol, nStartRow, .GetCurSheet))
@@ -266,7 +271,7 @@ ErrHandler:
             CommonDialog1Open.Filter = "表格文件(*.cll)|*.cll"
             CommonDialog1Save.Filter = "表格文件(*.cll)|*.cll"
 
-            CommonDialog1Open.ShowDialog()
+            If CommonDialog1Open.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Return False
 
 
             ' Copies the choice into the save dialog so a later Save As starts from it.
@@ -287,6 +292,7 @@ ErrHandler:
         Dim blnExtOK As Boolean
         Dim sPath As String
         blnExtOK = False
+        mblnSaved = False
         sPath = mduCommon.getCFGPath
         With CommonDialog1Open
             '获取文件名，可能需要另存
@@ -319,6 +325,7 @@ ErrHandler:
         If strFile <> "" Then
             Cell1.SaveFile(strFile, 0)
             mstrFileName = strFile
+            mblnSaved = True
         End If
 
     End Sub
