@@ -111,6 +111,7 @@ Partial Public Class frmSelect
 
 
             Case 4 '线型或电缆型 可用
+                Dim keepOld As Boolean = False
                 ' Names starting with B are handled as wires; everything else is handled as a
                 ' cable.
                 If eVal.StartsWith("B") Then
@@ -161,6 +162,7 @@ Partial Public Class frmSelect
                                 ' positions must match node Ids. GX(index).Wire keeps its earlier
                                 ' value.
                                 Me.tbl.Rows(e.Node.Id).Item(e.Column.AbsoluteIndex) = Me.ExCellStr
+                                keepOld = True
 
                             Else '不大于, 继续执行
 
@@ -201,6 +203,7 @@ Partial Public Class frmSelect
                             '掉头的线/电缆时, 判断当前所选导线电缆是否大于基准, 大于, 则还原
                             If IsWiderThanZPX(ZPX(zpxID0%).WireType, oldWire, eVal) Then
                                 Me.tbl.Rows(e.Node.Id).Item(e.Column.AbsoluteIndex) = Me.ExCellStr
+                                keepOld = True
 
                             Else '不大于, 继续执行
 
@@ -240,6 +243,7 @@ Partial Public Class frmSelect
                             '掉头的线/电缆时, 判断当前所选导线电缆是否大于基准, 大于, 则还原
                             If IsWiderThanZPX(ZPX(zpxID0%).WireType, oldWire, eVal) Then
                                 Me.tbl.Rows(e.Node.Id).Item(e.Column.AbsoluteIndex) = Me.ExCellStr
+                                keepOld = True
 
                             Else '不大于, 继续执行
                                 EG(index).FWire = mduCommon.WireFind(eVal)
@@ -292,6 +296,7 @@ Partial Public Class frmSelect
                             '掉头的线/电缆时, 判断当前所选导线电缆是否大于基准, 大于, 则还原
                             If IsWiderThanZPX(ZPX(zpxID0%).WireType, oldWire, eVal) Then
                                 Me.tbl.Rows(e.Node.Id).Item(e.Column.AbsoluteIndex) = Me.ExCellStr
+                                keepOld = True
 
                             Else '不大于, 继续执行
 
@@ -308,15 +313,9 @@ Partial Public Class frmSelect
 
                     End Select
                     ' This marks the node as a wire. Columns 5 and 6 act only when the value is 1.
-                    e.Node.SetValue("wireType", 1)
+                    If Not keepOld Then e.Node.SetValue("wireType", 1)
                 Else
                     '电缆型号 -------------------------------
-                    e.Node.SetValue("wireType", 2)
-
-                    ' Cables carry no separate neutral or earth area, so both cells are cleared.
-                    ' Columns 5 and 6 then ignore edits, because wireType is 2.
-                    e.Node.SetValue("fWireArea1", "")
-                    e.Node.SetValue("fWireArea2", "")
                     Select Case type
                         Case 1 '供线
                             ' The supply line is the reference itself, so its cable is taken
@@ -347,6 +346,7 @@ Partial Public Class frmSelect
                             '掉头的线/电缆时, 判断当前所选导线电缆是否大于基准, 大于, 则还原
                             If IsWiderThanZPX(ZPX(zpxID0%).WireType, oldWire, eVal) Then
                                 Me.tbl.Rows(e.Node.Id).Item(e.Column.AbsoluteIndex) = Me.ExCellStr
+                                keepOld = True
 
                             Else '不大于, 继续执行
 
@@ -380,6 +380,7 @@ Partial Public Class frmSelect
                             '掉头的线/电缆时, 判断当前所选导线电缆是否大于基准, 大于, 则还原
                             If IsWiderThanZPX(ZPX(zpxID0%).WireType, oldWire, eVal) Then
                                 Me.tbl.Rows(e.Node.Id).Item(e.Column.AbsoluteIndex) = Me.ExCellStr
+                                keepOld = True
 
                             Else '不大于, 继续执行
 
@@ -413,6 +414,7 @@ Partial Public Class frmSelect
                             '掉头的线/电缆时, 判断当前所选导线电缆是否大于基准, 大于, 则还原
                             If IsWiderThanZPX(ZPX(zpxID0%).WireType, oldWire, eVal) Then
                                 Me.tbl.Rows(e.Node.Id).Item(e.Column.AbsoluteIndex) = Me.ExCellStr
+                                keepOld = True
 
                             Else '不大于, 继续执行
 
@@ -458,6 +460,7 @@ Partial Public Class frmSelect
                             '掉头的线/电缆时, 判断当前所选导线电缆是否大于基准, 大于, 则还原
                             If IsWiderThanZPX(ZPX(zpxID0%).WireType, oldWire, eVal) Then
                                 Me.tbl.Rows(e.Node.Id).Item(e.Column.AbsoluteIndex) = Me.ExCellStr
+                                keepOld = True
 
                             Else '不大于, 继续执行
 
@@ -466,6 +469,14 @@ Partial Public Class frmSelect
 
                             End If
                     End Select
+                    If Not keepOld Then
+                        e.Node.SetValue("wireType", 2)
+
+                        ' Cables carry no separate neutral or earth area, so both cells are cleared.
+                        ' Columns 5 and 6 then ignore edits, because wireType is 2.
+                        e.Node.SetValue("fWireArea1", "")
+                        e.Node.SetValue("fWireArea2", "")
+                    End If
                 End If
 
 
