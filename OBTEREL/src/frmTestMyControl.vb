@@ -169,10 +169,12 @@ Public Class frmTestMyControl
         TextControl1.Load(StreamType.AllFormats, lS)
 
         ' The file name used by Save is whatever the open dialog reports.
-        strFileName = lS.LoadedFile
+        If lS.LoadedFile <> "" Then
+            strFileName = lS.LoadedFile
 
-        ' reset the dirty flags
-        setDocumentDirty(False, TextControl1.CanUndo)
+            ' reset the dirty flags
+            setDocumentDirty(False, TextControl1.CanUndo)
+        End If
     End Sub
 
     Private Sub mnuFileSave_Click(ByVal sender As System.Object, _
@@ -227,6 +229,7 @@ ByVal e As System.EventArgs) Handles mnuFileSaveAs.Click
         ' show the common save file dialog
         TextControl1.Save(DefaultSaveTypes, lS)
         If lS.SavedFile <> "" Then
+            strFileName = lS.SavedFile
             setDocumentDirty(False, TextControl1.CanUndo)
         End If
     End Sub
@@ -435,8 +438,7 @@ ByVal Highlight As Boolean)
         Else
             bS = False
         End If
-        ' An error while saving shows a message and leaves e.Cancel unchanged, so the close still
-        ' goes ahead.
+        ' An error while saving shows a message and cancels the close.
         On Error GoTo cls
         dlgMessage.PleaseWait("")
         If bS Then
@@ -450,6 +452,8 @@ ByVal Highlight As Boolean)
         Exit Sub
 cls:
         MsgBox("存储文件时错误。", , AppTitle)
+        e.Cancel = True
+        dlgMessage.Close()
     End Sub
     Private Sub frmTestMyControl_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
     End Sub
@@ -594,6 +598,7 @@ ByVal e As System.EventArgs) Handles mnuEditFindorReplace.Click
                 .chkWholeWord.CheckState = System.Windows.Forms.CheckState.Unchecked
             End If
             .cmboDirect.SelectedIndex = iDirect
+            bWholeFile = True
             strSelectText = TextControl1.Selection.Text
             If Not strSelectText = "" Then
                 dlgFindorReplace.cmboFindorReplace.Items.Insert(0, strSelectText)
@@ -645,11 +650,10 @@ ByVal e As System.EventArgs) Handles mnuEditFindorReplace.Click
         With TextControl1
             lNewPosSel = .Selection.Start + Len(strText)
             If bWholeFile = True Then
-                lNewPosSel = .Find(strText, lNewPosSel, CType(4, FindOptions))
+                lNewPosSel = .Find(strText, lNewPosSel, CType(MyRtfFormat(), FindOptions))
                 If (lNewPosSel = -1) Then
-                    ' lNewPosSel is -1 at this point and is passed as the start position of the
-                    ' second search.
-                    lNewPosSel = .Find(strText, lNewPosSel, CType(1, FindOptions))
+                    ' The second search starts from the beginning of the document.
+                    lNewPosSel = .Find(strText, 0, CType(MyRtfFormat(), FindOptions))
                     bFindUpFirstTimes = True
                     If (lNewPosSel = -1) Then
                         If bFirstTimes = 0 Then
@@ -710,7 +714,7 @@ ByVal e As System.EventArgs) Handles mnuEditFindorReplace.Click
                 End If
                 ' Find is called exactly once here: a hit exits the loop and a miss ends it.
                 Do
-                    lNewPosSel = .Find(strText)
+                    lNewPosSel = .Find(strText, 0, lPosSelection, CType(MyRtfFormat(), FindOptions) Or FindOptions.Reverse)
                     If lNewPosSel <> -1 Then
                         iLastPosFound = lNewPosSel
                         iPosSelStart = lNewPosSel + Len(strText)
@@ -736,7 +740,7 @@ ByVal e As System.EventArgs) Handles mnuEditFindorReplace.Click
                         iPosSelStart = lPosSelection
                         iTempPosSelStart = -1
                         Do
-                            lNewPosSel = .Find(strText)
+                            lNewPosSel = .Find(strText, CType(MyRtfFormat(), FindOptions) Or FindOptions.Reverse)
                             If lNewPosSel <> -1 Then
                                 iLastPosFound = lNewPosSel
                                 iPosSelStart = lNewPosSel + Len(strText)
@@ -757,8 +761,8 @@ ByVal e As System.EventArgs) Handles mnuEditFindorReplace.Click
                             bFirstTimes = 1
                             iPosSelStart = iLastPosFound
                             iTempPosSelStart = -1
-                            lNewPosSel = .Find(strText)
-                            If lNewPosSel = lOldPosSelStart And bFindUpFirstTimes = True Then
+                            lNewPosSel = .Find(strText, iPosSelStart, CType(MyRtfFormat(), FindOptions))
+                            If lNewPosSel <= lOldPosSelStart And bFindUpFirstTimes = True Then
                                 MsgBox("已搜索完指定区域", MsgBoxStyle.Exclamation, Me.Text)
                                 bFirstTimes = 0
                                 bFindUpFirstTimes = False
@@ -777,7 +781,7 @@ ByVal e As System.EventArgs) Handles mnuEditFindorReplace.Click
                         iPosSelStart = iLastPosFound
                         iTempPosSelStart = lPosSelection
                     End If
-                    lNewPosSel = .Find(strText)
+                    lNewPosSel = .Find(strText, iPosSelStart, CType(MyRtfFormat(), FindOptions))
 
                 End If
             End If
@@ -796,11 +800,11 @@ ByVal e As System.EventArgs) Handles mnuEditFindorReplace.Click
             lPosSelection = .Selection.Start + Len(strText)
 
             If bWholeFile = True Then
-                lPosSelection = .Find(strText)
+                lPosSelection = .Find(strText, lPosSelection, CType(MyRtfFormat(), FindOptions))
                 If lPosSelection = -1 Then
                     iRet = MsgBox("已搜索完指定区域的尾部，是否从头开始？", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, Me.Text)
                     If iRet = MsgBoxResult.Yes Then
-                        lPosSelection = .Find(strText)
+                        lPosSelection = .Find(strText, 0, CType(MyRtfFormat(), FindOptions))
                         bFindDownFirstTimes = True
                         If lPosSelection = -1 Then
                             If bFirstTimes = 0 Then
@@ -970,6 +974,7 @@ ByVal e As System.EventArgs) Handles mnuEditFindorReplace.Click
                 Case "mnuStyleDown"
                     mnuStyleDown_Click()
                 Case "Calcu"
+                    Buffer = Space(nLength)
                     retVal = GetSystemDirectory(Buffer, nLength)
                     Buffer = Strings.Left(Buffer, retVal)
                     Shell(Buffer + "\calc.exe", AppWinStyle.MinimizedFocus)
