@@ -433,7 +433,7 @@ Partial Module mduDraw
                 x1 = sTemp1 : y1 = y0
                 ' The drop spans from this cabinet's first circuit row to its last, one row per
                 ' circuit.
-                x2 = x1 : y2 = y0 - CDbl(GX(I).Num_FPX - 1) * iRowH
+                x2 = x1 : y2 = y0 - CDbl(Math.Max(GX(I).Num_FPX - 1, 0)) * iRowH
                 WriteLine(n_DAT, m_rect)
                 WriteLine(n_DAT, i_LineType, x1, y1, x2, y2)
 
@@ -446,7 +446,7 @@ Partial Module mduDraw
                     x1 = sTemp1 - iPEOff
                     y1 = y0 - iPEOff
                     x2 = x1
-                    y2 = y0 - CDbl(GX(I).Num_FPX - 1) * iRowH - iPEOff
+                    y2 = y0 - CDbl(Math.Max(GX(I).Num_FPX - 1, 0)) * iRowH - iPEOff
                     WriteLine(n_DAT, m_rect)
                     WriteLine(n_DAT, i_LineType, x1, y1, x2, y2)
 
