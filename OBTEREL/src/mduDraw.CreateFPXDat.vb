@@ -21,14 +21,14 @@ Partial Module mduDraw
         Dim TmpX, TmpX2, StartX, TmpY, PicIndn As Short
         Dim TextHeight As Single
         Dim i, k1, PicTmp, FID As Short
-        Dim C(20, 2) As Short
+        Dim C(50, 2) As Short
         Dim PicInd, k, j, k2, RowCount, iSwi, AngelTmp As Short
         Dim ArcLen As Single
         Dim Velo, r1, PicWidth, nModulesinGroup As Short
         Dim Layer As Integer
-        Dim ADxfStyle As Short = 20
-        ' Any runtime error jumps to L0, which still writes the -1 end record and closes the file.
-        ' A failure therefore leaves a shortened file that ends the normal way.
+        Dim ADxfStyle As Short = 50
+        ' Any runtime error jumps to L0, which still writes the -1 end record and closes the file,
+        ' then raises the error again to the caller.
         On Error GoTo L0
         mduData.nPicLen = 3000
         iSwi = 3
@@ -241,8 +241,8 @@ Partial Module mduDraw
         For k = mduData.iCur_Num_EG - 1 To 0 Step -1
             If mduData.EG(k).FPXID = iFPXInd Then
                 ' The clamped value is written back into the shared mduData.EG entry.
-                If mduData.EG(k).GroupID > 50 Then
-                    mduData.EG(k).GroupID = 50
+                If mduData.EG(k).GroupID > ADxfStyle Then
+                    mduData.EG(k).GroupID = ADxfStyle
                 End If
                 C(mduData.EG(k).GroupID, 1) = C(mduData.EG(k).GroupID, 1) + mduData.EG(k).Num
                 C(mduData.EG(k).GroupID, 2) = k
@@ -755,9 +755,15 @@ Partial Module mduDraw
 
 L0:
         ' Layer -1 is the final record, written on both the normal path and the error path.
+        Dim iErrNum As Integer = Err.Number
+        Dim sErrSrc As String = Err.Source
+        Dim sErrDesc As String = Err.Description
         Layer = -1
         WriteLine(FID, Layer)
         FileClose(FID)
+        If iErrNum <> 0 Then
+            Err.Raise(iErrNum, sErrSrc, sErrDesc)
+        End If
 
     End Sub
 
