@@ -55,7 +55,7 @@ Partial Module mduDraw
         bHaveMultiFPX = True
 
         ' Any run-time error jumps to end_l, which still writes the -1 terminator and closes the
-        ' file. A failed run leaves a shortened file that is still terminated.
+        ' file, then passes the error on to the caller.
         On Error GoTo end_l
 
         m_FileHandle = FreeFile()
@@ -839,9 +839,12 @@ Partial Module mduDraw
 
 ' Normal completion also falls through to here. The -1 code ends the record list.
 end_l:
+        Dim exDraw As Exception = Nothing
+        If Err.Number <> 0 Then exDraw = Err.GetException()
         iCode = -1
         WriteLine(m_FileHandle, iCode)
         FileClose(m_FileHandle)
+        If exDraw IsNot Nothing Then Throw exDraw
     End Sub
 
 End Module
