@@ -9,7 +9,7 @@ Partial Module mduDraw
     ''' </summary>
     Private Sub CreateFPXDatNew(ByRef iFPXInd As Short, ByRef sDATName As String, ByVal zpxi As Short)
         ' Any runtime error jumps to Cleaning. Once the file is open, the -1 tag is still written
-        ' and the file is closed, so a failed run leaves a file cut short but still terminated.
+        ' and the file is closed, and the error is then raised again to the caller.
         On Error GoTo Cleaning
         '新方法加载dat文件
         '使用组循环优化分配fpxdat的代码
@@ -656,7 +656,7 @@ Partial Module mduDraw
                                 iPointX_End_N = iPointX_End
                                 iPointY_Start_N = iCRowB - iPEOffset
                                 WriteLine(iBlmax, iFile)
-                                WriteLine(iBlmax, iSBT, iPointX_Return_Rec, iPointY_Start_N, iPointX_End_N, iPointY_Start_N)
+                                WriteLine(iBlmax, iSBT, iPointX_Start_N, iPointY_Start_N, iPointX_End_N, iPointY_Start_N)
                             End If
                         End If
                     End If
@@ -997,7 +997,7 @@ Partial Module mduDraw
                                 WriteLine(iBlmax, iFile)
                                 WriteLine(iBlmax, iSBT, iPointX_Start, iPointY_Start, iPointX_End, iPointY_End, iKXWidth / 4, 0.5)
                             Next
-                            iRowF = iRowF + mduData.EG(iGrp).Num
+                            iRowF = iRowF + iCreGroupNum
                         End If
                     Next
                     ' The next group starts below all rows of this one, using the same count that
@@ -1426,10 +1426,12 @@ Partial Module mduDraw
         WriteLine(iBlmax, iSBT, iPointX_Start, iPointY_Start, iPointX_End, iPointY_End, iKXWidth / 4, 0.5)
 
 Cleaning:
+        Dim oErr As Exception = Err.GetException()
         '关闭文件
         iFile = -1
         ' The file always ends with a -1 tag, written on the normal path and after an error alike.
         WriteLine(iBlmax, iFile)
         FileClose(iBlmax)
+        If oErr IsNot Nothing Then Throw oErr
     End Sub
 End Module
