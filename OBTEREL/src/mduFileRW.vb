@@ -2,8 +2,7 @@ Module mduFileRW
     Sub CreatProjectDataFile(ByVal sWorkPath As String, ByVal NewFileName As String, ByVal SourFilePathName As String)
 
         Dim DestFilePathName As String
-        ' Every error is suppressed, so a failed copy shows no message and the caller cannot tell
-        ' that it failed.
+        ' Errors before the copy are suppressed; a failed copy raises its error to the caller.
         On Error Resume Next
         DestFilePathName = sWorkPath & NewFileName & FileExt
         ' Dir with the Directory attribute matches files and folders alike, so this only checks
@@ -13,6 +12,7 @@ Module mduFileRW
             MsgBox("路径" & SourFilePathName & "不存在！", MsgBoxStyle.Critical, AppTitle)
             Exit Sub
         End If
+        On Error GoTo 0
         FileCopy(SourFilePathName, DestFilePathName)
 
     End Sub
@@ -127,16 +127,19 @@ Module mduFileRW
         If re_dest.RecordCount = 0 Then
             MsgBox("该工程没有内容可以导入!", , AppTitle)
             re_dest.Close()
+            Condb.Close()
             Exit Function
         End If
         If re_dest.Fields(0).Value = Vision Then
             MsgBox("此版本已经是最新版本了!", , AppTitle)
             re_dest.Close()
+            Condb.Close()
             Exit Function
         End If
         If re_dest.Fields(0).Value <> "2.0" Then
             MsgBox("对不起，此版本不能转换!", , AppTitle)
             re_dest.Close()
+            Condb.Close()
             Exit Function
         End If
         ' re_dest is closed so it can be reopened on each table below with a new Source.
@@ -165,7 +168,7 @@ Module mduFileRW
 
             re_dest.Open()
             re_Sour.Open()
-            If re_dest.RecordCount > 1 Then
+            If re_dest.RecordCount > 0 Then
                 re_dest.MoveFirst()
                 While Not re_dest.EOF
                     re_Sour.AddNew()
@@ -177,7 +180,7 @@ Module mduFileRW
                         re_Sour.Fields(j).Value = re_dest.Fields(j).Value
                     Next
                     If i = 4 Then
-                        re_Sour.Fields(1).Value = Vision
+                        re_Sour.Fields(0).Value = Vision
                     End If
                     re_dest.MoveNext()
                 End While
@@ -548,12 +551,12 @@ Module mduFileRW
 
         If Not IsExistField(Conn, "工程设置", "wmftype") Then
             Conn.Execute("ALTER TABLE 工程设置 ADD wmftype int default 1 ")
+            Conn.Execute("UPDATE 工程设置 SET wmftype = 1")
         End If
-        Conn.Execute("UPDATE 工程设置 SET wmftype = 1")
         If Not IsExistField(Conn, "工程设置", "haspe") Then
             Conn.Execute("ALTER TABLE 工程设置 ADD haspe int default 0 ")
+            Conn.Execute("UPDATE 工程设置 SET haspe = 0")
         End If
-        Conn.Execute("UPDATE 工程设置 SET haspe = 0")
 
         ' The table must exist before the TaoDia, SwiType, CreClass and CrePos checks below, which
         ' add those columns to it.
