@@ -68,6 +68,7 @@ Module mduWriteBook
         Dim MySw As String
         Dim MyCre As String
         fWordApp = New clsWordApp(My.Application.Info.DirectoryPath & "\Doc\TmpBook.dot")
+        Try
         ' IsWrited is indexed by EG position, so EG indices must stay within 0 to 999.
         ReDim IsWrited(999)
         fdev = New List(Of dDevice)
@@ -1505,6 +1506,12 @@ Module mduWriteBook
         ' when they are collected.
         fWordApp.InsertContents()
         fWordApp.GotoTheBegin()
+        Catch
+            ' Terminate keeps Word open while IsWord is set, so the hidden Word is quit here (0 =
+            ' wdDoNotSaveChanges).
+            fWordApp.WordApp.Quit(0)
+            Throw
+        End Try
         fWordApp.Terminate()
 
         If IsWord Then
