@@ -1396,6 +1396,7 @@ Module mduWriteBookNew
             ' Any exception skips the save. The document is disposed in either case.
             mDOC.Save()
         Catch ex As Exception
+            MsgBox(ex.Message)
         Finally
             mDOC.Dispose()
 
