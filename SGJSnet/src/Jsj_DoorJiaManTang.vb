@@ -757,7 +757,7 @@ NEXT0:
 
             ' For example, with l_a=1.83, H=10 and w_kf=0.2: F_wf = 1.83×10×0.2 = 3.66 kN.
             Call WriteZWL_U_D(String.Format("    F&wf& = l&a&Hw&kf& = {0:f}×{1:f}×{2:f} = {3:f}kN", strTmp10, strTmp3, strTmp6, strTmp7))
-            Call WriteZWL_U_D(String.Format("    F&wm& = l&a&H&m&w&km& = {0:f}×{1:f}×{2:f} = {3:f}kN", strTmp10, strTmp5, strTmp6, strTmp9))
+            Call WriteZWL_U_D(String.Format("    F&wm& = l&a&H&m&w&km& = {0:f}×{1:f}×{2:f} = {3:f}kN", strTmp10, strTmp5, strTmp13, strTmp9))
             Call WriteZWL_U_D("  倾覆力矩计算")
             ' For example, with H=10, F_wf=4 and F_wm=1: M_wq = 10×(4/2+1) = 30 kN.m.
             Call WriteZWL_U_D(String.Format("    M&wq& = H(F&wf&/2 + F&wm&) = {0:f}×({1:f}/2+{2:f}) = {3:f}kN.m", strTmp3, strTmp7, strTmp9, strTmp12))
