@@ -876,7 +876,7 @@ Public Class AppBeamZH
             .InsertString("×" & Format(fValue6, "###0.00"), False)
             ' The formwork weight term is scaled by (2×fValue5+fValue4)/fValue4. For example,
             ' fValue5=0.60 and fValue4=0.30 give (1.2+0.3)/0.3 = 5.
-            .InsertString("+1.2×(2×" & Format(fValue5, "###0.00"), False)
+            .InsertString("+1.2×" & Format(fValue, "###0.00") & "×(2×" & Format(fValue5, "###0.00"), False)
             .InsertString("+" & Format(fValue4, "###0.00"), False)
             .InsertString(")/" & Format(fValue4, "###0.00"), False)
             .InsertString("×" & Format(fValue6, "###0.00") & "+", False)
