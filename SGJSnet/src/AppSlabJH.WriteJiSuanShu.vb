@@ -491,12 +491,12 @@ LineZiDingIn:
             Input(nFileNum, fImp) '实际采用的侧压力标准值
 
             WriteZWL_U_D("根据公式计算的新浇混凝土侧压力标准值 F1=" & Format(fW, "###0.000") & "kN/m#2#", True, False)
-            WriteZWL_U_D("实际计算选用的新浇混凝土侧压力标准值 F1=" & Format(fImp / gfImp_XiShu, "###0.000") & "kN/m#2#", True, False)
             ' A factor at or below 0 or above 10 is replaced by 1. gfImp_XiShu is not local,
             ' so the replacement also holds after this method returns.
             If gfImp_XiShu <= 0 Or gfImp_XiShu > 10 Then
                 gfImp_XiShu = 1
             End If
+            WriteZWL_U_D("实际计算选用的新浇混凝土侧压力标准值 F1=" & Format(fImp / gfImp_XiShu, "###0.000") & "kN/m#2#", True, False)
             WriteZWL_U_D("考虑结构的重要性系数" & Format(gfImp_XiShu, "###0.00") & "，实际计算中采用新浇混凝土侧压力标准值:", True, False)
             ' Example: factor 1.10 and adopted 33.000 kN/m² print F1=1.10×30.000=33.000.
             WriteZWL_U_D("    F1=" & Format(gfImp_XiShu, "###0.00") & "×" & Format(fImp / gfImp_XiShu, "###0.000") & "=" & Format(fImp, "###0.000") & "kN/m#2#", True, False)
