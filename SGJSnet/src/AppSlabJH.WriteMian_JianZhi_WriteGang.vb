@@ -147,7 +147,7 @@ Partial Public Class AppSlabJH
             .InsertString("             v = " & Format(M2, "###0") & "ql", False)
             WriteUpNote("4", False)
             .InsertString(" / 384EI", False)
-            .InsertString(" < [v] = l / 400", False)
+            .InsertString(" < [v] = l / 250", False)
             .InsertLineString("", False)
             Input(nFileNum, StrW1)
             Input(nFileNum, StrW2)
