@@ -39,6 +39,7 @@ Public Class AppWallJH
         strFileName = strWork & "CAL_XXXX.DAT"
         nFileNum = FreeFile()
         FileOpen(nFileNum, strFileName, OpenMode.Input)
+        Try
         With frmTestMyControl.MyRechTxt1
 
             ' The data file is read strictly in sequence, so every method below must read the same
@@ -149,7 +150,9 @@ Public Class AppWallJH
                 End If
             End If
         End With
-        FileClose(nFileNum)
+        Finally
+            FileClose(nFileNum)
+        End Try
     End Sub
 
     Private Sub WriteLoad(ByVal nFileNum As Integer, ByVal strPath As String)
@@ -215,10 +218,10 @@ Public Class AppWallJH
             ' The stored pressure already includes the importance factor, so it is divided back
             ' out for display. With a factor of 1.1 and 44 stored, this prints 40.000 and the next
             ' lines print 1.10×40.000=44.000.
-            WriteZWL_U_D("实际计算选用的新浇混凝土侧压力标准值 F1=" & Format(gfBsj / gfImp_XiShu, "###0.000") & "kN/m#2#", True, False)
             ' The clamp writes back to gfImp_XiShu, so every later use of it sees 1 when the value
             ' was outside (0, 10].
             If (gfImp_XiShu <= 0 Or gfImp_XiShu > 10) Then gfImp_XiShu = 1
+            WriteZWL_U_D("实际计算选用的新浇混凝土侧压力标准值 F1=" & Format(gfBsj / gfImp_XiShu, "###0.000") & "kN/m#2#", True, False)
             WriteZWL_U_D("考虑结构的重要性系数" & Format(gfImp_XiShu, "###0.00") & "，实际计算中采用新浇混凝土侧压力标准值:", True, False)
             WriteZWL_U_D("    " & "F1=" & Format(gfImp_XiShu, "###0.00") & "×" & Format(gfBsj / gfImp_XiShu, "###0.000") & "=" & Format(gfBsj, "###0.000") & "kN/m#2#", True, False)
             Input(nFileNum, gfBsj)
