@@ -473,7 +473,7 @@ Public Class BaoPoGeneral
                 .InsertString("Q ＝ " & Format(b0, "###0.00") & "×" & Format(d2, "###0.00"), False)
                 .InsertString("×" & Format(R1, "###0.00"), False)
                 WriteUpNote("3", False)
-                .InsertString("×" & Format(d, "###0.00"), False)
+                .InsertString("×26/" & Format(d, "###0.00"), False)
                 .InsertString(" ＝ " & Format(sqy, "###0.00") & "kg。", False)
             End If
             .InsertLineString("")
@@ -643,7 +643,7 @@ Public Class BaoPoGeneral
             WriteUpNote("3", True)
             ' The slope term is printed only for type "0", matching the calculation above.
             If str2 = "0" Then
-                .InsertString("×(" & Format(A1, "###0.00") & ")", True)
+                .InsertString("×26/(" & Format(A1, "###0.00") & ")", True)
             End If
             .InsertString(" ＝ ", True)
             .InsertLineString(Format(q, "###0.00") & "kg.", True)
