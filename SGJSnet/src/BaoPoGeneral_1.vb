@@ -194,7 +194,11 @@ Public Class BaoPoGeneral_1
         MyRechTxt.InsertString(")×", False)
         MyRechTxt.InsertString(Format(E, "###0.00") + "×" + Format(KD, "###0.00") + "×" + Format(W, "###0.00"), False)
         WriteUpNote("3")
-        MyRechTxt.InsertString("×(cos" + Format(Alfa, "###0.00") + ")", False)
+        If W < 25 Then
+            MyRechTxt.InsertString("×(cos" + Format(Alfa, "###0.00") + ")", False)
+        Else
+            MyRechTxt.InsertString("×(" + Format(W, "###0.00") + "×cos" + Format(Alfa, "###0.00") + "/25)", False)
+        End If
         WriteUpNote("1/2")
         MyRechTxt.InsertString(" ＝ ", False)
         MyRechTxt.InsertLineString(Format(Q, "###0.00") + "kg.", True)
