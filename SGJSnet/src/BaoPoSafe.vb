@@ -147,7 +147,7 @@ Public Class BaoPoSafe
             ' stay in this order for the formula to read correctly.
             WriteUpNote("1/3", False)
             .InsertString(" / " & Format(fR, "###0.00") & ")", False)
-            WriteUpNote("2", False)
+            WriteUpNote(Format(fA, "###0.00"), False)
             .InsertString(" ＝ " & Format(fV, "###0.00") & "mm/s.", False)
             .InsertLineString("", False)
             .InsertLineString("", False)
@@ -298,7 +298,7 @@ Public Class BaoPoSafe
             fA = 1.4 - 0.4 * fN2
         ElseIf fN2 <= 2 Then
             fA = 1.2 - 0.2 * fN2
-        ElseIf fN2 >= 3 Then
+        Else
             fA = 1.0 - 0.1 * fN2
         End If
 
@@ -394,11 +394,10 @@ Public Class BaoPoSafe
     '2.4、殉爆安全距离计算
     Private Sub WriteBaoPoCal_24(ByRef nFileNum%, ByRef strWork$, ByRef strPath$)
         Dim fTmp!, fRaoYao4!, fRaoYao41!, fAn_Quan4!, fZhuanYaoZhong!
-        Dim fLeiGuanShu As Short
+        Dim fLeiGuanShu As Long
         fZhuanYaoZhong = c2dbl(Data.getdata(Data.FindValue("炸药重量S4", "")))
         fTmp = c2dbl(Data.getdata(Data.FindValue("炸药种类影响系数S4", "")))
-        ' The count is held in a Short. Assigning a converted value above 32767 raises an
-        ' OverflowException, and a fractional count is rounded when stored.
+        ' The count is held in a Long, and a fractional count is rounded when stored.
         fLeiGuanShu = c2dbl(Data.getdata(Data.FindValue("贮存雷管数目S4", "")))
         ' Sympathetic-detonation distance, K × √Q. Example: K = 0.5 and Q = 100 kg give 0.5 ×
         ' 10 = 5 m.
