@@ -517,7 +517,7 @@ Partial Public Class BookCon
         frmBookOut.Selection.FontSize = frmBookOut.Selection.FontSize * mDownBaseRate
         WriteCellS_Add(TableId, Row, Col, strT)
 
-        frmBookOut.Baseline = 0
+        frmBookOut.Selection.Baseline = 0
         frmBookOut.Selection.FontSize = frmBookOut.Selection.FontSize / mDownBaseRate
     End Sub
 
@@ -526,7 +526,7 @@ Partial Public Class BookCon
         frmBookOut.Selection.Baseline = frmBookOut.Selection.FontSize * 1 / 4
         frmBookOut.Selection.FontSize = frmBookOut.Selection.FontSize * mDownBaseRate
         WriteCellS_Add(TableId, Row, Col, strT)
-        frmBookOut.Baseline = 0
+        frmBookOut.Selection.Baseline = 0
         frmBookOut.Selection.FontSize = frmBookOut.Selection.FontSize / mDownBaseRate
     End Sub
     Public Sub WriteCellS_Add(ByVal TableId As Short, ByVal Row As Short, ByVal Col As Short, ByVal strT As String)
@@ -573,7 +573,7 @@ Partial Public Class BookCon
                     If Mid$(strT, j, 1) <> "&" Then
                         mtem_U_Str = mtem_U_Str & Mid$(strT, j, 1)
                     Else
-                        Call WriteCellS(TableId, Row, Col, mtem_D_Str)
+                        Call WriteCellS_Add(TableId, Row, Col, mtem_D_Str)
                         mtem_D_Str = ""
                         Call WriteCellS_Down(TableId, Row, Col, mtem_U_Str)
                         mtem_U_Str = ""
@@ -592,7 +592,7 @@ Partial Public Class BookCon
                     If Mid$(strT, j, 1) <> "#" Then
                         mtem_U_Str = mtem_U_Str & Mid$(strT, j, 1)
                     Else
-                        Call WriteCellS(TableId, Row, Col, mtem_D_Str)
+                        Call WriteCellS_Add(TableId, Row, Col, mtem_D_Str)
                         mtem_D_Str = ""
                         Call WriteCellS_Up(TableId, Row, Col, mtem_U_Str)
                         mtem_U_Str = ""
@@ -603,6 +603,7 @@ Partial Public Class BookCon
                 Next j
             End If
         Next i
+        Call WriteCellS_Add(TableId, Row, Col, mtemLastStr)
     End Sub
 
     ''' <summary>
