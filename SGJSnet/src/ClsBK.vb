@@ -171,8 +171,7 @@ Public Class ClsBK
     End Sub
     ''' <summary>
     ''' Takes 8 off any count of 8 or more before writing: 10 writes 2 spaces, 8 writes none, and 7
-    ''' writes 7. A negative count writes nothing. blnSigle is not passed on, so in single-item mode
-    ''' only the font reset from WSpace reaches the preview book.
+    ''' writes 7. A negative count writes nothing. blnSigle is passed on to WSpace.
     ''' </summary>
     Public Sub WriteSpace(Optional ByVal n As Integer = 0, Optional ByVal blnSigle As Boolean = False)
         If n >= 8 Then
@@ -181,15 +180,13 @@ Public Class ClsBK
         If n < 0 Then
             Exit Sub
         End If
-        WSpace(n)
+        WSpace(n, blnSigle)
     End Sub
     Public Sub SetRed_Color(Optional ByVal blnSigle As Boolean = False)
         If gblnSigleCalc = False Then
             frmBk.SetRed_Color()
         Else
-            If blnSigle = True Then
-                MdiMain.frmM.BookFast.SetRed_Color()
-            End If
+            MdiMain.frmM.BookFast.SetRed_Color()
         End If
     End Sub
     Public Sub SetGreen_Color(Optional ByVal blnSigle As Boolean = False)
@@ -307,12 +304,12 @@ Public Class ClsBK
         Return TableId
     End Function
     ''' <summary>
-    ''' Routes by blnSigle only and never checks gblnSigleCalc, so the picture always goes to the
-    ''' full book and never to the preview book. A missing file shows a message box instead of
+    ''' Writes only when gblnSigleCalc is False, so the picture goes to the full book and never
+    ''' to the preview book. A missing file shows a message box instead of
     ''' raising an error.
     ''' </summary>
     Public Sub InsertImg(ByVal strFileName As String, Optional ByVal ScaleX As Double = 100, Optional ByVal ScaleY As Double = 100, Optional ByVal blnLine As Boolean = True, Optional ByVal blnSigle As Boolean = False)
-        If blnSigle = False Then
+        If gblnSigleCalc = False Then
             If Dir(strFileName) <> "" Then
                 Dim ParaLine As Double
                 ' The line spacing is saved, set to 100 for the picture and its closing line
