@@ -107,11 +107,17 @@ Public Class ClsDrawer
         ' A size of 0 falls back to 12 points.
         If Size = 0 Then Size = 12
         Dim P1 As CooPoint
-        Dim sFont As Font = New Font("Arial", Size)
-        P1.X = X1 : P1.Y = Y1
-        Dim CurP1 As Point = UpdateCoordinate(P1)
-        ' The converted point is the top-left corner of the text.
-        e.Graphics.DrawString(strText, sFont, lngColor, CurP1.X, CurP1.Y)
+        Using sFont As Font = New Font("Arial", Size)
+            P1.X = X1 : P1.Y = Y1
+            Dim CurP1 As Point = UpdateCoordinate(P1)
+            ' The converted point is the top-left corner of the text, and the text is turned
+            ' counterclockwise about it by lngAngle degrees.
+            Dim gState As Drawing2D.GraphicsState = e.Graphics.Save()
+            e.Graphics.TranslateTransform(CurP1.X, CurP1.Y)
+            e.Graphics.RotateTransform(-CSng(lngAngle))
+            e.Graphics.DrawString(strText, sFont, lngColor, 0, 0)
+            e.Graphics.Restore(gState)
+        End Using
 
     End Sub
     '绘制引线标注1
@@ -129,7 +135,7 @@ Public Class ClsDrawer
         ' to 1.4 units below.
         LineP2P(X1 - 0.2 * mConstTimesX, Y1 - 1.2 * mConstTimesY, X2 + 0.2 * mConstTimesX, Y2 - 1.2 * mConstTimesY, lngColor)
         LineP2P(X1, Y1 - 0.2 * mConstTimesY, X1, Y1 - 1.4 * mConstTimesY, lngColor)
-        LineP2P(X2, Y1 - 0.2 * mConstTimesY, X2, Y1 - 1.4 * mConstTimesY, lngColor)
+        LineP2P(X2, Y2 - 0.2 * mConstTimesY, X2, Y2 - 1.4 * mConstTimesY, lngColor)
         'line替换
         LineEx(X1, Y1 - 1.2 * mConstTimesY, 0.2 * mConstTimesX, 135, lngColor, 2)
         LineEx(X1, Y1 - 1.2 * mConstTimesY, 0.2 * mConstTimesX, 315, lngColor, 2)
@@ -220,13 +226,13 @@ Public Class ClsDrawer
                         Y1 + 0.2 * mConstTimesY,
                         X2 - 1.2 * mConstTimesX,
                         Y2 - 0.2 * mConstTimesY, lngColor)
-        LineP2P(X1 - 0.2,
+        LineP2P(X1 - 0.2 * mConstTimesX,
                 Y1,
-                X1 - 1.5,
+                X1 - 1.5 * mConstTimesX,
                 Y1, lngColor)
-        LineP2P(X2 - 0.2,
+        LineP2P(X2 - 0.2 * mConstTimesX,
                        Y2,
-                       X2 - 1.5,
+                       X2 - 1.5 * mConstTimesX,
                        Y2, lngColor)
         'line替换
         LineEx(X1 - 1.2 * mConstTimesX, Y1, 0.2 * mConstTimesX, 135, lngColor, 2)
