@@ -63,18 +63,18 @@ Partial Module Data
                         For i = 0 To .dt1.Columns.Count - 1
                             strDBCode = ""
                             For j = 0 To .dt1.Rows.Count - 1
-                                ' Blank cells are skipped, so a column is stored as the
-                                ' comma-joined list of its non-blank cells only. A blank in the
-                                ' middle of a column pulls the later values up one row on reload.
-                                ' For example, cells "5.00", "", "7.00" are stored as "5.00,7.00"
-                                ' and come back in rows 0 and 1. Cell text that contains a comma
-                                ' is split into two cells on reload.
+                                ' Blank cells are kept as empty slots, so every value comes back
+                                ' in its own row. For example, cells "5.00", "", "7.00" are stored
+                                ' as "5.00,,7.00". Cell text that contains a comma is split into
+                                ' two cells on reload.
                                 If (Trim(.dt1.Rows(j).Item(i).ToString) <> "") Then '不为空
-                                    If strDBCode = "" Then
+                                    If j = 0 Then
                                         strDBCode = .dt1.Rows(j).Item(i).ToString
                                     Else
                                         strDBCode = strDBCode & "," & .dt1.Rows(j).Item(i).ToString
                                     End If
+                                ElseIf j > 0 Then
+                                    strDBCode = strDBCode & ","
                                 End If
                             Next
                             ' Keys are the table prefix plus the field name, e.g. 荷载参数.面荷载 for
@@ -94,11 +94,13 @@ Partial Module Data
                             strDBCode = ""
                             For j = 0 To .dt2.Rows.Count - 1
                                 If (Trim(.dt2.Rows(j).Item(i).ToString) <> "") Then '不为空
-                                    If strDBCode = "" Then
+                                    If j = 0 Then
                                         strDBCode = .dt2.Rows(j).Item(i).ToString
                                     Else
                                         strDBCode = strDBCode & "," & .dt2.Rows(j).Item(i).ToString
                                     End If
+                                ElseIf j > 0 Then
+                                    strDBCode = strDBCode & ","
                                 End If
                             Next
                             SetValue("土层参数." & myFields(i), strDBCode, "")
@@ -112,13 +114,15 @@ Partial Module Data
                         myFields(5) = "预加力"
                         For i = 0 To .dt3.Columns.Count - 1
                             strDBCode = ""
-                            For j = 1 To .dt3.Rows.Count - 1
+                            For j = 0 To .dt3.Rows.Count - 1
                                 If (Trim(.dt3.Rows(j).Item(i).ToString) <> "") Then '不为空
-                                    If strDBCode = "" Then
+                                    If j = 0 Then
                                         strDBCode = .dt3.Rows(j).Item(i).ToString
                                     Else
                                         strDBCode = strDBCode & "," & .dt3.Rows(j).Item(i).ToString
                                     End If
+                                ElseIf j > 0 Then
+                                    strDBCode = strDBCode & ","
                                 End If
                             Next
                             SetValue("锚杆参数." & myFields(i), strDBCode, "")
@@ -182,17 +186,19 @@ Partial Module Data
                         myFields(3) = "内聚力"
                         myFields(4) = "内摩擦角"
                         myFields(5) = "计算方法"
-                        ' Same storage rule as the other tables: blank cells are dropped and the
-                        ' rest are joined with commas.
+                        ' Same storage rule as the other tables: cells are joined with commas and
+                        ' blank cells are kept as empty slots.
                         For i = 0 To .dt.Columns.Count - 1
                             strDBCode = ""
                             For j = 0 To .dt.Rows.Count - 1
                                 If (Trim(.dt.Rows(j).Item(i).ToString) <> "") Then '不为空
-                                    If strDBCode = "" Then
+                                    If j = 0 Then
                                         strDBCode = .dt.Rows(j).Item(i).ToString
                                     Else
                                         strDBCode = strDBCode & "," & .dt.Rows(j).Item(i).ToString
                                     End If
+                                ElseIf j > 0 Then
+                                    strDBCode = strDBCode & ","
                                 End If
                             Next
                             SetValue("土层参数00." & myFields(i), strDBCode, "")
@@ -342,8 +348,7 @@ Partial Module Data
                                     If i = 1 Then .dt1.Rows(j).Item(i) = "满布"
                                     If i = 2 Then .dt1.Rows(j).Item(i) = "20.00"
                                     ' The full-width "－－" placeholder is not blank after Trim. It
-                                    ' is saved and restored like any value, so it holds its row's
-                                    ' place and keeps the columns aligned where a blank would not.
+                                    ' is saved and restored like any value.
                                     If i = 3 Then .dt1.Rows(j).Item(i) = "－－"
                                     If i = 4 Then .dt1.Rows(j).Item(i) = "－－"
                                     If i = 5 Then .dt1.Rows(j).Item(i) = "0.00"
