@@ -122,6 +122,7 @@ Partial Module Data
                     If lngRet <> -1 Then clsForm.ComboBoxEdit5.SelectedIndex = Trim(getdata(lngRet)) Else clsForm.ComboBoxEdit5.SelectedIndex = 0
                     lngRet = FindValue("立柱缀条类型", "")
                     If lngRet <> -1 Then
+                        clsForm.ComboBoxEdit6.SelectedIndex = Trim(getdata(lngRet))
                     Else
                         clsForm.ComboBoxEdit6.SelectedIndex = 0
                     End If
