@@ -696,6 +696,12 @@ Partial Module Data
                     .TextEdit1.Text = "0.40"
                 End If
 
+                lngItem = FindValue("塔吊规范高度变化系数", "")
+
+                If Not lngItem = -1 Then  ''是否已经设置过
+                    .TextEdit2.Text = GetData(lngItem)
+                End If
+
                 lngItem = FindValue("塔吊规范工作状态下风振系数", "")
 
                 If Not lngItem = -1 Then  ''是否已经设置过
