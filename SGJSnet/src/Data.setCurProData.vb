@@ -236,7 +236,6 @@ Partial Module Data
                 Else
                     i = FindValue("木方的截面宽度", "")
                 End If
-                i = FindValue("", "")
                 If i <> -1 Then strData = strData & "," & getdata(i) Else strData = strData & ",50"
                 If strSign = "10019" Then
                     i = FindValue("模板支架木方的截面高度", "")
@@ -278,7 +277,6 @@ Partial Module Data
                 Else
                     i = FindValue("脚手架步距1", "")
                 End If
-                i = FindValue("", "")
                 If i <> -1 Then strData = strData & "," & getdata(i) Else strData = strData & ",1.50"
                 If strSign = "10019" Then
                     i = FindValue("横向间距与排距", "")
