@@ -62,6 +62,7 @@ Partial Module Data
                         ' back through Val the same way as the combo indexes.
                         SetValue("施工电梯基础下是否有梁", IIf(.CheckEdit1.Checked, 1, 0), "")
                         SetValue("施工电梯基础下是否有梁s", .CheckEdit1.Text, "")
+                        SetValue("是否增加施工电梯基础自重", IIf(.CheckEdit2.Checked, 1, 0), "")
 
                         SetValue("箍筋肢数", .TextEdit20.Text, "")
                         SetValue("梁高", .TextEdit26.Text, "")
@@ -286,8 +287,7 @@ Partial Module Data
                             .TextEdit25.Text = "0.40"
                         End If
 
-                        ' This key is only read in this method, so without a stored entry the box
-                        ' always opens unchecked.
+                        ' Without a stored entry for this key the box opens unchecked.
                         lngTemp = FindValue("是否增加施工电梯基础自重", "")
                         If lngTemp <> -1 Then
                             .CheckEdit2.Checked = IIf(Val(getdata(lngTemp)) = 1, True, False)
