@@ -384,7 +384,7 @@ Partial Module Data
                     ' cell text containing a comma would come back as extra items. An empty table
                     ' saves an empty string.
                     For i As Integer = 0 To clsForm.dt.Rows.Count - 1
-                        If strText = "" Then
+                        If i = 0 Then
                             strText = clsForm.dt.Rows(i).Item(0).ToString
                         Else
                             strText = strText & "," & clsForm.dt.Rows(i).Item(0).ToString
@@ -396,7 +396,7 @@ Partial Module Data
                     ' Same encoding for column 1, the temperatures, saved under their own key and
                     ' restored into the same row positions.
                     For i As Integer = 0 To clsForm.dt.Rows.Count - 1
-                        If strText = "" Then
+                        If i = 0 Then
                             strText = clsForm.dt.Rows(i).Item(1).ToString
                         Else
                             strText = strText & "," & clsForm.dt.Rows(i).Item(1).ToString
