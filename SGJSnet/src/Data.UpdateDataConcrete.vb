@@ -318,7 +318,7 @@ Partial Module Data
                     SetValue("混凝土含气率", clsForm.ButtonEdit2.Text, "")
                     SetValue("混凝土干朔性", clsForm.ComboBoxEdit5.Text, "")
                     SetValue("坍落度", clsForm.TextEdit5.Text, "")
-                    SetValue("石子类型", clsForm.ComboBoxEdit3.Text, "")
+                    SetValue("石子类型", clsForm.ComboBoxEdit4.Text, "")
                     SetValue("石子最大粒径", clsForm.TextEdit1.Text, "")
                     SetValue("混凝土表观密度实测值", clsForm.TextEdit11.Text, "")
                     SetValue("粗骨料表观密度", clsForm.TextEdit2.Text, "")
@@ -388,9 +388,9 @@ Partial Module Data
                     End If
                     intRow = FindValue("石子类型", "")
                     If intRow <> -1 Then
-                        clsForm.ComboBoxEdit3.Text = getdata(intRow)
+                        clsForm.ComboBoxEdit4.Text = getdata(intRow)
                     Else
-                        clsForm.ComboBoxEdit3.SelectedIndex = 0
+                        clsForm.ComboBoxEdit4.SelectedIndex = 0
                     End If
                     intRow = FindValue("石子最大粒径", "")
                     If intRow <> -1 Then
@@ -457,7 +457,7 @@ Partial Module Data
                     End If
                     intRow = FindValue("外加剂的减水率", "")
                     If intRow <> -1 Then
-                        clsForm.TextEdit7.Text = getdata(intRow)
+                        clsForm.TextEdit7.Text = CDec(Val(getdata(intRow))) * 100
                     Else
                         clsForm.TextEdit7.Text = "0.00"
                     End If
