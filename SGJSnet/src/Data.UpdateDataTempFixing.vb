@@ -24,16 +24,15 @@ Partial Module Data
                     SetValue("传热系数计算围护结构的内表面的热阻", obj.ButtonEdit1.Text, "")
                     SetValue("传热系数计算围护结构的外表面的热阻", obj.ButtonEdit2.Text, "")
                     SetValue("传热系数表格行数", obj.SpinEdit1.Text, "")
-                    ' strValue must be reset before each column. The join below only adds a comma
-                    ' once strValue is non-empty, so any leftover text would end up in front of
-                    ' the next column.
+                    ' strValue is reset before each column. The join below puts a comma before
+                    ' every row but the first, so a blank cell keeps its row's place.
                     strValue = ""
                     ' Each grid column is stored as one comma-joined string in row order. For
                     ' example, thicknesses 0.24 and 0.02 become "0.24,0.02", and on restore item 1
                     ' goes back to row 0. A cell that itself holds a comma changes the item count
                     ' when the string is restored.
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(0).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(0).ToString()
@@ -43,7 +42,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(1).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(1).ToString()
@@ -94,7 +93,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(0).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(0).ToString()
@@ -104,7 +103,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(1).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(1).ToString()
@@ -114,7 +113,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(2).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(2).ToString()
@@ -149,7 +148,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(0).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(0).ToString()
@@ -159,7 +158,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(1).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(1).ToString()
@@ -170,7 +169,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(2).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(2).ToString()
@@ -181,7 +180,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(3).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(3).ToString()
@@ -199,7 +198,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(0).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(0).ToString()
@@ -209,7 +208,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(1).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(1).ToString()
@@ -219,7 +218,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(2).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(2).ToString()
@@ -229,7 +228,7 @@ Partial Module Data
 
                     strValue = ""
                     For i = 0 To obj.dt.Rows.Count - 1
-                        If strValue = "" Then
+                        If i = 0 Then
                             strValue = obj.dt.Rows(i).Item(3).ToString()
                         Else
                             strValue = strValue + "," + obj.dt.Rows(i).Item(3).ToString()
@@ -463,15 +462,15 @@ Partial Module Data
                         obj.CheckEdit4.Checked = 0
                     End If
 
-                    ' The row count is restored here, but the grid columns below are filled
-                    ' without a SetGridRows call. They therefore rely on dt already having enough
-                    ' rows.
+                    ' The row count is restored here, and the grid is resized to it before the
+                    ' columns below are filled.
                     intIndex = FindValue("材料储备表格行数", "")
                     If intIndex <> -1 Then
                         obj.SpinEdit1.Text = getdata(intIndex)
                     Else
                         obj.SpinEdit1.Text = 1
                     End If
+                    obj.SetGridRows(Val(obj.SpinEdit1.Text))
 
                     intIndex = FindValue("材料储备材料名称", "")
                     If intIndex <> -1 Then
