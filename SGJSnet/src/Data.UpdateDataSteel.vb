@@ -187,7 +187,7 @@ Partial Module Data
                         ' is none, so unreadable text shows as 0.000 instead of raising an error.
                         ' The pattern gives three decimals with thousands grouping: 100 shows as
                         ' "100.000" and 12345.6 as "12,345.600".
-                        tmpForm.TextEdit1.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit1.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         ' Defaults are literal strings that skip the Format call. A fresh form
                         ' therefore shows "100.00" where a stored 100 would show "100.000".
@@ -206,7 +206,7 @@ Partial Module Data
 
                     intData = FindValue("钢结构构件毛截面面积", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit3.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit3.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit3.Text = "1100.00"
                     End If
@@ -215,49 +215,49 @@ Partial Module Data
                     If intData <> -1 Then
                         ' Bolt counts go through the same three-decimal pattern, so a stored 4 is
                         ' shown as "4.000" in the spin edit.
-                        tmpForm.SpinEdit1.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.SpinEdit1.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.SpinEdit1.Text = "0"
                     End If
 
                     intData = FindValue("钢结构计算截面上高强螺栓数目", "")
                     If intData <> -1 Then
-                        tmpForm.SpinEdit2.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.SpinEdit2.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.SpinEdit2.Text = "0"
                     End If
 
                     intData = FindValue("钢结构钢材的抗拉强度设计值", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit4.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit4.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit4.Text = "215"
                     End If
 
                     intData = FindValue("钢结构钢材的抗剪强度设计值0", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit8.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit8.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit8.Text = "215"
                     End If
 
                     intData = FindValue("钢结构构件的计算长度", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit5.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit5.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit5.Text = "1000"
                     End If
 
                     intData = FindValue("钢结构构件的回转半径", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit6.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit6.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit6.Text = "30"
                     End If
 
                     intData = FindValue("钢结构钢材的屈服强度", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit7.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit7.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit7.Text = "215.00"
                     End If
@@ -271,14 +271,14 @@ Partial Module Data
 
                     intData = FindValue("钢结构绕y轴的弯矩", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit10.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit10.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit10.Text = "80.00"
                     End If
 
                     intData = FindValue("钢结构计算截面沿腹板平面作用的剪力", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit11.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit11.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit11.Text = "80.00"
                     End If
@@ -327,7 +327,7 @@ Partial Module Data
 
                     intData = FindValue("钢结构毛截面对中和轴的面积矩", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit18.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit18.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit18.Text = "80.00"
                     End If
@@ -427,7 +427,7 @@ Partial Module Data
                 Case "FRMJOINERCALCU"
                     intData = FindValue("钢结构连接计算构件轴心拉力或压力", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit1.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit1.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit1.Text = "100.00"
                     End If
@@ -441,49 +441,49 @@ Partial Module Data
 
                     intData = FindValue("钢结构连接计算对接焊缝或角焊缝的计算长度", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit3.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit3.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit3.Text = "50"
                     End If
 
                     intData = FindValue("钢结构连接计算形接头中腹板的厚度", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit4.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit4.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit4.Text = "15"
                     End If
 
                     intData = FindValue("钢结构连接计算对接焊缝的抗拉强度设计值", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit5.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit5.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit5.Text = "185"
                     End If
 
                     intData = FindValue("钢结构连接计算正面角焊缝的强度设计值增大系数", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit7.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit7.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit7.Text = "1.00"
                     End If
 
                     intData = FindValue("钢结构连接计算斜角角焊缝两焊脚边的夹角", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit8.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit8.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit8.Text = "45"
                     End If
 
                     intData = FindValue("钢结构连接计算较小焊脚尺寸", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit6.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit6.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit6.Text = "4"
                     End If
 
                     intData = FindValue("钢结构连接计算坡口根部至焊缝表面的最短距离", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit9.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit9.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit9.Text = "15"
                     End If
@@ -497,7 +497,7 @@ Partial Module Data
 
                     intData = FindValue("钢结构连接杆件的直径", "")
                     If intData <> -1 Then
-                        tmpForm.TextEdit11.Text = Format(Val((getdata(intData))), "##,##0.000")
+                        tmpForm.TextEdit11.Text = Format(Val(getdata(intData).Replace(",", "")), "##,##0.000")
                     Else
                         tmpForm.TextEdit11.Text = "18"
                     End If
@@ -782,7 +782,9 @@ Partial Module Data
                     ' here. A parameter text naming a picture that is not present stops the method
                     ' at this line and leaves the remaining local-compression fields unset.
                     ' Image.FromFile also keeps the file open for as long as the Image is alive.
+                    Dim oldImage As System.Drawing.Image = tmpForm.PictureEdit1.Image
                     tmpForm.PictureEdit1.Image = System.Drawing.Image.FromFile(app.path() & "\bmp\" & GetSubStr(tmpForm.TextEdit11.Text, 1, ",") & ".wmf")
+                    If oldImage IsNot Nothing Then oldImage.Dispose()
                     intData = FindValue("局部截面说明", "")
                     If intData <> -1 Then
                         tmpForm.TextEdit12.Text = getdata(intData)
