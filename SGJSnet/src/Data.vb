@@ -98,6 +98,11 @@ Partial Module Data
                         strName = xNode.Name
                         strName = Replace(strName, "KKKKKK", "〗")
                         strName = Replace(strName, "DDDDDD", "$")
+                        strName = Replace(strName, "LLLLLL", "&")
+                        strName = Replace(strName, "JJJJJJ", "#")
+                        strName = Replace(strName, "ZZZZZZ", "【")
+                        strName = Replace(strName, "YYYYYY", "】")
+                        strName = Replace(strName, "MMMMMM", ",")
 
                         mProDataD(UBound(mProDataD)).strName = strName
                         mProDataD(UBound(mProDataD)).strValue = xNode.Attributes.Item(0).Value
@@ -109,6 +114,11 @@ Partial Module Data
                         strName = xNode.Name
                         strName = Replace(strName, "KKKKKK", "〗")
                         strName = Replace(strName, "DDDDDD", "$")
+                        strName = Replace(strName, "LLLLLL", "&")
+                        strName = Replace(strName, "JJJJJJ", "#")
+                        strName = Replace(strName, "ZZZZZZ", "【")
+                        strName = Replace(strName, "YYYYYY", "】")
+                        strName = Replace(strName, "MMMMMM", ",")
 
 
                         mSubProDataD(UBound(mSubProDataD)).strName = strName
@@ -118,6 +128,11 @@ Partial Module Data
                         ReDim Preserve mProItemDataD(UBound(mProItemDataD) + 1)
                         strName = xNode.Name
                         strName = Replace(strName, "KKKKKK", "〗")
+                        strName = Replace(strName, "LLLLLL", "&")
+                        strName = Replace(strName, "JJJJJJ", "#")
+                        strName = Replace(strName, "ZZZZZZ", "【")
+                        strName = Replace(strName, "YYYYYY", "】")
+                        strName = Replace(strName, "MMMMMM", ",")
 
                         mProItemDataD(UBound(mProItemDataD)).strName = strName
                         mProItemDataD(UBound(mProItemDataD)).strValue = xNode.Attributes.Item(0).Value
@@ -132,6 +147,8 @@ Partial Module Data
                 End If
             Next
         End If
+
+        LoadataD = True
 
         mdoc = Nothing
         root = Nothing
@@ -247,6 +264,34 @@ Partial Module Data
             End If
         Next
 
+        For i = 1 To If(mDirData Is Nothing, 0, UBound(mDirData))
+            If Trim(mDirData(i).strName) <> "" Then
+                strName = Trim(mDirData(i).strName)
+                strName = Replace(strName, "$", "DDDDDD")
+                xmlN = dom.CreateNode(Xml.XmlNodeType.Element, "", strName, "")
+                xmlE = xmlN
+                xmlE.SetAttribute(("Value"), mDirData(i).strValue)
+                root.AppendChild(xmlE)
+            End If
+        Next
+
+        For i = 1 To If(mSubProData Is Nothing, 0, UBound(mSubProData))
+            If Trim(mSubProData(i).strName) <> "" Then
+                strName = mSubProData(i).strName
+                strName = Replace(strName, "〗", "KKKKKK")
+                strName = Replace(strName, "$", "DDDDDD")
+                strName = Replace(strName, "&", "LLLLLL")
+                strName = Replace(strName, "#", "JJJJJJ")
+                strName = Replace(strName, "【", "ZZZZZZ")
+                strName = Replace(strName, "】", "YYYYYY")
+                strName = Replace(strName, ",", "MMMMMM")
+                xmlN = dom.CreateNode(Xml.XmlNodeType.Element, "", strName, "")
+                xmlE = xmlN
+                xmlE.SetAttribute(("Value"), mSubProData(i).strValue)
+                root.AppendChild(xmlE)
+            End If
+        Next
+
         ' SaveData returns True only once the file is written. A failed save throws instead.
         dom.Save(strXmlFileName)
 
@@ -331,6 +376,7 @@ Partial Module Data
                 strName = Replace(strName, "$", "DDDDDD")
                 strName = Replace(strName, "&", "LLLLLL")
                 strName = Replace(strName, "#", "JJJJJJ")
+                strName = Replace(strName, ",", "MMMMMM")
                 xmlN = dom.CreateNode(Xml.XmlNodeType.Element, "", strName, "")
                 xmlE = xmlN
                 xmlE.SetAttribute(("Value"), mProData(j).strValue)
@@ -345,6 +391,7 @@ Partial Module Data
 
                 strName = Replace(strName, "&", "LLLLLL")
                 strName = Replace(strName, "#", "JJJJJJ")
+                strName = Replace(strName, ",", "MMMMMM")
                 xmlN = dom.CreateNode(Xml.XmlNodeType.Element, "", strName, "")
                 xmlE = xmlN
                 xmlE.SetAttribute(("Value"), mProItemData(j).strValue)
@@ -363,6 +410,7 @@ Partial Module Data
 
                 strName = Replace(strName, "&", "LLLLLL")
                 strName = Replace(strName, "#", "JJJJJJ")
+                strName = Replace(strName, ",", "MMMMMM")
 
                 xmlN = dom.CreateNode(Xml.XmlNodeType.Element, "", strName, "")
                 xmlE = xmlN
@@ -404,7 +452,7 @@ Partial Module Data
             mdoc.LoadXml(strXmlFileName)
             ' When blnFileName is False, the argument is the XML text of a service response, and
             ' the tree is taken from the PKPM element inside its SOAP body.
-            mroot = mdoc.SelectSingleNode("soap:Envelope/soap:Body/GetAqjsXMLResponse/GetAqjsXMLResult/PKPM")
+            mroot = mdoc.SelectSingleNode("*[local-name()='Envelope']/*[local-name()='Body']/*[local-name()='GetAqjsXMLResponse']/*[local-name()='GetAqjsXMLResult']/*[local-name()='PKPM']")
         End If
 
 
