@@ -247,12 +247,10 @@ Partial Module Data
                     For i = 0 To clsForm.dt.Columns.Count - 1
                         mydata = ""
                         For j = 0 To clsForm.dt.Rows.Count - 1
-                            ' Blank cells are skipped rather than kept as empty slots. A blank in
-                            ' the middle of a column moves the later values up one row when they
-                            ' are loaded back, and a column with every cell blank is stored as an
-                            ' empty string.
+                            ' Blank cells are kept as empty slots, so every later value keeps its
+                            ' row when loaded back.
                             If Trim(clsForm.dt.Rows(j).Item(i).ToString) <> "" Then
-                                If mydata = "" Then
+                                If j = 0 Then
                                     mydata = clsForm.dt.Rows(j).Item(i).ToString
                                 Else
                                     ' A comma inside a cell value would split that value into two
@@ -260,6 +258,8 @@ Partial Module Data
                                     mydata = mydata + "," + clsForm.dt.Rows(j).Item(i).ToString
                                 End If
 
+                            ElseIf j > 0 Then
+                                mydata = mydata + ","
                             End If
 
                         Next
