@@ -19,52 +19,13 @@ Partial Public Class frmKouJianJSJ
 
         Dim strDataInit As String
         Dim blnreturn = True
-        ObjIniFile.Fname = strPath & "/CAL_TKOUJIAN.ini"
-
-        ObjIniFile.Lpname = "FRAME"
-        ' A missing key (FindValue returns -1) writes a default instead: 0 for the code choice,
-        ' 1.0 for the two coefficients, and 0.0 for both dynamic load values.
-        If Data.FindValue("扣件式规范选择", "") = -1 Then
-            strDataInit = "0"
-        Else
-            strDataInit = Data.getdata(Data.FindValue("扣件式规范选择", ""))
-        End If
-        ObjIniFile.WriString("nGuifan", strDataInit)
-
-        ObjIniFile.Lpname = "LOAD"
-        If Data.FindValue("扣件式结构重要性系数", "") = -1 Then
-            strDataInit = "1.0"
-        Else
-            strDataInit = Data.getdata(Data.FindValue("扣件式结构重要性系数", ""))
-        End If
-        ObjIniFile.WriString("fImpCoff", strDataInit)
-        If Data.FindValue("钢管强度折减系数", "") = -1 Then
-            strDataInit = "1.0"
-        Else
-            strDataInit = Data.getdata(Data.FindValue("钢管强度折减系数", ""))
-        End If
-        ObjIniFile.WriString("fTubeStressCoff", strDataInit)
-        '计算动载
-        If Data.FindValue("扣件式动力荷载", "") = -1 Then
-            strDataInit = "0.0"
-        Else
-            strDataInit = Data.getdata(Data.FindValue("扣件式动力荷载", ""))
-        End If
-        ObjIniFile.WriString("fDynamicLoad", strDataInit)                                   '动力荷载标准值
-        If Data.FindValue("扣件式动力荷载系数", "") = -1 Then
-            strDataInit = "0.0"
-        Else
-            strDataInit = Data.getdata(Data.FindValue("扣件式动力荷载系数", ""))
-        End If
-        ObjIniFile.WriString("fDynamicLoadCoff", strDataInit)                               '动力荷载系数
-        ObjIniFile = Nothing            '清空对象
 
         Dim lngf As Integer
         lngf = FreeFile()
         ' Each line written below is a bare value formatted by formatStr to width 15 with no key,
         ' so the reader can only go by position. Adding, removing or reordering a line shifts
         ' every value after it.
-        FileOpen(lngf, strPath & "CAL_TKOUJIAN.ini", OpenMode.Output)
+        FileOpen(lngf, IO.Path.Combine(strPath, "CAL_TKOUJIAN.ini"), OpenMode.Output)
 
         '保存截面数据文件
         PrintLine(lngf, formatStr(Data.getdata(Data.FindValue("扣件式规范选择", "")), 15, "#", True))
@@ -156,6 +117,46 @@ Partial Public Class frmKouJianJSJ
 
         '关闭数据文件
         FileClose(lngf)
+
+        ObjIniFile.Fname = IO.Path.Combine(strPath, "CAL_TKOUJIAN.ini")
+
+        ObjIniFile.Lpname = "FRAME"
+        ' A missing key (FindValue returns -1) writes a default instead: 0 for the code choice,
+        ' 1.0 for the two coefficients, and 0.0 for both dynamic load values.
+        If Data.FindValue("扣件式规范选择", "") = -1 Then
+            strDataInit = "0"
+        Else
+            strDataInit = Data.getdata(Data.FindValue("扣件式规范选择", ""))
+        End If
+        ObjIniFile.WriString("nGuifan", strDataInit)
+
+        ObjIniFile.Lpname = "LOAD"
+        If Data.FindValue("扣件式结构重要性系数", "") = -1 Then
+            strDataInit = "1.0"
+        Else
+            strDataInit = Data.getdata(Data.FindValue("扣件式结构重要性系数", ""))
+        End If
+        ObjIniFile.WriString("fImpCoff", strDataInit)
+        If Data.FindValue("钢管强度折减系数", "") = -1 Then
+            strDataInit = "1.0"
+        Else
+            strDataInit = Data.getdata(Data.FindValue("钢管强度折减系数", ""))
+        End If
+        ObjIniFile.WriString("fTubeStressCoff", strDataInit)
+        '计算动载
+        If Data.FindValue("扣件式动力荷载", "") = -1 Then
+            strDataInit = "0.0"
+        Else
+            strDataInit = Data.getdata(Data.FindValue("扣件式动力荷载", ""))
+        End If
+        ObjIniFile.WriString("fDynamicLoad", strDataInit)                                   '动力荷载标准值
+        If Data.FindValue("扣件式动力荷载系数", "") = -1 Then
+            strDataInit = "0.0"
+        Else
+            strDataInit = Data.getdata(Data.FindValue("扣件式动力荷载系数", ""))
+        End If
+        ObjIniFile.WriString("fDynamicLoadCoff", strDataInit)                               '动力荷载系数
+        ObjIniFile = Nothing            '清空对象
         ' Returning here keeps the normal path out of the error handler below.
         Return blnreturn
 ErrorHand:
