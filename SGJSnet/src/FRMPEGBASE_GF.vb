@@ -104,14 +104,16 @@ Partial Public Class FRMPEGBASE_GF
     End Sub
 
     Private Sub PopupContainerEdit4_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles PopupContainerEdit4.Popup
-        ' CDbl throws on empty or non-numeric tower text, unlike the Val calls elsewhere.
-        Me.FrmWindPower_TD1.Init(Me.Name, CDbl(Me.TowerParam1.TextEdit3.Text))
+        ' Val turns empty or non-numeric tower text into 0, like the Val calls elsewhere.
+        Me.FrmWindPower_TD1.Init(Me.Name, Val(Me.TowerParam1.TextEdit3.Text))
     End Sub
 
     Private Sub SpinEdit1_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpinEdit1.EditValueChanged
         TuGrid1.SetGridRows(Val(Me.SpinEdit1.Text))
     End Sub
     Private Sub loadpic()
+        Dim oldImg1 As System.Drawing.Image = PictureEdit1.Image
+        Dim oldImg2 As System.Drawing.Image = PictureEdit2.Image
         Dim strPath As String = app.path()
         ' This avoids a doubled backslash when the path already ends with one.
         If Strings.Right(strPath, 1) = "\" Then
@@ -144,7 +146,9 @@ Partial Public Class FRMPEGBASE_GF
             End If
         Else
             PictureEdit1.Image = System.Drawing.Bitmap.FromFile(strPath & "3.0.1c.BMP")
+            Dim firstImg As System.Drawing.Image = PictureEdit1.Image
             PictureEdit1.Image = System.Drawing.Bitmap.FromFile(strPath & "3.0.1c.BMP")
+            firstImg.Dispose()
             If CheckEdit1.Checked Then
                 If ComboBoxEdit1.SelectedIndex = 0 Then
                     PictureEdit2.Image = System.Drawing.Bitmap.FromFile(strPath & "3.0.1b.BMP")
@@ -165,6 +169,8 @@ Partial Public Class FRMPEGBASE_GF
 
         End If
 
+        If oldImg1 IsNot Nothing AndAlso oldImg1 IsNot PictureEdit1.Image Then oldImg1.Dispose()
+        If oldImg2 IsNot Nothing AndAlso oldImg2 IsNot PictureEdit2.Image Then oldImg2.Dispose()
 
     End Sub
 
