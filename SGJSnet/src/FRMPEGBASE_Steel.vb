@@ -160,7 +160,7 @@ Partial Public Class FRMPEGBASE_Steel
     End Sub
 
     Private Sub PopupContainerEdit4_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PopupContainerEdit4.Popup
-        FrmWindPower_TD1.Init(Me.Name, Me.TowerParam1.TextEdit3.Text)
+        FrmWindPower_TD1.Init(Me.Name, Val(Me.TowerParam1.TextEdit3.Text))
     End Sub
 
     Private Sub SpinEdit1_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SpinEdit1.EditValueChanged
@@ -185,7 +185,9 @@ Partial Public Class FRMPEGBASE_Steel
 
         ' Image.FromFile throws if the file is missing, and GDI+ keeps the file open while the
         ' image is in use.
+        Dim oldImage As Image = Me.PictureEdit2.Image
         Me.PictureEdit2.Image = Image.FromFile(sAppPath & "TowerSteel.BMP")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub CheckEdit1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckEdit1.CheckedChanged
