@@ -71,6 +71,7 @@ Module FileUpDown
         FileOpen(fnum, strDoc, OpenMode.Binary, OpenAccess.Default, OpenShare.Default) '打开WORD文件
         FileGet(fnum, btmp)     '将文件内容写入转换器fByte
         FileClose(fnum)         '关闭文件
+        xmlelemSend.InnerText = Convert.ToBase64String(btmp)
         xmlelem.AppendChild(xmlelemSend)
 
         Waitdlg.Caption = "正在上传数据..."
@@ -246,7 +247,7 @@ Module FileUpDown
 
         XMLHTTP2.send(xmldoc2.OuterXml)
 
-        xmldoc2 = XMLHTTP2.responseXML
+        xmldoc2.LoadXml(XMLHTTP2.responseText)
         strReturn = xmldoc2.OuterXml
 
         Waitdlg.Close()
@@ -303,6 +304,8 @@ Module FileUpDown
                 MsgBox("帐户不正确!", vbExclamation, "登陆")
             ElseIf strInfo = "" Then
                 MsgBox("密码不正确!", vbExclamation, "登陆")
+            Else
+                MsgBox(ex.Message, vbExclamation, "登陆")
             End If
             Return False
         End Try
