@@ -132,23 +132,23 @@ Public Class InsertBmp
         With frmTestMyControl.MyRechTxt1
             ' File names are appended directly, so strPath must end with a path separator.
             If nMark = 1 Then
-                Call Pow_InsertBmpFile(strPath + "bmp\TESU_EPA.BMP")
+                Call Pow_InsertBmpFile(strPath + "bmp\TESU_EPA.BMP", blnSigle:=blnSigle)
             ElseIf nMark = 2 Then
-                Call Pow_InsertBmpFile(strPath + "bmp\TESU_AHE.BMP")
+                Call Pow_InsertBmpFile(strPath + "bmp\TESU_AHE.BMP", blnSigle:=blnSigle)
             ElseIf nMark = 3 Then
-                Call Pow_InsertBmpFile(strPath + "bmp\TESU_EPiao.BMP")
+                Call Pow_InsertBmpFile(strPath + "bmp\TESU_EPiao.BMP", blnSigle:=blnSigle)
             ElseIf nMark = 4 Then
-                Call Pow_InsertBmpFile(strPath + "bmp\TESU_UtPa.bmp")
+                Call Pow_InsertBmpFile(strPath + "bmp\TESU_UtPa.bmp", blnSigle:=blnSigle)
             ElseIf nMark = 5 Then
-                Call Pow_InsertBmpFile(strPath + "bmp\TESU_HeDrP.bmp")
+                Call Pow_InsertBmpFile(strPath + "bmp\TESU_HeDrP.bmp", blnSigle:=blnSigle)
             ElseIf nMark = 6 Then
-                Call Pow_InsertBmpFile(strPath + "bmp\TESU_UrPa.bmp")
+                Call Pow_InsertBmpFile(strPath + "bmp\TESU_UrPa.bmp", blnSigle:=blnSigle)
             ElseIf nMark = 7 Then
-                Call Pow_InsertBmpFile(strPath + "bmp\TESU_DRTA2.bmp")
+                Call Pow_InsertBmpFile(strPath + "bmp\TESU_DRTA2.bmp", blnSigle:=blnSigle)
             ElseIf nMark = 8 Then
-                Call Pow_InsertBmpFile(strPath + "bmp\TESU_FaiCU.bmp")
+                Call Pow_InsertBmpFile(strPath + "bmp\TESU_FaiCU.bmp", blnSigle:=blnSigle)
             ElseIf nMark = 9 Then
-                Call Pow_InsertBmpFile(strPath + "bmp\TESU_TaoAT.bmp")
+                Call Pow_InsertBmpFile(strPath + "bmp\TESU_TaoAT.bmp", blnSigle:=blnSigle)
             End If
 
             ' This runs for every nMark, even one that inserted nothing, and moves the caret of
