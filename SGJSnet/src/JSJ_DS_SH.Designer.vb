@@ -333,7 +333,7 @@ Partial Class JSJ_DS_SH
         '
         'ComboBoxEdit4
         '
-        Me.ComboBoxEdit4.EditValue = "单扣件连接"
+        Me.ComboBoxEdit4.EditValue = "扣件连接"
         Me.ComboBoxEdit4.Location = New System.Drawing.Point(189, 110)
         Me.ComboBoxEdit4.Name = "ComboBoxEdit4"
         Me.ComboBoxEdit4.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
