@@ -218,7 +218,7 @@ Partial Public Class Jsj_LunKou_XuanT_DB
             obj_RechTxt2.InsertLineString("", False)
 
             Input(nFileNum, Temp_As2)
-            obj_RechTxt2.InsertString("经过计算得到第二个公式右侧结果As2=", False)
+            obj_RechTxt2.InsertString("经过计算得到第二个公式右侧结果As2=(", False)
             obj_RechTxt2.InsertString(Format(Temp_M * 1000 * 1000, "###0") & "-0.4×", False)
             obj_RechTxt2.InsertString(Format(Temp_N * 1000, "###0") & "×", False)
             obj_RechTxt2.InsertString(Format(Temp_Z, "###0") & ")/(0.4×", False)
@@ -252,13 +252,13 @@ Partial Public Class Jsj_LunKou_XuanT_DB
 
         ElseIf Temp_nStyle = 4 Then
             Input(nFileNum, Temp_As1)
-            obj_RechTxt2.InsertString("经过计算得到公式右侧结果As1=(", False)
+            obj_RechTxt2.InsertString("经过计算得到公式右侧结果As1=", False)
             obj_RechTxt2.InsertString(Format(Temp_V * 1000, "###0") & "/(", False)
             obj_RechTxt2.InsertString(Format(Temp_Alfvl, "###0.0") & "×", False)
             obj_RechTxt2.InsertString(Format(Temp_Alfv, "###0.000") & "×", False)
             obj_RechTxt2.InsertString(Format(Temp_fyv, "###0.000") & ")+", False)
             obj_RechTxt2.InsertString(Format(Temp_N * 1000, "###0") & "/(0.8×", False)
-            obj_RechTxt2.InsertString(Format(Temp_Alfb, "###0.0") & "×", False)
+            obj_RechTxt2.InsertString(Format(Temp_Alfb, "###0.000") & "×", False)
             obj_RechTxt2.InsertString(Format(Temp_fyv, "###0.000") & ")=", False)
             obj_RechTxt2.InsertString(Format(Temp_As1, "###0") & "mm", False)
             WriteUpNote("2", False)
