@@ -280,7 +280,7 @@ Partial Public Class Jsj_SMB_High
 
                 .InsertString("     ", False) : PowerBmp.InsertLaDing(strPath, 6, False)
 
-                WriteS_U_D("=" & Format(fny * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & iGjL * 100 & ")=" & Format(Nk, "###0.000") & "N/mm#2#", True, False)
+                WriteS_U_D("=" & Format(fny * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & Format(iGjL * 100, "###0") & ")=" & Format(Nk, "###0.000") & "N/mm#2#", True, False)
 
                 .InsertLineString("", False)
                 Input(nFileNum, nkxs) : Input(nFileNum, N) : Input(nFileNum, Ni) : Input(nFileNum, f2) : Input(nFileNum, Nk)
@@ -303,7 +303,7 @@ Partial Public Class Jsj_SMB_High
                 .InsertLineString("", False)
                 .InsertString("     ", False) : PowerBmp.InsertLaDing(strPath, 6, False)
 
-                WriteS_U_D("=" & Format(fny * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & iGjL * 100 & ")=" & Format(Nk, "###0.000") & "N/mm#2#", True, False)
+                WriteS_U_D("=" & Format(fny * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & Format(iGjL * 100, "###0") & ")=" & Format(Nk, "###0.000") & "N/mm#2#", True, False)
 
                 ' N is the actual a, and Nk is the stress interpolated between the a = 0.2 and a =
                 ' 0.5 results. Both come from the file.
@@ -344,7 +344,7 @@ Partial Public Class Jsj_SMB_High
                 .InsertLineString("", False)
                 .InsertString("     ", False) : PowerBmp.InsertLaDing(strPath, 6, False)
 
-                WriteS_U_D("=" & Format(Nd * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & iGjL * 100 & ")=" & Format(Nk, "###0.000") & "N/mm#2#,", False, False)
+                WriteS_U_D("=" & Format(Nd * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & Format(iGjL * 100, "###0") & ")=" & Format(Nk, "###0.000") & "N/mm#2#,", False, False)
 
                 Input(nFileNum, Flag)
                 If Flag = 1 Then
@@ -498,7 +498,7 @@ Partial Public Class Jsj_SMB_High
 
                 ' Mk goes from kN·m to N·mm (×10⁶) and rn from cm³ to mm³ (×1000). Example: 0.102
                 ' kN·m on 4.49 cm³ gives 102000/4490 = 22.7 N/mm² for the bending term.
-                WriteS_U_D("=" & Format(fny * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & iGjL * 100 & ")+" & Format(Mk * 1000 * 1000, "###0") & "/" & Format(rn * 1000, "###0") & "=" & Format(Nk, "###0.000") & "N/mm#2#", True, False)
+                WriteS_U_D("=" & Format(fny * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & Format(iGjL * 100, "###0") & ")+" & Format(Mk * 1000 * 1000, "###0") & "/" & Format(rn * 1000, "###0") & "=" & Format(Nk, "###0.000") & "N/mm#2#", True, False)
 
                 Input(nFileNum, nkxs) : Input(nFileNum, N) : Input(nFileNum, Ni) : Input(nFileNum, f2) : Input(nFileNum, Mk) : Input(nFileNum, rn) : Input(nFileNum, Nk)
                 WriteS_U_D("a=0.5m时，u&1&=" & Format(nkxs, "###0.000") & ",l&0&=" & Format(N, "###0.000") & "m；", True, False)
@@ -520,7 +520,7 @@ Partial Public Class Jsj_SMB_High
                 .InsertString("     ", False) : PowerBmp.InsertLaDing(strPath, 5, False) : .InsertString("=" & Format(f2, "###0.000"), False)
                 .InsertLineString("", False)
                 .InsertString("     ", False) : PowerBmp.InsertLaDing(strPath, 6, False)
-                WriteS_U_D("=" & Format(fny * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & iGjL * 100 & ")+" & Format(Mk * 1000 * 1000, "###0") & "/" & Format(rn * 1000, "###0") & "=" & Format(Nk, "###0.000") & "N/mm#2#", True, False)
+                WriteS_U_D("=" & Format(fny * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & Format(iGjL * 100, "###0") & ")+" & Format(Mk * 1000 * 1000, "###0") & "/" & Format(rn * 1000, "###0") & "=" & Format(Nk, "###0.000") & "N/mm#2#", True, False)
                 Input(nFileNum, N) : Input(nFileNum, Nk)
                 .InsertString("依据规范做承载力插值计算 a=" & Format(N, "###0.000") & "时，", False)
 
@@ -539,7 +539,7 @@ Partial Public Class Jsj_SMB_High
 
                 ' Nd and wki3 are replaced by the non-top segment's axial force and u2 under wind.
                 Input(nFileNum, Nd) : Input(nFileNum, wki3) : Input(nFileNum, N) : Input(nFileNum, Ni) : Input(nFileNum, f2) : Input(nFileNum, Mk) : Input(nFileNum, rn) : Input(nFileNum, Nk)
-                WriteS_U_D("非顶部立杆段：u&2&=" & wki3 & ",l&0&=" & N & "m；", True, False)
+                WriteS_U_D("非顶部立杆段：u&2&=" & Format(wki3, "###0.000") & ",l&0&=" & Format(N, "###0.000") & "m；", True, False)
                 .InsertString("     ", False) : PowerBmp.InsertLaDing(strPath, 7, False)
                 WriteS_U_D("=" & Format(N * 1000, "###0") & "/" & Format(qk * 10, "###0.0") & "=" & Format(Ni, "###0.000"), True, False)
                 .InsertString("     ", False)
@@ -557,7 +557,7 @@ Partial Public Class Jsj_SMB_High
                 .InsertLineString("", False)
                 .InsertString("     ", False) : PowerBmp.InsertLaDing(strPath, 6, False)
 
-                WriteS_U_D("=" & Format(Nd * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & iGjL * 100 & ")+" & Format(Mk * 1000 * 1000, "###0") & "/" & Format(rn * 1000, "###0") & "=" & Format(Nk, "###0.000") & "N/mm#2#,", False, False)
+                WriteS_U_D("=" & Format(Nd * 1000, "###0") & "/(" & Format(f2, "###0.000") & "×" & Format(iGjL * 100, "###0") & ")+" & Format(Mk * 1000 * 1000, "###0") & "/" & Format(rn * 1000, "###0") & "=" & Format(Nk, "###0.000") & "N/mm#2#,", False, False)
 
 
                 Input(nFileNum, Flag)
@@ -652,15 +652,15 @@ Partial Public Class Jsj_SMB_High
             .InsertLineString("", False)
 
             ' λ is read, not computed here. It prints as a whole number, so 149.6 shows as "150"
-            ' followed by "<150".
+            ' followed by "≤150".
             Input(nFileNum, lk2)
             .InsertString("     ", False) : PowerBmp.InsertLaDing(strPath, 7, False) : .InsertString(" —— 长细比，为", False)
             .InsertString(Format(lk * 1000, "###0") & "/", False)
             .InsertString(Format(k * 10, "###0.0") & "=", False)
             .InsertString(Format(lk2, "###0"), False)
-            ' Exactly 150 takes the failing branch.
-            If lk2 < 150 Then
-                .InsertString(" <150", False) : SetRed_Color(False) : .InsertString("     满足要求!", False)
+            ' Exactly 150 passes.
+            If lk2 <= 150 Then
+                .InsertString(" ≤150", False) : SetRed_Color(False) : .InsertString("     满足要求!", False)
             Else
                 .InsertString(" >150", False) : SetGreen_Color(False) : .InsertString("     不满足要求!", False)
                 gblnOpt = False
