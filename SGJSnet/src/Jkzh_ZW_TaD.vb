@@ -60,6 +60,7 @@ Public Class Jkzh_ZW_TaD
         strFilename = strWork & "DangXXXX.TXT"
         nFileNum = FreeFile()
         FileOpen(nFileNum, strFilename, OpenMode.Input)
+        Try
 
         With frmTestMyControl.MyRechTxt1
 
@@ -135,7 +136,9 @@ Public Class Jkzh_ZW_TaD
 
         End With
 
+        Finally
         FileClose(nFileNum)
+        End Try
 
     End Sub
 
@@ -492,12 +495,12 @@ Public Class Jkzh_ZW_TaD
                     '********************
                     k = 1
                     ' The counter k wraps the sum after five terms and continues on a new line
-                    ' indented 12 spaces. Because k is reset to 1, no "+" is printed at the start
+                    ' indented 12 spaces. The "+" depends on L, so it is also printed at the start
                     ' of the wrapped line.
                     For L = 1 To nCaht
                         Input_Mult((nFileNum), Caht, x)
 
-                        If k <> 1 Then
+                        If L <> 1 Then
                             .InsertString("+")
                         End If
 
