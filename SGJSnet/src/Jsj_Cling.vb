@@ -366,6 +366,7 @@ Public Class Jsj_Cling
         ' exactly the order the solver wrote them: a leading field, max tension, max compression,
         ' max axial force, area, stress, bar count, then five fields per bar. One missing or extra
         ' read shifts every later value.
+        Try
         FileOpen(H1, strTmp, OpenMode.Input)
         ' This first field is read and then overwritten before use. It is consumed only to reach
         ' the max-tension field.
@@ -564,7 +565,15 @@ Public Class Jsj_Cling
         Call WriteZWL_U_D(String.Format("外排架升降工况  P&外设升&＝0.9×(1.2×{0:f}+1.4×{1:f})＝{2:f}kN", dblA26, dblA28, dblA30), True, False)
         Call WriteZWL_U_D(String.Format("内排架使用工况  P&内设使&＝0.9×(1.2×{0:f}+1.4×{1:f})＝{2:f}kN", dblB26, dblB27, dblB29), True, False)
         Call WriteZWL_U_D(String.Format("内排架升降工况  P&内设升&＝0.9×(1.2×{0:f}+1.4×{1:f})＝{2:f}kN", dblB26, dblB28, dblB30), True, False)
-        Call WriteZWL("经比较得知最不利的情况是内排桁架在使用工况下，如下：", True, False)
+        If dblRc = dblB29 Then
+            Call WriteZWL("经比较得知最不利的情况是内排桁架在使用工况下，如下：", True, False)
+        ElseIf dblRc = dblB30 Then
+            Call WriteZWL("经比较得知最不利的情况是内排桁架在升降工况下，如下：", True, False)
+        ElseIf dblRc = dblA29 Then
+            Call WriteZWL("经比较得知最不利的情况是外排桁架在使用工况下，如下：", True, False)
+        Else
+            Call WriteZWL("经比较得知最不利的情况是外排桁架在升降工况下，如下：", True, False)
+        End If
         Call WriteZWL("节点荷载为：", True, False)
         Call WriteZWL(String.Format("    P＝{0:f}kN，以此作为水平支承桁架的设计计算荷载", dblRc), True, False)
         Call WriteZWL("支座反力为：", True, False)
@@ -873,6 +882,12 @@ Public Class Jsj_Cling
         End If
 
 
+        Catch
+            If H1 <> 0 Then FileClose(H1)
+            If H2 <> 0 Then FileClose(H2)
+            Throw
+        End Try
+
         ' Both handles are closed before their files are deleted. Kill raises an error for a
         ' missing file, so all six files must exist at this point.
         FileClose(H1)
@@ -898,15 +913,14 @@ Public Class Jsj_Cling
         blnState = SaveDataToFile_M(strParma)
         '执行功能
         If blnState = True Then
-            ' Shell returns at once, so the 500 ms sleep is the only wait for JS.exe. If the
-            ' solver takes longer, the output check below finds no file and the caller's FileOpen
-            ' then fails.
+            ' Shell waits for JS.exe to exit, then the 500 ms sleep runs before the output check
+            ' below.
             strTmp = app.path() + "\JS.exe 101"
-            Call Shell(strTmp, AppWinStyle.MinimizedFocus)
+            Call Shell(strTmp, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
 
             '计算是否成功
-            blnState = Dir(getCFGPath() & "CAL_XXXX.DAT") <> ""
+            blnState = Dir(getCFGPath() & "CAL_XXXX1.DAT") <> ""
 
             If blnState = True Then
                 If Dir(getCFGPath() & "CAL_ToolJSJ_SP_Frame.dat") <> "" Then Kill(getCFGPath() & "CAL_ToolJSJ_SP_Frame.dat")
@@ -927,10 +941,9 @@ Public Class Jsj_Cling
         '执行功能
         If blnState = True Then
             ' This starts the same JS.exe with argument 101 as the main-frame step. The input file
-            ' written just before holds only this truss, and again the 500 ms sleep is the only
-            ' wait.
+            ' written just before holds only this truss, and again Shell waits for JS.exe to exit.
             strTmp = app.path() + "\JS.exe 101"
-            Call Shell(strTmp, AppWinStyle.MinimizedFocus)
+            Call Shell(strTmp, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
 
             '计算是否成功
