@@ -11,14 +11,20 @@ Partial Public Class Jsj_Cling_YN
         sucess = SaveDataToFile(strParma1, strParma2, Index)
         If sucess = True Then
             strFileName = app.path & "\JS.exe 102"
-            ' Shell returns without waiting for JS.exe, so this half-second sleep is the only
-            ' pause before the result file is checked.
-            Shell(strFileName, AppWinStyle.MinimizedFocus, False)
+            ' Index 0 writes CAL_XXXX.DAT and index 1 CAL_XXXX1.DAT; only this run's file is
+            ' removed first, as the report reads both.
+            Dim strResult As String = getCFGPath() & If(Index = 0, "CAL_XXXX.DAT", "CAL_XXXX1.DAT")
+            ' Shell waits for JS.exe to exit, and this half-second sleep follows before the
+            ' result file is checked.
+            If Dir(strResult) <> "" Then
+                Kill(strResult)
+            End If
+            Shell(strFileName, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
-            sucess = (Dir(getCFGPath() & "CAL_XXXX.DAT") <> "")
+            sucess = (Dir(strResult) <> "")
             If sucess = True Then
-                ' The input file is removed only when CAL_XXXX.DAT exists; otherwise it stays
-                ' in the CFG folder.
+                ' The input file is removed only when this run's result file exists; otherwise
+                ' it stays in the CFG folder.
                 If Dir(getCFGPath() & "CAL_ToolJSJ_SP_YN.dat") <> "" Then
                     Kill(getCFGPath() & "CAL_ToolJSJ_SP_YN.dat")
                 End If
@@ -66,7 +72,10 @@ OK_ERROR:
         sucess = SaveDataToFilePlat()
         If sucess = True Then
             strFileName = app.path & "\JS.exe 08"
-            Shell(strFileName, AppWinStyle.MinimizedFocus, False)
+            If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
+                Kill(getCFGPath() & "CAL_XXXX.DAT")
+            End If
+            Shell(strFileName, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
             sucess = (Dir(getCFGPath() & "CAL_XXXX.DAT") <> "")
             If sucess = True Then
@@ -170,6 +179,7 @@ OK_ERROR:
         ' All sections below read from this one handle in sequence. Their order must match the
         ' order of values in the result file.
         FileOpen(FileNum, strFile, OpenMode.Input)
+        Try
         With frmTestMyControl.MyRechTxt1
             WriteBasicValue(FileNum)
             SetHead_2(False)
@@ -199,7 +209,9 @@ OK_ERROR:
 
         End With
 
+        Finally
         FileClose(FileNum)
+        End Try
     End Sub
 
     ''' <summary>
@@ -245,8 +257,8 @@ OK_ERROR:
             Input(nFileNum, fParam)
             .InsertString("次梁间距" & Format(fParam, "###0.00") & "m，", False)
             Input(nFileNum, fParam)
-            ' Values up to 0.001 take the second branch.
-            If fParam > 0.001 Then
+            ' Values up to 0.001 take the first branch.
+            If fParam <= 0.001 Then
                 .InsertString("与主梁焊接连接。", False)
             Else
                 .InsertString("外伸悬臂长度" & Format(fParam, "###0.00") & "m。", False)
