@@ -297,6 +297,7 @@ Partial Public Class Jsj_Cling_YN
         ' layout field for field. FileOpen raises an error if a file is missing.
         datFile = strWork & "CAL_XXXX.DAT"
         fileNo1 = FreeFile()
+        Try
         FileOpen(fileNo1, datFile, OpenMode.Input)
         ' Reads the first field into str1, which is overwritten before it is used, so that the
         ' next read returns the maximum tension.
@@ -645,17 +646,17 @@ Partial Public Class Jsj_Cling_YN
         WriteT3("2、按受拉和受剪强度计算", False)
         WriteZWL_U_D("即：f＝Nt/A≤[f#b#t]    fv＝NV/A≤[f#b#v] ", True, False)
         WriteZWL_U_D(String.Format("则：f=Nt/A={0:f}/(3.14159×26.7×26.7/4) = {1:f}N/mm2", seatBoltNt * 1000, seatBoltF), True, False)
-        If seatBoltF < 140 Then
-            WriteW("f<140N/mm2，螺栓强度验算满足要求。", True, True, False)
+        If seatBoltF < 170 Then
+            WriteW("f<170N/mm2，螺栓强度验算满足要求。", True, True, False)
         Else
-            WriteW("f>140N/mm2，螺栓强度验算不满足要求。", False, True, True)
+            WriteW("f>170N/mm2，螺栓强度验算不满足要求。", False, True, True)
         End If
         WriteZWL_U_D(String.Format("考虑最不利情况时，即整个架体下坠，螺栓产生的拉力为:Nv=P坠={0:f}N", railFall * 1000), True, False)
         WriteZWL_U_D(String.Format("则：fv=Nv/A={0:f}/(3.14159×26.7×26.7/4) = {1:f}N/mm2", railFall * 1000, seatBoltFv), True, False)
-        If seatBoltFv < 170 Then
-            WriteW("fv<170N/mm2，螺栓强度验算满足要求。", True, True, False)
+        If seatBoltFv < 140 Then
+            WriteW("fv<140N/mm2，螺栓强度验算满足要求。", True, True, False)
         Else
-            WriteW("fv>170N/mm2，螺栓强度验算不满足要求。", False, True, True)
+            WriteW("fv>140N/mm2，螺栓强度验算不满足要求。", False, True, True)
         End If
         WriteZWL("", True, False)
 
@@ -955,6 +956,12 @@ Partial Public Class Jsj_Cling_YN
         Else
             WriteW("    fv>[fv]=210 N/mm²，滑键的受剪应力验算不满足要求。", False, True, True)
         End If
+
+        Catch
+            If fileNo1 <> 0 Then FileClose(fileNo1)
+            If fileNo2 <> 0 Then FileClose(fileNo2)
+            Throw
+        End Try
 
         ' Both handles are closed first because deleting a file that is still open fails.
         FileClose(fileNo1)
