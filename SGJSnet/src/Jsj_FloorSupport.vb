@@ -686,11 +686,11 @@ Public Class Jsj_FloorSupport
         ElseIf fK <= 4.001 Then
             K = 7 : H1 = 3 : H2 = 4
         Else
-            K = 7 : H1 = 4 : H2 = 4
+            K = 7 : H1 = 3 : H2 = 4 : fK = 4
         End If
         ' J is the index of the upper α column, using the same banding and 0.001 tolerance as
-        ' K. At or below 0.101, and above 0.801, H1_Mu1 = H2_Mu1, which switches off
-        ' interpolation along α.
+        ' K. At or below 0.101, H1_Mu1 = H2_Mu1, which switches off interpolation along α.
+        ' Above 0.801, α is held at 0.8 in the last band.
         If falfa <= 0.101 Then
             J = 1 : H1_Mu1 = 0.1 : H2_Mu1 = 0.1
         ElseIf falfa <= 0.201 Then
@@ -708,7 +708,7 @@ Public Class Jsj_FloorSupport
         ElseIf falfa <= 0.801 Then
             J = 8 : H1_Mu1 = 0.7 : H2_Mu1 = 0.8
         Else
-            J = 8 : H1_Mu1 = 0.8 : H2_Mu1 = 0.8
+            J = 8 : H1_Mu1 = 0.7 : H2_Mu1 = 0.8 : falfa = 0.8
         End If
         Hx1 = falfa
         Hx2 = fK
