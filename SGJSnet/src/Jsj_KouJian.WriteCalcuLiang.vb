@@ -183,7 +183,7 @@ Partial Public Class Jsj_KouJian : Inherits ClsBK
             .InsertString("     h --步距(m) h=" & dblA)
             .InsertLineString("；            la--立杆纵距(m) la=" & dblJ & "； ")
             .InsertLineString("     lb --立杆横距(m) lb=" & dblK1 & "； ")
-            .InsertLineString("     长杆总长度(m)    L =1.1×" & dblB & "×(" & dblM & "+" & dblJ & "×" & dblM & "/" & dblA & "-2×" & dblJ & "/" & dblA & ")=" & Format(dblH3, "0.00"))
+            .InsertLineString("     长杆总长度(m)    L =1.1×" & dblB & "×(" & dblM & "+" & dblJ & "×" & dblM & "/" & dblA & "-" & Int1 & "×" & dblJ & "/" & dblA & ")=" & Format(dblH3, "0.00"))
             .InsertLineString("     小横杆数(根)     N1=1.1×(" & dblB & "/" & dblg * dblA & "+" & dblh & ")×" & dblM & "=" & Format(dblN1, "0"))
             If (Int2 = 2) Then
                 .InsertLineString("     直角扣件数(个)   N2=2.2×(" & dblB & "/" & dblA & "+ 1)×" & dblM & "=" & Format(dblN2, "0"))
