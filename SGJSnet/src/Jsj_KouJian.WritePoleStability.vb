@@ -645,10 +645,9 @@ Partial Public Class Jsj_KouJian
             Pole_gangguan.InsertString(Format(Pole_xs_10fmj, "###0"), False)
             Pole_xs_10per = 210
             If m_Type = 0 Then Pole_xs_10per = 230
-            ' This comparison is strict, so a ratio exactly equal to the limit takes the failing
-            ' branch here.
-            If Pole_xs_10fmj < Pole_xs_10per Then
-                Pole_gangguan.InsertString(" <" + Format(Pole_xs_10per, "###0"), False)
+            ' As in the windless check, a ratio exactly equal to the limit passes.
+            If Pole_xs_10fmj <= Pole_xs_10per Then
+                Pole_gangguan.InsertString(" ≤" + Format(Pole_xs_10per, "###0"), False)
                 Call WriteW("     长细比验算满足要求!", True, True, False)
             Else
                 Pole_gangguan.InsertString(" >" + Format(Pole_xs_10per, "###0"), False)
