@@ -18,7 +18,7 @@ Partial Public Class Jsj_KouJianSH : Inherits ClsBK
         With frmTestMyControl.MyRechTxt1
             .InsertLineString("不考虑风荷载时，当立杆采用单管时，单、双排脚手架允许搭设高度[H]，按下式计算：", False)
             WriteSpace(4, False)
-            If 3 Or nMark_Xiehe = 2 Then
+            If nMark_Xiehe = 3 Or nMark_Xiehe = 2 Then
                 WriteZWL_U_D("[H] = [φAσ-(1.2N&G2k&+1.4N&Qk&-N&Xie&)] / 1.2g&k&", True, False)
             Else
                 PowerBmp.Pow_InsertBmpFile(strPath & "BMP\CAL_Hs1.BMP", 100, 100, True, False)
@@ -33,10 +33,10 @@ Partial Public Class Jsj_KouJianSH : Inherits ClsBK
             WriteZWL_U_D("　   　 N&Qk& —— 活荷载标准值，                N&Qk& = " & Format(maxH1, "###0.000") & "kN；", True, False)
             Input(nFileNum, maxH1)
             WriteZWL_U_D("　   　 g&k& —— 每米立杆承受的结构自重标准值，g&k& = " & Format(maxH1, "###0.000") & "kN/m；", True, False)
-            If 3 Or nMark_Xiehe = 2 Then
+            If nMark_Xiehe = 3 Or nMark_Xiehe = 2 Then
                 ' ff_Xiehe is not read from the file here, so it must be set before this method
                 ' runs.
-                WriteZWL_U_D("　   　 N&Xie& —— 轴向力钢丝绳卸荷部分，　    N&Qk& = " & Format(ff_Xiehe, "###0.000") & "kN；", True, False)
+                WriteZWL_U_D("　   　 N&Xie& —— 轴向力钢丝绳卸荷部分，　    N&Xie& = " & Format(ff_Xiehe, "###0.000") & "kN；", True, False)
             End If
             ' m_fStre_Des also comes from the class field rather than the file.
             WriteZWL_U_D("　   　 σ —— 钢管立杆抗压强度设计值，σ = " & Format(m_fStre_Des, "###0.00") & "N/mm#2#；", True, False)
@@ -61,7 +61,7 @@ Partial Public Class Jsj_KouJianSH : Inherits ClsBK
                 .InsertString("考虑风荷载时，当立杆采用单管时，单、双排脚手架允许搭设高度[H]，按下式计算：", False)
                 .InsertLineString("", False)
                 WriteSpace(4, False)
-                If 3 Or nMark_Xiehe = 2 Then
+                If nMark_Xiehe = 3 Or nMark_Xiehe = 2 Then
                     WriteZWL_U_D("[H] = {φAσ-[1.2N&G2k&+0.9×1.4(N&Qk&+φAM&wk&/W)-N&Xie&]} / 1.2g&k&", True, False)
                 Else
                     PowerBmp.Pow_InsertBmpFile(strPath & "BMP\CAL_Hs2.BMP", 100, 100, True, False)
@@ -77,8 +77,8 @@ Partial Public Class Jsj_KouJianSH : Inherits ClsBK
                 ' and [H].
                 Input(nFileNum, maxH1)
                 WriteZWL_U_D("　　   M&wk& —— 计算立杆段由风荷载标准值产生的弯矩，M&wk& = " & Format(maxH1, "###0.000") & "kN.m；", True, False)
-                If 3 Or nMark_Xiehe = 2 Then
-                    WriteZWL_U_D("　   　 N&Xie& —— 轴向力钢丝绳卸荷部分，　    N&Qk& = " & Format(ff_Xiehe, "###0.000") & "kN；", True, False)
+                If nMark_Xiehe = 3 Or nMark_Xiehe = 2 Then
+                    WriteZWL_U_D("　   　 N&Xie& —— 轴向力钢丝绳卸荷部分，　    N&Xie& = " & Format(ff_Xiehe, "###0.000") & "kN；", True, False)
                 End If
                 WriteZWL_U_D("　   　 σ —— 钢管立杆抗压强度设计值，σ = " & Format(m_fStre_Des, "###0.00") & "N/mm#2#；", True, False)
                 Input(nFileNum, maxH1)
