@@ -550,9 +550,9 @@ Partial Public Class Jsj_LMB
 		' 0.3 × 1.3 = 0.585 kN/m.
 		Q_004 = CSng(1.3 * A_0032 * (a_001 + a_002 * 2) / 1000)
 		QPQ_025 = RN1_031 + Q_004
-		' Side slabs on both sides, each a_003 wide. Slab weight per m³ is the fixed 25.1 here, so
-		' A_0033 and A_0034 do not change this term.
-		Mpq_N_006 = CSng((1.3 * (A_0032 + 25.1 * (A_016 / 1000)) + 1.5 * A_0035) * (a_003 / 1000) * 2)
+		' Side slabs on both sides, each a_003 wide. Slab weight per m³ is A_0033 + A_0034, as in
+		' the printed formula.
+		Mpq_N_006 = CSng((1.3 * (A_0032 + (A_0033 + A_0034) * (A_016 / 1000)) + 1.5 * A_0035) * (a_003 / 1000) * 2)
 		' Half of N1 + N2, the load taken by one flange of the bottom panel as printed.
 		QPQ_006 = (QPQ_025 + Mpq_N_006) / 2
 		Fz_008 = CSng(QPQ_006 * (A_0025 ^ 2) / 8)
@@ -560,9 +560,9 @@ Partial Public Class Jsj_LMB
 		' over the full W. Units are as in the slab check, with W going from cm³ to mm³ via ×1000.
 		Sig_N_038 = A_0036 * Fz_008 * 1000 * 1000 / (A_018 * 1000 / 2) '梁底模板最大弯曲应力
 
-		' Unfactored counterpart of N1 + N2 for deflection. It again uses the fixed 25.1 for the
+		' Unfactored counterpart of N1 + N2 for deflection. It again uses A_0033 + A_0034 for the
 		' side slabs and leaves out the construction load.
-		QPQ_024 = CSng((A_0033 + A_0034) * (a_002 / 1000) * (a_001 / 1000) + (A_0032 + 25.1 * (A_016 / 1000)) * (a_003 / 1000) * 2)
+		QPQ_024 = CSng((A_0033 + A_0034) * (a_002 / 1000) * (a_001 / 1000) + (A_0032 + (A_0033 + A_0034) * (A_016 / 1000)) * (a_003 / 1000) * 2)
 		Vpq_N_017 = A_0032 * (a_001 + a_002 * 2) / 1000
 		vpq_002 = QPQ_024 + Vpq_N_017 '恒荷载
 		Fz_009 = vpq_002 / 2
@@ -580,7 +580,7 @@ Partial Public Class Jsj_LMB
 		End If
 		Sig_Mpq_047 = A_0036 * Frc_037 * 1000 / Ft_034 '梁底支撑头销钉剪应力
 		S_049 = CSng((1.3 * (A_0033 + A_0034) * (a_001 / 1000) * (a_002 / 1000) + 1.5 * A_0035 * (a_001 / 1000)) * A_0025)
-		b_048 = CSng((1.3 * (A_0032 + 25.1 * (A_016 / 1000)) + 1.5 * A_0035) * (a_003 / 1000) * A_0025 * 2)
+		b_048 = CSng((1.3 * (A_0032 + (A_0033 + A_0034) * (A_016 / 1000)) + 1.5 * A_0035) * (a_003 / 1000) * A_0025 * 2)
 		Rc_043 = CSng(1.3 * A_0032 * (a_001 + a_002 * 2) / 1000)
 		' Halved as printed, N = (N1 + N2 + N3)/2. N1 and N2 already include span A_0025.
 		Pru_N_045 = (S_049 + b_048 + Rc_043) / 2 '立杆顶部最大压力
@@ -687,10 +687,10 @@ Partial Public Class Jsj_LMB
 		WriteZWL_U_D("  q = Q1+Q2= " & Format(vpq_002, "###0.00") & "kN/m", True, False)
 		WriteZWL_U_D("  q&g& = q/2= " & Format(vpq_002, "###0.00") & "/2 = " & Format(Fz_009, "###0.00") & "kN/m", True, False)
 		WriteZWL_U_D("  跨间最大挠度计算：v=5×" & Format(Fz_009, "###0.00") & "×" & Format(A_0025 * 1000, "###0.00") & "#4#/(384×" & Format(A_0039, "###0.00") & "×" & Format(A_015, "###0.00") & "×10000/2)=" & Format(Rc_008, "###0.000") & "mm", True, False)
-		If Rc_008 <= a_004 / 400 Then
-			WriteW("    v < [v]=" & Format(a_004, "###0.00") & "/400=" & Format(a_004 / 400, "###0.000") & "mm,满足设计要求!", True, True, False)
+		If Rc_008 <= A_0025 * 1000 / 400 Then
+			WriteW("    v < [v]=" & Format(A_0025 * 1000, "###0.00") & "/400=" & Format(A_0025 * 1000 / 400, "###0.000") & "mm,满足设计要求!", True, True, False)
 		Else
-			WriteW("    v > [v]=" & Format(a_004, "###0.00") & "/400=" & Format(a_004 / 400, "###0.000") & "mm,不满足设计要求!", False, True, True)
+			WriteW("    v > [v]=" & Format(A_0025 * 1000, "###0.00") & "/400=" & Format(A_0025 * 1000 / 400, "###0.000") & "mm,不满足设计要求!", False, True, True)
 			gblnOpt = False
 		End If
 		WriteZWL_U_D("", True, False)
