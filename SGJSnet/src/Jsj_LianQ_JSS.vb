@@ -386,6 +386,16 @@ Public Class Jsj_LianQ_JSS
             WriteZWL_U_D("      N&0& —— 连墙件约束脚手架平面外变形所产生的轴向力(kN)；N&0& = " & Format(N0, "###0.0"), True, False)
             WriteZWL_U_D("经计算得到 N&lw& = 1.5×" & Format(Wk, "###0.000") & "×" & Format(Aw, "###0.000") & "=" & Format(Nw, "###0.000") & "kN，", True, False)
             WriteZWL_U_D("连墙件轴向力计算值 N&l& = " & Format(N, "###0.000") & "kN", True, False)
+            If intClLx = 4 Then
+                WriteZWL_U_D("根据工具式连墙件承载力要求，轴向力设计值需满足：", True, False)
+                WriteZWL_U_D("      γ&0&N&l& = " & Format(Gamma0, "###0.00") & "×" & Format(N, "###0.000") & " = " & Format(Gamma0 * N, "###0.000") & "kN；", True, False)
+                If Gamma0 * N <= NlMax Then
+                    WriteW("      γ&0&N&l&≤" & Format(NlMax, "###0.000") & "kN，工具式连墙件承载力满足要求!", True, True, False)
+                Else
+                    WriteW("      γ&0&N&l&＞" & Format(NlMax, "###0.000") & "kN，工具式连墙件承载力不满足要求!", False, True, True)
+                    gblnOpt = False
+                End If
+            Else
             WriteZWL_U_D("根据连墙件杆件强度要求，轴向力设计值需满足： ", True, False)
             WriteZWL_U_D("      σ=γ&0&N&l& / A&c& ≤ 0.85f=" & Format(ftd, "###0.000") & "N/mm#2#；", True, False)
             WriteZWL_U_D("      σ = " & Format(Gamma0, "###0.00") & "×" & Format(N, "###0.000") & "×1000/" & Format(Af, "###0.000") & " = " & Format(sigma, "###0.000") & "N/mm#2#；", True, False)
@@ -395,6 +405,7 @@ Public Class Jsj_LianQ_JSS
             Else
                 WriteW("      σ＞0.85f，连墙件的设计计算不满足强度设计要求!", False, True, True)
                 gblnOpt = False
+            End If
             End If
             ' Only mode 5 has the extra connector bar check. Its limit is 0.85 of the bar's own
             ' tensile strength DjFt, not the tie member's design strength.
@@ -410,6 +421,7 @@ Public Class Jsj_LianQ_JSS
                     gblnOpt = False
                 End If
             End If
+            If intClLx <> 4 Then
             WriteZWL_U_D("根据连墙件杆件稳定性要求，轴向力设计值需满足：", True, False)
             WriteZWL_U_D("      σ=γ&0&N&l& / φA ≤ 0.85f=" & Format(ftd, "###0.000") & "N/mm#2#；", True, False)
             WriteZWL_U_D("其中 φ —— 轴心受压立杆的稳定系数", True, False)
@@ -420,6 +432,7 @@ Public Class Jsj_LianQ_JSS
             Else
                 WriteW("      σ＞0.85f，连墙件的设计计算不满足稳定性设计要求!", False, True, True)
                 gblnOpt = False
+            End If
             End If
             WriteZWL_U_D("", True, False)
             ' Any non-zero type counts as a double fastener.
@@ -517,7 +530,7 @@ Public Class Jsj_LianQ_JSS
                     WriteZWL_U_D("连墙件采用膨胀螺栓与结构部分连接，膨胀螺栓计算如下", True, False)
                     WriteZWL_U_D(" (1)螺栓锚固深度     h ≥ N&l&/(πdτ)", True, False)
                     WriteZWL_U_D(" (2)螺栓抗拉强度     σ = N&l&/A ≤ f&t&", True, False)
-                    WriteZWL_U_D("  N&l&/(πdτ) = " & Format(N, "###0.000") & "×1000/(π×" & Format(LuoD, "###0.00") & "×" & Format(LuoTao, "###0.00") & ") = " & Format(LuoTd, "###0.00") & "N/mm#2#；", True, False)
+                    WriteZWL_U_D("  N&l&/(πdτ) = " & Format(N, "###0.000") & "×1000/(π×" & Format(LuoD, "###0.00") & "×" & Format(LuoTao, "###0.00") & ") = " & Format(LuoTd, "###0.00") & "mm；", True, False)
                     WriteZWL_U_D("  螺栓锚固深度需满足 h ≥ " & Format(LuoTd, "###0.00") & "mm；", True, False)
                     WriteZWL_U_D("  螺栓总面积 A = " & Format(intLuoSl, "###0") & "×π×" & Format(LuoD, "###0.00") & "#2#/4 = " & Format(LuoAs, "###0.00") & "mm#2#；", True, False)
                     WriteZWL_U_D("  σ = " & Format(N, "###0.000") & "×1000/" & Format(LuoAs, "###0.00") & " = " & Format(LuoSigma, "###0.000") & "N/mm#2#；", True, False)
@@ -831,6 +844,16 @@ Public Class Jsj_LianQ_JSS
         WriteZWL_U_D("      N&0& —— 连墙件约束脚手架平面外变形所产生的轴向力(kN)；N&0& = " & Format(N0, "###0.0"), True, False)
         WriteZWL_U_D("经计算得到 N&lw& = 1.5×" & Format(Wk, "###0.000") & "×" & Format(Aw, "###0.000") & "=" & Format(Nw, "###0.000") & "kN，", True, False)
         WriteZWL_U_D("连墙件轴向力计算值 N&l& = " & Format(N, "###0.000") & "kN", True, False)
+        If intClLx = 4 Then
+            WriteZWL_U_D("根据工具式连墙件承载力要求，轴向力设计值需满足：", True, False)
+            WriteZWL_U_D("      γ&0&N&l& = " & Format(Gamma0, "###0.00") & "×" & Format(N, "###0.000") & " = " & Format(Gamma0 * N, "###0.000") & "kN；", True, False)
+            If Gamma0 * N <= NlMax Then
+                WriteW("      γ&0&N&l&≤" & Format(NlMax, "###0.000") & "kN，工具式连墙件承载力满足要求!", True, True, False)
+            Else
+                WriteW("      γ&0&N&l&＞" & Format(NlMax, "###0.000") & "kN，工具式连墙件承载力不满足要求!", False, True, True)
+                gblnOpt = False
+            End If
+        Else
         WriteZWL_U_D("根据连墙件杆件强度要求，轴向力设计值需满足： ", True, False)
         WriteZWL_U_D("      σ=γ&0&N&l& / A&c& ≤ 0.85f=" & Format(ftd, "###0.000") & "N/mm#2#；", True, False)
         WriteZWL_U_D("      σ = " & Format(Gamma0, "###0.00") & "×" & Format(N, "###0.000") & "×1000/" & Format(Af, "###0.000") & " = " & Format(sigma, "###0.000") & "N/mm#2#；", True, False)
@@ -841,6 +864,7 @@ Public Class Jsj_LianQ_JSS
         Else
             WriteW("      σ＞0.85f，连墙件的设计计算不满足强度设计要求!", False, True, True)
             gblnOpt = False
+        End If
         End If
         If intLjFs = 5 Then
             WriteZWL_U_D("既拉又撑螺栓连接类型连墙件还需验算导接件钢筋受拉强度，轴向力设计值需满足： ", True, False)
@@ -854,6 +878,7 @@ Public Class Jsj_LianQ_JSS
                 gblnOpt = False
             End If
         End If
+        If intClLx <> 4 Then
         WriteZWL_U_D("根据连墙件杆件稳定性要求，轴向力设计值需满足：", True, False)
         WriteZWL_U_D("      σ=γ&0&N&l& / φA ≤ 0.85f=" & Format(ftd, "###0.000") & "N/mm#2#；", True, False)
         WriteZWL_U_D("其中 φ —— 轴心受压立杆的稳定系数", True, False)
@@ -864,6 +889,7 @@ Public Class Jsj_LianQ_JSS
         Else
             WriteW("      σ＞0.85f，连墙件的设计计算不满足稳定性设计要求!", False, True, True)
             gblnOpt = False
+        End If
         End If
         WriteZWL_U_D("", True, False)
         If intJtKjLx = 0 Then
@@ -954,7 +980,7 @@ Public Class Jsj_LianQ_JSS
                 WriteZWL_U_D("连墙件采用膨胀螺栓与结构部分连接，膨胀螺栓计算如下", True, False)
                 WriteZWL_U_D(" (1)螺栓锚固深度     h ≥ N&l&/(πdτ)", True, False)
                 WriteZWL_U_D(" (2)螺栓抗拉强度     σ = N&l&/A ≤ f&t&", True, False)
-                WriteZWL_U_D("  N&l&/(πdτ) = " & Format(N, "###0.000") & "×1000/(π×" & Format(LuoD, "###0.00") & "×" & Format(LuoTao, "###0.00") & ") = " & Format(LuoTd, "###0.00") & "N/mm#2#；", True, False)
+                WriteZWL_U_D("  N&l&/(πdτ) = " & Format(N, "###0.000") & "×1000/(π×" & Format(LuoD, "###0.00") & "×" & Format(LuoTao, "###0.00") & ") = " & Format(LuoTd, "###0.00") & "mm；", True, False)
                 WriteZWL_U_D("  螺栓锚固深度需满足 h ≥ " & Format(LuoTd, "###0.00") & "mm；", True, False)
                 WriteZWL_U_D("  螺栓总面积 A = " & Format(intLuoSl, "###0") & "×π×" & Format(LuoD, "###0.00") & "#2#/4 = " & Format(LuoAs, "###0.00") & "mm#2#；", True, False)
                 WriteZWL_U_D("  σ = " & Format(N, "###0.000") & "×1000/" & Format(LuoAs, "###0.00") & " = " & Format(LuoSigma, "###0.000") & "N/mm#2#；", True, False)
