@@ -685,11 +685,11 @@ Public Class Jsj_Lift
             WriteZWL_U_D("1-1截面：α&s& = |" & Format(punichangd, "###0.000") & "|/(" & Format(lxn, "###0.000") & "×" & Format(fcfoundation, "###0.000") & "×" & Format(Frost, "###0.00") & "×(" & Format(locoef, "###0.00") & "-0.035)#2#) = " & Format(paneldensoffh, "###0.000000") & "", True, False)
             WriteZWL_U_D("     ξ=1-(1-2×" & Format(paneldensoffh, "###0.000000") & ")#1/2# = " & Format(As1, "###0.000000") & "", True, False)
             WriteZWL_U_D("     γ&s&=1-" & Format(As1, "###0.000000") & "/2 = " & Format(As2, "###0.000000") & "", True, False)
-            WriteZWL_U_D("     A&s& = |" & Format(punichangd, "###0.000") & "|×10#6#/(" & Format(As2, "###0.000000") & "×" & Format(300, "###0.0") & "×" & Format(locoef, "###0.000") & ") = " & Format(M02s, "###0.00") & " mm#2#", True, False)
-            WriteZWL_U_D("2-2截面：α&s& = |" & Format(punicheight, "###0.000") & "|/(" & Format(lxn, "###0.000") & "×" & Format(fcfoundation, "###0.000") & "×" & Format(Frost, "###0.00") & "×(" & Format(locoef, "###0.00") & "-0.035)#2#) = " & Format(M01s, "###0.000000") & "", True, False)
+            WriteZWL_U_D("     A&s& = |" & Format(punichangd, "###0.000") & "|×10#6#/(" & Format(As2, "###0.000000") & "×" & Format(300, "###0.0") & "×(" & Format(locoef, "###0.000") & "-0.035)) = " & Format(M02s, "###0.00") & " mm#2#", True, False)
+            WriteZWL_U_D("2-2截面：α&s& = |" & Format(punicheight, "###0.000") & "|/(" & Format(lxn, "###0.000") & "×" & Format(fcfoundation, "###0.000") & "×" & Format(coef, "###0.00") & "×(" & Format(locoef, "###0.00") & "-0.035)#2#) = " & Format(M01s, "###0.000000") & "", True, False)
             WriteZWL_U_D("     ξ=1-(1-2×" & Format(M01s, "###0.000000") & ")#1/2# = " & Format(bc, "###0.000000") & "", True, False)
             WriteZWL_U_D("     γ&s&=1-" & Format(bc, "###0.000000") & "/2 = " & Format(bass, "###0.000000") & "", True, False)
-            WriteZWL_U_D("     A&s& = |" & Format(punicheight, "###0.000") & "|×10#6#/(" & Format(bass, "###0.000000") & "×" & Format(300, "###0.0") & "×" & Format(locoef, "###0.000") & ") = " & Format(Rasleb, "###0.00") & " mm#2#", True, False)
+            WriteZWL_U_D("     A&s& = |" & Format(punicheight, "###0.000") & "|×10#6#/(" & Format(bass, "###0.000000") & "×" & Format(300, "###0.0") & "×(" & Format(locoef, "###0.000") & "-0.035)) = " & Format(Rasleb, "###0.00") & " mm#2#", True, False)
             WriteZWL_U_D(String.Format("所以截面1-1需要配筋{0:f} mm#2#，截面2-2需要配筋{1:f} mm#2#. ", M02s, Rasleb), True, False)
 
         Else
