@@ -385,13 +385,13 @@ Public Class Jsj_LunKouA
         ' the uniform term is printed, while the moment from the file is shown unchanged.
         CalRich.InsertString("    M=0.08×(" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(nTemp2, "###0.000") & ")×", False) : CalRich.InsertString(Format(nTemp3, "###0.000"), False) : Call WriteUpNote("2", False)
         If DiZuoHeZai_Mark = 1 Then
-            CalRich.InsertString("+0.175×" & Format(nTemp4, "###0.000") & "×", False)
+            CalRich.InsertString("+0.175×" & Format(nTemp4, "###0.000") & "×" & Format(nTemp3, "###0.000"), False)
         ElseIf DiZuoHeZai_Mark = 2 Then
-            CalRich.InsertString("+0.267×" & Format(nTemp4, "###0.000") & "×", False)
+            CalRich.InsertString("+0.267×" & Format(nTemp4, "###0.000") & "×" & Format(nTemp3, "###0.000"), False)
         ElseIf DiZuoHeZai_Mark = 3 Then
-            CalRich.InsertString("+0.417×" & Format(nTemp4, "###0.000") & "×", False)
+            CalRich.InsertString("+0.417×" & Format(nTemp4, "###0.000") & "×" & Format(nTemp3, "###0.000"), False)
         End If
-        CalRich.InsertString(Format(nTemp3, "###0.000"), False) : CalRich.InsertLineString("=" & Format(nTemp5, "###0.000") & "kN.m", False)
+        CalRich.InsertLineString("=" & Format(nTemp5, "###0.000") & "kN.m", False)
 
         '大横杆的强度
         Input(nFileNum, nTemp2) : Input(nFileNum, nTemp3) : Input(nFileNum, nTemp5)
@@ -448,7 +448,7 @@ Public Class Jsj_LunKouA
 
         Input(nFileNum, nTemp2) : Input(nFileNum, nTemp3) : Input(nFileNum, nTemp4) : Input(nFileNum, nTemp5) : Input(nFileNum, nTemp6)
         CalRich.InsertString("集中荷载标准值最不利分配引起的最大挠度", False) : CalRich.InsertLineString("", False)
-        CalRich.InsertString("    V", False) : Call WriteDownNote("1", False)
+        CalRich.InsertString("    V", False) : Call WriteDownNote("2", False)
         If DiZuoHeZai_Mark = 1 Then
             ' The deflection coefficients 1.146, 1.883 and 3.029 go with marks 1, 2 and 3, just
             ' like the moment coefficients and the images. All four choices must stay in step.
