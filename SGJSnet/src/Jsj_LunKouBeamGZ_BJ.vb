@@ -69,6 +69,7 @@ Public Class Jsj_LunKouBeamGZ_BJ
         Dim fSpanRatio As Single
         '读取文件梁板共用时，立杆间距之比，与过去情况不一样，需要计算出来
         fSpanRatio = Val(Data.getdata(data.FindValue("BJLKBZ立杆板底纵向间距数值", ""))) / Val(Data.getdata(data.FindValue("BJLKBZ立杆梁跨度方向间距数值", "")))
+        If Single.IsInfinity(fSpanRatio) Or Single.IsNaN(fSpanRatio) Then fSpanRatio = 0
         '一个单击必计算所有的量，循环计算不适合，要一次完成
         nnTimes = Int(fSpanRatio + 0.8)
 
@@ -282,9 +283,9 @@ Public Class Jsj_LunKouBeamGZ_BJ
             WriteZW_U_D(strMark + "钢管强度折减系数为" + Data.getdata(data.FindValue("BJLKBZ钢管强度折减系数", "")) + "，", False, False)
             WriteZWL_U_D("结构重要性系数为" + Data.getdata(data.FindValue("BJLKBZ结构重要性系数", "")) + "。", True, False)
             WriteZW_U_D(strMark + "面板厚度" + Data.getdata(data.FindValue("BJLKBZ面板厚度", "")) + "mm，", False, False)
-            WriteZW_U_D("剪切强度" + Data.getdata(data.FindValue("BJLKBZ面板剪切强度", "")) + "N/m#2#，", False, False)
-            WriteZW_U_D("抗弯强度" + Data.getdata(data.FindValue("BJLKBZ面板抗弯强度", "")) + "N/m#2#，", False, False)
-            WriteZWL_U_D("弹性模量" + Data.getdata(data.FindValue("BJLKBZ面板弹性模量", "")) + "N/m#2#。", True, False)
+            WriteZW_U_D("剪切强度" + Data.getdata(data.FindValue("BJLKBZ面板剪切强度", "")) + "N/mm#2#，", False, False)
+            WriteZW_U_D("抗弯强度" + Data.getdata(data.FindValue("BJLKBZ面板抗弯强度", "")) + "N/mm#2#，", False, False)
+            WriteZWL_U_D("弹性模量" + Data.getdata(data.FindValue("BJLKBZ面板弹性模量", "")) + "N/mm#2#。", True, False)
 
             ' Val gives 0 for an empty or non-numeric entry, so a missing flag means no wind. The
             ' wind parameters are then not printed, and WriteFrameStability takes its no-wind
@@ -725,7 +726,7 @@ Public Class Jsj_LunKouBeamGZ_BJ
             ' M = F×c is printed from values read. For example, F = 12.00 kN and c = 0.15 m give M
             ' = 1.80 kN.m.
             .InsertLineString("      M=" + Format(fLoad5, "###0.00") + "×" + Format(fLoad1, "###0.00") + "=" + Format(fLoad10, "###0.00") + " kN.m", False)
-            .InsertLineString("      M / W = " + Format(fLoad10, "###0.00") + "×" + Format(fLoad3, "###0.00") + "×1000 = " + Format(fLoad11, "###0.00") + "N/mm2", False)
+            .InsertLineString("      M / W = " + Format(fLoad10, "###0.00") + "/" + Format(fLoad3, "###0.00") + "×1000 = " + Format(fLoad11, "###0.00") + "N/mm2", False)
             ' Pass or fail comes from the file flag, not from comparing M/W with 215 here.
             Input(nFileNum, nTest)
             If nTest = 1 Then
@@ -1373,7 +1374,7 @@ Public Class Jsj_LunKouBeamGZ_BJ
 
             Input(nFileNum, fLoad5)
             .InsertString("最大支座力 N = (1.1×" + Format(fLoad0, "###0.000"), False)
-            .InsertString("+" + Format(gfDeadL_XiShu, "###0.00") + "×" + Format(fLoad2, "###0.00"), False)
+            .InsertString("+1.2×" + Format(fLoad2, "###0.00"), False)
             .InsertString(")×" + Format(fLoad1, "###0.00"), False)
             .InsertString("=" + Format(fLoad5, "###0.000") + "kN", False)
             .InsertLineString("", False)
