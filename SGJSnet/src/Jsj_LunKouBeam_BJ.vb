@@ -279,9 +279,9 @@ Public Class Jsj_LunKouBeam_BJ
             WriteZWL_U_D("结构重要性系数为" + getdata(FindValue("BJLKB结构重要性系数")) + "。", 1, 0)
 
             WriteZW_U_D(strTemp1 + "面板厚度" + getdata(FindValue("BJLKB面板厚度")) + "mm，", 0, 0)
-            WriteZW_U_D("剪切强度" + getdata(FindValue("BJLKB面板剪切强度")) + "N/m#2#，", 0, 0)
-            WriteZW_U_D("抗弯强度" + getdata(FindValue("BJLKB面板抗弯强度")) + "N/m#2#，", 0, 0)
-            WriteZWL_U_D("弹性模量" + getdata(FindValue("BJLKB面板弹性模量")) + "N/m#2#。", 1, 0)
+            WriteZW_U_D("剪切强度" + getdata(FindValue("BJLKB面板剪切强度")) + "N/mm#2#，", 0, 0)
+            WriteZW_U_D("抗弯强度" + getdata(FindValue("BJLKB面板抗弯强度")) + "N/mm#2#，", 0, 0)
+            WriteZWL_U_D("弹性模量" + getdata(FindValue("BJLKB面板弹性模量")) + "N/mm#2#。", 1, 0)
 
             ' Non-numeric text gives 0. WriteFrameStability prints the overturning check only when
             ' this is 1.
@@ -683,7 +683,7 @@ Public Class Jsj_LunKouBeam_BJ
             ' Example: F = 12.00 kN and c = 0.30 m print M = 3.60 kN·m. The product is read from
             ' the file, not computed here.
             .InsertLineString("      M=" + Format(fLF, "###0.00") + "×" + Format(fCosL, "###0.00") + "=" + Format(fCosA, "###0.00") + " kN.m")
-            .InsertLineString("      M / W = " + Format(fCosA, "###0.00") + "×" + Format(fQiang_ZZLG, "###0.00") + "×1000 = " + Format(fPr, "###0.00") + "N/mm2")
+            .InsertLineString("      M / W = " + Format(fCosA, "###0.00") + "/" + Format(fQiang_ZZLG, "###0.00") + "×1000 = " + Format(fPr, "###0.00") + "N/mm2")
             ' Each result flag sits in the file right after its check's values, so it is read
             ' between the two checks. 1 means pass.
             Input(nFileNum, nMark_JSJG)
@@ -1199,7 +1199,7 @@ Public Class Jsj_LunKouBeam_BJ
             ' Only the result is read here. The operands are the q1, q2 and l already held from
             ' the moment block.
             .InsertString("最大支座力 N = (1.1×" + Format(fValue1, "###0.000"))
-            .InsertString("+" + Format(gfDeadL_XiShu, "###0.00") + "×" + Format(FValue3, "###0.00"))
+            .InsertString("+1.2×" + Format(FValue3, "###0.00"))
             .InsertString(")×" + Format(fValue2, "###0.00"))
             .InsertString("=" + Format(fValue5, "###0.000") + "kN")
             .InsertLineString("")
