@@ -75,6 +75,7 @@ Public Class Jsj_LunKouBeam_DB
         Dim strRes As String = strWork & "CAL_XXXX.DAT"
         nFileNum = FreeFile()
         FileOpen(nFileNum, strRes, OpenMode.Input)
+        Try
         With frmTestMyControl.MyRechTxt1
             ' Every Input call takes the next comma-delimited field of CAL_XXXX.DAT. The number
             ' and order of reads across all the writer methods must therefore match the order in
@@ -164,9 +165,11 @@ Public Class Jsj_LunKouBeam_DB
             End If
         End With
 
-        ' Any fields left unread in the file are ignored. A read that throws leaves this method
-        ' before this line, so in that case the file number is not closed.
+        Finally
+        ' Any fields left unread in the file are ignored. The file number is closed here even
+        ' when a read throws.
         FileClose(nFileNum)
+        End Try
     End Sub
     ''' <summary>
     ''' Reads five leading values from the file and then prints the input parameters taken from
@@ -244,9 +247,9 @@ Public Class Jsj_LunKouBeam_DB
             WriteZW_U_D(strY & "钢管强度折减系数为" & getdata(FindValue("BJLKB钢管强度折减系数", "")) & "，")
             WriteZWL_U_D("结构重要性系数为" & getdata(FindValue("BJLKB结构重要性系数", "")) & "。")
             WriteZW_U_D(strY & "面板厚度" & getdata(FindValue("BJLKB面板厚度", "")) & "mm，")
-            WriteZW_U_D("剪切强度" & getdata(FindValue("BJLKB面板剪切强度", "")) & "N/m#2#，")
-            WriteZW_U_D("抗弯强度" & getdata(FindValue("BJLKB面板抗弯强度", "")) & "N/m#2#，")
-            WriteZWL_U_D("弹性模量" & getdata(FindValue("BJLKB面板弹性模量", "")) & "N/m#2#。")
+            WriteZW_U_D("剪切强度" & getdata(FindValue("BJLKB面板剪切强度", "")) & "N/mm#2#，")
+            WriteZW_U_D("抗弯强度" & getdata(FindValue("BJLKB面板抗弯强度", "")) & "N/mm#2#，")
+            WriteZWL_U_D("弹性模量" & getdata(FindValue("BJLKB面板弹性模量", "")) & "N/mm#2#。")
 
             ' blnWind is kept for WriteFrameStability, which uses it to choose between the
             ' overturning check and the skip text. Val of a non-numeric string gives 0, which
@@ -628,7 +631,7 @@ Public Class Jsj_LunKouBeam_DB
             ' M = F×c with F and c taken from the file, for example 5.00×0.30 = 1.50 kN.m. The
             ' product shown is the file value.
             .InsertLineString("      M=" & Format(Spec, "###0.00") & "×" & Format(b_dgz, "###0.00") & "=" & Format(nA, "###0.00") & " kN.m")
-            .InsertLineString("      M / W = " & Format(nA, "###0.00") & "×" & Format(Bd_dgz, "###0.00") & "×1000 = " & Format(fA_dgz, "###0.00") & "N/mm2")
+            .InsertLineString("      M / W = " & Format(nA, "###0.00") & "/" & Format(Bd_dgz, "###0.00") & "×1000 = " & Format(fA_dgz, "###0.00") & "N/mm2")
 
             ' Flag 1 means the bending check passed; any other value marks the report as failing.
             Input(nFileNum, nMark)
@@ -1111,7 +1114,7 @@ Public Class Jsj_LunKouBeam_DB
             .InsertLineString("")
             Input(nFileNum, fSum_Gk)
             .InsertString("最大支座力 N = (1.1×" & Format(fGk_gs, "###0.000"))
-            .InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(Qk_gs, "###0.00"))
+            .InsertString("+1.2×" & Format(Qk_gs, "###0.00"))
             .InsertString(")×" & Format(Gk_g, "###0.00"))
             .InsertString("=" & Format(fSum_Gk, "###0.000") & "kN")
             .InsertLineString("")
