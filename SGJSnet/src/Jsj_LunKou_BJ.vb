@@ -22,8 +22,8 @@ Public Class Jsj_LunKou_BJ
 
         Write_Jing_Book(strPath, strWork)
 
-        ' gblnOpt is only ever cleared in this class, by a failing check. The closing pass line is
-        ' written only if it is still True.
+        ' gblnOpt is only ever cleared in this class, by a failing or skipped check. The closing
+        ' pass line is written only if it is still True.
         If gblnOpt = True Then
             WriteW("建筑施工轮扣式钢管脚手架计算满足要求！", True, True, True)
         End If
@@ -342,6 +342,7 @@ Public Class Jsj_LunKou_BJ
         ' wrong marker is ignored and reading continues.
         If HasErr = True And strText20 <> "BigPole:" Then
             MsgBox("小横杆计算结果参数传输出错！")
+            gblnOpt = False
             Exit Sub
         End If
         '=======================================================================================
@@ -539,6 +540,7 @@ Public Class Jsj_LunKou_BJ
         ' Jumps to the end label, which here has the same effect as Exit Sub.
         If HasErr = True And strText20 <> "SmallPole:" Then
             MsgBox("小横杆计算结果参数传输出错！")
+            gblnOpt = False
             GoTo Lab_NEXT_30
 
         End If
@@ -729,6 +731,7 @@ Lab_NEXT_30:
 
         If HasErr = True And strText10 <> "LunKou_Result:" Then
             MsgBox("盘扣节点计算结果参数传输出错！")
+            gblnOpt = False
             Exit Sub
         End If
         '=======================================================================================
@@ -832,6 +835,7 @@ Lab_NEXT_30:
         Input(nFileNum, strText10)
         If HasErr = True And strText10 <> "LOAD:" Then
             MsgBox("荷载计算结果参数传输出错！")
+            gblnOpt = False
             Exit Sub
         End If
         '=======================================================================================
@@ -1087,6 +1091,7 @@ Lab_NEXT_30:
         ' written.
         If HasErr = True And strText10 <> "Pole_Result:" Then
             MsgBox("立杆计算结果参数传输出错！")
+            gblnOpt = False
             Exit Sub
         End If
 
@@ -1115,7 +1120,7 @@ Lab_NEXT_30:
         WriteZWL_U_D("　　 u —— 立杆计算长度附加系数，由脚手架的构造参数确定，u=" & Format(G_Pole_Leng, "###0.000") & "；", True, False)
         ' Example: l0 = 1.155 × 1.000 × 1.500 = 1.733 m.
         WriteZW_U_D("　　 l&0& —— 计算长度 (m),由公式 l&0& = k&0&uh 确定，l&0&=", False, False)
-        WriteZWL_U_D("=1.155×" & Format(G_Pole_Leng, "###0.000") & _
+        WriteZWL_U_D("1.155×" & Format(G_Pole_Leng, "###0.000") & _
                      "×" & Format(G_Pole_Wide, "###0.000") & "=" & _
                      Format(G_Pole_Gang, "###0.000") & "m；", True, False)
         '=====================================================================================
@@ -1202,7 +1207,7 @@ Lab_NEXT_30:
             WriteZWL_U_D("　　 u —— 立杆计算长度附加系数，由脚手架的构造参数确定，u=" & Format(G_Pole_Leng, "###0.000") & "；", True, False)
             WriteZW_U_D("　　 l&0& —— 计算长度 (m),由公式 l&0& = k&0&uh 确定，l&0&=", False, False)
 
-            WriteZWL_U_D("=1.155×" & Format(G_Pole_Leng, "###0.000") & _
+            WriteZWL_U_D("1.155×" & Format(G_Pole_Leng, "###0.000") & _
                          "×" & Format(G_Pole_Wide, "###0.000") & "=" & _
                          Format(G_Pole_Gang, "###0.000") & "m；", True, False)
             WriteZWL_U_D("　　 A —— 立杆净截面面积，A=" & Format(I_Pole_Total, "###0.000") & "cm#2#；", True, False)
@@ -1275,6 +1280,7 @@ Lab_NEXT_30:
         Input(nFileNum, strText10)
         If HasErr = True And strText10 <> "Lian_Result:" Then
             MsgBox("连墙件计算结果参数传输出错！")
+            gblnOpt = False
             Exit Sub
         End If
 
