@@ -251,7 +251,7 @@ Public Class Jsj_LunKou_HighA
         Call SetHead_2(False)
         mrt.InsertLineString("依据规范:", False)
         Call SetDefault(False)
-        ' Selectors 1, 2 and 3 choose a code list; any other value falls to the default list,
+        ' Selectors 1, 2, 3 and 4 choose a code list; any other value falls to the default list,
         ' which matches selector 1.
         If nMarkIndex = 1 Then
             mrt.InsertLineString("《建筑施工承插型轮扣式模板支架安全技术规程》T/CCIAT0003-2019", False)
@@ -271,7 +271,7 @@ Public Class Jsj_LunKou_HighA
             mrt.InsertLineString("《钢结构设计标准》GB50017-2017", False)
             mrt.InsertLineString("《混凝土结构设计规范》GB50010-2010", False)
             mrt.InsertLineString("《建筑地基基础设计规范》GB50007-2011", False)
-        ElseIf nMarkIndex = 3 Then
+        ElseIf nMarkIndex = 4 Then
             mrt.InsertLineString("《建筑施工轮扣式钢管支架安全技术规程》", False)
             mrt.InsertLineString("《建筑施工模板安全技术规范》JGJ 162-2008", False)
             mrt.InsertLineString("《建筑结构荷载规范》GB50009-2012", False)
@@ -335,9 +335,9 @@ Public Class Jsj_LunKou_HighA
         Call WriteZW_U_D(strInfo & "钢管强度折减系数为" & Data.getdata(Data.FindValue("LKZ钢管强度折减系数", "")) & "，", False, False)
         Call WriteZWL_U_D("结构重要性系数为" & Data.getdata(Data.FindValue("LKZ结构重要性系数", "")) & "。", True, False)
         Call WriteZW_U_D(strInfo & "面板厚度" & Data.getdata(Data.FindValue("LKZ面板厚度", "")) & "mm，", False, False)
-        Call WriteZW_U_D("剪切强度" & Data.getdata(Data.FindValue("LKZ面板剪切强度", "")) & "N/m#2#，", False, False)
-        Call WriteZW_U_D("抗弯强度" & Data.getdata(Data.FindValue("LKZ面板抗弯强度", "")) & "N/m#2#，", False, False)
-        Call WriteZWL_U_D("弹性模量" & Data.getdata(Data.FindValue("LKZ面板弹性模量", "")) & "N/m#2#。", True, False)
+        Call WriteZW_U_D("剪切强度" & Data.getdata(Data.FindValue("LKZ面板剪切强度", "")) & "N/mm#2#，", False, False)
+        Call WriteZW_U_D("抗弯强度" & Data.getdata(Data.FindValue("LKZ面板抗弯强度", "")) & "N/mm#2#，", False, False)
+        Call WriteZWL_U_D("弹性模量" & Data.getdata(Data.FindValue("LKZ面板弹性模量", "")) & "N/mm#2#。", True, False)
         ' Stored for later sections. The check just below reads the Data store again rather than
         ' using this field.
         blnWind = Val(Data.getdata(Data.FindValue("LKZ是否计算风载", "")))
@@ -621,6 +621,8 @@ Public Class Jsj_LunKou_HighA
         Call WriteDownNote("G1", False)
         Call mrt.InsertString("+N", False)
         Call WriteDownNote("G2", False)
+        Call mrt.InsertString("+N", False)
+        Call WriteDownNote("G3", False)
         Call mrt.InsertString(") = " & Format(NQk1, "###0.000") & "kN。", False)
         Call mrt.InsertLineString("", False)
 
@@ -1232,7 +1234,7 @@ Public Class Jsj_LunKou_HighA
         ' The support-force line reuses the loads and the span read for the moment. Only its
         ' result is read anew.
         mrt.InsertString("最大支座力 N = (1.1×" & Format(NQ1k, "###0.000"), False)
-        mrt.InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(nition, "###0.00"), False)
+        mrt.InsertString("+1.2×" & Format(nition, "###0.00"), False)
         mrt.InsertString(")×" & Format(NQ2K1, "###0.00"), False)
         mrt.InsertString("=" & Format(fZigFromM, "###0.000") & "kN", False)
         mrt.InsertLineString("", False)
