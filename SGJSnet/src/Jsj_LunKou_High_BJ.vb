@@ -235,9 +235,9 @@ Public Class Jsj_LunKou_High_BJ
             Call WriteZW_U_D(strBlank & "钢管强度折减系数为" & Data.getdata(Data.FindValue("BJLKZ钢管强度折减系数")) & "，")
             Call WriteZWL_U_D("结构重要性系数为" & Data.getdata(Data.FindValue("BJLKZ结构重要性系数")) & "。", True)
             Call WriteZW_U_D(strBlank & "面板厚度" & Data.getdata(Data.FindValue("BJLKZ面板厚度")) & "mm，")
-            Call WriteZW_U_D("剪切强度" & Data.getdata(Data.FindValue("BJLKZ面板剪切强度")) & "N/m#2#，")
-            Call WriteZW_U_D("抗弯强度" & Data.getdata(Data.FindValue("BJLKZ面板抗弯强度")) & "N/m#2#，")
-            Call WriteZWL_U_D("弹性模量" & Data.getdata(Data.FindValue("BJLKZ面板弹性模量")) & "N/m#2#。", True)
+            Call WriteZW_U_D("剪切强度" & Data.getdata(Data.FindValue("BJLKZ面板剪切强度")) & "N/mm#2#，")
+            Call WriteZW_U_D("抗弯强度" & Data.getdata(Data.FindValue("BJLKZ面板抗弯强度")) & "N/mm#2#，")
+            Call WriteZWL_U_D("弹性模量" & Data.getdata(Data.FindValue("BJLKZ面板弹性模量")) & "N/mm#2#。", True)
             ' Val returns 0 for empty or non-numeric text, so any setting other than 1 leaves wind
             ' out of the report.
             blnWind = Val(Data.getdata(Data.FindValue("BJLKZ是否计算风载")))
@@ -360,6 +360,8 @@ Public Class Jsj_LunKou_High_BJ
             Call WriteDownNote("G1")
             Call .InsertString("+N")
             Call WriteDownNote("G2")
+            Call .InsertString("+N")
+            Call WriteDownNote("G3")
             Call .InsertString(") = " & Format(e, "###0.000") & "kN。")
             Call .InsertLineString("")
 
@@ -851,7 +853,7 @@ Public Class Jsj_LunKou_High_BJ
             Call .InsertLineString("")
             Input(nFileNum, M)
             Call .InsertString("最大支座力 N = (1.1×" & Format(ql1, "###0.000"))
-            Call .InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(l, "###0.00"))
+            Call .InsertString("+1.2×" & Format(l, "###0.00"))
             Call .InsertString(")×" & Format(F, "###0.00"))
             Call .InsertString("=" & Format(M, "###0.000") & "kN")
             Call .InsertLineString("")
