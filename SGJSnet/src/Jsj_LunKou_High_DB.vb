@@ -238,9 +238,9 @@ Public Class Jsj_LunKou_High_DB
         WriteZWL_U_D("结构重要性系数为" & getdata(FindValue("BJLKZ结构重要性系数", "")) & "。", True, False)
 
         WriteZW_U_D(strPing & "面板厚度" & getdata(FindValue("BJLKZ面板厚度", "")) & "mm，", False, False)
-        WriteZW_U_D("剪切强度" & getdata(FindValue("BJLKZ面板剪切强度", "")) & "N/m#2#，", False, False)
-        WriteZW_U_D("抗弯强度" & getdata(FindValue("BJLKZ面板抗弯强度", "")) & "N/m#2#，", False, False)
-        WriteZWL_U_D("弹性模量" & getdata(FindValue("BJLKZ面板弹性模量", "")) & "N/m#2#。", True, False)
+        WriteZW_U_D("剪切强度" & getdata(FindValue("BJLKZ面板剪切强度", "")) & "N/mm#2#，", False, False)
+        WriteZW_U_D("抗弯强度" & getdata(FindValue("BJLKZ面板抗弯强度", "")) & "N/mm#2#，", False, False)
+        WriteZWL_U_D("弹性模量" & getdata(FindValue("BJLKZ面板弹性模量", "")) & "N/mm#2#。", True, False)
 
         ' Val of a blank or non-numeric entry gives 0, which means no wind. WriteBasicValue must
         ' run before WritePoleStability and WriteFrameStability, which test this value.
@@ -370,6 +370,8 @@ Public Class Jsj_LunKou_High_DB
         WriteDownNote("G1", False)
         frmTest.InsertString("+N", False)
         WriteDownNote("G2", False)
+        frmTest.InsertString("+N", False)
+        WriteDownNote("G3", False)
         frmTest.InsertString(") = " & Format$(fYNk, "###0.000") & "kN。", False)
         frmTest.InsertLineString("", False)
         '计算活荷载的标准值
@@ -866,7 +868,7 @@ Public Class Jsj_LunKou_High_DB
         Input(nFileNum, fGA5)
 
         frmTest.InsertString("最大支座力 N = (1.1×" & Format$(fGA1, "###0.000"), False)
-        frmTest.InsertString("+" & Format$(gfDeadL_XiShu, "###0.00") & "×" & Format$(fPQ3, "###0.00"), False)
+        frmTest.InsertString("+1.2×" & Format$(fPQ3, "###0.00"), False)
         frmTest.InsertString(")×" & Format$(fM1, "###0.00"), False)
         frmTest.InsertString("=" & Format$(fGA5, "###0.000") & "kN", False)
         frmTest.InsertLineString("", False)
