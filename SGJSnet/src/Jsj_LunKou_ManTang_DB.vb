@@ -43,7 +43,7 @@ Partial Public Class Jsj_LunKou_ManTang_DB : Inherits SGJSnet.ClsBK
         With frmTestMyControl.MyRechTxt1
             ' The title and the version line share the green colour; SetDefault restores normal
             ' text for the body.
-            WriteT1("盘扣满堂钢管脚手架计算书", False)
+            WriteT1("轮扣满堂钢管脚手架计算书", False)
             SetGreen_Color(False)
             WriteS_U_D(strTestVersionBookTitle, True, False)
             SetDefault(False)
