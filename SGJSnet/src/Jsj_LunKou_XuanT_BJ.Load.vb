@@ -261,7 +261,7 @@ Partial Public Class Jsj_LunKou_XuanT_BJ
             WriteZWL_U_D("　　 k&0& —— 计算长度附加系数，取1.155；", True)
             WriteZWL_U_D("　　 u —— 立杆计算长度附加系数，由脚手架的构造参数确定，u=" & Format(dblTmp3, "###0.000") & "；", True)
             WriteZW_U_D("　　 l&0& —— 计算长度 (m),由公式 l&0& = k&0&uh 确定，l&0&=", False)
-            WriteZWL_U_D("=1.155×" & Format(dblTmp3, "###0.000") & "×" & Format(dblTmp4, "###0.000") & "=" & Format(dblTmp6, "###0.000") & "m；", True)
+            WriteZWL_U_D("1.155×" & Format(dblTmp3, "###0.000") & "×" & Format(dblTmp4, "###0.000") & "=" & Format(dblTmp6, "###0.000") & "m；", True)
             WriteZWL_U_D("　　 A —— 立杆净截面面积，A=" & Format(dblTmp10, "###0.000") & "cm#2#；", True)
             WriteZWL_U_D("　　 W —— 立杆净截面模量(抵抗矩),W=" & Format(dblTmp7, "###0.000") & "cm#3#；", True)
             ' λ is shown as l0 in mm over i in mm: l0 (m)×1000 and i (cm)×10. For example, 2.000 m
@@ -314,13 +314,11 @@ Partial Public Class Jsj_LunKou_XuanT_BJ
                 WriteZWL_U_D("　　 k&0& —— 计算长度附加系数，取1.155；", True)
                 WriteZWL_U_D("　　 u —— 立杆计算长度附加系数，由脚手架的构造参数确定，u=" & Format(dblTmp3, "###0.000") & "；", True)
                 WriteZW_U_D("　　 l&0& —— 计算长度 (m),由公式 l&0& = k&0&uh 确定，l&0&=", False)
-                WriteZWL_U_D("=1.155×" & Format(dblTmp3, "###0.000") & "×" & Format(dblTmp4, "###0.000") & "=" & Format(dblTmp6, "###0.000") & "m；", True)
+                WriteZWL_U_D("1.155×" & Format(dblTmp3, "###0.000") & "×" & Format(dblTmp4, "###0.000") & "=" & Format(dblTmp6, "###0.000") & "m；", True)
                 WriteZWL_U_D("　　 A —— 立杆净截面面积，A=" & Format(dblTmp10, "###0.000") & "cm#2#；", True)
                 WriteZWL_U_D("　　 W —— 立杆净截面模量(抵抗矩),W=" & Format(dblTmp7, "###0.000") & "cm#3#；", True)
                 WriteZWL_U_D("     λ —— 长细比，为" & Format(dblTmp6 * 1000, "###0") & "/" & Format(dblTmp2 * 10, "###0") & "=" & Format(dblTmp8, "###0") & "；", True)
                 WriteZWL_U_D("     φ —— 轴心受压立杆的稳定系数,由长细比 λ 的结果查表得到" & Format(dblTmp9, "###0.000") & "；", True)
-                WriteZWL_U_D("     λ —— 由长细比，为" & Format(dblTmp6 * 1000, "###0") & "/" & Format(dblTmp2 * 10, "###0") & "=" & Format(dblTmp8, "###0") & "；", True)
-                WriteZWL_U_D("     φ —— 轴心受压立杆的稳定系数,由长细比 l&0&/i 的结果查表得到" & Format(dblTmp9, "###0.000") & "；", True)
 
                 Input(nFileNum, dblTmp1) 'Mw
                 WriteZWL_U_D("　　 M&w& —— 计算立杆段由风荷载设计值产生的弯矩，M&W&=" & Format(dblTmp1, "###0.000") & "kN.m；", True)
