@@ -78,6 +78,7 @@ Partial Public Class Jsj_LunKou_XuanT_BJ
         ' the order the file was written. Adding, dropping or moving one read shifts every later
         ' value.
         FileOpen(nFileNum, strFile, OpenMode.Input)
+        Try
         With frmTestMyControl.MyRechTxt1
             Call WriteBasicValue(nFileNum, strPath)
             Input(nFileNum, Lags)
@@ -245,7 +246,9 @@ Partial Public Class Jsj_LunKou_XuanT_BJ
             End If
         End With
 CloseFile:
+        Finally
         FileClose(nFileNum)
+        End Try
 
     End Sub
 
