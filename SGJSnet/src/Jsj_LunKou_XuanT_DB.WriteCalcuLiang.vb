@@ -228,7 +228,7 @@ Partial Public Class Jsj_LunKou_XuanT_DB
             Call SetDefault(False)
             .InsertLineString("", False)
 
-            .InsertLineString("        长杆总长度(m)    L =1.1×" + CStr(H) + "×(" + CStr(m) + "+" + CStr(la) + "×" + CStr(m) + "/" + CStr(hStep) + "-2×" + CStr(la) + "/" + CStr(hStep) + ")=" + Format(ll, "0.00"), False)
+            .InsertLineString("        长杆总长度(m)    L =1.1×" + CStr(H) + "×(" + CStr(m) + "+" + CStr(la) + "×" + CStr(m) + "/" + CStr(hStep) + "-" + CStr(hh) + "×" + CStr(la) + "/" + CStr(hStep) + ")=" + Format(ll, "0.00"), False)
             .InsertLineString("        小横杆数(根)     N1=1.1×(" + CStr(H) + "/" + CStr(sh * hStep) + "+" + CStr(dsh) + ")×" + CStr(m) + "=" + Format(n1, "0"), False)
 
             If n = 2 Then
