@@ -116,8 +116,9 @@ Public Class Jsj_Nacelle
         j_w1 = W1
         j_e1 = L2
         j_f1 = l3
-        ' The beam self weight is taken to act at the mid-length of the front plus rear arms.
-        j_Ls = (L2 + l3) / 2
+        ' The beam self weight is taken to act at the mid-length of the whole beam, measured from
+        ' the front fulcrum.
+        j_Ls = (l3 - L2) / 2
         J_s4 = Jsjt
 
         ' Wk = W0·μs·μz.
@@ -149,8 +150,8 @@ Public Class Jsj_Nacelle
             J_Tc = 2 * (J_Pk * L2 / l3) '用吊篮时前悬挂机构后支承点的拉压力（+为压，-为拉）
             J_Tg = W1 '平衡重型
             J_M1 = J_Pk '等效计算弯矩
-            ' The stabilizing moment is counterweight × rear arm plus beam weight acting at half
-            ' the total length.
+            ' The stabilizing moment is counterweight × rear arm plus beam weight acting at the
+            ' beam centroid, measured from the fulcrum.
             J_M = j_w1 * j_f1 + J_s4 * j_Ls '挑架尾部稳定力矩 
             J_Mh = J_M1 * j_e1 '倾覆力矩
             ' The ratio must be at least 3 for the stability check to pass.
@@ -205,7 +206,7 @@ Public Class Jsj_Nacelle
                               0.775, 0.77, 0.765, 0.76, 0.755, 0.75, 0.744, 0.739, 0.733, 0.728,
                               0.722, 0.716, 0.71, 0.704, 0.698, 0.692, 0.686, 0.68, 0.673, 0.667,
                               0.661, 0.654, 0.648, 0.641, 0.634, 0.626, 0.618, 0.611, 0.603, 0.595,
-                              0.558, 0.58, 0.573, 0.566, 0.558, 0.551, 0.544, 0.537, 0.53, 0.523,
+                              0.588, 0.58, 0.573, 0.566, 0.558, 0.551, 0.544, 0.537, 0.53, 0.523,
                               0.516, 0.509, 0.502, 0.496, 0.489, 0.483, 0.476, 0.47, 0.464, 0.458,
                               0.452, 0.446, 0.44, 0.434, 0.428, 0.423, 0.417, 0.412, 0.406, 0.401,
                               0.396, 0.391, 0.386, 0.381, 0.376, 0.371, 0.367, 0.362, 0.357, 0.353,
