@@ -784,7 +784,7 @@ Partial Public Class Jsj_PanKouBeam
             ' Example: F = 12.50 kN and c = 0.30 m give M = 3.75 kN·m. fM is read, not computed
             ' here.
             .InsertLineString(("      M=" & Format(fF, "###0.00") & "×" & Format(fC, "###0.00") & "=" & Format(fM, "###0.00") & " kN.m"), False)
-            .InsertLineString(("      M / W = " & Format(fM, "###0.00") & "×" & Format(fW, "###0.00") & "×1000 = " & Format(fSigma, "###0.00") & "N/mm2"), False)
+            .InsertLineString(("      M / W = " & Format(fM, "###0.00") & "/" & Format(fW, "###0.00") & "×1000 = " & Format(fSigma, "###0.00") & "N/mm2"), False)
             ' The pass flag comes from the file; this method only picks the wording and clears
             ' gblnOpt on failure.
             Input(nFileNum, nTemp)
@@ -1658,7 +1658,7 @@ Partial Public Class Jsj_PanKouBeam
             .InsertLineString("", False)
             Input(nFileNum, fTemp3)
             .InsertString("最大支座力 N = (1.1×" & Format(ft21, "###0.000"), False)
-            .InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(fTemp, "###0.00"), False)
+            .InsertString("+1.2×" & Format(fTemp, "###0.00"), False)
             .InsertString(")×" & Format(fb, "###0.00"), False)
             .InsertString("=" & Format(fTemp3, "###0.000") & "kN", False)
             .InsertLineString("", False)
