@@ -95,7 +95,7 @@ Partial Public Class Jsj_PanKouBeamGZNew2018 : Inherits ClsBK
             ' and span read for the moment above, so the support force uses the same inputs.
             Input(nFileNum, q22)
             .InsertString("最大支座力 N = (1.1×" & Format(q1, "###0.000"))
-            .InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(q0, "###0.00"))
+            .InsertString("+1.2×" & Format(q0, "###0.00"))
             .InsertString(")×" & Format(qj, "###0.00")) : .InsertString("=" & Format(q22, "###0.000") & "kN")
             .InsertLineString("")
 
@@ -242,7 +242,7 @@ Partial Public Class Jsj_PanKouBeamGZNew2018 : Inherits ClsBK
                 'q2 = (0.500+2.000+1.000)×1.200 = 4.200 kN/m
                 Input(nFileNum, dLive) : Input(nFileNum, dDead) : Input(nFileNum, QJ1) : Input(nFileNum, Q11) : Input(nFileNum, Q1)
                 Input(nFileNum, Q12) : Input(nFileNum, Q21) : Input(nFileNum, Q22) : Input(nFileNum, Q2)
-                .InsertString("静荷载标准值 q1 = " & Format(Q11, "###0.000")) : .InsertString("×" & Format(dLive, "###0.000"))
+                .InsertString("静荷载标准值 q1 = " & Format(Q11, "###0.000")) : .InsertString("×" & Format(QJ1, "###0.000")) : .InsertString("×" & Format(dLive, "###0.000"))
                 .InsertString("=" & Format(Q1, "###0.000") & "kN/m") : .InsertLineString("")
                 .InsertString("活荷载标准值 q2 = (" & Format(dDead, "###0.000") & "+" & Format(Q21, "###0.000"))
                 .InsertString("+" & Format(Q22, "###0.000")) : .InsertString(")×" & Format(Q12, "###0.000"))
