@@ -52,6 +52,7 @@ Partial Public Class Jsj_PanKouBeamGZNew2018
         ' fRate is the slab-side longitudinal spacing divided by the beam pole spacing along the
         ' span. Both values come from the input form, not from the data file.
         Dim fRate As Single = Val(getdata(FindValue("盘扣式梁两侧板底纵距", ""))) / Val(getdata(FindValue("盘扣式立杆梁跨度方向间距1", "")))
+        If Single.IsInfinity(fRate) Or Single.IsNaN(fRate) Then fRate = 0
         ' This rounds up once the fraction reaches 0.2. For example, 1.2/0.9 = 1.33 gives
         ' Int(2.13) = 2, and 0.9/0.9 gives Int(1.8) = 1.
         nTimes = Int(fRate + 0.8)
@@ -399,8 +400,8 @@ Partial Public Class Jsj_PanKouBeamGZNew2018
             .InsertLineString("", False)
 
             If nGYangGan = 0 Or nGYangGan = 1 Then
-                ' The file is checked under strPath but inserted from strWork.
-                If Not (Dir(strPath & "yCAL_BEAM_H.WMF") = "") Then
+                ' The file is checked and inserted from strWork.
+                If Not (Dir(strWork & "yCAL_BEAM_H.WMF") = "") Then
                     Call WriteSpace(16, False)
                     Call PowerBmp.Pow_InsertBmpFile(strWork + "yCAL_BEAM_H.WMF", 100, 100, True, False)
                     .InsertLineString("           盘扣式梁模板支撑架立面简图", False)
