@@ -106,7 +106,7 @@ Partial Public Class Jsj_PanKouBeamGZNew2021
             End If
 
             '《施工脚手架通用规范》GB55023-2022
-            WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
+            If nMark_GuiFan <> 2 Then WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
 
             '《承插型盘扣式钢管支架构件》JG/T 503-2016
             rt.InsertLineString("《承插型盘扣式钢管支架构件》JG/T 503-2016", False)
@@ -302,7 +302,7 @@ Partial Public Class Jsj_PanKouBeamGZNew2021
             rt.InsertLineString("", False)
             If fLiangDiZengJi = 0 Or fLiangDiZengJi = 1 Then
                 '输入简图外部存放于安装目录下子目录BMP\图号.bmp
-                If Dir(strPath & "yCAL_BEAM_H.WMF") <> "" Then
+                If Dir(strWork & "yCAL_BEAM_H.WMF") <> "" Then
                     WriteSpace(16, False)
                     PowerBmp.Pow_InsertBmpFile(strWork & "yCAL_BEAM_H.WMF", 100, 100, True, False)
                     rt.InsertLineString("           盘扣式梁模板支撑架立面简图", False)
