@@ -160,7 +160,7 @@ Inherits ClsBK
             ' expression reuse the values just read for the moment.
             Input(nFileNum, fM)
             .InsertString("最大支座力 N = (1.1×" & VB.Format(fGK1, "###0.000"), False)
-            .InsertString("+" & VB.Format(gfDeadL_XiShu, "###0.00") & "×" & VB.Format(fA, "###0.00"), False)
+            .InsertString("+1.2×" & VB.Format(fA, "###0.00"), False)
             .InsertString(")×" & VB.Format(fL, "###0.00"), False)
             .InsertString("=" & VB.Format(fM, "###0.000") & "kN", False)
             .InsertLineString("", False)
