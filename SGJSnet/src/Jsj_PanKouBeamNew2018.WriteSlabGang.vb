@@ -166,7 +166,7 @@ Partial Public Class Jsj_PanKouBeamNew2018
             ' fq3 and fq still hold the values read for the moment line above; only the result is
             ' read anew.
             .InsertString("最大支座力 N = (1.1×" & Format(fq3, "###0.000"), False)
-            .InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(fq, "###0.00"), False)
+            .InsertString("+1.2×" & Format(fq, "###0.00"), False)
             .InsertString(")×" & Format(fMemberB, "###0.00"), False)
             .InsertString("=" & Format(fMemberSpan, "###0.000") & "kN", False)
             .InsertLineString("", False)
