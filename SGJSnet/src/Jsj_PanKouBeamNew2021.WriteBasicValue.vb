@@ -244,7 +244,7 @@ Partial Public Class Jsj_PanKouBeamNew2021
 			If nSetMark = 0 Or nSetMark = 1 Then
 				' If the sketch file is missing, the sketch and its caption are left out without
 				' any message.
-				If Dir(strPath & "yCAL_BEAM_H.WMF") <> "" Then
+				If Dir(strWork & "yCAL_BEAM_H.WMF") <> "" Then
 					WriteSpace(16, False)
 					PowerBmp.Pow_InsertBmpFile(strWork & "yCAL_BEAM_H.WMF", 100, 100, True, False)
 					MyRechTxt2.InsertLineString("           盘扣式梁模板支撑架立面简图", False)
