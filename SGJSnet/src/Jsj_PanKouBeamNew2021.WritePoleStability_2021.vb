@@ -62,7 +62,7 @@ Partial Public Class Jsj_PanKouBeamNew2021
         ElseIf iFlage = 10 Then  '单槽钢
             Input(nFileNum, fLoad)
             WriteSpace(16, False)
-            MyRechTxt.InsertString("双槽钢托梁的最大支座反力 N", False)
+            MyRechTxt.InsertString("单槽钢托梁的最大支座反力 N", False)
             WriteDownNote("1", False)
             MyRechTxt.InsertString("=" & Format(fLoad, "###0.000") & "kN (已经包括组合系数)", False)
             MyRechTxt.InsertLineString("", False)
