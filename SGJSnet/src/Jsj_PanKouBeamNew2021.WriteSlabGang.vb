@@ -144,7 +144,7 @@ Partial Public Class Jsj_PanKouBeamNew2021
             FileSystem.Input(nFileNum, N)
 
             .InsertString("最大支座力 N = (1.1×" & Format(f1, "###0.000"), False)
-            .InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(V, "###0.00"), False)
+            .InsertString("+1.2×" & Format(V, "###0.00"), False)
             .InsertString(")×" & Format(f2, "###0.00"), False)
             .InsertString("=" & Format(N, "###0.000") & "kN", False)
 
