@@ -88,6 +88,8 @@ Partial Public Class Jsj_PanKou_High2021
             WriteDownNote("G1", False)
             .InsertString("+N", False)
             WriteDownNote("G2", False)
+            .InsertString("+N", False)
+            WriteDownNote("G3", False)
             .InsertString(") = " & Format(gfG2, "###0.000") & "kN。", False)
             .InsertLineString("", False)
             SetBlackBold(False)
