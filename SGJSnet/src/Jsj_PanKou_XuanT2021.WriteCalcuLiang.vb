@@ -205,7 +205,7 @@ Partial Public Class Jsj_PanKou_XuanT2021
             SetDefault(False)
             .InsertLineString("", False)
 
-            .InsertLineString("        " & "长杆总长度(m)    L =1.1×" & CStr(h1) & "×(" & CStr(DDN1) & "+" & CStr(ddn2) & "×" & CStr(DDN1) & "/" & CStr(d1) & "-2×" & CStr(ddn2) & "/" & CStr(d1) & ")=" & Format(PP_H, "0.00"), False)
+            .InsertLineString("        " & "长杆总长度(m)    L =1.1×" & CStr(h1) & "×(" & CStr(DDN1) & "+" & CStr(ddn2) & "×" & CStr(DDN1) & "/" & CStr(d1) & "-" & CStr(zong) & "×" & CStr(ddn2) & "/" & CStr(d1) & ")=" & Format(PP_H, "0.00"), False)
             .InsertLineString("        " & "小横杆数(根)     N1=1.1×(" & CStr(h1) & "/" & CStr(Hang * d1) & "+" & CStr(bzdy) & ")×" & CStr(DDN1) & "=" & Format(nn, "0"), False)
             If MN = 2 Then
                 .InsertLineString("        " & "直角扣件数(个)   N2=2.2×(" & CStr(h1) & "/" & CStr(d1) & "+ 1)×" & CStr(DDN1) & "=" & Format(nnn, "0"), False)
