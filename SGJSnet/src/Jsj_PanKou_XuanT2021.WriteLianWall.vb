@@ -286,7 +286,6 @@ Partial Public Class Jsj_PanKou_XuanT2021
                 Input(nFileNum, N_xu)
                 Input(nFileNum, N_xu)
                 Input(nFileNum, N_xu)
-                Input(nFileNum, N_xu)
                 Input(nFileNum, K1)
                 Input(nFileNum, K2)
                 Input(nFileNum, N_xu)
