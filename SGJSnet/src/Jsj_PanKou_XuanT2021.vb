@@ -326,7 +326,7 @@ Partial Public Class Jsj_PanKou_XuanT2021
             Else
                 .InsertLineString("《建筑施工承插型盘扣式钢管支架安全技术规程》JGJ231-2010")
             End If
-            WriteZWL("《施工脚手架通用规范》GB55023-2022", True)
+            If nMark_GuiFan <> 2 Then WriteZWL("《施工脚手架通用规范》GB55023-2022", True)
             .InsertLineString("《承插型盘扣式钢管支架构件》JG/T 503-2016")
             .InsertLineString("《建筑施工模板安全技术规范》JGJ 162-2008")
             .InsertLineString("《建筑结构荷载规范》GB50009-2012")
