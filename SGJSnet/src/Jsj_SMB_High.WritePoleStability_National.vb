@@ -784,9 +784,9 @@ Partial Public Class Jsj_SMB_High
         rec.InsertString(Format(Sec_i * 10, "###0.0") + "=", False)
         rec.InsertString(Format(stl, "###0"), False)
 
-        ' The limit of 150 is strict, so exactly 150 fails.
-        If stl < 150 Then
-            rec.InsertString(" <150", False)
+        ' The limit of 150 is inclusive, so exactly 150 passes.
+        If stl <= 150 Then
+            rec.InsertString(" ≤150", False)
             SetRed_Color(False)
             rec.InsertString("     满足要求!", False)
         Else
@@ -944,7 +944,7 @@ Partial Public Class Jsj_SMB_High
                 Input(nFileNum, gfDead_P2)
                 Input(nFileNum, Wind_PoleNM_D_Live)
                 Input(nFileNum, gfDeadJia_Live_P)
-                Me.WriteZWL_U_D("N" + "&w&" + " = " + Format(fDeadL_XiShu, "###0.000") + "×" + Format(gfDead_P1, "###0.000") + "+" + Format(fDeadL_XiShu, "###0.000") + "×" + Format(gfDead_P2, "###0.000") + "+" + Format(fLiveL_XiShu, "###0.00") + "×0.6×" & Format(Wind_PoleNM_D_Live, "###0.000") & "=" & Format(gfDeadJia_Live_P, "###0.000") & "kN", True, False)
+                Me.WriteZWL_U_D("N" + "&w&" + " = " + Format(fDeadL_XiShu, "###0.000") + "×" + Format(gfDead_P1, "###0.000") + "+" + Format(fLiveL_XiShu, "###0.000") + "×" + Format(gfDead_P2, "###0.000") + "+" + Format(fLiveL_XiShu, "###0.00") + "×0.6×" & Format(Wind_PoleNM_D_Live, "###0.000") & "=" & Format(gfDeadJia_Live_P, "###0.000") & "kN", True, False)
             Else
                 Input(nFileNum, gfDead_P1)
                 Input(nFileNum, gfDead_P2)
