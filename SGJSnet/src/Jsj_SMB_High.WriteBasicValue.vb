@@ -198,7 +198,7 @@ Partial Public Class Jsj_SMB_High
         ' flt2 here holds the strength reduction factor; later reads overwrite it.
         Input(nFileNum, flt2)
 
-        myRechTxt1.InsertString("钢管强度为205.0 N/mm", False)
+        myRechTxt1.InsertString("钢管强度为" & Format(fSteelT_Strength, "###0.0") & " N/mm", False)
         WriteUpNote("2", False)
         myRechTxt1.InsertString("，钢管强度折减系数取" & Format(flt2, "###0.00") & "。", False)
         myRechTxt1.InsertLineString("", False)
