@@ -135,9 +135,9 @@ Partial Public Class Jsj_SMB_High_BeamGZ
             .InsertString(Format(flam, "###0"))
 
             ' λ comes from the file, not from the printed ratio. A value of exactly 150 takes the
-            ' failing branch.
-            If flam < 150 Then
-                .InsertString(" <150")
+            ' passing branch.
+            If flam <= 150 Then
+                .InsertString(" ≤150")
                 WriteW("     长细比验算满足要求!", True, True)
             Else
                 .InsertString(" >150")
