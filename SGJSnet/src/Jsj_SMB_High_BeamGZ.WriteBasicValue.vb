@@ -229,7 +229,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
             ' The reduction factor read just above is shown with two decimals, so 0.9 appears as
             ' "0.90". Each "N/mm" or "kN/m" unit is followed by a separate WriteUpNote call that
             ' writes its exponent.
-            .InsertString("钢管强度为205.0 N/mm", False)
+            .InsertString("钢管强度为" & Format(fSteelT_Strength, "###0.0") & " N/mm", False)
             WriteUpNote("2", False)
             .InsertString("，钢管强度折减系数取" & Format(fYanShen, "###0.00") & "。", False)
             .InsertLineString("", False)
