@@ -366,7 +366,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 WriteDownNote("w", False)
                 m_RecTxt2.InsertString("=" & Format(fDeadL_XiShu, "###0.000") & "×" & Format(fTemp1, "###0.000"), False)
                 m_RecTxt2.InsertString("+" & Format(fLiveL_XiShu, "###0.000") & "×" & Format(fTemp2, "###0.000"), False)
-                m_RecTxt2.InsertString("+0.9×" & Format(fDeadL_XiShu, "###0.000") & "×" & Format(fWindMoment, "###0.000"), False)
+                m_RecTxt2.InsertString("+0.9×" & Format(fLiveL_XiShu, "###0.000") & "×" & Format(fWindMoment, "###0.000"), False)
                 m_RecTxt2.InsertString("/" & Format(fTemp3, "###0.000"), False)
                 m_RecTxt2.InsertString("=" & Format(fNw, "###0.000") & "kN", False)
                 m_RecTxt2.InsertLineString("", False)
