@@ -181,10 +181,10 @@ Partial Public Class Jsj_SMB_High_BeamGZ
         a.InsertLineString("纵向或横向水平杆与立杆连接时，扣件的抗滑承载力按照下式计算:", False)
         WriteSpace(32, False)
         ' When bln is True, the formula shows γ0 and the reaction is multiplied by gfImp_XiShu.
-        ' When it is False, the reaction is used as read.
+        ' When it is False, the reaction is used as read, apart from the 1.05 factor for a mark of 2.
         If bln = False Then
-            ' A mark of 2 only changes the printed formula to include 1.05. RcR below is compared
-            ' without that factor.
+            ' A mark of 2 changes the printed formula to include 1.05, and RcR below is multiplied
+            ' by that factor before it is compared.
             If nMark = 2 Then
                 WriteZW_U_D("1.05R ≤ R&c&", False, False)
             Else
@@ -225,6 +225,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 + Format(fR, "###0.00") + "=" + Format(gfImp_XiShu * fR, "###0.00") + "kN", False, False)
             End If
             a.InsertLineString("", False)
+            If nMark = 2 Then RcR = 1.05 * RcR
             ' This read consumes the next field so later sections stay aligned. Its value does not
             ' affect the comparison below.
             Input(nFileNum, nMark)
