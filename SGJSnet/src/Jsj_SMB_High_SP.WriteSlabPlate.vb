@@ -74,7 +74,7 @@ Partial Public Class Jsj_SMB_High_SP
                 .InsertString("×" & Format(hc2, "###0.000"), False)
                 .InsertString("+" & Format(wPlate2, "###0.000"), False)
                 .InsertString("×" & Format(hc2, "###0.000"), False)
-                If nMark_GuiFan = 3 Or nMark_GuiFan = 5 Then
+                If nMark_GuiFan = 1 Then
                     .InsertString(")=" & Format(qq1, "###0.000") & "kN/m", False) '规范81
                 Else
                     .InsertString("=" & Format(qq1, "###0.000") & "kN/m", False) '规范81
