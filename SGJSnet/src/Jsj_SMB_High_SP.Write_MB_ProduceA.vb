@@ -327,7 +327,7 @@ Partial Public Class Jsj_SMB_High_SP
 
         Call WriteZWL("立杆基础底面的平均压力应满足下式的要求", True, False)
         Call WriteZWL_U_D("                   p ≤ f&g&", True, False)
-        Input(nFileNum, strTmp)
+        Input(nFileNum, fLBX)
         Call WriteZWL_U_D("其中  p —— 立杆基础底面的平均压力 (kN/m#2#)，p = N/A；p = " & Format(fLBX, "###0.00"), True, False)
         Input(nFileNum, fLBX)
         Call WriteZWL_U_D("      N&ut& —— 上部结构传至基础顶面的轴向力设计值 (kN)；N = " & Format(fLBX, "###0.00"), True, False)
