@@ -232,7 +232,7 @@ Partial Public Class Jsj_SMB_High_SP
             WriteZWL_U_D("　提醒：该间距不应超过0.2m，，当遇有障碍扫地杆不能拉通时，b应取上层拉通扫地杆至底座底部的最大间距，并进行构造加固，支架高度亦应取最大值。因本软件依据的标准可在立杆顶层顶步设置搭接调整立杆长度，故立杆底部不应设置底托支撑。", True, False)
             WriteZWL_U_D("", True, False)
             WriteZW_U_D("　采用的钢管类型为 φ" & fSteelD_out & "×" & fSteelD_Thick, False, False)
-            WriteZWL_U_D("　钢管强度为205.0 N/mm#2#,", True, False)
+            WriteZWL_U_D("　钢管强度为" + VB.Format(fSteelT_Strength, "###0.0") + " N/mm#2#,", True, False)
             If nG1_Max_KZC = 0 Then
                 WriteZWL_U_D("　模板支架计算考虑单层模板支架。 ", True, False)
             Else
