@@ -122,7 +122,8 @@ Partial Public Class Jsj_SMB_High_SP
         ' 1 the quotient is 0/0 and Single arithmetic gives NaN.
         ALPHA_ST = 1.2 * f_FH * (1 - fi_BZ ^ nZj) / (1 - fi_BZ)
         ALPHA_X = ALPHA_ST
-        ' wk uses ALPHA_ST as the shape coefficient and βz = 1.0.
+        If nWindType = 2 Then ALPHA_X = 1
+        ' wk uses ALPHA_X as the shape coefficient and βz = 1.0.
         w2 = 1.0 * LcLPTuo * ALPHA_X * w0
         ' Wind on the full frame height H over one bay, lumped at the frame top.
         Nf = w2 * LXG * d_RNL_F
@@ -142,7 +143,7 @@ Partial Public Class Jsj_SMB_High_SP
         ' m counts the poles whose extra axial force is compressive. n = 4 gives m = 1, and n = 5
         ' gives m = 2. Integer division detects an even n.
         nLgNum = nLgAdd + 4
-        If nLgNum = nLgNum \ 2 * 2 Then
+        If nLgNum = (nLgNum \ 2) * 2 Then
             mLg = CInt(nLgNum / 2 - 1)
         Else
             mLg = CInt((nLgNum - 1) / 2)
