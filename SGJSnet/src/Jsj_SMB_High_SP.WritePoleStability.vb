@@ -256,6 +256,7 @@ Partial Public Class Jsj_SMB_High_SP
                     PowerBmp.InsertLaDing(strPath, 6, False)
                     SetGreen_Color(False)
                     .InsertString(" > [f],不满足要求!", False)
+                    gblnOpt = False
                 End If
 
                 .InsertLineString("", False)
