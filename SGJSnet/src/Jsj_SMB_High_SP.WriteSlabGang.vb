@@ -111,6 +111,7 @@ Partial Public Class Jsj_SMB_High_SP
                                  "也可通过调整立杆间距、数量，降低受力至V&6& < " & Format(fKouJian_Str * 12.0 / 8.0, "###0.00") & "kN，" & _
                                  "再采用扣件抗滑连接模式。", True, False)
                     WriteW("单扣件和双扣件抗滑承载力的设计计算不满足要求!", False, True, True)
+                    gblnOpt = False
                 End If
                 WriteZWL("提示：扣件紧固螺栓拧紧力矩应符合 40N.m<M<65N.m，并抗滑扣件必须全数做拧紧力矩检查验收。", True, False)
             End If
