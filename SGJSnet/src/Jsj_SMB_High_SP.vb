@@ -61,8 +61,6 @@ Partial Public Class Jsj_SMB_High_SP
 
                 .InsertLineString("《建筑施工木脚手架安全技术规范》JGJ 164-2008")
 
-                .InsertLineString("《建筑施工模板安全技术规范》JGJ 162-2008")
-
                 .InsertLineString("《混凝土结构工程施工规范》GB 50666-2011")
 
             ElseIf nMark_GuiFan = 1 Then
@@ -116,7 +114,7 @@ Partial Public Class Jsj_SMB_High_SP
             SetDefault()
 
             Input(nFileNum, vPGangG)
-            .InsertString("钢管强度为205.0 N/mm")
+            .InsertString("钢管强度为" + Format(fSteelT_Strength, "###0.0") + " N/mm")
             WriteUpNote("2")
             .InsertString("，钢管强度折减系数取" + Format(vPGangG, "###0.00") + "。")
 
