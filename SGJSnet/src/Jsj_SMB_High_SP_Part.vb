@@ -386,7 +386,7 @@ Partial Public Class Jsj_SMB_High_SP
 
         ElseIf nMark = 2 Then
             Call SetHead_2(False)
-            If nMark_LG = 6 Or nMark_LG = 7 Then
+            If nMark_LG = 6 Or nMark_LG = 7 Or nMark_LG = 8 Or nMark_LG = 9 Then
                 Call myRechText.InsertLineString("四、立杆的稳定性计算", False)
             Else
                 Call myRechText.InsertLineString("五、立杆的稳定性计算", False)
@@ -398,7 +398,7 @@ Partial Public Class Jsj_SMB_High_SP
             Input(nFileNum, nMark_JiChu)
             If nMark_JiChu = 1 Then
                 Call SetHead_2(False)
-                If nMark_LG = 6 Or nMark_LG = 7 Then
+                If nMark_LG = 6 Or nMark_LG = 7 Or nMark_LG = 8 Or nMark_LG = 9 Then
                     Call myRechText.InsertLineString("五、基础承载力计算", False)
                 Else
                     Call myRechText.InsertLineString("六、基础承载力计算", False)
