@@ -264,6 +264,7 @@ Partial Public Class Jsj_SMB_Jia
         Else
             txtCtrl.InsertLineString("", False)
 
+            SetBlackBold(False)
             WriteT3("3.不考虑风荷载时,立杆的轴向压力设计值计算公式", False)
             txtCtrl.InsertLineString("", False)
 
