@@ -363,7 +363,7 @@ Partial Public Class Jsj_SMB_Jia
             Input(nFileNum, fMt)
             Input(nFileNum, fWn)
             Input(nFileNum, fP) '强度
-            WriteS_U_D("非顶部立杆段：u&2&=" & fUO2 & ",l&0&=" & fL & "m；", True, False)
+            WriteS_U_D("非顶部立杆段：u&2&=" & VB.Format(fUO2, "###0.000") & ",l&0&=" & VB.Format(fL, "###0.000") & "m；", True, False)
             mySmallControl.InsertString("     ", False) : Call PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & VB.Format(fL * 1000, "###0") & "/" & VB.Format(fi * 10, "###0.0") & "=" & VB.Format(fLamda, "###0.000"), True, False)
 
@@ -499,15 +499,16 @@ Partial Public Class Jsj_SMB_Jia
         ' is not divided by k, and the limit here is 150.
         Input(nFileNum, fOpenLamda)
         mySmallControl.InsertString("     ", False) : Call PowerBmp.InsertLaDing(strPath, 7, False) : mySmallControl.InsertString(" —— 长细比，为", False) : mySmallControl.InsertString(VB.Format(fL0 * 1000, "###0") & "/", False) : mySmallControl.InsertString(VB.Format(fi2 * 10, "###0.0") & "=", False) : mySmallControl.InsertString(VB.Format(fOpenLamda, "###0"), False)
-        ' A value of exactly 150 goes to the second branch and prints ">150".
-        If fOpenLamda < 150 Then
-            mySmallControl.InsertString(" <150", False)
+        ' A value of exactly 150 passes.
+        If fOpenLamda <= 150 Then
+            mySmallControl.InsertString(" ≤150", False)
             SetRed_Color(False)
             mySmallControl.InsertString("     满足要求!", False)
         Else
             mySmallControl.InsertString(" >150", False)
             SetGreen_Color(False)
             mySmallControl.InsertString("     不满足要求!", False)
+            gblnOpt = False
         End If
         mySmallControl.InsertLineString("", False)
 
