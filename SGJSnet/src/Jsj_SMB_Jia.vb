@@ -8,9 +8,10 @@ Partial Public Class Jsj_SMB_Jia
     Private SMB_ONE As New Jsj_SMB_High()
 
     Private Value As Single
+    Private LiveValue As Single
     Public Property fDeadL_XiShu() As Single
         Get
-            gfLiveL_XiShu = Value
+            Return Value
         End Get
         Set(ByVal Value As Single)
             Me.Value = Value
@@ -19,10 +20,10 @@ Partial Public Class Jsj_SMB_Jia
 
     Public Property fLiveL_XiShu() As Single
         Get
-            gfLiveL_XiShu = Value
+            Return LiveValue
         End Get
         Set(ByVal Value As Single)
-            Me.Value = Value
+            LiveValue = Value
         End Set
     End Property
 
