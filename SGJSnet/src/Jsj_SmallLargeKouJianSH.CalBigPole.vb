@@ -222,7 +222,7 @@ Partial Public Class Jsj_SmallLargeKouJianSH
                 .InsertString("集中荷载标准值最不利分配引起的最大挠度", False)
                 .InsertLineString("", False)
                 .InsertString("    V", False)
-                WriteDownNote("1", False)
+                WriteDownNote("2", False)
                 ' These coefficients pair with the N1 diagrams inserted above. Any other N1
                 ' prints the value with no coefficient.
                 If N1 = 1 Then
