@@ -48,7 +48,7 @@ Partial Public Class Jsj_SmallLargeKouJianSH
             Input(nFileNum, tmpSingle)
             WriteZWL_U_D("　   　 g&k& —— 每米立杆承受的结构自重标准值，g&k& = " & Format(tmpSingle, "###0.000") & "kN/m；", True, False)
             If nMark_Xiehe = 2 Or nMark_Xiehe = 3 Then
-                WriteZWL_U_D("　   　 N&Xie& —— 轴向力钢丝绳卸荷部分，　    N&Qk& = " & Format(ff_Xiehe, "###0.000") & "kN；", True, False)
+                WriteZWL_U_D("　   　 N&Xie& —— 轴向力钢丝绳卸荷部分，　    N&Xie& = " & Format(ff_Xiehe, "###0.000") & "kN；", True, False)
             End If
             ' The compressive strength comes from the m_fStre_Des field, not from the file, so
             ' nothing is read for it here.
@@ -89,7 +89,7 @@ Partial Public Class Jsj_SmallLargeKouJianSH
                 Input(nFileNum, tmpSingle)
                 WriteZWL_U_D("　　   M&wk& —— 计算立杆段由风荷载标准值产生的弯矩，M&wk& = " & Format(tmpSingle, "###0.000") & "kN.m；", True, False)
                 If nMark_Xiehe = 2 Or nMark_Xiehe = 3 Then
-                    WriteZWL_U_D("　   　 N&Xie& —— 轴向力钢丝绳卸荷部分，　    N&Qk& = " & Format(ff_Xiehe, "###0.000") & "kN；", True, False)
+                    WriteZWL_U_D("　   　 N&Xie& —— 轴向力钢丝绳卸荷部分，　    N&Xie& = " & Format(ff_Xiehe, "###0.000") & "kN；", True, False)
                 End If
                 WriteZWL_U_D("　   　 σ —— 钢管立杆抗压强度设计值，σ = " & Format(m_fStre_Des, "###0.00") & "N/mm#2#；", True, False)
 
