@@ -210,11 +210,11 @@ Public Class Jsj_TiaoDiaoSH
         SetDefault(False)
         WriteZWL_U_D(String.Format("    M = {0:f}×{1:f}#2#/8 = {2:f} kN.m", Rvk_Gk, L2B, Rb), True, False)
         WriteZWL_U_D(String.Format("    σ= {0:f}×10#6#/{1:f} = {2:f} N/mm#2#", Rb, b0 * 1000, A_vs), True, False)
-        ' The limit is strict, so a stress of exactly 205 N/mm2 fails.
-        If A_vs < 205 Then
-            WriteW("小横杆的计算强度小于205N/mm#2#,满足要求!", True, True, False)
+        ' The limit is strict, so a stress equal to 205 N/mm2 times the reduction factor fails.
+        If A_vs < 205 * fxiuzheng2B Then
+            WriteW("小横杆的计算强度小于" & Format(205 * fxiuzheng2B, "###0.##") & "N/mm#2#,满足要求!", True, True, False)
         Else
-            WriteW("小横杆的计算强度大于205N/mm#2#,不满足要求!", False, True, True)
+            WriteW("小横杆的计算强度大于" & Format(205 * fxiuzheng2B, "###0.##") & "N/mm#2#,不满足要求!", False, True, True)
             gblnOpt = False
         End If
 
@@ -257,10 +257,10 @@ Public Class Jsj_TiaoDiaoSH
         SetDefault(False)
         WriteZWL_U_D(String.Format("    M = {0:f}×{1:f}#2#/8 = {2:f} kN.m", Rvk_Gk_D, N2B, Mq2B), True, False)
         WriteZWL_U_D(String.Format("    σ= {0:f}×10#6#/{1:f} = {2:f} N/mm#2#", Mq2B, b0 * 1000, Rdj), True, False)
-        If Rdj < 205 Then
-            WriteW("大横杆的计算强度小于205N/mm#2#,满足要求!", True, True, False)
+        If Rdj < 205 * fxiuzheng2B Then
+            WriteW("大横杆的计算强度小于" & Format(205 * fxiuzheng2B, "###0.##") & "N/mm#2#,满足要求!", True, True, False)
         Else
-            WriteW("大横杆的计算强度大于205N/mm#2#,不满足要求!", False, True, True)
+            WriteW("大横杆的计算强度大于" & Format(205 * fxiuzheng2B, "###0.##") & "N/mm#2#,不满足要求!", False, True, True)
             gblnOpt = False
         End If
 
@@ -300,10 +300,10 @@ Public Class Jsj_TiaoDiaoSH
         WriteZWL_U_D(String.Format("其中 F —— 立杆的轴心拉力设计值，F={0:f}kN", NtLiGan), True, False)
         WriteZWL_U_D(String.Format("　　 A —— 立杆净截面面积，A = {0:f}cm#2#", n0), True, False)
         WriteZWL_U_D(String.Format("　　 σ —— 钢管立杆受拉强度计算值 (N/mm#2#)"), True, False)
-        WriteZWL_U_D(String.Format("　　[f] —— 钢管立杆抗拉强度设计值，[f]=205N/mm#2#"), True, False)
+        WriteZWL_U_D(String.Format("　　[f] —— 钢管立杆抗拉强度设计值，[f]={0}N/mm#2#", Format(205 * fxiuzheng2B, "###0.##")), True, False)
         WriteZWL(String.Format("经计算得到: "), True, False)
         WriteZWL_U_D(String.Format("    σ = {0:f}/{1:f} = {2:f} N/mm#2#", NtLiGan * 1000, n0 * 100, stress), True, False)
-        If stress < 205 Then
+        If stress < 205 * fxiuzheng2B Then
             WriteW(" 架体立杆的抗拉强度计算 σ < [f],满足要求!", True, True, False)
         Else
             WriteW(" 架体立杆的抗拉强度计算 σ> [f],不满足要求! ", False, True, True)
