@@ -505,9 +505,16 @@ Partial Public Class Jsj_TiaoDiaoSH_bak
         WriteUpNote("2", False)
         UsrRtf2.InsertLineString("", False)
 
-        ' This flag is read to keep the file position for the next record. This method writes no
-        ' verdict from it and leaves gblnOpt unchanged.
+        ' The file decides pass or fail through this flag. Any value other than 1 counts as a
+        ' failure.
         Input(nFileNum, JZLB)
+        If JZLB = 1 Then
+            WriteW("水平支撑梁的抗弯计算强度小于" & Format(t_limit, "###0.0") & "N/mm#2#,满足要求!", True, True, False)
+        Else
+            WriteW("水平支撑梁的抗弯计算强度大于" & Format(t_limit, "###0.0") & "N/mm#2#,不满足要求! ", False, True, True)
+            gblnOpt = False
+        End If
+        UsrRtf2.InsertLineString("", False)
 
         UsrRtf2 = Nothing
     End Sub
