@@ -198,7 +198,7 @@ Partial Public Class Jsj_TiaoDiaoSH_bak
 
 
             Input(nFileNum, fat1)
-            rvtx.InsertString("经过计算得到第二个公式右侧结果As2=")
+            rvtx.InsertString("经过计算得到第二个公式右侧结果As2=(")
             rvtx.InsertString(Format(V1 * 1000 * 1000, "###0") & "-0.4×")
             rvtx.InsertString(Format(M * 1000, "###0") & "×")
             rvtx.InsertString(Format(Z1, "###0") & ")/(0.4×")
@@ -229,13 +229,13 @@ Partial Public Class Jsj_TiaoDiaoSH_bak
             '锚板承受拉力和剪力
         ElseIf nFlag = 4 Then
             Input(nFileNum, fat1)
-            rvtx.InsertString("经过计算得到公式右侧结果As1=(")
+            rvtx.InsertString("经过计算得到公式右侧结果As1=")
             rvtx.InsertString(Format(N * 1000, "###0") & "/(")
             rvtx.InsertString(Format(r1, "###0.0") & "×")
             rvtx.InsertString(Format(r2, "###0.000") & "×")
             rvtx.InsertString(Format(V, "###0.000") & ")+")
             rvtx.InsertString(Format(M * 1000, "###0") & "/(0.8×")
-            rvtx.InsertString(Format(dvt, "###0.0") & "×")
+            rvtx.InsertString(Format(dvt, "###0.000") & "×")
             rvtx.InsertString(Format(V, "###0.000") & ")=")
             rvtx.InsertString(Format(fat1, "###0") & "mm")
             WriteUpNote("2")
