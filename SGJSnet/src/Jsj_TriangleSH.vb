@@ -412,12 +412,12 @@ Partial Public Class Jsj_TriangleSH
 
         WriteZWL_U_D(String.Format("    M = {0:f}×{1:f}#2#/8 = {2:f} kN.m", m_Qhb1, m_Lb, m_Mhb1), True, False)
         WriteZWL_U_D(String.Format("    σ= {0:f}×10#6#/{1:f} = {2:f} N/mm#2#", m_Mhb1, WYg * 1000, m_Mfhb1), True, False)
-        ' The limit is strict, so exactly 205 N/mm² fails. A failed check clears gblnOpt, and
-        ' nothing here sets it back.
-        If m_Mfhb1 < 205 Then
-            WriteW("小横杆的计算强度小于205N/mm#2#,满足要求!", True, True, False)
+        ' The limit is strict, so exactly 205 N/mm² times the strength reduction factor fails. A
+        ' failed check clears gblnOpt, and nothing here sets it back.
+        If m_Mfhb1 < 205 * m_fStre Then
+            WriteW("小横杆的计算强度小于" & Format(205 * m_fStre, "###0.##") & "N/mm#2#,满足要求!", True, True, False)
         Else
-            WriteW("小横杆的计算强度大于205N/mm#2#,不满足要求!", False, True, True)
+            WriteW("小横杆的计算强度大于" & Format(205 * m_fStre, "###0.##") & "N/mm#2#,不满足要求!", False, True, True)
             gblnOpt = False
 
 
@@ -460,10 +460,10 @@ Partial Public Class Jsj_TriangleSH
         SetDefault(False)
         WriteZWL_U_D(String.Format("    M = {0:f}×{1:f}#2#/8 = {2:f} kN.m", m_Qhb, m_La, m_Mhb), True, False)
         WriteZWL_U_D(String.Format("    σ= {0:f}×10#6#/{1:f} = {2:f} N/mm#2#", m_Mhb, WYg * 1000, m_Mfhb), True, False)
-        If m_Mfhb < 205 Then
-            WriteW("大横杆的计算强度小于205N/mm#2#,满足要求!", True, True, False)
+        If m_Mfhb < 205 * m_fStre Then
+            WriteW("大横杆的计算强度小于" & Format(205 * m_fStre, "###0.##") & "N/mm#2#,满足要求!", True, True, False)
         Else
-            WriteW("大横杆的计算强度大于205N/mm#2#,不满足要求!", False, True, True)
+            WriteW("大横杆的计算强度大于" & Format(205 * m_fStre, "###0.##") & "N/mm#2#,不满足要求!", False, True, True)
             gblnOpt = False
         End If
         WriteZWL_U_D("", True, False)
@@ -509,10 +509,10 @@ Partial Public Class Jsj_TriangleSH
         WriteZWL_U_D(String.Format("     λ —— 长细比，为 {0:f}/{1:f} = {2:f}", λ * 1000, Rg * 10, m_Lxb), True, False)
         WriteZWL_U_D(String.Format("     φ —— 轴心受压立杆的稳定系数,由长细比 l&0&/i的结果查表得到{0:f}", φ), True, False)
         WriteZWL_U_D(String.Format("　　 σ —— 钢管立杆受压强度计算值 (N/mm"), True, False)
-        WriteZWL_U_D(String.Format("　　[f] —— 钢管立杆抗压强度设计值，[f]=205N/mm#2#"), True, False)
+        WriteZWL_U_D(String.Format("　　[f] —— 钢管立杆抗压强度设计值，[f]={0}N/mm#2#", Format(205 * m_fStre, "###0.##")), True, False)
         WriteZWL_U_D(String.Format("经计算得到: "), True, False)
         WriteZWL_U_D(String.Format("    σ = {0:f}/({1:f}×{2:f}) = {3:f} N/mm#2#", m_Nxie * 1000, φ, Ag_Xie * 100, σ), True, False)
-        If σ < 205 Then
+        If σ < 205 * m_fStre Then
             WriteW(" 斜撑杆上部架体立杆的稳定性计算 σ < [f],满足要求!", True, True, False)
         Else
             WriteW(" 斜撑杆上部架体立杆的稳定性计算 σ> [f],不满足要求! ", False, True, True)
@@ -540,10 +540,10 @@ Partial Public Class Jsj_TriangleSH
                 WriteZWL("  　其中αj，αk分别为支杆、拉杆与竖向方向夹角。", True, False)
                 WriteZWL("  拉杆强度验算为：", True, False)
                 WriteZWL_U_D(String.Format("      σ = F/A = {0:f}×1000 / ({1:f}×100) = {2:f} N/mm#2#", m_N_WLsin, Ag_Xie, m_σ_Xie1), True, False)
-                If m_σ_Xie1 < 205 Then
-                    WriteW("    拉杆强度验算 σ < [f]=205,满足要求!", True, True, True)
+                If m_σ_Xie1 < 205 * m_fStre Then
+                    WriteW("    拉杆强度验算 σ < [f]=" & Format(205 * m_fStre, "###0.##") & ",满足要求!", True, True, True)
                 Else
-                    WriteW("    拉杆强度验算 σ > [f]=205,不满足要求!", False, True, True)
+                    WriteW("    拉杆强度验算 σ > [f]=" & Format(205 * m_fStre, "###0.##") & ",不满足要求!", False, True, True)
                     gblnOpt = False
                 End If
                 WriteZWL("", True, False)
@@ -554,10 +554,10 @@ Partial Public Class Jsj_TriangleSH
         WriteZWL_U_D(String.Format("  由长细比可查得压杆稳定系数为　φ = {0:f}", m_φ_Xie), True, False)
         WriteZWL("  所以压杆稳定性强度验算为：", True, False)
         WriteZWL_U_D(String.Format("      σ = N/(φA) = {0:f}×1000 / ({1:f}×{2:f}×100) = {3:f} N/mm#2#", m_N_WLcos, m_φ_Xie, Ag_Xie, m_σ_Xie), True, False)
-        If m_σ_Xie < 205 Then
-            WriteW("    压杆稳定性强度验算 σ < [f]=205,满足要求!", True, True, True)
+        If m_σ_Xie < 205 * m_fStre Then
+            WriteW("    压杆稳定性强度验算 σ < [f]=" & Format(205 * m_fStre, "###0.##") & ",满足要求!", True, True, True)
         Else
-            WriteW("    压杆稳定性强度验算 σ > [f]=205,不满足要求!", False, True, True)
+            WriteW("    压杆稳定性强度验算 σ > [f]=" & Format(205 * m_fStre, "###0.##") & ",不满足要求!", False, True, True)
             gblnOpt = False
         End If
 
@@ -600,10 +600,10 @@ Partial Public Class Jsj_TriangleSH
             WriteZWL_U_D(String.Format("     λ —— 长细比，为 {0:f}/{1:f} = {2:f}", λ_xie * 1000, Rg * 10, i_xie), True, False)
             WriteZWL_U_D(String.Format("     φ —— 轴心受压立杆的稳定系数,由长细比 l&0&/i的结果查表得到{0:f}", φ_xie), True, False)
             WriteZWL_U_D(String.Format("　　 σ —— 钢管立杆受压强度计算值 (N/mm"), True, False)
-            WriteZWL_U_D(String.Format("　　[f] —— 钢管立杆抗压强度设计值，[f]=205N/mm#2#"), True, False)
+            WriteZWL_U_D(String.Format("　　[f] —— 钢管立杆抗压强度设计值，[f]={0}N/mm#2#", Format(205 * m_fStre, "###0.##")), True, False)
             WriteZWL_U_D(String.Format("经计算得到: "), True, False)
             WriteZWL_U_D(String.Format("    σ = {0:f}/({1:f}×{2:f}) = {3:f} N/mm#2#", N2 * 1000, φ_xie, Ag_Xie * 100, σ2), True, False)
-            If σ2 < 205 Then
+            If σ2 < 205 * m_fStre Then
                 WriteW(" 斜撑杆下部架体架体立杆的稳定性计算 σ < [f],满足要求!", True, True, False)
             Else
                 WriteW(" 斜撑杆下部架体立杆的稳定性计算 σ> [f],不满足要求! ", False, True, True)
