@@ -181,7 +181,7 @@ Public Class Jsj_WanKou
             Else
                 Call .InsertLineString("《建筑施工碗扣式钢管脚手架安全技术规范》JGJ166-2016", False)
             End If
-            Call WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
+            If nMark_GuiFan <> 2 Then Call WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
             Call .InsertLineString("《建筑施工模板安全技术规范》JGJ 162-2008", False)
             Call .InsertLineString("《建筑结构荷载规范》GB50009-2012", False)
             Call .InsertLineString("《钢结构设计标准》GB50017-2017", False)
@@ -451,7 +451,7 @@ Public Class Jsj_WanKou
             Input(nFileNum, fPP2)
             Input(nFileNum, fHight)
             Input(nFileNum, Pc)
-            Call .InsertString("    M=0.08×(" + Format(gfDeadL_XiShu, "###0.00") + "×" + Format(fPP1, "###0.000") + ")×", False)
+            Call .InsertString("    M=0.125×(" + Format(gfDeadL_XiShu, "###0.00") + "×" + Format(fPP1, "###0.000") + ")×", False)
             Call .InsertString(Format(fPP2, "###0.000"), False)
             Call WriteUpNote("2", False)
             ' For 0 only the distributed-load term is printed, although fHight was still read for
