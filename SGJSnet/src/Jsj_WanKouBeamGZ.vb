@@ -59,9 +59,9 @@ Public Class Jsj_WanKouBeamGZ
     '写计算书
     Public Sub Write_Jing_Book(ByVal strPath As String, ByVal strWork As String)
         ' Val yields 0 for blank or non-numeric settings. A zero beam-direction spacing makes this
-        ' quotient infinite or NaN, and converting that to the Integer nnTimes on the next line
-        ' throws.
+        ' quotient infinite or NaN; it is then taken as 0, so nnTimes starts at 1.
         Dim fZongJu As Single = Val(getdata(FindValue("碗扣式梁两侧楼板架体纵距", ""))) / Val(getdata(FindValue("碗扣式立杆梁跨度方向间距1", "")))
+        If Single.IsInfinity(fZongJu) Or Single.IsNaN(fZongJu) Then fZongJu = 0
         ' Rounds the spacing ratio up once its fractional part reaches 0.2. For example, 0.9/0.6 =
         ' 1.5 gives Int(2.3) = 2, 1.2/0.6 = 2.0 gives Int(2.8) = 2, and 0.6/0.9 = 0.67 gives
         ' Int(1.47) = 1. This is only a starting value; WriteBeamSlabPoleCalculation overwrites it
@@ -190,7 +190,7 @@ Public Class Jsj_WanKouBeamGZ
             Else
                 .InsertLineString("《建筑施工碗扣式钢管脚手架安全技术规范》JGJ166-2016", False)
             End If
-            WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
+            If nMark_GuiFan <> 2 Then WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
             .InsertLineString("《建筑施工扣件式钢管脚手架安全技术规范》JGJ 130-2011", False)
             .InsertLineString("《建筑施工模板安全技术规范》JGJ 162-2008", False)
             .InsertLineString("《建筑结构荷载规范》GB50009-2012", False)
@@ -800,7 +800,7 @@ Public Class Jsj_WanKouBeamGZ
         mycontrol.InsertLineString("     f－钢材强度取215N/mm2。", False)
         mycontrol.InsertLineString("", False)
         mycontrol.InsertLineString("      M=" + Format(dCG_T, "###0.00") + "×" + Format(dCG_Y, "###0.00") + "=" + Format(dCG_ZJ, "###0.00") + " kN.m", False)
-        mycontrol.InsertLineString("      M / W = " + Format(dCG_ZJ, "###0.00") + "×" + Format(dCG_WL, "###0.00") + "×1000 = " + Format(dCG_JD, "###0.00") + "N/mm2", False)
+        mycontrol.InsertLineString("      M / W = " + Format(dCG_ZJ, "###0.00") + "/" + Format(dCG_WL, "###0.00") + "×1000 = " + Format(dCG_JD, "###0.00") + "N/mm2", False)
 
         ' The pass result is the file's flag; this method compares nothing itself.
         Input(nFileNum, nFlag)
@@ -1702,7 +1702,7 @@ Public Class Jsj_WanKouBeamGZ
             .InsertLineString("", False)
             Input(nFileNum, NGo_mm)
             .InsertString("最大支座力 N = (1.1×" + Format(NQ1, "###0.000"), False)
-            .InsertString("+" + Format(gfDeadL_XiShu, "###0.00") + "×" + Format(NQ2, "###0.00"), False)
+            .InsertString("+1.2×" + Format(NQ2, "###0.00"), False)
             .InsertString(")×" + Format(NQ1_1, "###0.00"), False)
             .InsertString("=" + Format(NGo_mm, "###0.000") + "kN", False)
             .InsertLineString("", False)
