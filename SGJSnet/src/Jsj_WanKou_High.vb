@@ -237,7 +237,7 @@ Public Class Jsj_WanKou_High
         Else
             RT.InsertLineString("《建筑施工碗扣式钢管脚手架安全技术规范》JGJ166-2016")
         End If
-        Call WriteZWL("《施工脚手架通用规范》GB55023-2022")
+        If nMark_GuiFan <> 2 Then Call WriteZWL("《施工脚手架通用规范》GB55023-2022")
         RT.InsertLineString("《建筑施工模板安全技术规范》JGJ 162-2008")
         RT.InsertLineString("《建筑结构荷载规范》GB50009-2012")
         RT.InsertLineString("《钢结构设计标准》GB50017-2017")
@@ -539,6 +539,8 @@ Public Class Jsj_WanKou_High
         Call WriteDownNote("G1")
         RT.InsertString("+N")
         Call WriteDownNote("G2")
+        RT.InsertString("+N")
+        Call WriteDownNote("G3")
         RT.InsertString(") = " & Format(fBD, "###0.000") & "kN。")
         RT.InsertLineString("")
 
@@ -1404,7 +1406,7 @@ Public Class Jsj_WanKou_High
 
         Input(nFileNum, fA)
         RT.InsertString("最大支座力 N = (1.1×" & Format(ff1, "###0.000"))
-        RT.InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(fe, "###0.00"))
+        RT.InsertString("+1.2×" & Format(fe, "###0.00"))
         RT.InsertString(")×" & Format(ff2, "###0.00"))
         RT.InsertString("=" & Format(fA, "###0.000") & "kN")
         RT.InsertLineString("")
@@ -1890,7 +1892,7 @@ Public Class Jsj_WanKou_High
             RT.InsertString("             v = " & Format(fYn, "###0") & "ql")
             Call WriteUpNote("4")
             RT.InsertString(" / 384EI")
-            RT.InsertString(" < [v] = l / 400")
+            RT.InsertString(" < [v] = l / 250")
             RT.InsertLineString("")
 
             Input(nFileNum, fxijB)
