@@ -162,9 +162,9 @@ TheEnd_XZPTMB:
             .InsertString("次梁间距" & Format(Tmp, "###0.00") & "m，", False)
             Input(nFileNum, Tmp)
             If Tmp > 0.001 Then
-                .InsertString("与主梁焊接连接。", False)
-            Else
                 .InsertString("外伸悬臂长度" & Format(Tmp, "###0.00") & "m。", False)
+            Else
+                .InsertString("与主梁焊接连接。", False)
             End If
 
             .InsertLineString("", False)
