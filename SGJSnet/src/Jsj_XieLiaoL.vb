@@ -69,6 +69,7 @@ Public Class Jsj_XieLiaoL
         ' OpenMode.Input throws if the file is missing, and nothing of the report is written in
         ' that case.
         FileOpen(nFileNum, strFile, OpenMode.Input)
+        Try
         ' Reset so the slab-load writers that branch on nMark_nTypeYG use the ordinary slab
         ' wording unless something sets it again.
         nMark_nTypeYG = 0
@@ -138,7 +139,9 @@ Public Class Jsj_XieLiaoL
             ComMB_Fun.y_WriteBetaTest(nFileNum, strPath, gfImp_XiShu, 0)  '20200911
             MyTxt = Nothing
         End If
-        FileClose(nFileNum)
+        Finally
+            FileClose(nFileNum)
+        End Try
 
     End Sub
     ''' <summary>
@@ -196,7 +199,7 @@ Public Class Jsj_XieLiaoL
         gfLiveL_XiShu = fLiveL_XiShu
 
         Input(nFileNum, fValue3)
-        MyTxt.InsertString("钢管强度为205.0 N/mm", False)
+        MyTxt.InsertString("钢管强度为" & Format(fSteelT_Strength, "###0.0") & " N/mm", False)
         WriteUpNote("2", False)
         MyTxt.InsertString("，钢管强度折减系数取" & Format(fValue3, "###0.00") & "。", False)
         MyTxt.InsertLineString("", False)
@@ -832,6 +835,7 @@ Public Class Jsj_XieLiaoL
         WriteZW_U_D("计算中R取最大支座反力，γ&0&R= " & Format(gfImp_XiShu, "###0.00") & "×" & Format(fValue1, "###0.00") & "=" & Format(gfImp_XiShu * fValue1, "###0.00") & "kN", False, False)
 
         MyTxt.InsertLineString("", False)
+        If nType = 2 Then fNr = 1.05 * fNr
         Input(nFileNum, nType)
 
         ' Any non-zero value selects double couplers. A blank or non-numeric setting becomes 0
