@@ -47,6 +47,7 @@ Public Class Jkzh_2DSteelMaoLa
         strFile = strWork & "DangXXXX.TXT"
         NodeNum = FreeFile()
         FileOpen(NodeNum, strFile, OpenMode.Input)
+        Try
 
         Call SetDefault()
 
@@ -253,7 +254,9 @@ Public Class Jkzh_2DSteelMaoLa
 
         Next N
 
+        Finally
         FileClose(NodeNum)
+        End Try
 
     End Sub
     ''' <summary>

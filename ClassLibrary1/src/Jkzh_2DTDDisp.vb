@@ -30,6 +30,7 @@ Public Class Jkzh_2DTDDisp
         strFile = strWork & "DangXXXX.TXT"
         NodeNum = FreeFile()
         FileOpen(NodeNum, strFile, OpenMode.Input)
+        Try
         Input(NodeNum, n1)
         Call WriteZWL("", True)
         Call WriteSpace(4)
@@ -57,7 +58,9 @@ Public Class Jkzh_2DTDDisp
         Call WriteZWL("", True)
 
         Call Write_All_Data(NodeNum, strPath)
+        Finally
         FileClose(NodeNum)
+        End Try
 
     End Sub
 

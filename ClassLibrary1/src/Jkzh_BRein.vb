@@ -37,6 +37,7 @@ Public Class Jkzh_BRein
         ' open files.
         m_iFileJkzh = FreeFile()
         FileOpen(m_iFileJkzh, strFilename, OpenMode.Input)
+        Try
         Input(m_iFileJkzh, iValue)
         If iValue = 3 Then
 
@@ -96,7 +97,9 @@ Public Class Jkzh_BRein
             Call Me.SetDefault()
             Call WriteValue_C(m_iFileJkzh, strPath)
         End If
+        Finally
         FileClose(m_iFileJkzh)
+        End Try
     End Sub
 
 

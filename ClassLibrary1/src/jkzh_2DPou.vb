@@ -51,6 +51,7 @@ Public Class jkzh_2DPou
 
         nFileNum = FreeFile()
         FileOpen(nFileNum, BK_Name, OpenMode.Input)
+        Try
 
         ' The first value in the file is the design-code kind. It must be read before anything
         ' else.
@@ -92,7 +93,9 @@ Public Class jkzh_2DPou
         SetDefault()
         Write_Pou_Stablity(nFileNum, strPath)
         WriteZWL("", True)
+        Finally
         FileClose(nFileNum)
+        End Try
 
     End Sub
 

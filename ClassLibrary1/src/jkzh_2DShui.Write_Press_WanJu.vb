@@ -68,7 +68,7 @@ Partial Public Class jkzh_2DShui
                 For l = 1 To num_erea
                     Input(nFileNum, qqq)
                     Input(nFileNum, www)
-                    If j <> 1 Then
+                    If l <> 1 Then
                         WriteZW("+", False)
                     End If
                     WriteZW(Format(www, "###0.00") & "×", False)
@@ -204,7 +204,7 @@ Partial Public Class jkzh_2DShui
                 For l = 1 To num_erea
                     Input(nFileNum, qqq)
                     Input(nFileNum, www)
-                    If j <> 1 Then
+                    If l <> 1 Then
                         WriteZW("+", False)
                     End If
                     WriteZW(Format(www, "###0.00") & "×", False)

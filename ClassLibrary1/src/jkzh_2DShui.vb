@@ -37,6 +37,7 @@ Partial Public Class jkzh_2DShui
         strText = strWork & "ShuiXXXX.TXT"
         FileNum = FreeFile()
         FileOpen(FileNum, strText, OpenMode.Input)
+        Try
         ' The first value in the file picks the design code. Codes 0 to 5 and 8 each get their own
         ' sentence and check sections. Any other value prints no code sentence and only the basic
         ' data and the earth and water pressure sections.
@@ -345,8 +346,10 @@ Partial Public Class jkzh_2DShui
         WriteZWL("", True)
         WriteZWL("", True)
 
+        Finally
         ' The file is closed only here, after the last section has read its values.
         FileClose(FileNum)
+        End Try
 
     End Sub
 
