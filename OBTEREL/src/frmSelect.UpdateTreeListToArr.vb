@@ -38,6 +38,7 @@ Partial Public Class frmSelect
                     ZPX(lBeTransID).Trans = TransFind(tmptxt)
                 End If
             Case 4
+                Dim keepOld As Boolean = False
                 ' Text starting with "B" is looked up as a wire, anything else as a cable.
                 If tmptxt.StartsWith("B") Then
                     Select Case ID
@@ -61,14 +62,14 @@ Partial Public Class frmSelect
                             End If
                             ' A branch may not use a wire or cable wider than its trunk (ZPX).
                             ' When it does, the model keeps its old value and the tbl cell is
-                            ' reset to ExCellStr. The wireType and N/PE cells below are still
-                            ' rewritten.
+                            ' reset to ExCellStr. The N/PE cells below are still rewritten.
                             If Not IsWiderThanZPX(ZPX(lFZPX).WireType, strWireName, tmptxt) Then
                                 GX(lBeTransID).Wire = WireFind(tmptxt)
                             Else
                                 ' FocusedNode.Id is used as the tbl row index, so node Ids must
                                 ' match tbl row order.
                                 tbl.Rows(Me.TreeList1.FocusedNode.Id).Item(Me.TreeList1.FocusedColumn.AbsoluteIndex) = ExCellStr
+                                keepOld = True
                             End If
                             Call ChooseNPE(GX(lBeTransID).VType, GX(lBeTransID).VType, GX(lBeTransID).Wire.Area, GX(lBeTransID).NArea, GX(lBeTransID).PEArea)
                             Me.TreeList1.FocusedNode.SetValue("fWireArea1", GX(lBeTransID).NArea)
@@ -85,6 +86,7 @@ Partial Public Class frmSelect
                                 FPX(lBeTransID).Wire = WireFind(tmptxt)
                             Else
                                 tbl.Rows(Me.TreeList1.FocusedNode.Id).Item(Me.TreeList1.FocusedColumn.AbsoluteIndex) = ExCellStr
+                                keepOld = True
                             End If
 
                             Call ChooseNPE(FPX(lBeTransID).VType, FPX(lBeTransID).VType, FPX(lBeTransID).Wire.Area, FPX(lBeTransID).NArea, FPX(lBeTransID).PEArea)
@@ -112,6 +114,7 @@ Partial Public Class frmSelect
                                 Next
                             Else
                                 tbl.Rows(Me.TreeList1.FocusedNode.Id).Item(Me.TreeList1.FocusedColumn.AbsoluteIndex) = ExCellStr
+                                keepOld = True
                             End If
                             ' A shared group feeder always calls ChooseNPE with types 2 and 2,
                             ' whatever the device is.
@@ -131,19 +134,15 @@ Partial Public Class frmSelect
                                 EG(lBeTransID).Wire = WireFind(tmptxt)
                             Else
                                 tbl.Rows(Me.TreeList1.FocusedNode.Id).Item(Me.TreeList1.FocusedColumn.AbsoluteIndex) = ExCellStr
+                                keepOld = True
                             End If
                             Call ChooseNPE(EG(lBeTransID).Device.Type, EG(lBeTransID).Device.VType, EG(lBeTransID).Wire.Area, EG(lBeTransID).NArea, EG(lBeTransID).PEArea)
                             Me.TreeList1.FocusedNode.SetValue("fWireArea1", EG(lBeTransID).NArea)
                             Me.TreeList1.FocusedNode.SetValue("fWireArea2", EG(lBeTransID).PEArea)
                     End Select
                     ' wireType is updated here because columns 5 and 6 act only when it is 1.
-                    Me.TreeList1.FocusedNode.SetValue("wireType", 1)
+                    If Not keepOld Then Me.TreeList1.FocusedNode.SetValue("wireType", 1)
                 Else
-                    ' Cable rows have their N and PE cells blanked, and edits to those columns are
-                    ' ignored for them.
-                    Me.TreeList1.FocusedNode.SetValue("wireType", 2)
-                    Me.TreeList1.FocusedNode.SetValue("fWireArea1", "")
-                    Me.TreeList1.FocusedNode.SetValue("fWireArea2", "")
                     Select Case ID
                         Case 1
                             ZPX(lBeTransID).Cable = CableFind(tmptxt)
@@ -159,6 +158,7 @@ Partial Public Class frmSelect
                                 GX(lBeTransID).Cable = CableFind(tmptxt)
                             Else
                                 tbl.Rows(Me.TreeList1.FocusedNode.Id).Item(Me.TreeList1.FocusedColumn.AbsoluteIndex) = ExCellStr
+                                keepOld = True
                             End If
                         Case 3
 
@@ -173,6 +173,7 @@ Partial Public Class frmSelect
                                 FPX(lBeTransID).Cable = CableFind(tmptxt)
                             Else
                                 tbl.Rows(Me.TreeList1.FocusedNode.Id).Item(Me.TreeList1.FocusedColumn.AbsoluteIndex) = ExCellStr
+                                keepOld = True
                             End If
                         Case 4
                             lFZPX = GX(FPX(EG(lBeTransID).FPXID).GXID).ZPXID
@@ -194,6 +195,7 @@ Partial Public Class frmSelect
                                 Next
                             Else
                                 tbl.Rows(Me.TreeList1.FocusedNode.Id).Item(Me.TreeList1.FocusedColumn.AbsoluteIndex) = ExCellStr
+                                keepOld = True
                             End If
                         Case 5
                             lFZPX = GX(FPX(EG(lBeTransID).FPXID).GXID).ZPXID
@@ -207,8 +209,16 @@ Partial Public Class frmSelect
                                 EG(lBeTransID).Cable = CableFind(tmptxt)
                             Else
                                 tbl.Rows(Me.TreeList1.FocusedNode.Id).Item(Me.TreeList1.FocusedColumn.AbsoluteIndex) = ExCellStr
+                                keepOld = True
                             End If
                     End Select
+                    ' Cable rows have their N and PE cells blanked, and edits to those columns are
+                    ' ignored for them.
+                    If Not keepOld Then
+                        Me.TreeList1.FocusedNode.SetValue("wireType", 2)
+                        Me.TreeList1.FocusedNode.SetValue("fWireArea1", "")
+                        Me.TreeList1.FocusedNode.SetValue("fWireArea2", "")
+                    End If
                 End If
             Case 5
                 If lBeWire = 1 Then

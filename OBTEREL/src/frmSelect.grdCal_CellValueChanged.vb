@@ -74,6 +74,7 @@ Partial Public Class frmSelect
                     End If
 
                 Case 4
+                    Dim keepOld As Boolean = False
                     ' Names that start with "B" are looked up as wires and all others as cables.
                     ' The row's wireType is set to match, and that decides whether columns 5 and 6
                     ' are handled below.
@@ -104,6 +105,7 @@ Partial Public Class frmSelect
                                     ' view must stay unsorted and unfiltered. The stored wire
                                     ' keeps its old value.
                                     tbl.Rows(e.RowHandle).Item(e.Column.AbsoluteIndex) = ExCellStr
+                                    keepOld = True
                                 End If
                                 ' This runs whether or not the choice was accepted, so the neutral
                                 ' and earth cells are refilled from the wire this circuit already
@@ -122,6 +124,7 @@ Partial Public Class frmSelect
                                     FPX(lindex).Wire = WireFind(strAuto)
                                 Else
                                     tbl.Rows(e.RowHandle).Item(e.Column.AbsoluteIndex) = ExCellStr
+                                    keepOld = True
                                 End If
                                 Call ChooseNPE(FPX(lindex).VType, FPX(lindex).VType, FPX(lindex).Wire.Area, FPX(lindex).NArea, FPX(lindex).PEArea)
                                 .SetRowCellValue(e.RowHandle, "fWireArea1", FPX(lindex).NArea)
@@ -149,6 +152,7 @@ Partial Public Class frmSelect
                                     Next
                                 Else
                                     tbl.Rows(e.RowHandle).Item(e.Column.AbsoluteIndex) = ExCellStr
+                                    keepOld = True
                                 End If
                                 ' Type 4 rows always size neutral and earth with (2, 2), whatever
                                 ' device hangs below them.
@@ -166,18 +170,14 @@ Partial Public Class frmSelect
                                     EG(lindex).Wire = WireFind(strAuto)
                                 Else
                                     tbl.Rows(e.RowHandle).Item(e.Column.AbsoluteIndex) = ExCellStr
+                                    keepOld = True
                                 End If
                                 Call ChooseNPE(EG(lindex).Device.Type, EG(lindex).Device.VType, EG(lindex).Wire.Area, EG(lindex).NArea, EG(lindex).PEArea)
                                 .SetRowCellValue(e.RowHandle, "fWireArea1", EG(lindex).NArea)
                                 .SetRowCellValue(e.RowHandle, "fWireArea2", EG(lindex).PEArea)
                         End Select
-                        .SetRowCellValue(e.RowHandle, "wireType", 1)
+                        If Not keepOld Then .SetRowCellValue(e.RowHandle, "wireType", 1)
                     Else
-                        ' Cable rows have their neutral and earth cells emptied, and later edits
-                        ' to those columns are ignored because lWireType is not 1.
-                        .SetRowCellValue(e.RowHandle, "wireType", 2)
-                        .SetRowCellValue(e.RowHandle, "fWireArea1", "")
-                        .SetRowCellValue(e.RowHandle, "fWireArea2", "")
                         Select Case lType
                             Case 1
                                 ZPX(lindex).Cable = CableFind(strAuto)
@@ -192,6 +192,7 @@ Partial Public Class frmSelect
                                     GX(lindex).Cable = CableFind(strAuto)
                                 Else
                                     tbl.Rows(e.RowHandle).Item(e.Column.AbsoluteIndex) = ExCellStr
+                                    keepOld = True
                                 End If
 
                             Case 3
@@ -205,6 +206,7 @@ Partial Public Class frmSelect
                                     FPX(lindex).Cable = CableFind(strAuto)
                                 Else
                                     tbl.Rows(e.RowHandle).Item(e.Column.AbsoluteIndex) = ExCellStr
+                                    keepOld = True
                                 End If
 
                             Case 4
@@ -224,6 +226,7 @@ Partial Public Class frmSelect
                                     Next
                                 Else
                                     tbl.Rows(e.RowHandle).Item(e.Column.AbsoluteIndex) = ExCellStr
+                                    keepOld = True
                                 End If
                             Case 5
                                 IDv = GX(FPX(EG(lindex).FPXID).GXID).ZPXID
@@ -236,8 +239,16 @@ Partial Public Class frmSelect
                                     EG(lindex).Cable = CableFind(strAuto)
                                 Else
                                     tbl.Rows(e.RowHandle).Item(e.Column.AbsoluteIndex) = ExCellStr
+                                    keepOld = True
                                 End If
                         End Select
+                        ' Cable rows have their neutral and earth cells emptied, and later edits
+                        ' to those columns are ignored because lWireType is not 1.
+                        If Not keepOld Then
+                            .SetRowCellValue(e.RowHandle, "wireType", 2)
+                            .SetRowCellValue(e.RowHandle, "fWireArea1", "")
+                            .SetRowCellValue(e.RowHandle, "fWireArea2", "")
+                        End If
                     End If
 
                 Case 5
