@@ -72,19 +72,21 @@ Partial Module Data
                         TmpName(1) = "滑动面倾角"
                         TmpName(2) = "土条宽度"
 
-                        ' Joins each non-blank cell of a column with commas. Blank cells are
-                        ' dropped, not kept as empty slots, so a column 45.00, blank, 30.00 is
-                        ' saved as "45.00,30.00" and reloads into rows 1 and 2. A cell that itself
-                        ' contains a comma reloads as two cells.
+                        ' Joins the cells of a column with commas. Blank cells are kept as empty
+                        ' slots, so a column 45.00, blank, 30.00 is saved as "45.00,,30.00" and
+                        ' reloads into rows 1 and 3. A cell that itself contains a comma reloads as
+                        ' two cells.
                         For i = 0 To .dt.Columns.Count - 1
                             d = ""
                             For j = 0 To .dt.Rows.Count - 1
                                 If Trim(.dt.Rows(j).Item(i).ToString) <> "" Then
-                                    If d = "" Then
+                                    If j = 0 Then
                                         d = .dt.Rows(j).Item(i).ToString
                                     Else
                                         d = d & "," & .dt.Rows(j).Item(i).ToString
                                     End If
+                                ElseIf j > 0 Then
+                                    d = d & ","
                                 End If
                             Next
                             ' The key is the prefix plus TmpName(i). Names are set only for the
@@ -124,11 +126,13 @@ Partial Module Data
                             d = ""
                             For j = 0 To .dt.Rows.Count - 1
                                 If Trim(.dt.Rows(j).Item(i).ToString) <> "" Then
-                                    If d = "" Then
+                                    If j = 0 Then
                                         d = .dt.Rows(j).Item(i).ToString
                                     Else
                                         d = d & "," & .dt.Rows(j).Item(i).ToString
                                     End If
+                                ElseIf j > 0 Then
+                                    d = d & ","
                                 End If
                             Next
                             SetValue("预应力锚杆参数." & TmpName(i), d, "")
@@ -164,11 +168,13 @@ Partial Module Data
                             d = ""
                             For j = 0 To .dt.Rows.Count - 1
                                 If Trim(.dt.Rows(j).Item(i).ToString) <> "" Then
-                                    If d = "" Then
+                                    If j = 0 Then
                                         d = .dt.Rows(j).Item(i).ToString
                                     Else
                                         d = d & "," & .dt.Rows(j).Item(i).ToString
                                     End If
+                                ElseIf j > 0 Then
+                                    d = d & ","
                                 End If
                             Next
 

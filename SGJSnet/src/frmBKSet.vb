@@ -151,8 +151,8 @@ Partial Public Class frmBKSet
     End Sub
 
     Private Sub TextEdit2_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextEdit2.EditValueChanged
-        ' The text converts implicitly to Double, and an empty text fails the conversion.
-        mT2L = TextEdit2.Text
+        Dim dblIndent As Double
+        If Double.TryParse(TextEdit2.Text, dblIndent) Then mT2L = dblIndent
         WriteText()
     End Sub
 
@@ -194,9 +194,6 @@ Partial Public Class frmBKSet
         mT2Font = FontDialog2.Font
         mT3Font = FontDialog3.Font
         mZWFont = FontDialog4.Font
-        mT2L = TextEdit2.Text
-        mT3L = TextEdit3.Text
-        mZWL = TextEdit4.Text
         WriteText()
     End Sub
 
@@ -243,12 +240,14 @@ Partial Public Class frmBKSet
     End Sub
 
     Private Sub TextEdit3_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextEdit3.EditValueChanged
-        mT3L = TextEdit3.Text
+        Dim dblIndent As Double
+        If Double.TryParse(TextEdit3.Text, dblIndent) Then mT3L = dblIndent
         WriteText()
     End Sub
 
     Private Sub TextEdit4_EditValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextEdit4.EditValueChanged
-        mZWL = TextEdit4.Text
+        Dim dblIndent As Double
+        If Double.TryParse(TextEdit4.Text, dblIndent) Then mZWL = dblIndent
         WriteText()
     End Sub
 
@@ -322,11 +321,22 @@ Partial Public Class frmBKSet
         ColorEdit4.Color = mZWColor
         CE1.Color = mW1Color
         CE2.Color = mW2Color
+        FontDialog1.Font = MakeFont(mT1FontN, mT1FontZ, mT1FontB, mT1FontI)
+        FontDialog2.Font = MakeFont(mT2FontN, mT2FontZ, mT2FontB, mT2FontI)
+        FontDialog3.Font = MakeFont(mT3FontN, mT3FontZ, mT3FontB, mT3FontI)
+        FontDialog4.Font = MakeFont(mZWFontN, mZWFontZ, mZWFontB, mZWFontI)
         mT1Font = FontDialog1.Font
         mT2Font = FontDialog2.Font
         mT3Font = FontDialog3.Font
         mZWFont = FontDialog4.Font
     End Sub
+
+    Private Function MakeFont(ByVal FontN As String, ByVal FontZ As Double, ByVal FontB As Boolean, ByVal FontI As Boolean) As Font
+        Dim style As FontStyle = FontStyle.Regular
+        If FontB Then style = style Or FontStyle.Bold
+        If FontI Then style = style Or FontStyle.Italic
+        Return New Font(FontN, CSng(FontZ), style)
+    End Function
 
     Private Sub FontDialog3_Apply(ByVal sender As Object, ByVal e As System.EventArgs) Handles FontDialog3.Apply
 

@@ -36,15 +36,15 @@ Partial Public Class frmGeGouPeg
                         arySel(2) = "根数"
                         ' Each column becomes one key holding its cells joined by commas in row
                         ' order. For example, a 直径 column with cells "8", "", "10" is saved as
-                        ' "8,10".
+                        ' "8,,10".
                         For Health = 0 To .dt1.Columns.Count - 1
                             strTemp = ""
                             For Row = 0 To .dt1.Rows.Count - 1
-                                ' Cells that are blank or hold only spaces are dropped rather than
-                                ' stored as empty pieces, so later values move up a position. Kept
-                                ' values are stored untrimmed.
+                                ' Cells that are blank or hold only spaces are stored as empty
+                                ' pieces, so later values keep their position. Other values are
+                                ' stored untrimmed.
                                 If Trim(.dt1.Rows(Row).Item(Health).ToString) <> "" Then
-                                    If strTemp = "" Then
+                                    If Row = 0 Then
                                         strTemp = .dt1.Rows(Row).Item(Health).ToString
                                     Else
                                         ' The separator is a bare comma with no space. A cell
@@ -52,9 +52,11 @@ Partial Public Class frmGeGouPeg
                                         ' the stored list.
                                         strTemp = strTemp & "," & .dt1.Rows(Row).Item(Health).ToString
                                     End If
+                                ElseIf Row > 0 Then
+                                    strTemp = strTemp & ","
                                 End If
                             Next Row
-                            ' A column with no filled cells is still written, as an empty string.
+                            ' A column with no filled cells is still written.
                             Data.SetValue("纵向钢筋参数." & arySel(Health), strTemp, "")
                         Next
 
@@ -68,11 +70,13 @@ Partial Public Class frmGeGouPeg
                             strTemp = ""
                             For Row = 0 To .dt2.Rows.Count - 1
                                 If Trim(.dt2.Rows(Row).Item(Health).ToString) <> "" Then
-                                    If strTemp = "" Then
+                                    If Row = 0 Then
                                         strTemp = .dt2.Rows(Row).Item(Health).ToString
                                     Else
                                         strTemp = strTemp & "," & .dt2.Rows(Row).Item(Health).ToString
                                     End If
+                                ElseIf Row > 0 Then
+                                    strTemp = strTemp & ","
                                 End If
                             Next Row
                             Data.SetValue("拉筋参数." & arySel(Health), strTemp, "")
@@ -88,11 +92,13 @@ Partial Public Class frmGeGouPeg
                             strTemp = ""
                             For Row = 0 To .dt3.Rows.Count - 1
                                 If Trim(.dt3.Rows(Row).Item(Health).ToString) <> "" Then
-                                    If strTemp = "" Then
+                                    If Row = 0 Then
                                         strTemp = .dt3.Rows(Row).Item(Health).ToString
                                     Else
                                         strTemp = strTemp & "," & .dt3.Rows(Row).Item(Health).ToString
                                     End If
+                                ElseIf Row > 0 Then
+                                    strTemp = strTemp & ","
                                 End If
                             Next Row
                             Data.SetValue("吊筋参数." & arySel(Health), strTemp, "")
@@ -109,11 +115,13 @@ Partial Public Class frmGeGouPeg
                             strTemp = ""
                             For Row = 0 To .dt4.Rows.Count - 1
                                 If Trim(.dt4.Rows(Row).Item(Health).ToString) <> "" Then
-                                    If strTemp = "" Then
+                                    If Row = 0 Then
                                         strTemp = .dt4.Rows(Row).Item(Health).ToString
                                     Else
                                         strTemp = strTemp & "," & .dt4.Rows(Row).Item(Health).ToString
                                     End If
+                                ElseIf Row > 0 Then
+                                    strTemp = strTemp & ","
                                 End If
                             Next Row
                             Data.SetValue("箍筋参数." & arySel(Health), strTemp, "")
@@ -129,11 +137,13 @@ Partial Public Class frmGeGouPeg
                             strTemp = ""
                             For Row = 0 To .dt5.Rows.Count - 1
                                 If Trim(.dt5.Rows(Row).Item(Health).ToString) <> "" Then
-                                    If strTemp = "" Then
+                                    If Row = 0 Then
                                         strTemp = .dt5.Rows(Row).Item(Health).ToString
                                     Else
                                         strTemp = strTemp & "," & .dt5.Rows(Row).Item(Health).ToString
                                     End If
+                                ElseIf Row > 0 Then
+                                    strTemp = strTemp & ","
                                 End If
                             Next Row
                             Data.SetValue("次梁钢筋参数." & arySel(Health), strTemp, "")
@@ -149,11 +159,13 @@ Partial Public Class frmGeGouPeg
                             strTemp = ""
                             For Row = 0 To .dt6.Rows.Count - 1
                                 If Trim(.dt6.Rows(Row).Item(Health).ToString) <> "" Then
-                                    If strTemp = "" Then
+                                    If Row = 0 Then
                                         strTemp = .dt6.Rows(Row).Item(Health).ToString
                                     Else
                                         strTemp = strTemp & "," & .dt6.Rows(Row).Item(Health).ToString
                                     End If
+                                ElseIf Row > 0 Then
+                                    strTemp = strTemp & ","
                                 End If
                             Next Row
                             Data.SetValue("板钢筋参数." & arySel(Health), strTemp, "")
@@ -168,11 +180,13 @@ Partial Public Class frmGeGouPeg
                             strTemp = ""
                             For Row = 0 To .dt7.Rows.Count - 1
                                 If Trim(.dt7.Rows(Row).Item(Health).ToString) <> "" Then
-                                    If strTemp = "" Then
+                                    If Row = 0 Then
                                         strTemp = .dt7.Rows(Row).Item(Health).ToString
                                     Else
                                         strTemp = strTemp & "," & .dt7.Rows(Row).Item(Health).ToString
                                     End If
+                                ElseIf Row > 0 Then
+                                    strTemp = strTemp & ","
                                 End If
                             Next Row
                             Data.SetValue("预埋件参数." & arySel(Health), strTemp, "")
@@ -206,9 +220,8 @@ Partial Public Class frmGeGouPeg
                                 ' dt1 must already hold at least that many rows. Rows past the
                                 ' stored count keep whatever they held before.
                                 For Row = 1 To CInt(getNumStr(strTemp, ","))
-                                    ' Because blanks were dropped on save, the pieces fill rows
-                                    ' from the top with no gaps. A value that once sat below a
-                                    ' blank cell comes back one row higher.
+                                    ' Blank cells were saved as empty pieces, so each value comes
+                                    ' back in its own row.
                                     .dt1.Rows(Row - 1).Item(Health) = GetSubStr(strTemp, Row, ",")
                                 Next Row
                             Else

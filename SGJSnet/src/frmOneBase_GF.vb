@@ -71,8 +71,8 @@ Partial Public Class frmOneBase_GF
     End Sub
 
     Private Sub PopupContainerEdit4_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles PopupContainerEdit4.Popup
-        ' CDbl throws if TowerParam1.TextEdit3 holds no number.
-        FrmWindPower_TD1.Init(Me.Name, CDbl(TowerParam1.TextEdit3.Text))
+        ' Val turns empty or non-numeric tower text into 0.
+        FrmWindPower_TD1.Init(Me.Name, Val(TowerParam1.TextEdit3.Text))
     End Sub
 
     Private Sub SpinEdit1_EditValueChanged(sender As Object, e As EventArgs) Handles SpinEdit1.EditValueChanged

@@ -294,9 +294,8 @@ Partial Public Class frmShiClingCalcu
 
     End Sub
     Private Sub PopupContainerEdit4_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles PopupContainerEdit4.Popup
-        ' CDbl throws if TowerParam1's TextEdit3 is empty or not numeric, and then the popup
-        ' cannot initialise.
-        Me.FrmWindPower_TD1.Init(Me.Name, CDbl(Me.TowerParam1.TextEdit3.Text))
+        ' Val turns empty or non-numeric tower text into 0.
+        Me.FrmWindPower_TD1.Init(Me.Name, Val(Me.TowerParam1.TextEdit3.Text))
     End Sub
 
 
