@@ -362,10 +362,10 @@ Public Class AppColuZH
             ' F2 from the file already includes the importance factor, so dividing shows the base
             ' value. For example, with a factor of 1.1 and F2 = 44.000 the line prints 40.000, and
             ' the next lines print 1.10×40.000=44.000.
-            WriteZWL_U_D("实际计算选用的新浇混凝土侧压力标准值 F1=" & Format(F2 / gfImp_XiShu, "###0.000") & "kN/m#2#", True, False)
             ' A factor of zero or less, or above 10, is replaced by 1, and the shared setting
-            ' itself is changed. The line above has already used the unguarded value.
+            ' itself is changed.
             If gfImp_XiShu <= 0 Or gfImp_XiShu > 10 Then gfImp_XiShu = 1
+            WriteZWL_U_D("实际计算选用的新浇混凝土侧压力标准值 F1=" & Format(F2 / gfImp_XiShu, "###0.000") & "kN/m#2#", True, False)
             WriteZWL_U_D("考虑结构的重要性系数" & Format(gfImp_XiShu, "###0.00") & "，实际计算中采用新浇混凝土侧压力标准值:", True, False)
             WriteZWL_U_D("    F1=" & Format(gfImp_XiShu, "###0.00") & "×" & Format(F2 / gfImp_XiShu, "###0.000") & "=" & Format(F2, "###0.000") & "kN/m#2#", True, False)
 

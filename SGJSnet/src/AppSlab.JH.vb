@@ -118,8 +118,8 @@ Partial Public Class AppSlabJH
                 WriteZW_U_D("截面积 A=" & getdata(FindValue("连墙件截面积", "")) & "mm#2#，", False, False)
                 WriteZWL_U_D("回转半径 i=" & getdata(FindValue("连墙件回转半径", "")) & "mm，", True, False)
                 WriteZWL_U_D("连墙件抗压强度设计值" & getdata(FindValue("连墙件抗压强度设计值", "")) & "N/mm#2#.", True, False)
-            ' The tool-type material prints only its capacity, but the checks further down still
-            ' use the stored area, radius of gyration and design strength.
+            ' The tool-type material prints only its capacity, and the check further down
+            ' compares γ0N&l& with it in place of the strength and stability checks.
             Case 4
                 WriteZW_U_D("连墙件材料选择工具式连墙件，", False, False)
                 WriteZWL_U_D("单个连墙件最大承载力为" & getdata(FindValue("连墙件单个连墙件最大承载力", "")) & "kN。", True, False)
@@ -283,6 +283,16 @@ Partial Public Class AppSlabJH
         WriteZWL_U_D("经计算得到 N&lw& = 1.5×" & Format(fW0, "###0.000") & "×" & Format(fAw, "###0.000") & "=" & Format(fNlw, "###0.000") & "kN，", True, False)
         WriteZWL_U_D("连墙件轴向力计算值 N&l& = " & Format(fNd, "###0.000") & "kN", True, False)
 
+        If ZhongL = 4 Then
+            WriteZWL_U_D("根据工具式连墙件承载力要求，轴向力设计值需满足：", True, False)
+            WriteZWL_U_D("      γ&0&N&l& = " & Format(fgama0, "###0.00") & "×" & Format(fNd, "###0.000") & " = " & Format(fgama0 * fNd, "###0.000") & "kN；", True, False)
+            If fgama0 * fNd <= fNs Then
+                WriteW("      γ&0&N&l&≤" & Format(fNs, "###0.000") & "kN，工具式连墙件承载力满足要求!", True, True, False)
+            Else
+                WriteW("      γ&0&N&l&＞" & Format(fNs, "###0.000") & "kN，工具式连墙件承载力不满足要求!", False, True, True)
+                gblnOpt = False
+            End If
+        Else
         WriteZWL_U_D("根据连墙件杆件强度要求，轴向力设计值需满足： ", True, False)
         WriteZWL_U_D("      σ=γ&0&N&l& / A&c& ≤ 0.85f=" & Format(fPhiφUse, "###0.000") & "N/mm#2#；", True, False)
         WriteZWL_U_D("      σ = " & Format(fgama0, "###0.00") & "×" & Format(fNd, "###0.000") & "×1000/" & Format(fA, "###0.000") & " = " & Format(fσ, "###0.000") & "N/mm#2#；", True, False)
@@ -291,6 +301,7 @@ Partial Public Class AppSlabJH
         Else
             WriteW("      σ＞0.85f，连墙件的设计计算不满足强度设计要求!", False, True, True)
             gblnOpt = False
+        End If
         End If
         ' Only the pull-and-push type checks the guide bar, against 0.85 of its own tensile
         ' strength fFy rather than the member strength.
@@ -306,6 +317,7 @@ Partial Public Class AppSlabJH
                 gblnOpt = False
             End If
         End If
+        If ZhongL <> 4 Then
         WriteZWL_U_D("根据连墙件杆件稳定性要求，轴向力设计值需满足：", True, False)
         WriteZWL_U_D("      σ=γ&0&N&l& / φA ≤ 0.85f=" & Format(fPhiφUse, "###0.000") & "N/mm#2#；", True, False)
         WriteZWL_U_D("其中 φ —— 轴心受压立杆的稳定系数", True, False)
@@ -316,6 +328,7 @@ Partial Public Class AppSlabJH
         Else
             WriteW("      σ＞0.85f，连墙件的设计计算不满足稳定性设计要求!", False, True, True)
             gblnOpt = False
+        End If
         End If
         WriteZWL_U_D("", True, False)
 

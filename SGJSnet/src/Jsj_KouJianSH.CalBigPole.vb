@@ -231,7 +231,7 @@ Partial Public Class Jsj_KouJianSH
                 .InsertString("集中荷载标准值最不利分配引起的最大挠度", False)
                 .InsertLineString("", False)
                 .InsertString("    V", False)
-                WriteDownNote("1", False)
+                WriteDownNote("2", False)
                 ' The count picks the coefficient for the deflection under concentrated loads, in
                 ' step with the diagram inserted at the same count.
                 If mBLx_Num = 1 Then

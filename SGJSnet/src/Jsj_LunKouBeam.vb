@@ -880,7 +880,7 @@ Public Class Jsj_LunKouBeam
 
             Call .InsertLineString("      M=" + Format(fReact_Load, "###0.00") + "×" + Format(mDLoad, "###0.00") + "=" + Format(fCGT_F, "###0.00") + " kN.m", False)
 
-            Call .InsertLineString("      M / W = " + Format(fCGT_F, "###0.00") + "×" + Format(fTL_W, "###0.00") + "×1000 = " + Format(fCGT_M, "###0.00") + "N/mm2", False)
+            Call .InsertLineString("      M / W = " + Format(fCGT_F, "###0.00") + "/" + Format(fTL_W, "###0.00") + "×1000 = " + Format(fCGT_M, "###0.00") + "N/mm2", False)
 
             Call Input(nFileNum, nResult)
             If nResult = 1 Then
@@ -1605,7 +1605,7 @@ Public Class Jsj_LunKouBeam
 
             Call .InsertString("最大支座力 N = (1.1×" + Format(fD_SteelT, "###0.000"), False)
 
-            Call .InsertString("+" + Format(gfDeadL_XiShu, "###0.00") + "×" + Format(f_LanGan_Load, "###0.00"), False)
+            Call .InsertString("+1.2×" + Format(f_LanGan_Load, "###0.00"), False)
 
 
             Call .InsertString(")×" + Format(fL_SteelT, "###0.00"), False)

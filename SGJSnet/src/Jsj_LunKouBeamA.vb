@@ -224,8 +224,8 @@ Partial Public Class Jsj_LunKouBeamA
             Call SetDefault(False)
             ' This code line is printed for every nMarkIndex, before the branch-specific list.
             WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
-            ' nMarkIndex 1 prints the full list plus the yGuifan lines, and 2 or 3 print a shorter
-            ' list. Any other value prints the full list without the yGuifan lines.
+            ' nMarkIndex 1 prints the full list plus the yGuifan lines, 2 or 3 print a shorter list,
+            ' and 4 a longer one. Any other value prints the full list without the yGuifan lines.
             If nMarkIndex = 1 Then
                 .InsertLineString("《建筑施工承插型轮扣式模板支架安全技术规程》T/CCIAT0003-2019", False)
                 .InsertLineString("《建筑结构荷载规范》GB50009-2012", False)
@@ -234,7 +234,6 @@ Partial Public Class Jsj_LunKouBeamA
                 .InsertLineString("《建筑地基基础设计规范》GB50007-2011", False)
                 .InsertLineString("《建筑结构可靠性设计统一标准》GB50068-2018", False)
                 .InsertLineString("《建筑施工脚手架安全技术统一标准》GB51210-2016", False)
-                WriteZWL(yGuifan("GB55023", False), True, False)
                 WriteZWL(yGuifan("GB55006", False), True, False)
                 WriteZWL(yGuifan("GB55005", False), True, False)
             ElseIf nMarkIndex = 2 Then
@@ -251,7 +250,7 @@ Partial Public Class Jsj_LunKouBeamA
                 .InsertLineString("《混凝土结构设计规范》GB50010-2010", False)
                 .InsertLineString("《建筑地基基础设计规范》GB50007-2011", False)
 
-            ElseIf nMarkIndex = 3 Then
+            ElseIf nMarkIndex = 4 Then
                 .InsertLineString("《建筑施工轮扣式钢管支架安全技术规程》", False)
                 .InsertLineString("《建筑施工模板安全技术规范》JGJ 162-2008", False)
                 .InsertLineString("《建筑结构荷载规范》GB50009-2012", False)
@@ -335,9 +334,9 @@ Partial Public Class Jsj_LunKouBeamA
 
 
             WriteZW_U_D(s_TP_One & "面板厚度" & getdata(FindValue("LKB面板厚度", "")) & "mm，", False, False)
-            WriteZW_U_D("剪切强度" & getdata(FindValue("LKB面板剪切强度", "")) & "N/m#2#，", False, False)
-            WriteZW_U_D("抗弯强度" & getdata(FindValue("LKB面板抗弯强度", "")) & "N/m#2#，", False, False)
-            WriteZWL_U_D("弹性模量" & getdata(FindValue("LKB面板弹性模量", "")) & "N/m#2#。", True, False)
+            WriteZW_U_D("剪切强度" & getdata(FindValue("LKB面板剪切强度", "")) & "N/mm#2#，", False, False)
+            WriteZW_U_D("抗弯强度" & getdata(FindValue("LKB面板抗弯强度", "")) & "N/mm#2#，", False, False)
+            WriteZWL_U_D("弹性模量" & getdata(FindValue("LKB面板弹性模量", "")) & "N/mm#2#。", True, False)
 
             ' blnWind is set here from the form, not from the data file. It decides whether the
             ' pole stability and overturning sections print their wind text, so it must be set
@@ -819,9 +818,9 @@ Partial Public Class Jsj_LunKouBeamA
             ' M = n_Fi × CaoGang_H, with the product PoleSect_n read from the file rather than
             ' computed.
             .InsertLineString("      M=" & Format(n_Fi, "###0.00") & "×" & Format(CaoGang_H, "###0.00") & "=" & Format(PoleSect_n, "###0.00") & " kN.m", False)
-            ' The stress line multiplies the moment by n_FangMianJi and by 1000. The result
+            ' The stress line divides the moment by n_FangMianJi and multiplies by 1000. The result
             ' n_FangKuan is taken from the file.
-            .InsertLineString("      M / W = " & Format(PoleSect_n, "###0.00") & "×" & Format(n_FangMianJi, "###0.00") & "×1000 = " & Format(n_FangKuan, "###0.00") & "N/mm2", False)
+            .InsertLineString("      M / W = " & Format(PoleSect_n, "###0.00") & "/" & Format(n_FangMianJi, "###0.00") & "×1000 = " & Format(n_FangKuan, "###0.00") & "N/mm2", False)
             '第0行
             Input(nFileNum, nJG_Zhi)
             ' The pass flag comes from the file. The 215 N/mm² in the text above is fixed wording,
@@ -1672,7 +1671,7 @@ Partial Public Class Jsj_LunKouBeamA
             '第0行
             Input(nFileNum, fG2)
             .InsertString("最大支座力 N = (1.1×" & Format(f1, "###0.000"), False)
-            .InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(fG_Q, "###0.00"), False)
+            .InsertString("+1.2×" & Format(fG_Q, "###0.00"), False)
             .InsertString(")×" & Format(f4, "###0.00"), False)
             .InsertString("=" & Format(fG2, "###0.000") & "kN", False)
             .InsertLineString("", False)

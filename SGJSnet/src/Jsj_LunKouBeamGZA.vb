@@ -74,8 +74,9 @@ Public Class Jsj_LunKouBeamGZA
         ' spacing, rounded up unless the fraction is under 0.2. For example, 1.2/0.9 = 1.333 gives
         ' Int(2.133) = 2, while 0.9/0.9 = 1 gives Int(1.8) = 1. Both parameters come back as text
         ' and pass through Val, so a non-numeric entry counts as 0. A zero beam-span spacing makes
-        ' the ratio non-finite, and the assignment to Integer then throws.
+        ' the ratio non-finite; it is then taken as 0.
         fTmp = Val(getdata(FindValue("LKBZ立杆板底纵向间距数值"))) / Val(getdata(FindValue("LKBZ立杆梁跨度方向间距数值")))
+        If Single.IsInfinity(fTmp) Or Single.IsNaN(fTmp) Then fTmp = 0
         nnTimes = Int(fTmp + 0.8)
         ' A ratio such as 0.1 gives Int(0.9) = 0. Such values are raised to 1, so a shared pole
         ' always carries at least one beam-end reaction.
@@ -350,9 +351,9 @@ Public Class Jsj_LunKouBeamGZA
 
 
         WriteZW_U_D(strTmp + "面板厚度" + getdata(FindValue("LKBZ面板厚度")) + "mm，", False, False)
-        WriteZW_U_D("剪切强度" + getdata(FindValue("LKBZ面板剪切强度")) + "N/m#2#，", False, False)
-        WriteZW_U_D("抗弯强度" + getdata(FindValue("LKBZ面板抗弯强度")) + "N/m#2#，", False, False)
-        WriteZWL_U_D("弹性模量" + getdata(FindValue("LKBZ面板弹性模量")) + "N/m#2#。")
+        WriteZW_U_D("剪切强度" + getdata(FindValue("LKBZ面板剪切强度")) + "N/mm#2#，", False, False)
+        WriteZW_U_D("抗弯强度" + getdata(FindValue("LKBZ面板抗弯强度")) + "N/mm#2#，", False, False)
+        WriteZWL_U_D("弹性模量" + getdata(FindValue("LKBZ面板弹性模量")) + "N/mm#2#。")
         blnWind = Val(getdata(FindValue("LKBZ是否计算风载")))
 
 
@@ -802,7 +803,7 @@ Public Class Jsj_LunKouBeamGZA
         a.InsertLineString("")
 
         a.InsertLineString("      M=" + Format(GBeamHeight, "###0.00") + "×" + Format(GSlabHeight, "###0.00") + "=" + Format(GankDistace, "###0.00") + " kN.m")
-        a.InsertLineString("      M / W = " + Format(GankDistace, "###0.00") + "×" + Format(GbeamM, "###0.00") + "×1000 = " + Format(GFloorDisY, "###0.00") + "N/mm2")
+        a.InsertLineString("      M / W = " + Format(GankDistace, "###0.00") + "/" + Format(GbeamM, "###0.00") + "×1000 = " + Format(GFloorDisY, "###0.00") + "N/mm2")
 
         Input(nFileNum, nTmp)
         If nTmp = 1 Then
@@ -1640,7 +1641,7 @@ Public Class Jsj_LunKouBeamGZA
 
         Input(nFileNum, NGK4)
         a.InsertString("最大支座力 N = (1.1×" + Format(NGK1, "###0.000"))
-        a.InsertString("+" + Format(gfDeadL_XiShu, "###0.00") + "×" + Format(NGK3, "###0.00"))
+        a.InsertString("+1.2×" + Format(NGK3, "###0.00"))
         a.InsertString(")×" + Format(NGK2, "###0.00"))
         a.InsertString("=" + Format(NGK4, "###0.000") + "kN")
         a.InsertLineString("")

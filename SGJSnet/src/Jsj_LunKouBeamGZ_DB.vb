@@ -91,6 +91,7 @@ Public Class Jsj_LunKouBeamGZ_DB
         ' Ratio of the slab longitudinal pole spacing to the pole spacing along the beam span,
         ' both taken from the settings rather than the file.
         fTemp = Val(getdata(FindValue("BJLKBZ立杆板底纵向间距数值", ""))) / Val(getdata(FindValue("BJLKBZ立杆梁跨度方向间距数值", "")))
+        If Single.IsInfinity(fTemp) Or Single.IsNaN(fTemp) Then fTemp = 0
 
         ' Adding 0.8 before truncating rounds up once the fraction reaches 0.2. For example,
         ' 0.9/0.6 = 1.5 gives Int(2.3) = 2, 1.2/0.9 = 1.333 gives 2, and 0.9/0.8 = 1.125 gives
@@ -309,9 +310,9 @@ Public Class Jsj_LunKouBeamGZ_DB
         WriteZWL_U_D("结构重要性系数为" & getdata(FindValue("BJLKBZ结构重要性系数", "")) & "。", True, False)
 
         WriteZW_U_D(str1 & "面板厚度" & getdata(FindValue("BJLKBZ面板厚度", "")) & "mm，", False, False)
-        WriteZW_U_D("剪切强度" & getdata(FindValue("BJLKBZ面板剪切强度", "")) & "N/m#2#，", False, False)
-        WriteZW_U_D("抗弯强度" & getdata(FindValue("BJLKBZ面板抗弯强度", "")) & "N/m#2#，", False, False)
-        WriteZWL_U_D("弹性模量" & getdata(FindValue("BJLKBZ面板弹性模量", "")) & "N/m#2#。", True, False)
+        WriteZW_U_D("剪切强度" & getdata(FindValue("BJLKBZ面板剪切强度", "")) & "N/mm#2#，", False, False)
+        WriteZW_U_D("抗弯强度" & getdata(FindValue("BJLKBZ面板抗弯强度", "")) & "N/mm#2#，", False, False)
+        WriteZWL_U_D("弹性模量" & getdata(FindValue("BJLKBZ面板弹性模量", "")) & "N/mm#2#。", True, False)
 
         ' Stored as an integer so WriteFrameStability can test it. The wind parameters are only
         ' listed when it equals 1.
@@ -804,7 +805,7 @@ Public Class Jsj_LunKouBeamGZ_DB
         myResultBox.InsertLineString("      M=" & Format(fD, "###0.00") & "×" & Format(fB, "###0.00") & "=" & Format(fF, "###0.00") & " kN.m", False)
 
 
-        myResultBox.InsertLineString("      M / W = " & Format(fF, "###0.00") & "×" & Format(fH, "###0.00") & "×1000 = " & Format(fG, "###0.00") & "N/mm2", False)
+        myResultBox.InsertLineString("      M / W = " & Format(fF, "###0.00") & "/" & Format(fH, "###0.00") & "×1000 = " & Format(fG, "###0.00") & "N/mm2", False)
 
         ' Verdict flag from the file, where 1 means pass. Only the flag decides the verdict, not
         ' the printed numbers.
@@ -1411,7 +1412,7 @@ Public Class Jsj_LunKouBeamGZ_DB
         Input(nFileNum, fg)
 
         myResultBox.InsertString("最大支座力 N = (1.1×" & Format(fw, "###0.000"), False)
-        myResultBox.InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(fT1, "###0.00"), False)
+        myResultBox.InsertString("+1.2×" & Format(fT1, "###0.00"), False)
         myResultBox.InsertString(")×" & Format(fw1, "###0.00"), False)
         myResultBox.InsertString("=" & Format(fg, "###0.000") & "kN", False)
         myResultBox.InsertLineString("", False)

@@ -851,7 +851,7 @@ Public Class Jsj_LunKou_DB
             WriteZWL_U_D("　　 u —— 立杆计算长度附加系数，由脚手架的构造参数确定，u=" & Format(My, "###0.000") & "；", True, False)
             WriteZW_U_D("　　 l&0& —— 计算长度 (m),由公式 l&0& = k&0&uh 确定，l&0&=", False, False)
             ' l0 = 1.155 × u × h, for example 1.155 × 1.500 × 2.000 = 3.465 m.
-            WriteZWL_U_D("=1.155×" & Format(My, "###0.000") & "×" & Format([Of], "###0.000") & "=" & Format(S, "###0.000") & "m；", True, False)
+            WriteZWL_U_D("1.155×" & Format(My, "###0.000") & "×" & Format([Of], "###0.000") & "=" & Format(S, "###0.000") & "m；", True, False)
             WriteZWL_U_D("　　 A —— 立杆净截面面积，A=" & Format(Hg, "###0.000") & "cm#2#；", True, False)
             WriteZWL_U_D("　　 W —— 立杆净截面模量(抵抗矩),W=" & Format(DeadWeight, "###0.000") & "cm#3#；", True, False)
             ' l0 in m and i in cm are both turned into mm for the slenderness text. For example,
@@ -913,7 +913,7 @@ Public Class Jsj_LunKou_DB
                 WriteZWL_U_D("　　 k&0& —— 计算长度附加系数，取1.155；", True, False)
                 WriteZWL_U_D("　　 u —— 立杆计算长度附加系数，由脚手架的构造参数确定，u=" & Format(My, "###0.000") & "；", True, False)
                 WriteZW_U_D("　　 l&0& —— 计算长度 (m),由公式 l&0& = k&0&uh 确定，l&0&=", False, False)
-                WriteZWL_U_D("=1.155×" & Format(My, "###0.000") & "×" & Format([Of], "###0.000") & "=" & Format(S, "###0.000") & "m；", True, False)
+                WriteZWL_U_D("1.155×" & Format(My, "###0.000") & "×" & Format([Of], "###0.000") & "=" & Format(S, "###0.000") & "m；", True, False)
                 WriteZWL_U_D("　　 A —— 立杆净截面面积，A=" & Format(Hg, "###0.000") & "cm#2#；", True, False)
                 WriteZWL_U_D("　　 W —— 立杆净截面模量(抵抗矩),W=" & Format(DeadWeight, "###0.000") & "cm#3#；", True, False)
                 WriteZWL_U_D("     λ —— 长细比，为" & Format(S * 1000, "###0") & "/" & Format(Pg * 10, "###0") & "=" & Format(Ward, "###0") & "；", True, False)

@@ -59,7 +59,7 @@ Public Class Jsj_LunKou_ManTang_BJ : Inherits ClsBK
     '****************************************************************** 
     Private Sub JSS_Title()
         With frmTestMyControl.MyRechTxt1
-            WriteT1("盘扣满堂钢管脚手架计算书", False)
+            WriteT1("轮扣满堂钢管脚手架计算书", False)
             SetGreen_Color(False)
             WriteS_U_D(strTestVersionBookTitle, True)
             SetDefault()

@@ -200,7 +200,7 @@ Partial Public Class Jsj_LunKou_XuanT_BJ
                 .InsertString(Format(Rv, "###0.000") & "×")
                 .InsertString(Format(Fcmp, "###0.000") & ")+")
                 .InsertString(Format(Npa * 1000, "###0") & "/(0.8×")
-                .InsertString(Format(Rb, "###0.0") & "×")
+                .InsertString(Format(Rb, "###0.000") & "×")
                 .InsertString(Format(Fcmp, "###0.000") & ")=")
                 .InsertString(Format(As1, "###0") & "mm")
                 WriteUpNote("2")

@@ -590,7 +590,7 @@ Public Class Jsj_PanKou
         MyRechTxt1.InsertString("集中荷载标准值最不利分配引起的最大挠度", False)
         MyRechTxt1.InsertLineString("", False)
         MyRechTxt1.InsertString("    V", False)
-        WriteDownNote("1", False)
+        WriteDownNote("2", False)
         If yGL = 1 Then
             ' The point-load deflection coefficients 1.146, 1.883 and 3.029 belong to one, two or
             ' three loads per span and pair with pictures CAL_7_6, CAL_2_6 and CAL_2_8.

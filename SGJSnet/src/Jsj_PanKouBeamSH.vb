@@ -620,10 +620,10 @@ Public Class Jsj_PanKouBeamSH
             '-----------------------------------------------
             .InsertLineString("      M=" & Format(xi_H, "###0.00") & "×" & _
             Format(hi_L, "###0.00") & "=" & Format(Ga_S, "###0.00") & " kN.m", False)
-            ' This line prints Ga_S×g_Gangmian×1000, and the stress M_W is read from the file
+            ' This line prints Ga_S/g_Gangmian×1000, and the stress M_W is read from the file
             ' rather than computed here.
             .InsertLineString("      M / W = " & Format(Ga_S, "###0.00") & _
-            "×" & Format(g_Gangmian, "###0.00") & "×1000 = " & Format(M_W, "###0.00") & "N/mm2", False)
+            "/" & Format(g_Gangmian, "###0.00") & "×1000 = " & Format(M_W, "###0.00") & "N/mm2", False)
             Input(nFileNum, nTP)
             ' Each check's outcome is a flag in the file, 1 meaning pass; the report never
             ' compares the numbers itself. Any fail clears gblnOpt, which suppresses the closing

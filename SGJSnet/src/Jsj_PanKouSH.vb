@@ -504,7 +504,7 @@ Partial Public Class Jsj_PanKouSH : Inherits ClsBK
             .InsertString("集中荷载标准值最不利分配引起的最大挠度", False)
             .InsertLineString("", False)
             .InsertString("    V", False)
-            Call WriteDownNote("1", False)
+            Call WriteDownNote("2", False)
             If nNum_Big_PinCi = 1 Then
                 ' The point-load deflection coefficients 1.146, 1.883 and 3.029 pair with 1, 2 and
                 ' 3 intermediate bars, in the same order as the moment coefficients above.

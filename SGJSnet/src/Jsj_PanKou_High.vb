@@ -549,6 +549,8 @@ Public Class Jsj_PanKou_High
         WriteDownNote("G1", False)
         myRech.InsertString("+N", False)
         WriteDownNote("G2", False)
+        myRech.InsertString("+N", False)
+        WriteDownNote("G3", False)
         myRech.InsertString(") = " & Format(QL_L, "###0.000") & "kN。", False)
         myRech.InsertLineString("", False)
 
@@ -1383,7 +1385,7 @@ Public Class Jsj_PanKou_High
         myRech.InsertLineString("", False)
         Input(nFileNum, QL_L)
         myRech.InsertString("最大支座力 N = (1.1×" & Format(f1, "###0.000"), False)
-        myRech.InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(fb_k, "###0.00"), False)
+        myRech.InsertString("+1.2×" & Format(fb_k, "###0.00"), False)
         myRech.InsertString(")×" & Format(Fv, "###0.00"), False)
         myRech.InsertString("=" & Format(QL_L, "###0.000") & "kN", False)
         myRech.InsertLineString("", False)

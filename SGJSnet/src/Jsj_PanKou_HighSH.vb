@@ -512,6 +512,8 @@ Public Class Jsj_PanKou_HighSH
             Call WriteDownNote("G1", False)
             .InsertString("+N", False)
             Call WriteDownNote("G2", False)
+            .InsertString("+N", False)
+            Call WriteDownNote("G3", False)
             .InsertString(") = " & Format(A_Value, "###0.000") & "kN。", False)
             .InsertLineString("", False)
             Call SetBlackBold(False)

@@ -224,7 +224,7 @@ Partial Public Class Jsj_PanKou_XuanT2021
             UseTxt.InsertString(Format(v, "###0.000") & "×", False)
             UseTxt.InsertString(Format(as4, "###0.000") & ")+", False)
             UseTxt.InsertString(Format(M_V * 1000, "###0") & "/(0.8×", False)
-            UseTxt.InsertString(Format(B, "###0.0") & "×", False)
+            UseTxt.InsertString(Format(B, "###0.000") & "×", False)
             UseTxt.InsertString(Format(as4, "###0.000") & ")=", False)
             UseTxt.InsertString(Format(as1, "###0") & "mm", False)
             WriteUpNote("2", False)

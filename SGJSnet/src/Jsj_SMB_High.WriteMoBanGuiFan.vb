@@ -121,9 +121,9 @@ Partial Public Class Jsj_SMB_High
             .InsertString(Format(i * 10, "###0.0") & "=", False)
             .InsertString(Format(lamda, "###0"), False)
 
-            ' A slenderness of exactly 150 takes the failing branch.
-            If lamda < 150 Then
-                .InsertString(" <150", False)
+            ' A slenderness of exactly 150 passes.
+            If lamda <= 150 Then
+                .InsertString(" ≤150", False)
                 WriteW("     长细比验算满足要求!", True, True, False)
             Else
                 .InsertString(" >150", False)

@@ -250,8 +250,8 @@ Partial Public Class Jsj_SMB_High
 		' bln switches the printed formula to the γ0 form, and it also decides whether the
 		' reaction is scaled below. Keep the two branches consistent.
 		If bln = False Then
-			' A flag value of 2 only adds the 1.05 factor to the printed formula. The checks below
-			' do not apply 1.05.
+			' A flag value of 2 adds the 1.05 factor to the printed formula, and the checks below
+			' apply it to the reaction.
 			If nValue = 2 Then
 				WriteZW_U_D("1.05R ≤ R&c&", False, False)
 			Else
@@ -291,6 +291,7 @@ Partial Public Class Jsj_SMB_High
 				WriteZW_U_D("计算中R取最大支座反力，" & "γ&0&R= " & Format(gfImp_XiShu, "###0.00") & "×" & Format(fValue, "###0.00") & "=" & Format(gfImp_XiShu * fValue, "###0.00") & "kN", False, False)
 			End If
 			ftb.InsertLineString("", False)
+			If nValue = 2 Then N = 1.05 * N
 			' This reads and consumes one more record so that the file position stays in step.
 			Input(nFileNum, nValue)
 			' The fastener type comes from the saved settings, not the data file. 0 means single

@@ -665,7 +665,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                     FileSystem.Input(nFileNum, wn)              ' W
                     FileSystem.Input(nFileNum, fsburuN)         ' σ
 
-                    WriteS_U_D("非顶部立杆段：u&2&=" & As02 & ",l&0&=" & fDeadL1 & "m；", True, False)
+                    WriteS_U_D("非顶部立杆段：u&2&=" & Format(As02, "###0.000") & ",l&0&=" & Format(fDeadL1, "###0.000") & "m；", True, False)
                     .InsertString("     ", False)
                     PowerBmp.InsertLaDing(strPath, 7, False)
                     WriteS_U_D("=" & Format(fDeadL1 * 1000, "###0") & "/" & Format(i2 * 10, "###0.0") & "=" & Format(fy, "###0.000"), True, False)
@@ -813,14 +813,15 @@ Partial Public Class Jsj_SMB_High_BeamGZ
             .InsertString(Format(ls * 1000, "###0") & "/", False)
             .InsertString(Format(i2 * 10, "###0.0") & "=", False)
             .InsertString(Format(fSbuL, "###0"), False)
-            If (fSbuL < 150) Then
-                .InsertString(" <150", False)
+            If (fSbuL <= 150) Then
+                .InsertString(" ≤150", False)
                 SetRed_Color(False)
                 .InsertString("     满足要求!", False)
             Else
                 .InsertString(" >150", False)
                 SetGreen_Color(False)
                 .InsertString("     不满足要求!", False)
+                gblnOpt = False
             End If
             .InsertLineString("", False)
 
@@ -974,15 +975,15 @@ Partial Public Class Jsj_SMB_High_BeamGZ
 
                 WriteSpace(16, False)
                 ' Both branches read four fields in the same order and differ only in the printed
-                ' formula. With nType 1 both load parts get fDeadL_XiShu; otherwise the first part
-                ' is printed without a factor.
+                ' formula. With nType 1 the load parts get fDeadL_XiShu and fLiveL_XiShu; otherwise the
+                ' first part is printed without a factor.
                 If (nType = 1) Then
                     FileSystem.Input(nFileNum, ys)
                     FileSystem.Input(nFileNum, ls)
                     FileSystem.Input(nFileNum, fk)
                     FileSystem.Input(nFileNum, wN2)         ' N'w'
 
-                    WriteZWL_U_D("N&w& = " & Format(fDeadL_XiShu, "###0.000") & "×" & Format(ys, "###0.000") & "+" & Format(fDeadL_XiShu, "###0.000") & "×" & Format(ls, "###0.000") & "+" & Format(fLiveL_XiShu, "###0.00") & "×0.6×" & Format(fk, "###0.000") & "=" & Format(wN2, "###0.000") & "kN", True, False)
+                    WriteZWL_U_D("N&w& = " & Format(fDeadL_XiShu, "###0.000") & "×" & Format(ys, "###0.000") & "+" & Format(fLiveL_XiShu, "###0.000") & "×" & Format(ls, "###0.000") & "+" & Format(fLiveL_XiShu, "###0.00") & "×0.6×" & Format(fk, "###0.000") & "=" & Format(wN2, "###0.000") & "kN", True, False)
                 Else
                     FileSystem.Input(nFileNum, ys)
                     FileSystem.Input(nFileNum, ls)

@@ -305,7 +305,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 ' In WriteS_U_D text, l&0& and N/mm#2# take the place of the WriteDownNote and
                 ' WriteUpNote calls used elsewhere for the same symbols, so the markers must stay
                 ' intact when editing.
-                Call WriteS_U_D("=" + Format(f4 * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & fgz * 100 & ")=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#", True, False)
+                Call WriteS_U_D("=" + Format(f4 * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & Format(fgz * 100, "###0") & ")=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#", True, False)
                 .InsertLineString("", False)
 
 
@@ -337,7 +337,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 .InsertLineString("", False)
                 .InsertString("     ", False)
                 Call PowerBmp.InsertLaDing(strPath, 6, False)
-                Call WriteS_U_D("=" + Format(f4 * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & fgz * 100 & ")=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#", True, False)
+                Call WriteS_U_D("=" + Format(f4 * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & Format(fgz * 100, "###0") & ")=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#", True, False)
                 ' After the two fixed-a cases, the file supplies the actual a and the σ
                 ' interpolated between them. The top-pole verdict read next belongs to this
                 ' interpolated σ.
@@ -391,7 +391,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
 
                 .InsertString("     ", False)
                 Call PowerBmp.InsertLaDing(strPath, 6, False)
-                Call WriteS_U_D("=" + Format(fNwz * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & fgz * 100 & ")=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#,", False, False)
+                Call WriteS_U_D("=" + Format(fNwz * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & Format(fgz * 100, "###0") & ")=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#,", False, False)
                 Call Input(nFileNum, nTmp)
                 If nTmp = 1 Then
 
@@ -565,7 +565,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 Call PowerBmp.InsertLaDing(strPath, 6, False)
                 ' For the moment term, Mw in kN·m ×10^6 gives N·mm and W in cm³ ×1000 gives mm³.
                 ' Example: 0.0675 kN·m and 4.49 cm³ print as 67500/4490, which is 15.03 N/mm².
-                Call WriteS_U_D("=" + Format(f4 * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & fgz * 100 & ")+" & Format(fMw * 1000 * 1000, "###0") & "/" & Format(fW * 1000, "###0") & "=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#", True, False)
+                Call WriteS_U_D("=" + Format(f4 * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & Format(fgz * 100, "###0") & ")+" & Format(fMw * 1000 * 1000, "###0") & "/" & Format(fW * 1000, "###0") & "=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#", True, False)
                 Call Input(nFileNum, fuxy)
                 Call Input(nFileNum, fba)
                 Call Input(nFileNum, fbj)
@@ -595,7 +595,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
                 .InsertLineString("", False)
                 .InsertString("     ", False)
                 Call PowerBmp.InsertLaDing(strPath, 6, False)
-                Call WriteS_U_D("=" + Format(f4 * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & fgz * 100 & ")+" & Format(fMw * 1000 * 1000, "###0") & "/" & Format(fW * 1000, "###0") & "=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#", True, False)
+                Call WriteS_U_D("=" + Format(f4 * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & Format(fgz * 100, "###0") & ")+" & Format(fMw * 1000 * 1000, "###0") & "/" & Format(fW * 1000, "###0") & "=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#", True, False)
 
                 Call Input(nFileNum, fba)
                 Call Input(nFileNum, fHwDbcjFz)
@@ -641,7 +641,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
 
                 .InsertString("     ", False)
                 Call PowerBmp.InsertLaDing(strPath, 6, False)
-                Call WriteS_U_D("=" + Format(fNwz * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & fgz * 100 & ")+" & Format(fMw * 1000 * 1000, "###0") & "/" & Format(fW * 1000, "###0") & "=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#,", False, False)
+                Call WriteS_U_D("=" + Format(fNwz * 1000, "###0") + "/(" + Format(fn, "###0.000") + "×" & Format(fgz * 100, "###0") & ")+" & Format(fMw * 1000 * 1000, "###0") & "/" & Format(fW * 1000, "###0") & "=" & Format(fHwDbcjFz, "###0.000") + "N/mm#2#,", False, False)
 
                 Call Input(nFileNum, nTmp)
                 If nTmp = 1 Then
@@ -772,18 +772,18 @@ Partial Public Class Jsj_SMB_High_BeamGZ
             .InsertString(Format(fl0 * 1000, "###0") + "/", False)
             .InsertString(Format(fiMb * 10, "###0.0") + "=", False)
             ' The "###0" format rounds for display only, while the test uses the unrounded value.
-            ' For example, 149.6 prints as "150 <150".
+            ' For example, 150.4 prints as "150 >150".
             .InsertString(Format(nJb, "###0"), False)
-            ' This limit check only prints its result; it reads no flag and leaves gblnOpt
-            ' unchanged.
-            If nJb < 150 Then
-                .InsertString(" <150", False)
+            ' This limit check reads no flag; a failure clears gblnOpt.
+            If nJb <= 150 Then
+                .InsertString(" ≤150", False)
                 SetRed_Color(False)
                 .InsertString("     满足要求!", False)
             Else
                 .InsertString(" >150", False)
                 SetGreen_Color(False)
                 .InsertString("     不满足要求!", False)
+                gblnOpt = False
             End If
             .InsertLineString("", False)
             SetDefault(False)

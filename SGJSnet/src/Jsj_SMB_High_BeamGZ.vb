@@ -64,6 +64,7 @@ Partial Public Class Jsj_SMB_High_BeamGZ
         ' counts as a whole. For example, 1.25 + 0.8 = 2.05 gives 2, and 1.15 + 0.8 = 1.95 gives
         ' 1. A ratio below 0.2, including 0, is raised to 1.
         buw = Val(getdata(FindValue("扣式板底纵距", ""))) / Val(getdata(FindValue("立柱梁跨度方向间距2", "")))
+        If Single.IsInfinity(buw) Or Single.IsNaN(buw) Then buw = 0
         nnTimes = Int(buw + 0.8)
         If nnTimes < 1 Then
             nnTimes = 1

@@ -120,10 +120,10 @@ Partial Public Class Jsj_SMB_High_ManTang : Inherits ClsBK
         frmTestMyControl.MyRechTxt1.InsertLineString("一、计算参数:", False)
         SetDefault(False)
 
-        ' The 205.0 strength is fixed text. Only the reduction factor shown after it comes from
-        ' the file.
+        ' The strength is the value read at the start; the reduction factor shown after it is
+        ' read here.
         Input(nFileNum, fSteelBanT_Strength)
-        frmTestMyControl.MyRechTxt1.InsertString("钢管强度为205.0 N/mm", False)
+        frmTestMyControl.MyRechTxt1.InsertString("钢管强度为" & Format(fSteelT_Strength, "###0.0") & " N/mm", False)
         ' The argument is the unit's exponent. "2" gives per square metre or N/mm², and "3" is
         ' used for the concrete-and-rebar weight per cubic metre.
         WriteUpNote("2", False)

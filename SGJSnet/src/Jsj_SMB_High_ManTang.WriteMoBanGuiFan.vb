@@ -112,10 +112,9 @@ Partial Public Class Jsj_SMB_High_ManTang
         TXT1.InsertString(VB.Format(fL0 * 1000, "###0") + "/", False)
         TXT1.InsertString(VB.Format(fI * 10, "###0.0") + "=", False)
         TXT1.InsertString(VB.Format(lamda, "###0"), False)
-        ' Only values strictly below 150 pass. A ratio of exactly 150 takes the failing branch and
-        ' prints ">150".
-        If lamda < 150 Then
-            TXT1.InsertString(" <150", False)
+        ' Values up to and including 150 pass.
+        If lamda <= 150 Then
+            TXT1.InsertString(" ≤150", False)
             WriteW("     长细比验算满足要求!", True, True, False)
         Else
             TXT1.InsertString(" >150", False)

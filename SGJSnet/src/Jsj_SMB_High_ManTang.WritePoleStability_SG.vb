@@ -833,18 +833,19 @@ Partial Public Class Jsj_SMB_High_ManTang
             .InsertString(Format(sngL0 * 1000, "###0") & "/", False)
             .InsertString(Format(sngRadius2 * 10, "###0.0") & "=", False)
             ' The test below uses the unrounded Single, while "###0" prints a whole number. So
-            ' 149.6 prints as 150 yet takes the "<150" branch.
+            ' 150.4 prints as 150 yet takes the ">150" branch.
             .InsertString(Format(sngLamda, "###0"), False)
-            ' The formwork code slenderness is tested against 150, strictly. This branch only
-            ' changes the text and leaves gblnOpt as it is.
-            If sngLamda < 150 Then
-                .InsertString(" <150", False)
+            ' The formwork code slenderness is tested against 150, inclusive. A failure clears
+            ' gblnOpt.
+            If sngLamda <= 150 Then
+                .InsertString(" ≤150", False)
                 Me.SetRed_Color(False)
                 .InsertString("     满足要求!", False)
             Else
                 .InsertString(" >150", False)
                 Me.SetGreen_Color(False)
                 .InsertString("     不满足要求!", False)
+                gblnOpt = False
             End If
             .InsertLineString("", False)
             Me.SetDefault(False)

@@ -260,6 +260,7 @@ Partial Public Class Jsj_SMB_High_ManTang
                 Input(nFileNum, fRValue0)
                 .InsertString("计算中R取最大支座反力，R=" & Format(fRValue0, "###0.00") & "kN")
                 .InsertLineString("")
+                If nType = 2 Then fRValue0 = 1.05 * fRValue0
 
                 Input(nFileNum, nType)
 

@@ -429,11 +429,9 @@ Partial Public Class Jsj_SMB_High_SP
 
             MyRich2.InsertString("     ", False)
             PowerBmp.InsertLaDing(strPath, 6, False)
-            ' fW*100 is joined without Format, so the area prints with the default Single
-            ' conversion rather than a fixed number of decimals.
             WriteS_U_D("=" & Format(fN1 * 1000, "###0") & _
                        "/(" & Format(fTmp3, "###0.000") & _
-                       "×" & (fW * 100) & ")=" & Format(fS00, "###0.000") & "N/mm#2#", True, False)
+                       "×" & Format(fW * 100, "###0") & ")=" & Format(fS00, "###0.000") & "N/mm#2#", True, False)
 
 
             MyRich2.InsertLineString("", False)
@@ -484,7 +482,7 @@ Partial Public Class Jsj_SMB_High_SP
             ' Sigema=N/(U*A)<=F  (3.2.1)
             WriteS_U_D("=" & Format(fN1 * 1000, "###0") & _
                        "/(" & Format(fTmp3, "###0.000") & _
-                       "×" & fW * 100 & ")=" & Format(fS00, "###0.000") & "N/mm#2#", True, False)
+                       "×" & Format(fW * 100, "###0") & ")=" & Format(fS00, "###0.000") & "N/mm#2#", True, False)
 
             '计算结果
             Input(nFileNum, fTmp1)
@@ -560,7 +558,7 @@ Partial Public Class Jsj_SMB_High_SP
             ' Sigema=N/(U*A)<=F  (3.2.1)
             WriteS_U_D("=" & Format(fN * 1000, "###0") & _
                        "/(" & Format(fTmp3, "###0.000") & _
-                       "×" & fW * 100 & ")=" & Format(fS00, "###0.000") & "N/mm#2#,", False, False)
+                       "×" & Format(fW * 100, "###0") & ")=" & Format(fS00, "###0.000") & "N/mm#2#,", False, False)
 
 
             Input(nFileNum, i)
@@ -758,7 +756,7 @@ Partial Public Class Jsj_SMB_High_SP
             ' N/mm², added to the axial term.
             WriteS_U_D("=" & Format(fN1 * 1000, "###0") & _
                        "/(" & Format(fTmp3, "###0.000") & _
-                       "×" & fW * 100 & ")+" & Format(fW1 * 1000 * 1000, "###0") & _
+                       "×" & Format(fW * 100, "###0") & ")+" & Format(fW1 * 1000 * 1000, "###0") & _
                        "/" & Format(fW2 * 1000, "###0") & _
                        "=" & Format(fS00, "###0.000") & "N/mm#2#", True, False)
 
@@ -802,7 +800,7 @@ Partial Public Class Jsj_SMB_High_SP
             PowerBmp.InsertLaDing(strPath, 6, False)
             WriteS_U_D("=" & Format(fN1 * 1000, "###0") & _
                        "/(" & Format(fTmp3, "###0.000") & _
-                       "×" & fW * 100 & ")+" & Format(fW1 * 1000 * 1000, "###0") & _
+                       "×" & Format(fW * 100, "###0") & ")+" & Format(fW1 * 1000 * 1000, "###0") & _
                        "/" & Format(fW2 * 1000, "###0") & _
                        "=" & Format(fS00, "###0.000") & "N/mm#2#", True, False)
 
@@ -833,10 +831,8 @@ Partial Public Class Jsj_SMB_High_SP
             Input(nFileNum, fW1)
             Input(nFileNum, fW2)
             Input(nFileNum, fS00)
-            ' fU2 and fTmp1 are joined without Format here, so they print with the default Single
-            ' conversion rather than three decimals.
-            WriteS_U_D("非顶部立杆段：u&2&=" & fU2 & _
-                       ",l&0&=" & fTmp1 & "m；", True, False)
+            WriteS_U_D("非顶部立杆段：u&2&=" & Format(fU2, "###0.000") & _
+                       ",l&0&=" & Format(fTmp1, "###0.000") & "m；", True, False)
 
             MyRich2.InsertString("     ", False)
             PowerBmp.InsertLaDing(strPath, 7, False)
@@ -868,7 +864,7 @@ Partial Public Class Jsj_SMB_High_SP
             PowerBmp.InsertLaDing(strPath, 6, False)
             WriteS_U_D("=" & Format(fN * 1000, "###0") & _
                        "/(" & Format(fTmp3, "###0.000") & _
-                       "×" & fW * 100 & ")+" & Format(fW1 * 1000 * 1000, "###0") & _
+                       "×" & Format(fW * 100, "###0") & ")+" & Format(fW1 * 1000 * 1000, "###0") & _
                        "/" & Format(fW2 * 1000, "###0") & _
                        "=" & Format(fS00, "###0.000") & "N/mm#2#,", False, False)
 
@@ -1019,7 +1015,7 @@ Partial Public Class Jsj_SMB_High_SP
         '长细比
         Input(nFileNum, Uf)
         ' Uf now holds λ read from the file, and the limit here is 150. The ratio prints with no
-        ' decimals, so 149.6 shows as "150 <150" while the test uses the unrounded value.
+        ' decimals, so 150.4 shows as "150 >150" while the test uses the unrounded value.
         MyRich2.InsertString("     ", False)
         PowerBmp.InsertLaDing(strPath, 7, False)
         MyRich2.InsertString(" —— 长细比，为", False)
@@ -1027,8 +1023,8 @@ Partial Public Class Jsj_SMB_High_SP
         MyRich2.InsertString(Format(isigema01 * 1000, "###0") & "/", False)
         MyRich2.InsertString(Format(fikz * 10, "###0.0") & "=", False)
         MyRich2.InsertString(Format(Uf, "###0"), False)
-        If Uf < 150 Then
-            MyRich2.InsertString(" <150", False)
+        If Uf <= 150 Then
+            MyRich2.InsertString(" ≤150", False)
             ' The colour set in either branch stays on until the SetDefault after this line.
             SetRed_Color(False)
             MyRich2.InsertString("     满足要求!", False)
@@ -1036,6 +1032,7 @@ Partial Public Class Jsj_SMB_High_SP
             MyRich2.InsertString(" >150", False)
             SetGreen_Color(False)
             MyRich2.InsertString("     不满足要求!", False)
+            gblnOpt = False
         End If
         MyRich2.InsertLineString("", False)
         SetDefault(False)

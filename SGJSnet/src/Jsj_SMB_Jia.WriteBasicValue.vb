@@ -183,10 +183,10 @@ Partial Public Class Jsj_SMB_Jia
             SetHead_2(False)
             .InsertLineString("计算参数:", False)
             SetDefault(False)
-            ' The 205.0 strength is fixed text. Only the reduction factor comes from the file.
+            ' The strength is the value read at the start; the reduction factor is read here.
             ' "###0.00" always prints two decimals, so 0.5 prints as 0.50.
             Input(nFileNum, fMianBanKangWan)
-            .InsertString("钢管强度为205.0 N/mm", False)
+            .InsertString("钢管强度为" & Format(fSteelT_Strength, "###0.0") & " N/mm", False)
             WriteUpNote("2", False)
             .InsertString("，钢管强度折减系数取" & Format(fMianBanKangWan, "###0.00") & "。", False)
             .InsertLineString("", False)

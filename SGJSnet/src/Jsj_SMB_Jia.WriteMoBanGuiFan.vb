@@ -190,9 +190,9 @@ Partial Public Class Jsj_SMB_Jia
             .InsertString(Format(fL0 * 1000, "###0") + "/", False)
             .InsertString(Format(fRadius * 10, "###0.0") + "=", False)
             .InsertString(Format(fLambda, "###0"), False)
-            ' A slenderness of exactly 150 takes the failing branch.
-            If fLambda < 150 Then
-                .InsertString(" <150", False)
+            ' A slenderness of exactly 150 passes.
+            If fLambda <= 150 Then
+                .InsertString(" ≤150", False)
                 WriteW("     长细比验算满足要求!", True, True, False)
             Else
                 .InsertString(" >150", False)

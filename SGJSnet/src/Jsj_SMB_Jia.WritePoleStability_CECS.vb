@@ -519,7 +519,7 @@ Partial Public Class Jsj_SMB_Jia
         Input(nFileNum, W_net_pole)
         Input(nFileNum, k)
 
-        WriteS_U_D("非顶部立杆段：u&2&=" & s & ",l&0&=" & Ld_pole & "m；", True, False)
+        WriteS_U_D("非顶部立杆段：u&2&=" & Format(s, "###0.000") & ",l&0&=" & Format(Ld_pole, "###0.000") & "m；", True, False)
         rtx.InsertString("     ", False)
         Call PowerBmp.InsertLaDing(strPath, 7, False)
         WriteS_U_D("=" & Format(Ld_pole * 1000, "###0") & "/" & Format(ZW_pole * 10, "###0.0") & "=" & Format(solid_pole_XS, "###0.000"), True, False)

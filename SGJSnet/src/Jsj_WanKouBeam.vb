@@ -194,7 +194,7 @@ Public Class Jsj_WanKouBeam
             rtf_2.InsertLineString("《建筑施工碗扣式钢管脚手架安全技术规范》JGJ166-2016", False)
 
         End If
-        WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
+        If nMark_GuiFan <> 2 Then WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
 
         rtf_2.InsertLineString("《建筑施工模板安全技术规范》JGJ 162-2008", False)
         rtf_2.InsertLineString("《建筑结构荷载规范》GB50009-2012", False)
@@ -845,7 +845,7 @@ Public Class Jsj_WanKouBeam
         rtf_2.InsertLineString("      M=" & Format(f2, "###0.00") & "×" & Format(fC, "###0.00") & "=" & Format(fQ1, "###0.00") & " kN.m", False)
 
 
-        rtf_2.InsertLineString("      M / W = " & Format(fQ1, "###0.00") & "×" & Format(fWx, "###0.00") & "×1000 = " & Format(fL, "###0.00") & "N/mm2", False)
+        rtf_2.InsertLineString("      M / W = " & Format(fQ1, "###0.00") & "/" & Format(fWx, "###0.00") & "×1000 = " & Format(fL, "###0.00") & "N/mm2", False)
 
         Input(nFileNum, nValue)
         If nValue = 1 Then
@@ -1751,8 +1751,7 @@ Public Class Jsj_WanKouBeam
         Input(nFileNum, zw)
 
         rtf_2.InsertString("最大支座力 N = (1.1×" & Format(nWXi1, "###0.000"), False)
-        ' gfDeadL_XiShu equals fDeadL_XiShu once WriteBasicValue has run.
-        rtf_2.InsertString("+" & Format(gfDeadL_XiShu, "###0.00") & "×" & Format(z, "###0.00"), False)
+        rtf_2.InsertString("+1.2×" & Format(z, "###0.00"), False)
         rtf_2.InsertString(")×" & Format(qq, "###0.00"), False)
         rtf_2.InsertString("=" & Format(zw, "###0.000") & "kN", False)
 

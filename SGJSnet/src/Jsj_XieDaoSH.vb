@@ -572,7 +572,7 @@ Public Class Jsj_XieDaoSH
                 .InsertLineString("", False)
                 .InsertString("    V", False)
 
-                Call WriteDownNote("1", False)
+                Call WriteDownNote("2", False)
                 ' Deflection coefficients for the same one-to-three-load cases as the moment
                 ' above. nS above 3 prints no coefficient.
                 If nS = 1 Then
@@ -2777,7 +2777,7 @@ Public Class Jsj_XieDaoSH
             .InsertString("     h --步距(m) h=" + CStr(h), False)
             .InsertLineString("；            la--立杆纵距(m) la=" + CStr(La) + "； ", False)
             .InsertLineString("     lb --立杆横距(m) lb=" + CStr(Lb) + "； ", False)
-            .InsertLineString("     长杆总长度(m)    L =1.1×" + CStr(H1) + "×(" + CStr(L_CC) + "+" + CStr(La) + "×" + CStr(L_CC) + "/" + CStr(h) + "-2×" + CStr(La) + "/" + CStr(h) + ")=" + Format(n2, "0.00"), False)
+            .InsertLineString("     长杆总长度(m)    L =1.1×" + CStr(H1) + "×(" + CStr(L_CC) + "+" + CStr(La) + "×" + CStr(L_CC) + "/" + CStr(h) + "-" + CStr(nType) + "×" + CStr(La) + "/" + CStr(h) + ")=" + Format(n2, "0.00"), False)
             .InsertLineString("     小横杆数(根)     N1=1.1×(" + CStr(H1) + "/" + CStr(ns * h) + "+" + CStr(N02) + ")×" + CStr(L_CC) + "=" + Format(n1, "0"), False)
             If nShi = 2 Then
                 .InsertLineString("     直角扣件数(个)   N2=2.2×(" + CStr(H1) + "/" + CStr(h) + "+ 1)×" + CStr(L_CC) + "=" + Format(n3, "0"), False)

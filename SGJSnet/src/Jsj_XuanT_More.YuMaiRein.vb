@@ -245,8 +245,7 @@ Partial Public Class Jsj_XuanT_More
             My_bk.InsertString(VB.Format(value_AV_I, "###0.000") & "×")
             My_bk.InsertString(VB.Format(value_Z_I_1, "###0.000") & ")+")
             My_bk.InsertString(VB.Format(value_N_I * 1000, "###0") & "/(0.8×")
-            ' Unlike the other cases, b is printed here with one decimal place.
-            My_bk.InsertString(VB.Format(value_b_I, "###0.0") & "×")
+            My_bk.InsertString(VB.Format(value_b_I, "###0.000") & "×")
             My_bk.InsertString(VB.Format(value_Z_I_1, "###0.000") & ")=")
             My_bk.InsertString(VB.Format(value_As_I, "###0") & "mm")
             WriteUpNote("2")

@@ -553,7 +553,7 @@ Partial Public Class Jsj_XuanT_More:Inherits ClsBK
         Call MyRechTxt.InsertString("集中荷载标准值最不利分配引起的最大挠度")
         Call MyRechTxt.InsertLineString("")
         Call MyRechTxt.InsertString("V")
-        Call WriteDownNote("1")
+        Call WriteDownNote("2")
         If nLian = 1 Then
             Call MyRechTxt.InsertString("=1.146×" & Format(f3, "###0.000") & "×")
         ElseIf nLian = 2 Then

@@ -307,7 +307,7 @@ Partial Public Class Jsj_XuanT : Inherits ClsBK
                 .InsertLineString("《建筑施工扣件式钢管脚手架安全技术规范》JGJ130-2011", False)
             End If
             ' This code is listed for every selection.
-            Call WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
+            If nMark_GuiFan <> 2 Then Call WriteZWL("《施工脚手架通用规范》GB55023-2022", True, False)
             .InsertLineString("《建筑结构荷载规范》GB50009-2012", False)
             .InsertLineString("《钢结构设计标准》GB50017-2017", False)
             .InsertLineString("《混凝土结构设计规范》GB50010-2010", False)

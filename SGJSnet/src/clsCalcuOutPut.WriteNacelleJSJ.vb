@@ -148,12 +148,12 @@ Partial Public Class clsCalcuOutPut
         Gh0 = c2dbl(getdata(FindValueX("吊篮风荷载体型系数")))
 
         ' These copies carry the symbols of the stability formula printed in section three (Mw,
-        ' Li, Swr, Lb, L0). Lb is the midpoint of the two lengths, e.g. Lf = 1.3 and Lr = 4.7 give
-        ' Lb = 3.0.
+        ' Li, Swr, Lb, L0). Lb is the distance from the fulcrum to the beam centroid, e.g. Lf = 1.3
+        ' and Lr = 4.7 give Lb = 1.7.
         Mwt = Gmw1
         L0 = Lf
         Li = Lr
-        Lb = (Lf + Lr) / 2
+        Lb = (Lr - Lf) / 2
         Swr = Pm
         ' Wk = W0 × μs × μz, e.g. 0.45 × 1.3 × 1.0 = 0.585 kN/m².
         GSwyWk = GSwy * Gh0 * Gh20
