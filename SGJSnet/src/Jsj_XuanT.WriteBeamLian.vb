@@ -156,8 +156,8 @@ Partial Public Class Jsj_XuanT
                 gblnOpt = False
             End If
             .InsertLineString("", False) : Call SetDefault(False)
-            ' The N2 flag is always read. The N2 value and its pass flag are present in the file
-            ' only when the flag is 0, so any other value skips both reads.
+            ' The N2 flag and the N2 value are always read, as in the other copies of this routine.
+            ' The N2 pass flag is present in the file only when the flag is 0.
             Input(nFileNum, n_Output) : Input(nFileNum, f_nDaYu)
             If n_Output = 0 Then
                 .InsertLineString("", False) : .InsertString("水平支撑钢管下面支点最大支撑力 N2=" & Format(f_nDaYu, "###0.000") & "kN", False)
