@@ -347,6 +347,7 @@ Partial Public Class MDIMain
         TreeNode_Refresh()
         SetNode()
         SetPromptTxt("已成功打开已有文件", "点击节点,编辑各级干线及分配箱")
+        InitCal()
 
     End Sub
 
