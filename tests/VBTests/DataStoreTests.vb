@@ -18,6 +18,8 @@ Public Class DataStoreTests
         Data.SetValue("扣件式步距", "1.7", "")
         Data.CurSubPro = ItemB
         Data.SetValue("扣件式步距", "2.0", "")
+        ReDim Data.mSubProData(1)
+        Data.mSubProData(1).strName = "子工程一" : Data.mSubProData(1).strValue = "@@@@,工程一"
 
         Dim strFile As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".XAJS")
         Try
@@ -36,6 +38,7 @@ Public Class DataStoreTests
         Assert.Equal(-1, Data.FindValue("扣件式立杆的纵距", ""))
         Assert.Equal(-1, Data.FindValue("没有这个参数", ""))
         Assert.Equal("", Data.getdata(-1))
+        Assert.Equal("子工程一", Data.mSubProData.Single(Function(s) s.strValue = "@@@@,工程一").strName)
     End Sub
 
     ' A module's form gets back its stored values, numbers shown with two decimals (the VB run-time's

@@ -117,6 +117,10 @@ Public Class BookTests
         ' code 8, one soil layer (name, φ, h, c, γ, ...)
         AssertBook(ShowBook(15, "ShuiXXXX.TXT", {8, "x", 1, "粘土", 22.5, 3.4, 11, 18.2, 1, 1, 1}),
                    "水泥土墙计算书", "22.50", "3.40", "11.00", "18.20", "粘土", "二、水土压力的计算")
+        ' sliding check, 152 reads later: numerator 110 against B5 = 1.2×80 = 96 already factored
+        Dim v = New Object() {8, "x", 1, "粘土", 22.5, 3.4, 11, 18.2, 1, 1, 1}.Concat(Enumerable.Repeat(Of Object)(1, 152))
+        AssertBook(ShowBook(15, "ShuiXXXX.TXT", v.Concat({110, 80, 96}).ToArray()),
+                   "分子=1.00+(1.00-1.00)tg1.00+1.00×1.00=110.00kN/m", "右边=1.2×80.00=96.00kN/m", "抗滑移稳定性计算满足要求")
     End Sub
 
     <Fact>
