@@ -90,6 +90,32 @@ Public Class BookTests
         Directory.Delete(strDir, True)
     End Sub
 
+    ' The suspended scaffold's small bar, at about 177 N/mm2, is under 205 but over 205×0.8.
+    <Fact>
+    Public Sub SuspendedScaffoldBookChecksTheSmallBarAgainstTheReducedStrength()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "SH20108&1&P1&工程一"
+        For Each kv As String() In {({"吊架纵距", "1.0"}), ({"吊架横距", "1.5"}), ({"吊架步距", "1.8"}),
+                ({"吊架架体高度", "10"}), ({"吊架钢管类型", "0"}), ({"吊架钢管强度折减系数", "0.8"}),
+                ({"吊架每米立杆自重", "0.04"}), ({"吊架施工均布荷载", "2.1"}), ({"吊架其他荷载", "0"}), ({"扣件式是否计算风载", "0"})}
+            Data.SetValue(kv(0), kv(1), "")
+        Next
+        app = New App1
+        MdiMain.frmM = Nothing
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        blnWordBook = True
+        gclsOutPut = New clsOutPut
+        Using frm As New Form
+            frm.Name = "frmTiaoDiaoJSJ_SH"
+            gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 603, frm)
+        End Using
+
+        Assert.Contains("小横杆的计算强度大于164N/mm2,不满足要求!", frmBk.frmBookOut.Text)
+        frmBk.Close()
+    End Sub
+
     <Fact>
     Public Sub SchemeDocxHoldsTheWritersHeadingsAndFigures()
         Dim w As New clsWordNewApp

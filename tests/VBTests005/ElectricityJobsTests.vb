@@ -237,6 +237,22 @@ Public Class ElectricityJobsTests
         Dbcon.Close()
     End Sub
 
+    ' The trunk line's 用电量统计表 lists a box that has no equipment yet, beside the one that has.
+    <Fact>
+    Public Sub TrunkLineLoadTableListsABoxWithoutEquipment()
+        ElectricityTests.NewSite(1)
+        FPX.Add(New dFPX With {.Name = "分配箱2", .GXID = 0, .Num_EG = 0, .Kx = 0.7, .Cosin_Fai = 0.8, .Len_Renamed = 20, .VType = 1, .WireType = 2,
+                                .WireCore_Type = 1, .CableFS_Type = 1, .WireFS_Type = 1, .WireInsuType = 1, .CableInsuType = 1, .TaoDia = 50, .CrePos = 1})
+        iCur_Num_FPX = 2 : GX(0).Num_FPX = 2
+        InitCal()
+        Using p As New PKPMGX
+            p.LoadGX(0)
+            Assert.NotNull(p.TreeList1.FindNodeByFieldValue("projectName", "分配箱2"))
+            Assert.NotNull(p.TreeList1.FindNodeByFieldValue("projectName", "分配箱1"))
+        End Using
+        Dbcon.Close()
+    End Sub
+
     ' 工程信息: the dialog's values become the project's and are saved with it.
     <Fact>
     Public Sub ProjectInformationIsSavedWithTheProject()
