@@ -240,7 +240,7 @@ Partial Public Class Jsj_XuanT_More
                         ' was computed against the same limit.
                         WriteW("经过计算得到: N&l&=" & Format(lngTemp6, "###0.000") & "kN " & "小于扣件的抗滑力8.0kN，连墙件扣件满足要求!", True, True)
                     Else
-                        WriteW("经过计算得到: N&l&=" & Format(lngTemp6, "###0.000") & "kN " & "大于扣件的抗滑力8.0kN，连墙件扣件不满足要求!可以考虑双扣件！", True, True, True)
+                        WriteW("经过计算得到: N&l&=" & Format(lngTemp6, "###0.000") & "kN " & "大于扣件的抗滑力8.0kN，连墙件扣件不满足要求!可以考虑双扣件！", False, True, True)
                         gblnOpt = False
                     End If
                     .InsertLineString("")
