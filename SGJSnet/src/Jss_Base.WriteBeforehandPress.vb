@@ -206,7 +206,7 @@ Partial Public Class Jss_Base
         For inti = 1 To getNumStr(d_his_he, ",") Step 1
             dblD = dblD + c2dbl(GetSubStr(d_his_he, inti, ","))
             If dblD >= dblQw / 100 Then
-                dblDeta = dblDeta + ((dblQw - dblD + c2dbl(GetSubStr(d_his_he, inti, ","))) * c2dbl(GetSubStr(d_his_Ch, inti, ",")))
+                dblDeta = dblDeta + ((dblQw / 100 - dblD + c2dbl(GetSubStr(d_his_he, inti, ","))) * c2dbl(GetSubStr(d_his_Ch, inti, ",")))
                 Exit For
             Else
                 dblDeta = dblDeta + (c2dbl(GetSubStr(d_his_he, inti, ",")) * c2dbl(GetSubStr(d_his_Ch, inti, ",")))
@@ -215,43 +215,49 @@ Partial Public Class Jss_Base
 
         ' Dividing by the compressed thickness turns the weighted sum into the average ch used in
         ' β and in the sheet.
-        dblCh = dblDeta / dblQw
+        dblCh = dblDeta / (dblQw / 100)
 
         ' The same thickness weighting is repeated for cv, then for the friction angle and the
         ' shear strength. All four averages share one pattern, so a change to one loop should be
         ' made in all of them.
         dblDeta = 0.0#
+        dblD = 0
         For inti = 1 To getNumStr(d_his_he, ",") Step 1
+            dblD = dblD + c2dbl(GetSubStr(d_his_he, inti, ","))
             If dblD >= dblQw / 100 Then
-                dblDeta = dblDeta + ((dblQw - dblD + c2dbl(GetSubStr(d_his_he, inti, ","))) * c2dbl(GetSubStr(d_his_Cv, inti, ",")))
+                dblDeta = dblDeta + ((dblQw / 100 - dblD + c2dbl(GetSubStr(d_his_he, inti, ","))) * c2dbl(GetSubStr(d_his_Cv, inti, ",")))
                 Exit For
             Else
                 dblDeta = dblDeta + (c2dbl(GetSubStr(d_his_he, inti, ",")) * c2dbl(GetSubStr(d_his_Cv, inti, ",")))
             End If
         Next
-        dblCv = dblDeta / dblQw
+        dblCv = dblDeta / (dblQw / 100)
 
         dblDeta = 0.0#
+        dblD = 0
         For inti = 1 To getNumStr(d_his_he, ",") Step 1
+            dblD = dblD + c2dbl(GetSubStr(d_his_he, inti, ","))
             If dblD >= dblQw / 100 Then
-                dblDeta = dblDeta + ((dblQw - dblD + c2dbl(GetSubStr(d_his_he, inti, ","))) * c2dbl(GetSubStr(d_his_Angle, inti, ",")))
+                dblDeta = dblDeta + ((dblQw / 100 - dblD + c2dbl(GetSubStr(d_his_he, inti, ","))) * c2dbl(GetSubStr(d_his_Angle, inti, ",")))
                 Exit For
             Else
                 dblDeta = dblDeta + (c2dbl(GetSubStr(d_his_he, inti, ",")) * c2dbl(GetSubStr(d_his_Angle, inti, ",")))
             End If
         Next
-        dblr = dblDeta / dblQw
+        dblr = dblDeta / (dblQw / 100)
 
         dblDeta = 0.0#
+        dblD = 0
         For inti = 1 To getNumStr(d_his_he, ",") Step 1
+            dblD = dblD + c2dbl(GetSubStr(d_his_he, inti, ","))
             If dblD >= dblQw / 100 Then
-                dblDeta = dblDeta + ((dblQw - dblD + c2dbl(GetSubStr(d_his_he, inti, ","))) * c2dbl(GetSubStr(d_his_Cu, inti, ",")))
+                dblDeta = dblDeta + ((dblQw / 100 - dblD + c2dbl(GetSubStr(d_his_he, inti, ","))) * c2dbl(GetSubStr(d_his_Cu, inti, ",")))
                 Exit For
             Else
                 dblDeta = dblDeta + (c2dbl(GetSubStr(d_his_he, inti, ",")) * c2dbl(GetSubStr(d_his_Cu, inti, ",")))
             End If
         Next
-        dblCU = dblDeta / dblQw
+        dblCU = dblDeta / (dblQw / 100)
 
         dblDeta = 0
 
@@ -315,14 +321,23 @@ Partial Public Class Jss_Base
                 End If
             Next
 
+            dblDeta = 0
             For inti = 1 To getNumStr(qz, ",") Step 1
                 dblSum = c2dbl(GetSubStr(Z_time, inti, ","))
                 dblSumR = c2dbl(GetSubStr(q_time, inti, ","))
                 dblSumP = dblSumR - dblSum
                 dblSumP1080 = CDbl(GetSubStr(qz, inti, ",")) / dblSumP
-                ' Sums every stage, whether or not it has started by t. Each term is rate/total ×
+                ' Sums the stages started by t. Each term is rate/total ×
                 ' (duration − α·e^(−βt)·(e^(βTi) − e^(βTi−1))/β).
-                dblDeta = dblDeta + (dblSumP1080 / d_p) * (dblSumP - (dblAjc * Exp(-1 * dblSs * d_time) * (Exp(dblSs * dblSumR) - Exp(dblSs * dblSum)) / dblSs))
+                If d_time > dblSum Then
+                    If d_time > dblSumR Then
+                        dblDeta = dblDeta + (dblSumP1080 / d_p) * (dblSumP - (dblAjc * Exp(-1 * dblSs * d_time) * (Exp(dblSs * dblSumR) - Exp(dblSs * dblSum)) / dblSs))
+                    Else
+                        dblDeta = dblDeta + (dblSumP1080 / d_p) * (d_time - dblSum - (dblAjc * Exp(-1 * dblSs * d_time) * (Exp(dblSs * d_time) - Exp(dblSs * dblSum)) / dblSs))
+                    End If
+                Else
+                    Exit For
+                End If
 
             Next
         ElseIf Not IS_pileBuried And Not QState Then
@@ -362,6 +377,7 @@ Partial Public Class Jss_Base
                     End If
                 End If
             Next
+            dblDeta = 0
             For inti = 1 To getNumStr(qz, ",") Step 1
                 dblSum = c2dbl(GetSubStr(Z_time, inti, ","))
                 dblSumR = c2dbl(GetSubStr(q_time, inti, ","))
@@ -744,7 +760,7 @@ Partial Public Class Jss_Base
                 InsertLineStringEx("=" & Format(dblF1, "0.00") & "；", False)
 
                 WriteSpaceEx(16, False)
-                InsertLineStringEx("   F=" & Format(dblQF, "0.00") & ",  α=" & Format(dblAjc, "0.0000") & ",  β=" & Format(dblSs, "0.000") & "；", False)
+                InsertLineStringEx("   F=" & Format(dblQg, "0.00") & ",  α=" & Format(dblAjc, "0.0000") & ",  β=" & Format(dblSs, "0.000") & "；", False)
                 WriteSpaceEx(8, False)
 
                 InsertStringEx(" 经过计算,固结度 ", False)
