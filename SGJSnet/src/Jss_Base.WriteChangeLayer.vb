@@ -86,7 +86,7 @@ Partial Public Class Jss_Base
                     If Cn - slz > 0 Then
                         sAllThickNess = CStr(slz) & "," & CStr(Cn - slz)
                         sAllE = CStr(Esz) & "," & GetSubStr(Es1, I, ",")
-                        sAllBessy = CStr(gammaz) & "," & GetSubStr(Es1, I, ",")
+                        sAllBessy = CStr(gammaz) & "," & GetSubStr(fab1, I, ",")
 
                     Else
                         sAllThickNess = CStr(slz)
@@ -103,8 +103,8 @@ Partial Public Class Jss_Base
 
         Next
         Data.SetValue("换后土层参数表土层的厚度", sAllThickNess, "")
-        Data.SetValue("换后土层参数表土层的重度", sAllE, "")
-        Data.SetValue("换后土层参数表土层的压缩模量", sAllBessy, "")
+        Data.SetValue("换后土层参数表土层的重度", sAllBessy, "")
+        Data.SetValue("换后土层参数表土层的压缩模量", sAllE, "")
         ' Collapses the stored material code into the three table columns used by GetKuoDaValue:
         ' codes 0..2 map to 0, 3 maps to 1, 4 maps to 2. Any other code passes through unchanged.
         If (pztype = 0) Or (pztype = 1) Or (pztype = 2) Then
@@ -315,10 +315,9 @@ Partial Public Class Jss_Base
             Else
                 ' slz - (Cn - h_I) is the depth of the cushion base below the top of layer I.
                 dz = fai * d1 + pz2 + (slz - (Cn - c2dbl(GetSubStr(hs1, I, ",")))) * c2dbl(GetSubStr(fab1, I, ","))
-                ' An earlier layer would have exited the loop unless its bottom was above slz. So
-                ' this difference is zero only when slz is 0 at I=1. Otherwise gammaw is taken
-                ' from layer I+1.
-                If (slz - (Cn - c2dbl(GetSubStr(hs1, I, ",")))) = 0 Then
+                ' gammaw is taken from the soil just below the cushion base: layer I when the base
+                ' lies inside it, layer I+1 when the base is on the bottom of layer I.
+                If Cn > slz Then
                     gammaw = c2dbl(GetSubStr(fab1, I, ","))
                 Else
                     gammaw = c2dbl(GetSubStr(fab1, I + 1, ","))
