@@ -126,7 +126,7 @@ Partial Public Class Jss_Base
         Next
         ' Only the part of the tip layer below the tip counts. For example, layers 4,5,6 and L0=7
         ' give topSum=9, so TPz(1)=2.
-        TPz(1) = topSum - L0  ''修改第一层土厚度
+        If topSum > L0 Then TPz(1) = topSum - L0  ''修改第一层土厚度
 
         ' t is the next sublayer slot. m is the depth below the pile tip at the bottom of that
         ' sublayer. Slot 0 of ES0 stays 0, which stands for the tip itself.
@@ -219,7 +219,7 @@ Partial Public Class Jss_Base
             ReDim Preserve Table_Temp(t)
             ReDim Preserve NpZ1(t)
             ' zb is reused for every lookup, so it must be set just before each GetYliXShu call.
-            zb = ES0(jj) / H_d
+            zb = ES0(jj) / (H_d / 2)
             ScE(jj) = yTable.GetYliXShu(roubi, zb)
             If CBool(Q1) Then
                 ReDim Preserve temp2P(t)
@@ -242,7 +242,7 @@ Partial Public Class Jss_Base
             NPpi(jj) = NPpi(jj - 1) + TTP(jj)
             ' The stopping check starts only once the depth exceeds Δz.
             If ES0(jj) - BoLiKao > 0 Then
-                zb = (ES0(jj) - BoLiKao) / H_d
+                zb = (ES0(jj) - BoLiKao) / (H_d / 2)
                 Table_Temp(jj) = yTable.GetYliXShu(roubi, zb)
                 If CBool(Q1) Then
                     ReDim Preserve ScE2(t)
@@ -271,8 +271,8 @@ Partial Public Class Jss_Base
         Next
         If IntZN <> 0 Then
             For jj = 1 To IntZN
-                PES = PES + NpZi(jj) * ES0(jj)
-                eszs = eszs + NpZi(jj) * ES0(jj) / Temp(jj)
+                PES = PES + (NpZi(jj) * ES0(jj) - NpZi(jj - 1) * ES0(jj - 1))
+                eszs = eszs + (NpZi(jj) * ES0(jj) - NpZi(jj - 1) * ES0(jj - 1)) / Temp(jj)
             Next
             ' z1 is reported as the equivalent modulus PES/eszs. z2 is the empirical factor looked
             ' up from z1 and P0/fak.
