@@ -252,7 +252,7 @@ Partial Public Class Jss_Base
             ReDim Preserve L(nia)
             ReDim Preserve Ll(nia)
 
-            pex = li(ni) / llll
+            pex = li(ni) / (llll / 2)
             ls(ni) = yTable.GetYliXShu(n1, pex)
 
             If EWL1 Then
@@ -354,8 +354,8 @@ Partial Public Class Jss_Base
                 dhhz = dhhz + (li(ni) * kak(ni) - li(ni - 1) * kak(ni - 1)) / HGl(ni)
             Next
 
-            ' The factor 4 and the report's "s=4×" line must stay in step.
-            hll = 4 * Ke * syyy * p0 * dhhz
+            ' The factors here and the report's "s=" line must stay in step.
+            hll = Ke * syyy * p0 * dhhz
         End If
 
         WriteTitle("桩基础最终沉降量计算书", False)
@@ -740,7 +740,7 @@ Partial Public Class Jss_Base
             WriteSpaceEx(12, False)
 
             InsertStringEx("桩最终沉降量: ", False)
-            InsertLineStringEx("s=4×" & Ke & "×" & Format(syyy, "0.000") & "×" & Format(p0, "0.000") & "×" & Format(dhhz, "0.000") & "=" & Format(hll, "0.000") & "mm。", False)
+            InsertLineStringEx("s=" & Ke & "×" & Format(syyy, "0.000") & "×" & Format(p0, "0.000") & "×" & Format(dhhz, "0.000") & "=" & Format(hll, "0.000") & "mm。", False)
 
         End If
     End Sub
