@@ -239,7 +239,7 @@ Partial Public Class Jss_Base
             ' ReDim Preserve keeps earlier rows on every pass. The size does not change after the
             ' first pass.
             ReDim Preserve Array_F(Db_Hou), Array_Jici(Db_Hou), Array_Y(Db_Hou), Array_YZlj(Db_Hou), Array_CHDZ2(Db_Hou)
-            Sngs1 = Array_Ksi1(i) / Db_S
+            Sngs1 = Array_Ksi1(i) / (Db_S / 2)
 
             Array_F(i) = CDbl(yTable.GetYliXShu(Db_BL, Sngs1))
             If IntChoose <> 0 Then
@@ -267,7 +267,7 @@ Partial Public Class Jss_Base
             ' Only rows deeper than Δz are tested, because the slice top z_i − Δz must lie below
             ' the footing base.
             If Array_Ksi1(i) - Db_Fzh > 0 Then
-                Sngs1 = (Array_Ksi1(i) - Db_Fzh) / Db_S
+                Sngs1 = (Array_Ksi1(i) - Db_Fzh) / (Db_S / 2)
                 Array_YZlj(i) = CDbl(yTable.GetYliXShu(Db_BL, Sngs1))
                 If IntChoose <> 0 Then
                     ReDim Preserve YZlj(Db_Hou), Dai(Db_Hou), YZhaozj(Db_Hou)
@@ -294,12 +294,13 @@ Partial Public Class Jss_Base
                 End If
             End If
         Next i
-        ' The sums run over rows 1 to the stopping row only, using z_i·a_i and z_i·a_i/E_si.
+        ' The sums run over rows 1 to the stopping row only, using the increments
+        ' z_i·a_i − z_(i−1)·a_(i−1) and those increments divided by E_si.
         ' GetFaiys then takes their quotient and p0/fak, so dblAk must be nonzero.
         If Int_Hz_Sflag <> 0 Then
             For i = 1 To Int_Hz_Sflag
-                dblSumNumerator = dblSumNumerator + Array_YZhaozj(i) * Array_Ksi1(i)
-                dblSumDenominator = dblSumDenominator + Array_YZhaozj(i) * Array_Ksi1(i) / Array_Ksi2(i)
+                dblSumNumerator = dblSumNumerator + (Array_YZhaozj(i) * Array_Ksi1(i) - Array_YZhaozj(i - 1) * Array_Ksi1(i - 1))
+                dblSumDenominator = dblSumDenominator + (Array_YZhaozj(i) * Array_Ksi1(i) - Array_YZhaozj(i - 1) * Array_Ksi1(i - 1)) / Array_Ksi2(i)
             Next
             dblAvgE = dblSumNumerator / dblSumDenominator
             Db_Ys = yTable.GetFaiys(dblAvgE, Db_Fgqjdpjyl / dblAk)
