@@ -370,6 +370,7 @@ Exit_MainRopeBook:
             ElseIf f2 < 2 Then
                 .InsertString("抗拉安全系数小于2，不满足要求！")
             End If
+            SetDefault()
             .InsertLineString("")
             .InsertLineString("")
 
