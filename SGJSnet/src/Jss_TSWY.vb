@@ -35,6 +35,7 @@ Public Class Jss_TSWY
             ' open files.
             nFileNum = FreeFile()
             FileOpen(nFileNum, filename, OpenMode.Input)
+            Try
 
             text1 = frmTestMyControl.MyRechTxt1
 
@@ -56,9 +57,10 @@ Public Class Jss_TSWY
 
             text1.InsertLineString("", False)
 
-            ' An exception from any Input call above leaves before this line, so the file number
-            ' stays open in that case.
+            Finally
+            ' The file number is closed here even when an Input call above throws.
             FileClose(nFileNum)
+            End Try
 
         Else
         End If
