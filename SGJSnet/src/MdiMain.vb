@@ -364,6 +364,10 @@ Module MdiMain
         End If
 
 
+        If gPublicType = 16 Then
+            gCFGLoad_No = True
+        End If
+
         ' Edition 201 only opens the report merge dialog and then ends the process.
         If gPublicType = 201 Then
             WriteBookTest()
@@ -556,6 +560,10 @@ Module MdiMain
                 Catch ex As Exception
                     Dim errstr As String
                     errstr = ex.Message
+                    Splasher.MySplashThread.Abort()
+                    Splasher.Close()
+                    yMsgBoxYesNo(errstr)
+                    Exit Sub
                 End Try
 
                 ' Blocks until frmM closes.
@@ -649,7 +657,7 @@ Module MdiMain
                             ARR_FILE = System.IO.File.ReadAllLines(PKPMCfg_Ini_FILE_NAME & "\CFGPATH", System.Text.Encoding.GetEncoding("GBK"))
                             intFileLong = ARR_FILE.Length - 1
                             For nn = 0 To intFileLong
-                                If ARR_FILE(nn) = "WORK" Then
+                                If ARR_FILE(nn) = "WORK" AndAlso nn < intFileLong Then
                                     PKPMWORKPATH = ARR_FILE(nn + 1)
                                     Exit For
                                 End If
@@ -657,6 +665,7 @@ Module MdiMain
                         End If
                     End If
                 End If
+                REG_SOFTWARE_PKPM_PATH.Close()
             End If
 
         End If
@@ -684,6 +693,7 @@ Module MdiMain
             If REG_SOFTWARE_PKPM_PATH.GetValue("cfg") IsNot Nothing Then
                 PKPMCfg_path = REG_SOFTWARE_PKPM_PATH.GetValue("cfg").ToString
             End If
+            REG_SOFTWARE_PKPM_PATH.Close()
         End If
         If PKPMCfg_path = "" Then
             PKPMCfg_path = app.path()
@@ -1812,7 +1822,7 @@ L17:
     ''' </summary>
     Public Sub GetLoginInfo()
         Dim LoginSign As Integer
-        If (WCFNet.ApplicationContext.User.Identity Is Nothing OrElse Not WCFNet.ApplicationContext.User.Identity.IsAuthenticated) Then
+        If (WCFNet.ApplicationContext.User Is Nothing OrElse WCFNet.ApplicationContext.User.Identity Is Nothing OrElse Not WCFNet.ApplicationContext.User.Identity.IsAuthenticated) Then
             LoginSign = 0
         Else
             LoginSign = 1
