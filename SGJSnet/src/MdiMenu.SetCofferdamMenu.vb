@@ -138,6 +138,8 @@ Partial Module MdiMenu
         lngTemp = lngTemp + 1
         gMenuItem(0, lngTemp) = "悬挑式卸料平台(&P)"
         gMenuItem(1, lngTemp) = "A11204,1,0,XTPT"
+        lngTemp = lngTemp + 1
+        lngT = lngTemp
 
     End Sub
 
