@@ -25,7 +25,7 @@ Partial Module MdiMenu
         gMenuItem(0, lngTemp) = "模板设计(&M)" : gMenuItem(1, lngTemp) = "a,1,19,0"
         lngTemp = lngTemp + 1
 
-        gMenuItem(0, lngTemp) = "大断面柱模板计算(&Z)" : gMenuItem(1, lngTemp) = "10016,1,1,ZK"
+        gMenuItem(0, lngTemp) = "大断面柱模板计算(&Z)" : gMenuItem(1, lngTemp) = "10016,1,19,ZK"
         lngTemp = lngTemp + 1
 
         gMenuItem(0, lngTemp) = "承重架设计(&C)" : gMenuItem(1, lngTemp) = "a,1,24,0"
