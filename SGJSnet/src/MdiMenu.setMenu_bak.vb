@@ -3512,11 +3512,11 @@ Partial Module MdiMenu
                 i = i + 1
 
                 gMenuItem(0, i) = "供风供水计算(&F)"
-                gMenuItem(1, i) = "S10701,1,29,GFJS"
+                gMenuItem(1, i) = "S10801,1,29,GFJS"
                 i = i + 1
 
                 gMenuItem(0, i) = "供电照明计算(&D)"
-                gMenuItem(1, i) = "S10702,1,29,ZMJS"
+                gMenuItem(1, i) = "S10802,1,29,ZMJS"
         End Select
         Dim w As Integer
 
