@@ -2,6 +2,7 @@ Imports Microsoft.VisualBasic
 Imports Microsoft.Win32
 Imports System.Diagnostics
 Imports System.Runtime.InteropServices
+Imports System.IO
 
 Module ModShell
 
@@ -49,9 +50,19 @@ Module ModShell
     End If
 
     ' App must contain a backslash and a dot, or Substring throws.
-    AppPath = App.Substring(0, App.LastIndexOf("\"))
-    AppName = App.Substring(App.LastIndexOf("\") + 1)
-    Ext = AppName.Substring(AppName.LastIndexOf(".") + 1)
+    Dim iCmd As Integer = App.Length
+    Dim iSp As Integer = App.IndexOf(" "c)
+    Do While iSp >= 0
+      If File.Exists(App.Substring(0, iSp)) Then
+        iCmd = iSp
+        Exit Do
+      End If
+      iSp = App.IndexOf(" "c, iSp + 1)
+    Loop
+    Dim AppFile As String = App.Substring(0, iCmd)
+    AppPath = AppFile.Substring(0, AppFile.LastIndexOf("\"))
+    AppName = AppFile.Substring(AppFile.LastIndexOf("\") + 1)
+    Ext = AppName.Substring(AppName.LastIndexOf(".") + 1) & App.Substring(iCmd)
     AppName = AppName.Substring(0, AppName.LastIndexOf("."))
 
     ' Arguments follow the extension after one space, e.g. "C:\T\draw.exe -x" runs draw.exe with
@@ -86,9 +97,23 @@ Module ModShell
     myProcess.StartInfo.UseShellExecute = False '是否使用操作系统shell启动
     retval = myProcess.Start()
     If retval = True Then
+      Try
+        Select Case Priority_Class
+          Case enPriority_Class.IDLE_PRIORITY_CLASS
+            myProcess.PriorityClass = ProcessPriorityClass.Idle
+          Case enPriority_Class.HIGH_PRIORITY_CLASS
+            myProcess.PriorityClass = ProcessPriorityClass.High
+          Case enPriority_Class.NORMAL_PRIORITY_CLASS
+            myProcess.PriorityClass = ProcessPriorityClass.Normal
+        End Select
+      Catch ex As Exception
+      End Try
+      myProcess.BeginOutputReadLine()
+      myProcess.BeginErrorReadLine()
       ' CInt throws beyond Integer range; on timeout the tool keeps running.
       myProcess.WaitForExit(CInt(dwMilliseconds))  '等待结束的毫秒数
     End If
+    myProcess.Dispose()
     Return retval
   End Function
 
