@@ -18,6 +18,7 @@ Partial Public Class OkCancel
     End Sub
 
     Private msworda As Object
+    Private mblnCalcFailed As Boolean
 
     Private Sub SimpleButton5_Click(sender As Object, e As EventArgs) Handles SimpleButton5.Click
         ' Trial accounts get the purchase prompt and no calculation runs.
@@ -42,6 +43,7 @@ Partial Public Class OkCancel
             Call DelFileWord()
             '执行计算
             Call Calc(2)
+            If mblnCalcFailed Then Exit Sub
 
             '把在temp文件夹生成的方案计算书，复制到新建的word文件中
             Call OpenFileByWord()
@@ -69,6 +71,7 @@ Partial Public Class OkCancel
             Call DelFileWord()
             '执行计算
             Call Calc(2)
+            If mblnCalcFailed Then Exit Sub
 
             Call WriteBookF()
         End If
@@ -108,6 +111,7 @@ Partial Public Class OkCancel
         sr(2) = "bigM"
         frm = New UniteText.frmMain(sr)
         dr = frm.ShowDialog()
+        frm.Dispose()
 
     End Function
 
@@ -170,11 +174,14 @@ Partial Public Class OkCancel
         Dim strFrmName As String = Me.ParentForm.Name
         ' The cast is outside the Try, so a parent that is not a BaseForm throws here.
         Dim ofrm As BaseForm = CType(Me.ParentForm, BaseForm)
+        mblnCalcFailed = False
         Try
             ' Callers pass 0 for the trial run, 1 for the report, and 2 for the scheme or Word
             ' output.
             ofrm.Calc(calType)
         Catch ex As Exception
+            mblnCalcFailed = True
+            MsgBox(ex.Message)
 
         End Try
 
