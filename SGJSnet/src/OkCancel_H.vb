@@ -100,11 +100,12 @@ Partial Public Class OkCancel_H
     Private Sub Calc(calType As Integer)
         Dim strName As String = Me.ParentForm.Name
         Dim CalSGJS As BaseForm = Me.ParentForm
-        ' Any exception from the parent's calculation is dropped here; the parent must still be a
+        ' Any exception from the parent's calculation is shown to the user here; the parent must still be a
         ' BaseForm, since the cast above is outside the Try.
         Try
             CalSGJS.Calc(calType)
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
 
