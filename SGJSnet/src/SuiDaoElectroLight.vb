@@ -90,6 +90,7 @@ Partial Public Class SuiDaoElectroLight
         If J = 0 Then
             I0 = 1.4
         Else
+            I0 = mdlPublic.c2dbl(getdata(FindValue("经济电流密度", "")))
             J = 1
         End If
 
@@ -154,7 +155,7 @@ Partial Public Class SuiDaoElectroLight
 
             WriteSpace(12)
             .InsertString("　　Σp")
-            WriteDownNote("1")
+            WriteDownNote("2")
             .InsertString("—— 整个工地照明用电量总和，这里取" & Format(P2, "###0.00") & "kW；")
             .InsertLineString("")
 
@@ -226,7 +227,7 @@ Partial Public Class SuiDaoElectroLight
                 WriteSpace(8)
                 .InsertString("其中     ")
                 PowerBmp.InsertLaDing(strPath, 15)
-                .InsertString(" —— 配属机械中最大一台的容量与总用电量的比值，这里取" & Format(S, "###0.00") & "m/s；")
+                .InsertString(" —— 配属机械中最大一台的容量与总用电量的比值，这里取" & Format(S, "###0.00") & "；")
                 .InsertLineString("")
             End If
 
@@ -242,8 +243,8 @@ Partial Public Class SuiDaoElectroLight
             .InsertString(" ＝ ")
 
 
-            ' Only the nType 1 formula shows the 5×S factor.
-            If nType = 1 Then
+            ' The 5×S factor is shown whenever it enters the result.
+            If S > 0.2 Then
                 .InsertString("(5×" & Format(S, "###0.00") & ")")
             End If
 
@@ -305,7 +306,7 @@ Partial Public Class SuiDaoElectroLight
             .InsertLineString("")
 
             WriteSpace(12)
-            .InsertString("　　 S —— 导线截面积，这里取" & Format(K3, "###0.00") & "mm")
+            .InsertString("　　 S —— 导线截面积，这里取" & Format(Iline, "###0.00") & "mm")
             WriteUpNote("2")
             .InsertString(".")
             .InsertLineString("")
@@ -318,7 +319,7 @@ Partial Public Class SuiDaoElectroLight
             WriteSpace(12)
             .InsertString("S", True)
 
-            If J = 0 Then
+            If nType = 0 Then
                 .InsertString(" ＝ 54×")
             Else
                 .InsertString(" ＝ 934×")
