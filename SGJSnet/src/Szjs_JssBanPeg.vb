@@ -465,7 +465,10 @@ Public Class Szjs_JssBanPeg : Inherits ClsBK
                     Col = 12
                 End If
                 iLen = LenB(StrConv(s1, vbWide))
+                .InsertString(s1, False)
+                WriteSpace(Col - iLen, False)
             Next
+            .InsertLineString("", False)
 
             For k = 1 To nColMax
                 Input(nFileNum, h_zhancheng)
@@ -1612,7 +1615,8 @@ Public Class Szjs_JssBanPeg : Inherits ClsBK
                 .InsertString("+2×" + Format(c, "###0.00") + "×tg", False)
                 .InsertString("(45+" + Format(Fai, "###0.00") + "/2)", False)
                 If Zhjs_m = 1 Then
-                    .InsertString("+" + Format(e2 / 10.0, "###0.00"), False)
+                    .InsertString("+" + Format(cp, "###0.00"), False)
+                    .InsertString("×" + Format(e2 / 10.0, "###0.00"), False)
                     .InsertString("×10.0", False)
                 End If
                 .InsertLineString("", False)
@@ -1712,7 +1716,7 @@ Public Class Szjs_JssBanPeg : Inherits ClsBK
                 Call WriteUpNote("2", False)
                 .InsertString(")/" + Format(Ep, "###0.00"), False)
                 Call WriteUpNote("2", False)
-                Frac = -(6.0 * p0 * H0 * (e0 - Eap) + 4 * p0 * p0) / H3 / H3
+                Frac = -(6.0 * p0 * H0 * (e0 - Eap) + 4 * p0 * p0) / Ep / Ep
                 .InsertString(" = " + Format(Frac, "###0.00"), False)
 
                 .InsertLineString("", False)
