@@ -546,7 +546,7 @@ Public Class Szjs_JssBoxBeam
         WriteS_U_D("(3)底模次楞抗剪验算", True, False)
         WriteSpace(20, False)
         WriteS_U_D("T = 3Q/2bh < [T]", True, False)
-        WriteS_U_D("经过计算最大剪力 Q = " & Format(nt1, "###0.00") & "kN", True, False)
+        WriteS_U_D("经过计算最大剪力 Q = " & Format(nt1, "###0.00") & "N", True, False)
         WriteS_U_D("则截面抗剪强度计算值 T = " & Format(nt2, "###0.00") & "N/mm#2#", True, False)
         WriteS_U_D("截面抗剪强度设计值 [T] = " & Format(f, "###0.00") & "N/mm#2#", True, False)
         Input(nFileNum, Force)
@@ -637,7 +637,7 @@ Public Class Szjs_JssBoxBeam
         WriteS_U_D("T = 3Q/2bh < [T]", True, False)
         WriteS_U_D("经过计算最大剪力 Q = " & Format(nt1, "###0.00") & "N", True, False)
         WriteS_U_D("则截面抗剪强度计算值 T = " & Format(nt2, "###0.00") & "N/mm#2#", True, False)
-        WriteS_U_D("截面抗剪强度设计值 [T] = " & Format(f, "###0.00") & "kN", True, False)
+        WriteS_U_D("截面抗剪强度设计值 [T] = " & Format(f, "###0.00") & "N/mm#2#", True, False)
         Input(nFileNum, Force)
         If Force = 1 Then
             WriteW("箱室部位主楞方木抗剪强度验算 T<[T]，满足抗剪施工要求！", True, True, False)
