@@ -59,16 +59,16 @@ Public Class Szjs_JssChenjing
         ' other value gives the error title, and the later sections then print no module content
         ' after reading their leading string.
         Input(nFileNum, index)
-        Call WriteBookTitle(nFileNum, strWork, strPath, index)
-        Call WriteBookBase(nFileNum, strWork, strPath, index)
+        Call WriteBookTitle(nFileNum, strPath, strWork, index)
+        Call WriteBookBase(nFileNum, strPath, strWork, index)
         WriteT2("一. 参数信息", False)
-        Call WriteBookParam(nFileNum, strWork, strPath, index)
+        Call WriteBookParam(nFileNum, strPath, strWork, index)
         WriteT2("二. 沉井计算", False)
         ' When the check returns True the calculation section is left out. The parameters are
         ' still written and the file is still closed.
         If yFuncTestAccount(MdiMain.blnTestCloudAccount Or MdiMain.blnTestAccount, strTestVersionBookEnd) = True Then
         Else
-            Call WriteBookCalu(nFileNum, strWork, strPath, index)
+            Call WriteBookCalu(nFileNum, strPath, strWork, index)
         End If
         '关闭文件
         FileClose(nFileNum)
@@ -368,7 +368,7 @@ Public Class Szjs_JssChenjing
                 .InsertLineString("壁厚为 " & Format(temp_a, "###0.00") & "m,", False)
                 .InsertLineString("沉井深度为 " & Format(D0, "###0.00") & "m,", False)
                 .InsertString("封底混凝土厚度为 " & Format(h1, "###0.00") & "m,", False)
-                .InsertLineString("混凝土密度为 " & Format(bc, "###0.00") & "m,", False)
+                .InsertLineString("混凝土密度为 " & Format(bc, "###0.00") & "kN/m^3,", False)
                 .InsertLineString("地下水位为 " & Format(B, "###0.00") & "m,", False)
                 .InsertLineString("上部附加荷载为 " & Format(L1, "###0.00") & "kN .", False)
                 If nIs = 1 Then .InsertLineString("土层平均摩擦系数为 " & Format(L2, "###0.00") & "kN/m^2 。", False)
