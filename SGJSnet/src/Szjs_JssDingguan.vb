@@ -85,7 +85,7 @@ Public Class Szjs_JssDingguan : Inherits ClsBK
             ' "####" prints a rounded whole number, and any value below 0.5 prints as an empty
             ' string.
             .InsertString("外径为" & Format(D, "####") & "mm，", False)
-            .InsertString("顶管壁厚为" & Format(W, "####") & "mm。", False)
+            .InsertString("顶管壁厚为" & Format(W, "###0.00#") & "mm。", False)
             .InsertLineString("", False)
 
             .InsertString("平均摩擦力系数为" & Format(F2, "###0.00") & "kN/m^2，", False)
