@@ -141,7 +141,7 @@ Partial Public Class Wind_JSJ
                     Case 0.6
                         GetSubFiy = 0.158
                     Case 0.75
-                        GetSubFiy = 0.159
+                        GetSubFiy = 0.139
                     Case 0.9
                         GetSubFiy = 0.126
                     Case 1.0
