@@ -636,7 +636,7 @@ Public Class clsBigConOutPut
         strbs = Trim(getdata(FindValue("修正系数1", "")))      '保温系数
         '************************************收缩应变*******************************************
         dblAC = 0.00001
-        dblElh1(1) = dblEc * (1 - 2.716 ^ (-0.09 * c2dbl(GetSubStr(gbl_date, 1, ","))))
+        dblElh1(1) = dblEc * (1 - 2.718 ^ (-0.09 * c2dbl(GetSubStr(gbl_date, 1, ","))))
         ' The age is rounded to a whole day with CInt before the relaxation lookup. CInt rounds
         ' ties to even, so 2.5 becomes 2 and 3.5 becomes 4.
         dblS_Ele(1) = yTable.getS(CInt(c2dbl(GetSubStr(gbl_date, 1, ","))))
@@ -653,7 +653,7 @@ Public Class clsBigConOutPut
                 ' 0.7 = 5.7.
                 dblT_Ele(i) = c2dbl(GetSubStr(gbl_temp, i - 1, ",")) - c2dbl(GetSubStr(gbl_temp, i, ","))      '本日气温-次日气温
                 dblT_Ele(i) = dblT_Ele(i) + CalcuT(strbs, c2dbl(GetSubStr(gbl_date, i, ","))) - CalcuT(strbs, c2dbl(GetSubStr(gbl_date, i - 1, ",")))   '保温引起的变化
-                dblElh1(i) = dblEc * (1 - 2.716 ^ (-0.09 * c2dbl(GetSubStr(gbl_date, i, ","))))
+                dblElh1(i) = dblEc * (1 - 2.718 ^ (-0.09 * c2dbl(GetSubStr(gbl_date, i, ","))))
                 dblS_Ele(i) = yTable.getS(CInt(c2dbl(GetSubStr(gbl_date, i, ","))))
 
                 ' β = sqrt(Cx / (H·E(t))), with H in mm and Cx in N/mm³ as the report prints them.
@@ -677,6 +677,10 @@ Public Class clsBigConOutPut
         Next
 
         Call SetValue("该龄期的抗拉强度", Format(dblFtkT, "##,##0.00"), "")
+        For i = 2 To 30
+            If Trim(GetSubStr(gbl_date, i, ",")) = "" Then Exit For
+            dbla1max = dbla1max + dblsigma_Ele(i)
+        Next
         If dbla1max > dblFtkT Then
             Call SetValue("结论", "0", "")
         Else
@@ -856,7 +860,7 @@ Public Class clsBigConOutPut
                 Call WriteUpNote("-4", False)
                 Call WriteZWL_U_D("", True, False)
                 Call WriteZW_U_D("      T&y&(" & GetSubStr(gbl_date, i, ",") & ")", False, False)
-                Call WriteZW_U_D("=" & CDbl(GetSubStr(strbs, i, ",")) / CDbl(0.00001), False, False)
+                Call WriteZW_U_D("=" & Format(c2dbl(GetSubStr(strbs, i, ",")) / CDbl(0.00001), "0.00"), False, False)
                 Call WriteZWL_U_D("℃", True, False)
             Next
         End If
