@@ -147,8 +147,8 @@ Partial Public Class clsCalcuOutPut
             Wy = Wx
         Else
             ' B0·√3/6 is the distance from the centroid of an equilateral triangle to a side.
-            Ix = 3 * I1x + 4 * A1 * (B0 * Math.Sqrt(3) / 6) ^ 2
-            Iy = 3 * I1y + 2 * A1 * (B0 / 2)
+            Ix = 3 * I1x + 6 * A1 * (B0 * Math.Sqrt(3) / 6) ^ 2
+            Iy = 3 * I1y + 2 * A1 * (B0 / 2) ^ 2
             Wx = 2 * Ix / B0
             ' √3·B0/3 is the centroid-to-vertex distance of the triangle, used as the extreme
             ' fibre distance for Wy.
@@ -233,7 +233,7 @@ Partial Public Class clsCalcuOutPut
             ' Converted slenderness for four chords, using the lacing area of one face pair as
             ' Ad/2.
             lambdaOx = (lambdaX ^ 2 + 40 * A / (Ad / 2)) ^ 0.5
-            W1x = 4 * Ix / (B0 / 2)
+            W1x = Ix / (B0 / 2)
         Else
             ' Converted slenderness for three chords. The cos²(30°) term brings in the triangle
             ' geometry.
@@ -320,7 +320,7 @@ Partial Public Class clsCalcuOutPut
             .SetDownNoteFont()
             .InsertString("0")
             .SetDefault()
-            .InsertLineString("×G=" & CStr(f0 / 1000) & "×" & CStr(G / 1000) & "=" & CStr(S / 1000) & "kN")
+            .InsertLineString("×G=" & CStr(f0) & "×" & CStr(G / 1000) & "=" & CStr(S / 1000) & "kN")
             .InsertString("3.龙门架自重 G")
             .SetDownNoteFont()
             .InsertString("0")
@@ -405,7 +405,7 @@ Partial Public Class clsCalcuOutPut
             .InsertLineString("/85=" & Format(Vc, "0.00") & "N=" & Format(Vc / 1000, "0.00") & "kN")
             .InsertString("实际剪力 V")
             .SetDownNoteFont()
-            .InsertString(Format(nRope - iRope + 1, "###0"))
+            .InsertString(Format(nRope, "###0"))
             .SetDefault()
             .InsertString("=" & Format(cw, "0.00") & "×" & Format(B0, "0.00") & "×" & Format(H, "0.00") & "/(2×1000)")
             .InsertLineString("=" & Format(Vs / 1000, "0.00") & "kN")
@@ -547,7 +547,7 @@ Partial Public Class clsCalcuOutPut
             .SetUpNoteFont()
             .InsertString("5")
             .SetDefault()
-            .InsertString("×" & Format(A1 * 3, "0.00") & "/" & Format(lambdaOx, "0.00"))
+            .InsertString("×" & Format(A, "0.00") & "/" & Format(lambdaOx, "0.00"))
             .SetUpNoteFont()
             .InsertString("2")
             .SetDefault()
@@ -780,9 +780,9 @@ Partial Public Class clsCalcuOutPut
             .InsertLineString("")
             .InsertLineString("     K──缆风绳使用安全系数,取" & Format(Ksafe, "0.00"))
             .InsertLineString("经过计算: [Fg]=" & Format(FgAllow, "0.00") & "kN")
-            ' The minimum diameter comes from Fg ≈ 0.5·d², so d = √(2·[Fg]). With [Fg] = 5.15 kN,
-            ' d = 3.21 mm.
-            .InsertLineString("缆风绳的最小直径必须大于" & Format((FgAllow * 2) ^ 0.5, "0.00") & "mm,才能满足要求")
+            ' The minimum diameter comes from a breaking force 0.5·d² of at least K·Fg/α, so d =
+            ' √(2·K·Fg/α). With Fg = 21.21 kN, K = 3.5 and α = 0.85, d = 13.22 mm.
+            .InsertLineString("缆风绳的最小直径必须大于" & Format((Fg * Ksafe / alpha * 2) ^ 0.5, "0.00") & "mm,才能满足要求")
             .InsertLineString("")
             .SetDefault()
             .SetDefault()
