@@ -86,7 +86,7 @@ Partial Public Class clsCalcuOutPut
             Afy = c2dbl(GetSubStr(dfg, 2, "×"))
             ' Ring area. For "48×3.5": π/4·(48²−41²) = π/4·623 ≈ 489.3 mm².
             Afg = PI * E3 ^ 2 / 4 - PI * (E3 - 2 * Afy) ^ 2 / 4
-            Aly = (E3 ^ 4 - (E3 - Afy) ^ 4) * PI / 64
+            Aly = (E3 ^ 4 - (E3 - 2 * Afy) ^ 4) * PI / 64
             A1Lx = Aly
             ' Pipe radius of gyration √(D²+d²)/4. For 48×3.5 this is √3985/4 ≈ 15.78 mm.
             A1Zx = Math.Sqrt(E3 * E3 + (E3 - 2 * Afy) * (E3 - 2 * Afy)) / 4
@@ -143,8 +143,8 @@ Partial Public Class clsCalcuOutPut
             yF2 = yF1   '//截面 8轴的惯性矩
 
         Else
-            M_top = 3 * A1Lx + 4 * Afg * (YYZ1 * Math.Sqrt(3) / 6) ^ 2  ' //截面对主轴的惯性矩
-            M_mid = 3 * Aly + 2 * Afg * (YYZ1 / 2)  '//截面对虚轴 8轴的惯性矩
+            M_top = 3 * A1Lx + 6 * Afg * (YYZ1 * Math.Sqrt(3) / 6) ^ 2  ' //截面对主轴的惯性矩
+            M_mid = 3 * Aly + 2 * Afg * (YYZ1 / 2) ^ 2  '//截面对虚轴 8轴的惯性矩
             yF1 = 2 * M_top / YYZ1   '//截面 7轴的惯性矩
             yF2 = M_mid / (Math.Sqrt(3) * YYZ1 / 3)    '//截面 8轴的惯性矩
 
@@ -254,7 +254,7 @@ Partial Public Class clsCalcuOutPut
             ' plane. λ 46.5, Nou1 4800 mm² and Nss 800 mm² give √(2162+480) ≈ 51.4.
             limi1 = (lamb ^ 2 + 40 * Nou1 / (Nss / 2)) ^ 0.5
             ' Q234 is W1x and is printed as such in the stability section.
-            Q234 = 4 * M_top / (YYZ1 / 2)
+            Q234 = M_top / (YYZ1 / 2)
 
         Else
             limi1 = (lamb ^ 2 + 42 * Nou1 / (Nss * (3 / 2 - Math.Cos(0.5235983333333333) ^ 2))) ^ 0.5
@@ -352,7 +352,7 @@ Partial Public Class clsCalcuOutPut
         o3.SetDownNoteFont()
         o3.InsertString("0")
         o3.SetDefault()
-        o3.InsertLineString("×G=" & (f / 1000) & "×" & (Phl / 1000) & "=" & (Pxf / 1000) & "kN")
+        o3.InsertLineString("×G=" & (f) & "×" & (Phl / 1000) & "=" & (Pxf / 1000) & "kN")
         o3.InsertString("3.龙门架自重 G")
         o3.SetDownNoteFont()
         o3.InsertString("0")
@@ -447,7 +447,7 @@ Partial Public Class clsCalcuOutPut
         o3.InsertLineString("/85=" & Format(Plx, "0.00") & "N=" & Format(Plx / 1000, "0.00") & "kN")
         o3.InsertString("实际剪力 V")
         o3.SetDownNoteFont()
-        o3.InsertString(Format((E1 - i_no + 1), "###0"))
+        o3.InsertString(Format(E1, "###0"))
         o3.SetDefault()
 
         o3.InsertString("=" & Format(hui1, "0.00") & "×" & Format(YYZ1, "0.00") & "×" & Format(L, "0.00") & "/(2×1000)")
@@ -510,7 +510,7 @@ Partial Public Class clsCalcuOutPut
             o3.InsertLineString("=" & GetSubStr(t2, i_no, ",") & "m ")
             o3.InsertString("σ")
             o3.SetDownNoteFont()
-            o3.InsertString(Format(i_no, "###0"))
+            o3.InsertString(Format((E1 - i_no + 1), "###0"))
             o3.SetDefault()
 
             o3.InsertString("=" & Format(GetSubStr(te, E1 - i_no + 1, ","), "0.00") & "/" & Format(Nou1, "0.00") & "+" & Format(NkJx, "0.00") & "/" & Format(yF1, "0.00") & "+" & Format(NKSG, "0.00") & "/" & Format(yF2, "0.00"))
@@ -609,7 +609,7 @@ Partial Public Class clsCalcuOutPut
         o3.SetUpNoteFont()
         o3.InsertString("5")
         o3.SetDefault()
-        o3.InsertString("×" & Format((Afg * 3), "0.00") & "/" & Format(limi1, "0.00"))
+        o3.InsertString("×" & Format((Nou1), "0.00") & "/" & Format(limi1, "0.00"))
         o3.SetUpNoteFont()
         o3.InsertString("2")
         o3.SetDefault()
@@ -787,7 +787,7 @@ Partial Public Class clsCalcuOutPut
             o3.SetDownNoteFont()
             o3.InsertString(Format((E1 - i_no + 1), "###0"))
             o3.SetDefault()
-            o3.InsertString("=" & Format(GetSubStr(te, E1 - i_no + 1, ","), "0.00") & "/(" & Format(yTable.GetSteelφ(gjzmk, NOL1 / Min(Rzx, Rzy)), "0.00") & "×" & Format((Nou1 - Nss), "0.00"))
+            o3.InsertString("=" & Format(GetSubStr(te, E1 - i_no + 1, ","), "0.00") & "/(" & Format(yTable.GetSteelφ(gjzmk, NOL1 / Min(A1Zx, A1Zy)), "0.00") & "×" & Format((Nou1 - Nss), "0.00"))
             o3.InsertString(")=" & Format(GetSubStr(hjkul, E1 - i_no + 1, ","), "0.00") & "N/mm")
             o3.SetUpNoteFont()
             o3.InsertString("2")
@@ -860,8 +860,9 @@ Partial Public Class clsCalcuOutPut
         o3.InsertLineString("")
         o3.InsertLineString("     K──缆风绳使用安全系数,取" & Format(YYZ4, "0.00"))
         o3.InsertLineString("经过计算: [Fg]=" & Format((Fgy), "0.00") & "kN")
-        ' Inverts Fg ≈ 0.5d², so d = √(2[Fg]). An [Fg] of 50 kN needs d above 10 mm.
-        o3.InsertLineString("缆风绳的最小直径必须大于" & Format(((Fgy * 2) ^ 0.5), "0.00") & "mm,才能满足要求")
+        ' Inverts a breaking force 0.5d² of K·Fg/α, so d = √(2K·Fg/α). Fg 21.21 kN, K 3.5 and α
+        ' 0.85 need d above 13.22 mm.
+        o3.InsertLineString("缆风绳的最小直径必须大于" & Format(((Fg * YYZ4 / li1 * 2) ^ 0.5), "0.00") & "mm,才能满足要求")
 
         o3.InsertLineString("")
 
