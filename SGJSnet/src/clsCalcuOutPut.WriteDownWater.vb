@@ -236,7 +236,7 @@ Partial Public Class clsCalcuOutPut
             .InsertString("0")
             .SetDefault()
             If pitShape = 0 Then
-                .InsertLineString("=0.29×(" & Format(pitArea, "0.00") & "+" & Format(pitPerimeter, "0.00") & "=" & Format(equivRadius, "0.00") & "m")
+                .InsertLineString("=0.29×(" & Format(pitArea, "0.00") & "+" & Format(pitPerimeter, "0.00") & ")=" & Format(equivRadius, "0.00") & "m")
             ElseIf pitShape = 1 Then
                 .InsertString("=(" & Format(pitArea, "0.00") & "/3.14)")
                 .SetUpNoteFont()
@@ -244,7 +244,7 @@ Partial Public Class clsCalcuOutPut
                 .SetDefault()
                 .InsertLineString("=" & Format(equivRadius, "0.00") & "m")
             ElseIf pitShape = 2 Then
-                .InsertLineString("=" & Format(pitArea, "0.00") & "/2=" & Format(equivRadius, "0.00") & "m""")
+                .InsertLineString("=" & Format(pitArea, "0.00") & "/2=" & Format(equivRadius, "0.00") & "m")
             End If
             .InsertLineString("涌水量计算公式如下：")
             .InsertBmpFile(GetPicture(wellType, pitLocation, 1), 0, 0, True, True)
@@ -270,10 +270,11 @@ Partial Public Class clsCalcuOutPut
                             ' This is the case of a pit between two water bodies. With equal
                             ' distances the cosine is 1. For a = b = 50 and r0 = 10, the log term
                             ' is lg(200 / 31.416) = lg 6.366 ≈ 0.804.
+                            influenceRadius = 2 * drawdown * (permeability * aquiferThickness) ^ 0.5
                             temp = Cos(PI * (waterDist - secondWaterDist) / (2 * (waterDist + secondWaterDist)))
                             temp = 2 * (waterDist + secondWaterDist) / (PI * equivRadius) * temp
                             temp = Log(temp) / Log(10)
-                            inflow = 1.355 * permeability * (2 * aquiferThickness - drawdown) * drawdown / temp
+                            inflow = 1.366 * permeability * (2 * aquiferThickness - drawdown) * drawdown / temp
 
                         Case 3
                             influenceRadius = 2 * drawdown * (permeability * aquiferThickness) ^ 0.5
@@ -286,7 +287,7 @@ Partial Public Class clsCalcuOutPut
                     End Select
 
                 Case 1
-                    Select Case idx
+                    Select Case pitLocation
                         Case 0
                             waterH = groundElev - bottomImpervElev - pipeLength
                             avgH = (aquiferThickness + waterH) / 2
@@ -329,16 +330,17 @@ Partial Public Class clsCalcuOutPut
                             ' For confined aquifers, R = 10·S·√k. S = 4 and k = 4 give R = 80.
                             influenceRadius = 10 * drawdown * permeability ^ 0.5
                             inflow = 2.73 * permeability * layerM * drawdown / (Log(1 + influenceRadius / equivRadius) / Log(10))
-                            .InsertString("经计算得：M=" & Format(layerM, "0.00") & "m；R=" & Format(influenceRadius, "0.00") & "mm；")
+                            .InsertString("经计算得：M=" & Format(layerM, "0.00") & "m；R=" & Format(influenceRadius, "0.00") & "m；")
                             .InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
                         Case 1
                             layerM = (confinedImpervElev - bottomImpervElev)
                             influenceRadius = 10 * drawdown * permeability ^ 0.5
                             inflow = 2.73 * permeability * layerM * drawdown / (Log(2 * waterDist / equivRadius) / Log(10))
-                            .InsertString("经计算得：M=" & Format(layerM, "0.00") & "m；R=" & Format(influenceRadius, "0.00") & "mm；")
+                            .InsertString("经计算得：M=" & Format(layerM, "0.00") & "m；R=" & Format(influenceRadius, "0.00") & "m；")
                             .InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
                         Case 2
                             layerM = (confinedImpervElev - bottomImpervElev)
+                            influenceRadius = 10 * drawdown * permeability ^ 0.5
                             temp = Cos(PI * (waterDist - secondWaterDist) / (2 * (waterDist + secondWaterDist)))
                             temp = Log(2 * (waterDist + secondWaterDist) / (PI * equivRadius) * temp) / Log(10)
                             inflow = 2.73 * permeability * layerM * drawdown / temp
@@ -353,14 +355,14 @@ Partial Public Class clsCalcuOutPut
                     temp = Log(1 + influenceRadius / equivRadius) / Log(10) + temp
                     inflow = 2.73 * permeability * layerM * drawdown / temp
                     .InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
-                    .InsertString("经计算得：M=" & Format(layerM, "0.00") & "m；R=" & Format(influenceRadius, "0.00") & "mm；")
+                    .InsertString("经计算得：M=" & Format(layerM, "0.00") & "m；R=" & Format(influenceRadius, "0.00") & "m；")
                 Case 4
                     layerM = confinedImpervElev - bottomImpervElev
                     influenceRadius = 10 * drawdown * permeability ^ 0.5
                     waterH = groundElev - bottomImpervElev - pipeLength
-                    inflow = (1.366 * permeability * (2 * aquiferThickness - layerM) * layerM - waterH ^ 2) / (Log(1 + influenceRadius / equivRadius) / Log(10))
+                    inflow = 1.366 * permeability * ((2 * aquiferThickness - layerM) * layerM - waterH ^ 2) / (Log(1 + influenceRadius / equivRadius) / Log(10))
                     .InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
-                    .InsertString("经计算得：M=" & Format(layerM, "0.00") & "m；" & "h=" & Format(waterH, "0.00") & "mm；R=" & Format(influenceRadius, "0.00") & "m；")
+                    .InsertString("经计算得：M=" & Format(layerM, "0.00") & "m；" & "h=" & Format(waterH, "0.00") & "m；R=" & Format(influenceRadius, "0.00") & "m；")
             End Select
 
             .InsertString("Q=" & Format(inflow, "0.00") & "m")
@@ -393,22 +395,31 @@ Partial Public Class clsCalcuOutPut
             .InsertString("n=1.1×Q/q=1.1×" & Format(inflow, "0.00") & "/" & Format(singleYield, "0.00"))
             .InsertLineString("=" & Format(wellCount, "0.00") & "根")
             .InsertLineString("5. 井点间距D")
-            ' The same 2 × (field1 + field2) perimeter expression is used for every shape. 2 × (20
+            ' The perimeter follows the shape fields: 2 × (length + width) for a rectangle, the
+            ' entered perimeter for an irregular pit and 3.14 × diameter for a circle. 2 × (20
             ' + 10) / 58.36 ≈ 1.03 m.
-            wellSpacing = 2 * (pitArea + pitPerimeter) / wellCount
-            .InsertString("D=L/n=2×(" & Format(pitArea, "0.00") & "+" & Format(pitPerimeter, "0.00") & ")/" & Format(wellCount, "0.00"))
+            If pitShape = 0 Then
+                wellSpacing = 2 * (pitArea + pitPerimeter) / wellCount
+                .InsertString("D=L/n=2×(" & Format(pitArea, "0.00") & "+" & Format(pitPerimeter, "0.00") & ")/" & Format(wellCount, "0.00"))
+            ElseIf pitShape = 1 Then
+                wellSpacing = pitPerimeter / wellCount
+                .InsertString("D=L/n=" & Format(pitPerimeter, "0.00") & "/" & Format(wellCount, "0.00"))
+            Else
+                wellSpacing = 3.14 * pitArea / wellCount
+                .InsertString("D=L/n=3.14×" & Format(pitArea, "0.00") & "/" & Format(wellCount, "0.00"))
+            End If
             .InsertLineString("=" & Format(wellSpacing, "0.00") & "m")
             .InsertString("考虑到井管间距应符合0.4m的模数，并且四角井管应加密，最后可取井点管间距在四周中间部分")
             ' The spacing is rounded down to a multiple of 0.4 m, and the corners are set one
             ' module closer. 1.03 / 0.4 → 2, which gives 0.80 m in the middle and 0.40 m at the
-            ' corners. When the quotient is 1, both stay at 0.40 m, so the corners do not drop to
-            ' 0.
-            If Int(wellSpacing / 0.4) <> 1 Then
+            ' corners. When the quotient is 1 or less, both are set to 0.40 m, so neither drops to
+            ' 0 or below.
+            If Int(wellSpacing / 0.4) > 1 Then
                 .InsertLineString("为" & Format(Int(wellSpacing / 0.4) * 0.4, "0.00") & "m，角部分适当")
                 .InsertLineString("加密至" & Format((Int(wellSpacing / 0.4) - 1) * 0.4, "0.00") & "m。")
             Else
-                .InsertLineString("为" & Format(Int(wellSpacing / 0.4) * 0.4, "0.00") & "m，角部分适当")
-                .InsertLineString("加密至" & Format(Int(wellSpacing / 0.4) * 0.4, "0.00") & "m。")
+                .InsertLineString("为" & Format(0.4, "0.00") & "m，角部分适当")
+                .InsertLineString("加密至" & Format(0.4, "0.00") & "m。")
             End If
             If wellType = 0 Or wellType = 2 Then
                 ' The entered well count replaces the computed n from here on. Only this check
@@ -460,10 +471,10 @@ Partial Public Class clsCalcuOutPut
             .SetDefault()
             .InsertLineString("水泵功率用下式计算:")
             .InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\z1.0.1.bmp", 0, 0, True, True)
-            ' 8812.8 = 102 × 86.4, so Q can stay in m³/d while the printed formula shows 102. Q =
-            ' 864, H = 6 and both efficiencies 0.8 give N = 10368 / 5640.19 ≈ 1.84 kW.
+            ' 8812.8 = 102 × 86.4, so Q can stay in m³/d; the printed formula shows both factors. Q
+            ' = 864, H = 6 and both efficiencies 0.8 give N = 10368 / 5640.19 ≈ 1.84 kW.
             pumpPower = 2 * inflow * suctionHeight / (8812.8 * pumpEfficiency * motorEfficiency)
-            .InsertString("解得水泵功率　N=2×" & Format(inflow, "0.00") & "×" & suctionHeight & "/(102×" & pumpEfficiency & "×" & motorEfficiency & ")")
+            .InsertString("解得水泵功率　N=2×" & Format(inflow, "0.00") & "×" & suctionHeight & "/(102×86.4×" & pumpEfficiency & "×" & motorEfficiency & ")")
             .InsertLineString("=" & Format(pumpPower, "0.00") & "kW")
             .SetDefault()
             .SaveDoc("轻型井点降水施工方案")
