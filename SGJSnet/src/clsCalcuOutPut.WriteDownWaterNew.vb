@@ -245,8 +245,10 @@ Partial Public Class clsCalcuOutPut
                             n1 = 2 * (h2 + h20) / (PI * R) * n1
                             n1 = Math.Log(n1) / Math.Log(10)
                             ' For a pit between two water bodies, h2 and h20 are the distances to
-                            ' each. No influence radius is needed here, so none is printed.
-                            H0 = 1.355 * L * (2 * Hn - [As]) * [As] / n1
+                            ' each. The influence radius is not needed here and not printed; it is
+                            ' kept for the centre drawdown check.
+                            ha0 = 2 * [As] * Math.Pow(L * Hn, 0.5)
+                            H0 = 1.366 * L * (2 * Hn - [As]) * [As] / n1
                         Case 3
                             ha0 = 2 * [As] * Math.Pow(L * Hn, 0.5)
 
@@ -258,7 +260,7 @@ Partial Public Class clsCalcuOutPut
                             .InsertString("经计算得：R=" & Format(ha0, "0.00") & "m；")
                     End Select
                 Case 1
-                    Select Case X
+                    Select Case P
                         Case 0
                             hf = HD - HA - ll
                             L0 = (Hn + hf) / 2
@@ -292,21 +294,22 @@ Partial Public Class clsCalcuOutPut
                             End If
                     End Select
                 Case 2
-                    Select Case X
+                    Select Case P
                         Case 0
                             hm0 = H1 - HA
                             ha0 = 10 * [As] * Math.Pow(L, 0.5)
                             H0 = 2.73 * L * hm0 * [As] / (Math.Log(1 + ha0 / R) / Math.Log(10))
-                            .InsertString("经计算得：M=" & Format(hm0, "0.00") & "m；R=" & Format(ha0, "0.00") & "mm；")
+                            .InsertString("经计算得：M=" & Format(hm0, "0.00") & "m；R=" & Format(ha0, "0.00") & "m；")
                             .InsertBmpFile(My.Application.Info.DirectoryPath + "\bmp\10.1.2.bmp", 0, 0, True, True)
                         Case 1
                             hm0 = H1 - HA
                             ha0 = 10 * [As] * Math.Pow(L, 0.5)
                             H0 = 2.73 * L * hm0 * [As] / (Math.Log(2 * h2 / R) / Math.Log(10))
-                            .InsertString("经计算得：M=" & Format(hm0, "0.00") & "m；R=" & Format(ha0, "0.00") & "mm；")
+                            .InsertString("经计算得：M=" & Format(hm0, "0.00") & "m；R=" & Format(ha0, "0.00") & "m；")
                             .InsertBmpFile(My.Application.Info.DirectoryPath + "\bmp\10.1.2.bmp", 0, 0, True, True)
                         Case 2
                             hm0 = H1 - HA
+                            ha0 = 10 * [As] * Math.Pow(L, 0.5)
                             n1 = Math.Cos(PI * (h2 - h20) / (2 * (h2 + h20)))
                             n1 = Math.Log(2 * (h2 + h20) / (PI * R) * n1) / Math.Log(10)
                             H0 = 2.73 * L * hm0 * [As] / n1
@@ -319,14 +322,14 @@ Partial Public Class clsCalcuOutPut
                     n1 = Math.Log(1 + ha0 / R) / Math.Log(10) + n1
                     H0 = 2.73 * L * hm0 * [As] / n1
                     .InsertBmpFile(My.Application.Info.DirectoryPath + "\bmp\10.1.2.bmp", 0, 0, True, True)
-                    .InsertString("经计算得：M=" & Format(hm0, "0.00") & "m；R=" & Format(ha0, "0.00") & "mm；")
+                    .InsertString("经计算得：M=" & Format(hm0, "0.00") & "m；R=" & Format(ha0, "0.00") & "m；")
                 Case 4
                     hm0 = H1 - HA
                     ha0 = 10 * [As] * Math.Pow(L, 0.5)
                     hf = HD - HA - ll
-                    H0 = (1.366 * L * (2 * Hn - hm0) * hm0 - hf ^ 2) / (Math.Log(1 + ha0 / R) / Math.Log(10))
+                    H0 = 1.366 * L * ((2 * Hn - hm0) * hm0 - hf ^ 2) / (Math.Log(1 + ha0 / R) / Math.Log(10))
                     .InsertBmpFile(My.Application.Info.DirectoryPath + "\bmp\10.1.2.bmp", 0, 0, True, True)
-                    .InsertString("经计算得：M=" & Format(hm0, "0.00") & "m；h=" & Format(hf, "0.00") & "mm；R=" & Format(ha0, "0.00") & "m；")
+                    .InsertString("经计算得：M=" & Format(hm0, "0.00") & "m；h=" & Format(hf, "0.00") & "m；R=" & Format(ha0, "0.00") & "m；")
             End Select
 
             .InsertString("Q=" & Format(H0, "0.00") & "m")
@@ -362,22 +365,31 @@ Partial Public Class clsCalcuOutPut
             .InsertLineString("=" & Format(H10, "0.00") & "根")
 
             .InsertLineString("5. 井点间距D")
-            ' Spacing is the perimeter over the pipe count, with the perimeter taken as 2(A + n).
-            D0 = 2 * (A + n) / H10
-            .InsertString("D=L/n=2×(" & Format(A, "0.00") & "+" & Format(n, "0.00") & ")/" & Format(H10, "0.00"))
+            ' Spacing is the perimeter over the pipe count, with the perimeter taken as 2(A + n)
+            ' for a rectangle, n for an irregular pit and 3.14·A for a circle.
+            If MP = 0 Then
+                D0 = 2 * (A + n) / H10
+                .InsertString("D=L/n=2×(" & Format(A, "0.00") & "+" & Format(n, "0.00") & ")/" & Format(H10, "0.00"))
+            ElseIf MP = 1 Then
+                D0 = n / H10
+                .InsertString("D=L/n=" & Format(n, "0.00") & "/" & Format(H10, "0.00"))
+            Else
+                D0 = 3.14 * A / H10
+                .InsertString("D=L/n=3.14×" & Format(A, "0.00") & "/" & Format(H10, "0.00"))
+            End If
             .InsertLineString("=" & Format(D0, "0.00") & "m")
             .InsertString("考虑到井管间距应符合0.4m的模数，并且四角井管应加密，最后可取井点管间距在四周中间部分")
             ' Spacing is floored to the 0.4 m module, and corners get one module less. When the
-            ' floor is exactly one module, the corner spacing stays at 0.40 so it cannot print
-            ' 0.00. Example: D0 1.75 gives Int(4.375) = 4, so 1.60 m midway and 1.20 m at the
+            ' floor is one module or less, both spacings are set to 0.40 so neither prints 0.00
+            ' or below. Example: D0 1.75 gives Int(4.375) = 4, so 1.60 m midway and 1.20 m at the
             ' corners.
-            If Int(D0 / 0.4) <> 1 Then
+            If Int(D0 / 0.4) > 1 Then
                 .InsertLineString("为" & Format(Int(D0 / 0.4) * 0.4, "0.00") & "m，角部分适当")
                 .InsertLineString("加密至" & Format((Int(D0 / 0.4) - 1) * 0.4, "0.00") & "m。")
 
             Else
-                .InsertLineString("为" & Format(Int(D0 / 0.4) * 0.4, "0.00") & "m，角部分适当")
-                .InsertLineString("加密至" & Format((Int(D0 / 0.4)) * 0.4, "0.00") & "m。")
+                .InsertLineString("为" & Format(0.4, "0.00") & "m，角部分适当")
+                .InsertLineString("加密至" & Format(0.4, "0.00") & "m。")
             End If
 
             If M1 = 0 Or M1 = 2 Then
@@ -395,8 +407,7 @@ Partial Public Class clsCalcuOutPut
                 For X = 1 To getNumStr(sParam, ",")
                     a1 = a1 * Val(GetSubStr(sParam, X, ","))
                 Next X
-                ' ha0 is only set in the branches that compute it. With M1 = 0 and P = 2 it is
-                ' still 0 here, so this term reduces to lg r0.
+                ' ha0 is the influence radius R set in the inflow branch above.
                 H11 = Math.Log(R + ha0) / Math.Log(10) - Math.Log(a1) / Math.Log(10) / H10
                 If M1 = 0 Then
                     H111 = Hn ^ 2 - H0 * H11 / (1.366 * L)
@@ -437,7 +448,7 @@ Partial Public Class clsCalcuOutPut
             ' efficiencies 0.8 and 0.8 give 6000/(102×86.4×0.64) = 1.06 kW. A zero efficiency
             ' gives Infinity.
             Hm2 = 2 * H0 * Hv / (102 * 86.4 * r01 * r02)
-            .InsertString("解得水泵功率　N=2×" & Format(H0, "0.00") & "×" & Hv & "/(102×" & r01 & "×" & r02 & ")")
+            .InsertString("解得水泵功率　N=2×" & Format(H0, "0.00") & "×" & Hv & "/(102×86.4×" & r01 & "×" & r02 & ")")
             .InsertLineString("=" & Format(Hm2, "0.00") & "kW")
             .SetDefault()
             .SaveDoc("轻型井点降水施工方案")
