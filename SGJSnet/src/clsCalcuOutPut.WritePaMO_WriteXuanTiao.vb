@@ -668,8 +668,8 @@ Partial Public Class clsCalcuOutPut
         WordApp.InsertTemplateFile("501悬挑卸料平台.docx")
         WordApp.InsertTemplateFile("601.docx")
         WordApp.InsertTemplateFile("701.docx")
-        WordApp.InsertTemplateFile("801.doc")
-        WordApp.InsertTemplateFile("901.doc")
+        WordApp.InsertTemplateFile("801.docx")
+        WordApp.InsertTemplateFile("901.docx")
         WordApp.SetTitle3()
         WordApp.InsertLineString("施工详图：")
         ' The drawing is inserted only when the file exists in the work folder. Otherwise the
