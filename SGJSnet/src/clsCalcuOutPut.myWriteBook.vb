@@ -5,9 +5,8 @@ Partial Public Class clsCalcuOutPut
     '********************************************************
     '编写吊兰计算书
     Public Sub myWriteBook(ByVal strCFG_Path As String, ByVal strWork_Path As String, ByVal strType As String)
-        ' Errors do not stop this routine; a failing step is skipped, so the wait dialog still
-        ' closes.
-        On Error Resume Next
+        ' On an error the wait dialog is closed and the user is shown the error message.
+        On Error GoTo ErrHandler
         strBmpPath = strCFG_Path
         strDataPath = strWork_Path
         '-----------------
@@ -30,5 +29,9 @@ Partial Public Class clsCalcuOutPut
         MdiMain.gObj.WordApp.visible = 0
         MdiMain.gObj.WordApp.visible = 1
         '-----------------
+        Exit Sub
+ErrHandler:
+        If Waitdlg IsNot Nothing Then Waitdlg.Close()
+        MsgBox("生成计算书出错：" & Err.Description, vbOKOnly)
     End Sub
 End Class
