@@ -517,7 +517,7 @@ Partial Public Class clsCalcuOutPut
         Table_fai(97) = 0.611
         Table_fai(98) = 0.603
         Table_fai(99) = 0.595
-        Table_fai(100) = 0.558
+        Table_fai(100) = 0.588
         Table_fai(101) = 0.58
         Table_fai(102) = 0.573
         Table_fai(103) = 0.566
@@ -756,7 +756,7 @@ Partial Public Class clsCalcuOutPut
 
                 thetaY = Frb * 1000 / (Gph0 * 10)
                 If thetaY > 250 Then
-                    YFai = 7320 / theta ^ 2
+                    YFai = 7320 / thetaY ^ 2
                 Else
                     YFai = Table_fai(Int(thetaY))
                 End If
@@ -797,7 +797,7 @@ Partial Public Class clsCalcuOutPut
 
                 thetaY = Frb * 1000 / (Gph0 * 10)
                 If thetaY > 250 Then
-                    YFai = 7320 / theta ^ 2
+                    YFai = 7320 / thetaY ^ 2
                 Else
                     YFai = Table_fai(Int(thetaY))
                 End If
@@ -840,7 +840,6 @@ Partial Public Class clsCalcuOutPut
                 End If
             End If
         End If
-        wp.InsertLineString($"高空电动吊篮长为{ZH:f}m，宽为{GTB:f}m，高为{Gtph:f}m。")
         wp.InsertLineString($"高空电动吊篮长为{ZH:f}m，宽为{GTB:f}m，高为{Gtph:f}m。")
 
         wp.InsertLineString($"吊篮前支架长为{Lf:f}m，后支架长为{Lr:f}m。")
