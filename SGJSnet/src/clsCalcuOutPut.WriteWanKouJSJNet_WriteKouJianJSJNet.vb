@@ -264,7 +264,7 @@ Partial Public Class clsCalcuOutPut
             .InsertLineString(" 双管的高度：" & c2dbl(getdata(FindValue("扣件式双管的高度", ""))) & "m;")
             .InsertLineString(" 内排架距离墙体长度：" & c2dbl(getdata(FindValue("扣件式内排架距离墙体长度", ""))) & "m;")
             .InsertLineString(" 脚手架搭设高度：" & c2dbl(getdata(FindValue("扣件式脚手架搭设高度", ""))) & "m;")
-            .InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & c2dbl(getdata(FindValue("扣件式脚手架每道剪刀撑跨越立杆的根数", ""))) & "m;")
+            .InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & c2dbl(getdata(FindValue("扣件式脚手架每道剪刀撑跨越立杆的根数", ""))) & ";")
 
             ' The board type is read once and reused, instead of being looked up again in every
             ' branch.
