@@ -133,7 +133,7 @@ Partial Public Class clsCalcuOutPut
 
             .InsertString("承重架采用" & Data.getdata(Data.FindValue("梁底是否增加承重立杆21", "")))
             .InsertLineString("支设方式;")
-            .InsertLineString("梁底增加" & Data.getdata(Data.FindValue("梁底增加承重立杆根数", "")))
+            .InsertString("梁底增加" & Data.getdata(Data.FindValue("梁底增加承重立杆根数", "")))
             .InsertLineString("根承重立杆，承重杆间距" & Data.getdata(Data.FindValue("梁高梁底增加承重杆间距", "")) & "mm;")
             .InsertString("梁底采用" & Data.getdata(Data.FindValue("梁底木方根数", "")))
             .InsertString("根" & Data.getdata(Data.FindValue("梁底木方宽度", "")))
