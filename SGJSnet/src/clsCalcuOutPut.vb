@@ -26,13 +26,13 @@ Partial Public Class clsCalcuOutPut
     Private strFile3 As String
     ''' <summary>
     ''' Main entry for the report. clsForm is late-bound and matched by its Name in upper case, so
-    ''' screen names compare case-insensitively. With On Error Resume Next, a failing step moves on
-    ''' to the next line, so the wait dialog is still closed and Word still shown.
+    ''' screen names compare case-insensitively. A failing step jumps to the error handler, which
+    ''' closes the wait dialog and shows the error message.
     ''' </summary>
     Public Sub WriteBook(ByVal strCFG_Path As String, ByVal strWork_Path As String, ByVal clsForm As Object)
         '描述:计算书主控制函数
 
-        On Error Resume Next
+        On Error GoTo ErrHandler
         strBmpPath = strCFG_Path '图片文件存储路径
         strDataPath = strWork_Path '数据文件存储路径
 
@@ -172,6 +172,12 @@ Partial Public Class clsCalcuOutPut
         ' Word is hidden and shown again after Activate to bring its window to the front.
         MdiMain.gObj.WordApp.visible = 0
         MdiMain.gObj.WordApp.visible = 1
+        Exit Sub
+
+ErrHandler:
+        Dim strErrMsg As String = Err.Description
+        If Not Waitdlg Is Nothing Then Call Waitdlg.Close()
+        MsgBox("生成计算书出错：" & strErrMsg)
     End Sub
 
 End Class
