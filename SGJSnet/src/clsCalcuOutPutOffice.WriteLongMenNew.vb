@@ -104,7 +104,7 @@ Partial Public Class clsCalcuOutPutOffice
             ' This is the tube area π/4·(a² − (a−2b)²), with a as the outside diameter and b
             ' as the wall. For 48×3.5: π/4·(2304 − 1681) ≈ 489.3 mm².
             A0 = PI * a ^ 2 / 4 - PI * (a - 2 * b) ^ 2 / 4
-            r14 = (a ^ 4 - (a - b) ^ 4) * PI / 64
+            r14 = (a ^ 4 - (a - 2 * b) ^ 4) * PI / 64
             r13 = r14
             ' This is the tube radius of gyration √(a² + (a−2b)²)/4. For 48×3.5: √3985/4 ≈
             ' 15.78 mm.
@@ -163,8 +163,8 @@ Partial Public Class clsCalcuOutPutOffice
             anglePosition = 2 * xgPosition / d
             lxPosition = anglePosition
         Else
-            xgPosition = 3 * r13 + 4 * A0 * (d * Sqrt(3) / 6) ^ 2
-            JGetPosition = 3 * r14 + 2 * A0 * (d / 2)
+            xgPosition = 3 * r13 + 6 * A0 * (d * Sqrt(3) / 6) ^ 2
+            JGetPosition = 3 * r14 + 2 * A0 * (d / 2) ^ 2
             anglePosition = 2 * xgPosition / d
             lxPosition = JGetPosition / (Sqrt(3) * d / 3)
         End If
@@ -255,7 +255,7 @@ Partial Public Class clsCalcuOutPutOffice
             ' This is the converted slenderness λox = √(λ² + 40·A/A1x), where A1x is taken as
             ' half the lacing area. It is undefined when the lacing area is zero.
             ItPosition = (r1 ^ 2 + 40 * AllA / (ZtA / 2)) ^ 0.5
-            gamma0Position = 4 * xgPosition / (d / 2)
+            gamma0Position = xgPosition / (d / 2)
         Else
             ItPosition = (r1 ^ 2 + 42 * AllA / (ZtA * (1.5 - Cos(0.5235983333333333) ^ 2))) ^ 0.5
             gamma0Position = AllA * d
@@ -440,7 +440,7 @@ Partial Public Class clsCalcuOutPutOffice
         Wd.InsertLineString("/85=" & Format(VPosition, "0.00") & "N=" & Format(VPosition / 1000, "0.00") & "kN")
         Wd.InsertString("实际剪力 V")
         Wd.SetDownNoteFont()
-        Wd.InsertString(Format(LanFengNum - FPosition + 1, "###0"))
+        Wd.InsertString(Format(LanFengNum - FPosition, "###0"))
         Wd.SetDefault()
         Wd.InsertString("=" & Format(Xitafs, "0.00") & "×" & Format(d, "0.00") & "×" & Format(e, "0.00") & "/(2×1000)")
         Wd.InsertLineString("=" & Format(NwPosition / 1000, "0.00") & "kN")
@@ -588,7 +588,7 @@ Partial Public Class clsCalcuOutPutOffice
         Wd.SetUpNoteFont()
         Wd.InsertString("5")
         Wd.SetDefault()
-        Wd.InsertString("×" & Format(A0 * 3, "0.00") & "/" & Format(ItPosition, "0.00"))
+        Wd.InsertString("×" & Format(AllA, "0.00") & "/" & Format(ItPosition, "0.00"))
         Wd.SetUpNoteFont()
         Wd.InsertString("2")
         Wd.SetDefault()
@@ -826,9 +826,9 @@ Partial Public Class clsCalcuOutPutOffice
         Wd.InsertLineString("")
         Wd.InsertLineString("     K──缆风绳使用安全系数,取" & Format(FJ1, "0.00"))
         Wd.InsertLineString("经过计算: [Fg]=" & Format(FgAllow, "0.00") & "kN")
-        ' This inverts the approximation Fg ≈ 0.5·d², giving d = √(2·F). For example, 5.15 kN
-        ' gives ≈ 3.21 mm.
-        Wd.InsertLineString("缆风绳的最小直径必须大于" & Format((FgAllow * 2) ^ 0.5, "0.00") & "mm,才能满足要求")
+        ' This inverts the approximation Fg ≈ 0.5·d² for the breaking force K·Fg/α, giving
+        ' d = √(2·K·Fg/α). For example, 21.21 × 3.5/0.85 ≈ 87.34 kN gives ≈ 13.22 mm.
+        Wd.InsertLineString("缆风绳的最小直径必须大于" & Format((Fg * FJ1 / qhhfjjz * 2) ^ 0.5, "0.00") & "mm,才能满足要求")
         Wd.InsertLineString("")
         Wd.SetDefault()
         Wd.SetDefault()
