@@ -276,7 +276,8 @@ c1:     wordapp.initDoc("")
                         rm = Cos(PI * (L2 - m2) / (2 * (L2 + m2)))
                         rm = 2 * (L2 + m2) / (PI * rb) * rm
                         rm = Log(rm) / Log(10)
-                        Qy = 1.355 * cc * (2 * CO - sd) * sd / rm
+                        Qy = 1.366 * cc * (2 * CO - sd) * sd / rm
+                        R = 2 * sd * (cc * CO) ^ 0.5
                     Case 3
                         R = 2 * sd * (cc * CO) ^ 0.5
                         rm = Log(rb * (2 * L2 + rb)) / Log(10)
@@ -331,16 +332,17 @@ c1:     wordapp.initDoc("")
                         CS = CL - CF
                         R = 10 * sd * cc ^ 0.5
                         Qy = 2.73 * cc * CS * sd / (Log(1 + R / rb) / Log(10))
-                        wordapp.InsertString("经计算得：M=" + Format(CS, "0.00") + "m；R=" + Format(R, "0.00") + "mm；")
+                        wordapp.InsertString("经计算得：M=" + Format(CS, "0.00") + "m；R=" + Format(R, "0.00") + "m；")
                         wordapp.InsertBmpFile(My.Application.Info.DirectoryPath + "\bmp\10.1.2.bmp", 0.0, 0.0, True, True)
                     Case 1
                         CS = CL - CF
                         R = 10 * sd * cc ^ 0.5
                         Qy = 2.73 * cc * CS * sd / (Log(2 * L2 / rb) / Log(10))
-                        wordapp.InsertString("经计算得：M=" + Format(CS, "0.00") + "m；R=" + Format(R, "0.00") + "mm；")
+                        wordapp.InsertString("经计算得：M=" + Format(CS, "0.00") + "m；R=" + Format(R, "0.00") + "m；")
                         wordapp.InsertBmpFile(My.Application.Info.DirectoryPath + "\bmp\10.1.2.bmp", 0.0, 0.0, True, True)
                     Case 2
                         CS = CL - CF
+                        R = 10 * sd * cc ^ 0.5
                         rm = Cos(PI * (L2 - m2) / (2 * (L2 + m2)))
                         rm = Log(2 * (L2 + m2) / (PI * rb) * rm) / Log(10)
                         Qy = 2.73 * cc * CS * sd / rm
@@ -354,14 +356,14 @@ c1:     wordapp.initDoc("")
                 rm = Log(1 + R / rb) / Log(10) + rm
                 Qy = 2.73 * cc * CS * sd / rm
                 wordapp.InsertBmpFile(My.Application.Info.DirectoryPath + "\bmp\10.1.2.bmp", 0.0, 0.0, True, True)
-                wordapp.InsertString("经计算得：M=" + Format(CS, "0.00") + "m；R=" + Format(R, "0.00") + "mm；")
+                wordapp.InsertString("经计算得：M=" + Format(CS, "0.00") + "m；R=" + Format(R, "0.00") + "m；")
             Case 4
                 CS = CL - CF
                 R = 10 * sd * cc ^ 0.5
                 h0 = z - CF - CG
-                Qy = (1.366 * cc * (2 * CO - CS) * CS - h0 ^ 2) / (Log(1 + R / rb) / Log(10))
+                Qy = 1.366 * cc * ((2 * CO - CS) * CS - h0 ^ 2) / (Log(1 + R / rb) / Log(10))
                 wordapp.InsertBmpFile(My.Application.Info.DirectoryPath + "\bmp\10.1.2.bmp", 0.0, 0.0, True, True)
-                wordapp.InsertString("经计算得：M=" + Format(CS, "0.00") + "m；h=" + Format(h0, "0.00") + "mm；R=" + Format(R, "0.00") + "m；")
+                wordapp.InsertString("经计算得：M=" + Format(CS, "0.00") + "m；h=" + Format(h0, "0.00") + "m；R=" + Format(R, "0.00") + "m；")
         End Select
         wordapp.InsertString("Q=" + Format(Qy, "0.00") + "m")
         wordapp.SetUpNoteFont()
@@ -391,20 +393,28 @@ c1:     wordapp.initDoc("")
         wordapp.InsertString("n=1.1×Q/q=1.1×" + Format(Qy, "0.00") + "/" + Format(v, "0.00"))
         wordapp.InsertLineString("=" + Format(nw, "0.00") + "根")
         wordapp.InsertLineString("5. 井点间距D")
-        ' The ring length is always 2×(Ba+CC2), whatever bk is.
-        DJ = 2 * (Ba + CC2) / nw
-        wordapp.InsertString("D=L/n=2×(" + Format(Ba, "0.00") + "+" + Format(CC2, "0.00") + ")/" + Format(nw, "0.00"))
+        ' The ring length follows the pit shape: 2×(Ba+CC2), the perimeter CC2, or 3.14×Ba.
+        If bk = 0 Then
+            DJ = 2 * (Ba + CC2) / nw
+            wordapp.InsertString("D=L/n=2×(" + Format(Ba, "0.00") + "+" + Format(CC2, "0.00") + ")/" + Format(nw, "0.00"))
+        ElseIf bk = 1 Then
+            DJ = CC2 / nw
+            wordapp.InsertString("D=L/n=" + Format(CC2, "0.00") + "/" + Format(nw, "0.00"))
+        Else
+            DJ = 3.14 * Ba / nw
+            wordapp.InsertString("D=L/n=3.14×" + Format(Ba, "0.00") + "/" + Format(nw, "0.00"))
+        End If
         wordapp.InsertLineString("=" + Format(DJ, "0.00") + "m")
         wordapp.InsertString("考虑到井管间距应符合0.4m的模数，并且四角井管应加密，最后可取井点管间距在四周中间部分")
         ' Spacing is rounded down to a 0.4 m module, and corners use one module less. DJ 1.5 gives
-        ' 1.20 m and 0.80 m. When only one module fits, corners keep 0.40 m so they never drop to
+        ' 1.20 m and 0.80 m. When at most one module fits, both keep 0.40 m so they never drop to
         ' zero.
-        If Int(DJ / 0.4) <> 1 Then
+        If Int(DJ / 0.4) > 1 Then
             wordapp.InsertLineString("为" + Format(Int(DJ / 0.4) * 0.4, "0.00") + "m，角部分适当")
             wordapp.InsertLineString("加密至" + Format((Int(DJ / 0.4) - 1) * 0.4, "0.00") + "m。")
         Else
-            wordapp.InsertLineString("为" + Format(Int(DJ / 0.4) * 0.4, "0.00") + "m，角部分适当")
-            wordapp.InsertLineString("加密至" + Format(Int(DJ / 0.4) * 0.4, "0.00") + "m。")
+            wordapp.InsertLineString("为" + Format(0.4, "0.00") + "m，角部分适当")
+            wordapp.InsertLineString("加密至" + Format(0.4, "0.00") + "m。")
         End If
 
 
@@ -421,7 +431,6 @@ c1:     wordapp.initDoc("")
             For i = 1 To getNumStr(str1, ",")
                 rm = rm * Val(GetSubStr(str1, i, ","))
             Next
-            ' For ct=0 with bp=2, no R was assigned above, so R is still 0 here.
             rm = Log(rb + R) / Log(10) - Log(rm) / Log(10) / nw
             If ct = 0 Then
                 ' Unconfined case: S = H − √(H² − Q·term/(1.366k)). Confined case (385) uses CS =
@@ -462,7 +471,7 @@ c1:     wordapp.initDoc("")
         ' The 102 term converts kgf·m/s to kW. Qy 864, U1 6, n1 0.8 and n2 0.9 give
         ' 10368/(86.4×102×0.72) = 1.63 kW. A zero efficiency makes the divisor zero.
         PW = 2 * Qy * U1 / (86.4 * 102 * n1 * n2)
-        wordapp.InsertString("解得水泵功率　N=2×" + Format(Qy, "0.00") + "×" & U1 & "/(102×" & n1 & "×" & n2 & ")")
+        wordapp.InsertString("解得水泵功率　N=2×" + Format(Qy, "0.00") + "×" & U1 & "/(102×86.4×" & n1 & "×" & n2 & ")")
 
         wordapp.InsertLineString("=" + Format(PW, "0.00") + "kW")
         wordapp.SetDefault()
