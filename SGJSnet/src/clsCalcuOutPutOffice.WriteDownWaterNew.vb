@@ -234,6 +234,7 @@ Partial Public Class clsCalcuOutPutOffice
         m_Doc.InsertLineString("涌水量计算公式如下：")
         m_Doc.InsertBmpFile(GetPicture(mmjlx, mmjwz, 1), 0, 0, True, True)
 
+        If mmjwz = 1 Or mmjwz = 2 Then LL = mmjwz
         If mmjlx = 0 Then
             If mmjwz = 0 Then
                 ' Influence radius R = 2S·√(kH). For S = 5, k = 10, H = 10 this is 100 m.
@@ -251,10 +252,11 @@ Partial Public Class clsCalcuOutPutOffice
                 m_Doc.InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.1.bmp", 0, 0, True, True)
                 m_Doc.InsertString("经计算得：R=" & Format(Rt, "0.00") & "m；")
             ElseIf mmjwz = 2 Then
+                Rt = 2 * hj1 * (R * thb) ^ 0.5
                 DMDX = System.Math.Cos(PI * (w - ksf) / (2 * (w + ksf)))
                 DMDX = 2 * (w + ksf) / (PI * B) * DMDX
                 DMDX = Log(DMDX) / Log(10)
-                Q = 1.355 * R * (2 * thb - hj1) * hj1 / (DMDX)
+                Q = 1.366 * R * (2 * thb - hj1) * hj1 / (DMDX)
 
             ElseIf mmjwz = 3 Then
                 Rt = 2 * hj1 * (R * thb) ^ 0.5
@@ -313,16 +315,17 @@ Partial Public Class clsCalcuOutPutOffice
                 ' thickness M between the two impermeable surfaces.
                 Rt = 10 * hj1 * (R) ^ 0.5
                 Q = 2.73 * R * h0 * hj1 / (Log(1 + Rt / B) / Log(10))
-                m_Doc.InsertString("经计算得：M=" & Format(h0, "0.00") & "m；R=" & Format(Rt, "0.00") & "mm；")
+                m_Doc.InsertString("经计算得：M=" & Format(h0, "0.00") & "m；R=" & Format(Rt, "0.00") & "m；")
                 m_Doc.InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
             ElseIf LL = 1 Then
                 h0 = mDepth - [Not]
                 Rt = 10 * hj1 * (R) ^ 0.5
                 Q = 2.73 * R * h0 * hj1 / (Log(2 * w / B) / Log(10))
-                m_Doc.InsertString("经计算得：M=" & Format(h0, "0.00") & "m；R=" & Format(Rt, "0.00") & "mm；")
+                m_Doc.InsertString("经计算得：M=" & Format(h0, "0.00") & "m；R=" & Format(Rt, "0.00") & "m；")
                 m_Doc.InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
             ElseIf LL = 2 Then
                 h0 = mDepth - [Not]
+                Rt = 10 * hj1 * (R) ^ 0.5
                 DMDX = System.Math.Cos(PI * (w - ksf) / (2 * (w + ksf)))
                 DMDX = Log(2 * (w + ksf) / (PI * B) * DMDX) / Log(10)
                 Q = 2.73 * R * h0 * hj1 / DMDX
@@ -336,14 +339,14 @@ Partial Public Class clsCalcuOutPutOffice
             DMDX = Log(1 + Rt / B) / Log(10) + DMDX
             Q = 2.73 * R * h0 * hj1 / DMDX
             m_Doc.InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
-            m_Doc.InsertString("经计算得：M=" & Format(h0, "0.00") & "m；R=" & Format(Rt, "0.00") & "mm；")
+            m_Doc.InsertString("经计算得：M=" & Format(h0, "0.00") & "m；R=" & Format(Rt, "0.00") & "m；")
         ElseIf mmjlx = 4 Then
             h0 = mDepth - [Not]
             Rt = 10 * hj1 * (R) ^ 0.5
             h = tj - [Not] - Hc
-            Q = (1.366 * R * (2 * thb - h0) * h0 - (h) ^ 2) / (Log(1 + Rt / B) / Log(10))
+            Q = 1.366 * R * ((2 * thb - h0) * h0 - (h) ^ 2) / (Log(1 + Rt / B) / Log(10))
             m_Doc.InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
-            m_Doc.InsertString("经计算得：M=" & Format(h0, "0.00") & "m；h=" & Format(h, "0.00") & "mm；R=" & Format(Rt, "0.00") & "m；")
+            m_Doc.InsertString("经计算得：M=" & Format(h0, "0.00") & "m；h=" & Format(h, "0.00") & "m；R=" & Format(Rt, "0.00") & "m；")
         End If
         m_Doc.InsertString("Q=" & Format(Q, "0.00") & "m")
         m_Doc.SetUpNoteFont()
@@ -376,21 +379,29 @@ Partial Public Class clsCalcuOutPutOffice
         m_Doc.InsertString("n=1.1×Q/q=1.1×" & Format(Q, "0.00") & "/" & Format(qw, "0.00"))
         m_Doc.InsertLineString("=" & Format(n, "0.00") & "根")
         m_Doc.InsertLineString("5. 井点间距D")
-        ' The ring length is always 2 × (l_mjzhj + K), the same expression as the rectangle
-        ' perimeter at 122.
-        D = 2 * (l_mjzhj + K) / n
-        m_Doc.InsertString("D=L/n=2×(" & Format(l_mjzhj, "0.00") & "+" & Format(K, "0.00") & ")/" & Format(n, "0.00"))
+        ' The ring length is the pit perimeter, the same expressions as in the pit
+        ' description above.
+        If mmjxz = 0 Then
+            D = 2 * (l_mjzhj + K) / n
+            m_Doc.InsertString("D=L/n=2×(" & Format(l_mjzhj, "0.00") & "+" & Format(K, "0.00") & ")/" & Format(n, "0.00"))
+        ElseIf mmjxz = 1 Then
+            D = K / n
+            m_Doc.InsertString("D=L/n=" & Format(K, "0.00") & "/" & Format(n, "0.00"))
+        Else
+            D = 3.14 * l_mjzhj / n
+            m_Doc.InsertString("D=L/n=3.14×" & Format(l_mjzhj, "0.00") & "/" & Format(n, "0.00"))
+        End If
         m_Doc.InsertLineString("=" & Format(D, "0.00") & "m")
         m_Doc.InsertString("考虑到井管间距应符合0.4m的模数，并且四角井管应加密，最后可取井点管间距在四周中间部分")
         ' Spacing is floored to a 0.4 m module, with corners one module tighter. For example,
-        ' D = 1.70 gives 1.60 m and 1.20 m. When only one module fits, the corner spacing is
-        ' kept at 0.4 instead of 0.
-        If Int(D / 0.4) <> 1 Then
+        ' D = 1.70 gives 1.60 m and 1.20 m. When at most one module fits, both are kept at
+        ' 0.4 so neither drops to 0 or below.
+        If Int(D / 0.4) > 1 Then
             m_Doc.InsertLineString("为" & Format(Int(D / 0.4) * 0.4, "0.00") & "m，角部分适当")
             m_Doc.InsertLineString("加密至" & Format((Int(D / 0.4) - 1) * 0.4, "0.00") & "m。")
         Else
-            m_Doc.InsertLineString("为" & Format(Int(D / 0.4) * 0.4, "0.00") & "m，角部分适当")
-            m_Doc.InsertLineString("加密至" & Format(Int(D / 0.4) * 0.4, "0.00") & "m。")
+            m_Doc.InsertLineString("为" & Format(0.4, "0.00") & "m，角部分适当")
+            m_Doc.InsertLineString("加密至" & Format(0.4, "0.00") & "m。")
         End If
 
         ' The centre drawdown check is written only for well types 0 and 2, which is why the
@@ -450,7 +461,7 @@ Partial Public Class clsCalcuOutPutOffice
         ' efficiencies 0.8 and 0.8 give 10368 / 5640.2 ≈ 1.84 kW.
         FZC = 2 * Q * TB / (102 * 86.4 * Sb * mEff)
 
-        m_Doc.InsertString("解得水泵功率　N=2×" & Format(Q, "0.00") & "×" & TB & "/(102×" & Sb & "×" & mEff & ")")
+        m_Doc.InsertString("解得水泵功率　N=2×" & Format(Q, "0.00") & "×" & TB & "/(102×86.4×" & Sb & "×" & mEff & ")")
         m_Doc.InsertLineString("=" & Format(FZC, "0.00") & "kW")
 
         m_Doc.SetDefault()
