@@ -20,7 +20,7 @@ Partial Public Class clsCalcuOutPutOffice
         WordApp.InsertLineString(" 双管的高度：" & c2dbl(getdata(FindValue("扣件式双管的高度", ""))) & "m;")
         WordApp.InsertLineString(" 内排架距离墙体长度：" & c2dbl(getdata(FindValue("扣件式内排架距离墙体长度", ""))) & "m;")
         WordApp.InsertLineString(" 脚手架搭设高度：" & c2dbl(getdata(FindValue("扣件式脚手架搭设高度", ""))) & "m;")
-        WordApp.InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & c2dbl(getdata(FindValue("扣件式脚手架每道剪刀撑跨越立杆的根数", ""))) & "m;")
+        WordApp.InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & c2dbl(getdata(FindValue("扣件式脚手架每道剪刀撑跨越立杆的根数", ""))) & ";")
 
         ' Only board types 0 to 3 have wording; any other value writes no board line at all.
         Select Case Val(getdata(FindValue("扣件式脚手板类型", "")))
@@ -188,7 +188,7 @@ Partial Public Class clsCalcuOutPutOffice
             WordApp.InsertLineString(" 横向水平杆外伸长度：" & Val(getdata(FindValue("悬挑式横向水平杆外伸长度", ""))) & "m;")
             WordApp.InsertLineString(" 脚手架搭设高度：" & Val(getdata(FindValue("悬挑式脚手架搭设高度", ""))) & "m;")
             WordApp.InsertLineString(" 阳台作为锚固长度：" & Val(getdata(FindValue("悬挑式阳台作为锚固长度", ""))) & "m;")
-            WordApp.InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(getdata(FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & "m;")
+            WordApp.InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(getdata(FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & ";")
             WordApp.InsertLineString(" 水平支撑梁悬挑长度：" & Val(getdata(FindValue("悬挑式水平支撑梁悬挑长度", ""))) & "m;")
             WordApp.InsertLineString("水平支撑梁锚固长度：" & Val(getdata(FindValue("悬挑式水平支撑梁锚固长度", ""))) & "m;")
 
@@ -322,7 +322,7 @@ Partial Public Class clsCalcuOutPutOffice
             WordApp.InsertLineString("")
             ' With an empty list, no node caption is written and no figure number is used.
             If strReturnVal <> "" Then
-                If System.IO.File.Exists(getWorkPath() & "\" & GetSubStr(strReturnVal, CLng(pbar), ";") & ".wmf") Then
+                If System.IO.File.Exists(getWorkPath() & "\" & GetSubStr(strReturnVal, CLng(pbar) - 1, ";") & ".wmf") Then
                     figureNo = figureNo + 1
                     WordApp.InsertLineString("                      图" & figureNo & " 节点图")
                     WordApp.InsertLineString("")
