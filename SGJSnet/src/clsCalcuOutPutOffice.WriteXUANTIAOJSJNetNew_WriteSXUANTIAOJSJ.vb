@@ -44,7 +44,7 @@ Partial Public Class clsCalcuOutPutOffice
             WordApp.InsertLineString(" 横向水平杆外伸长度：" & Val(getdata(FindValue("悬挑式横向水平杆外伸长度", ""))) & "m;")
             WordApp.InsertLineString(" 脚手架搭设高度：" & Val(getdata(FindValue("悬挑式脚手架搭设高度", ""))) & "m;")
             WordApp.InsertLineString(" 阳台作为锚固长度：" & Val(getdata(FindValue("悬挑式阳台作为锚固长度", ""))) & "m;")
-            WordApp.InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(getdata(FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & "m;")
+            WordApp.InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(getdata(FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & ";")
             WordApp.InsertLineString(" 水平支撑梁悬挑长度：" & Val(getdata(FindValue("悬挑式水平支撑梁悬挑长度", ""))) & "m;")
             WordApp.InsertLineString("水平支撑梁锚固长度：" & Val(getdata(FindValue("悬挑式水平支撑梁锚固长度", ""))) & "m;")
             ' Plank codes run from 0 to 3. Any other code writes no plank line at all.
@@ -167,7 +167,7 @@ Partial Public Class clsCalcuOutPutOffice
             Next
             WordApp.InsertLineString("")
             If strPath <> "" Then
-                If System.IO.File.Exists(getWorkPath() & "\" & getSubStr(strPath, Key, ";") & ".wmf") Then
+                If System.IO.File.Exists(getWorkPath() & "\" & getSubStr(strPath, getNumStr(strPath, ";"), ";") & ".wmf") Then
                     I = I + 1
                     WordApp.InsertLineString("                      图" & I & " 节点图")
                     WordApp.InsertLineString("")
