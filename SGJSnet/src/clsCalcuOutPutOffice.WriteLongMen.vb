@@ -126,8 +126,8 @@ Partial Public Class clsCalcuOutPutOffice
             抵抗矩Wx = 2 * 截面惯性矩x / 三角形边长
             抵抗矩Wy = 抵抗矩Wx
         Else
-            截面惯性矩x = 3 * 立杆惯性矩x + 4 * 立杆截面积 * (三角形边长 * Math.Sqrt(3) / 6) ^ 2
-            截面惯性矩y = 3 * 立杆惯性矩y + 2 * 立杆截面积 * (三角形边长 / 2)
+            截面惯性矩x = 3 * 立杆惯性矩x + 6 * 立杆截面积 * (三角形边长 * Math.Sqrt(3) / 6) ^ 2
+            截面惯性矩y = 3 * 立杆惯性矩y + 2 * 立杆截面积 * (三角形边长 / 2) ^ 2
             抵抗矩Wx = 2 * 截面惯性矩x / 三角形边长
             抵抗矩Wy = 截面惯性矩y / (Math.Sqrt(3) * 三角形边长 / 3)
         End If
@@ -177,7 +177,7 @@ Partial Public Class clsCalcuOutPutOffice
         ' half the total lacing area as the lacing area of one axis.
         If 截面形式 = 0 Then
             换算长细比 = (长细比 ^ 2 + 40 * 总截面积 / (缀条总面积 / 2)) ^ 0.5
-            抵抗矩W1x = 4 * 截面惯性矩x / (三角形边长 / 2)
+            抵抗矩W1x = 截面惯性矩x / (三角形边长 / 2)
         Else
             换算长细比 = (长细比 ^ 2 + 42 * 总截面积 / (缀条总面积 * (1.5 - Math.Cos(0.5235983333333333) ^ 2))) ^ 0.5
             抵抗矩W1x = 总截面积 * 三角形边长
@@ -324,7 +324,7 @@ Partial Public Class clsCalcuOutPutOffice
         文档.InsertLineString("/85=" & Format(计算剪力, "0.00") & "N=" & Format(计算剪力 / 1000, "0.00") & "kN")
         文档.InsertString("实际剪力 V")
         文档.SetDownNoteFont()
-        文档.InsertString(Format(缆风绳道数 - 序号 + 1, "###0"))
+        文档.InsertString(Format(缆风绳道数, "###0"))
         文档.SetDefault()
         文档.InsertString("=" & Format(剪力系数, "0.00") & "×" & Format(三角形边长, "0.00") & "×" & Format(架设高度, "0.00") & "/(2×1000)")
         文档.InsertLineString("=" & Format(实际剪力 / 1000, "0.00") & "kN")
@@ -470,7 +470,7 @@ Partial Public Class clsCalcuOutPutOffice
         文档.SetUpNoteFont()
         文档.InsertString("5")
         文档.SetDefault()
-        文档.InsertString("×" & Format(立杆截面积 * 3, "0.00") & "/" & Format(换算长细比, "0.00"))
+        文档.InsertString("×" & Format(总截面积, "0.00") & "/" & Format(换算长细比, "0.00"))
         文档.SetUpNoteFont()
         文档.InsertString("2")
         文档.SetDefault()
@@ -707,7 +707,7 @@ Partial Public Class clsCalcuOutPutOffice
         文档.InsertLineString("")
         文档.InsertLineString("     K──缆风绳使用安全系数,取" & Format(安全系数, "0.00"))
         文档.InsertLineString("经过计算: [Fg]=" & Format(容许拉力, "0.00") & "kN")
-        文档.InsertLineString("缆风绳的最小直径必须大于" & Format((容许拉力 * 2) ^ 0.5, "0.00") & "mm,才能满足要求")
+        文档.InsertLineString("缆风绳的最小直径必须大于" & Format((缆风绳拉力 * 安全系数 / 不均匀系数 * 2) ^ 0.5, "0.00") & "mm,才能满足要求")
         文档.InsertLineString("")
         文档.SetDefault()
         文档.SetDefault()
