@@ -29,9 +29,9 @@ Partial Public Class clsCalcuOutPutOffice
 
     Public Sub WriteBook(ByVal strCFG_Path As String, ByVal strWork_Path As String _
         , ByVal clsForm As Object)
-        ' With errors resumed, a failing step is skipped silently, so the wait dialog is still
-        ' closed and Word still shown even when a report writer fails.
-        On Error Resume Next
+        ' When a step fails, the wait dialog is closed and the error is reported instead of
+        ' showing Word.
+        On Error GoTo ErrHandler
 
         strBmpPath = strCFG_Path
         strDataPath = strWork_Path
@@ -231,6 +231,11 @@ Partial Public Class clsCalcuOutPutOffice
         ' After Activate, Word is hidden and shown again to bring it to the front.
         MdiMain.gObj.WordApp.visible = 0
         MdiMain.gObj.WordApp.visible = 1
+        Exit Sub
+
+ErrHandler:
+        If Not Waitdlg Is Nothing AndAlso Not Waitdlg.IsDisposed Then Waitdlg.Close()
+        MsgBox("生成计算书出错：" & Err.Description)
 
     End Sub
 
