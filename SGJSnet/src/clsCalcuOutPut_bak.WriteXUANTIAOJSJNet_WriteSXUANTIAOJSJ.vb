@@ -42,7 +42,7 @@ Partial Public Class clsCalcuOutPut_bak
             .InsertLineString(" 横向水平杆外伸长度：" & Val(Data.getdata(Data.FindValue("悬挑式横向水平杆外伸长度", ""))) & "m;")
             .InsertLineString(" 脚手架搭设高度：" & Val(Data.getdata(Data.FindValue("悬挑式脚手架搭设高度", ""))) & "m;")
             .InsertLineString(" 阳台作为锚固长度：" & Val(Data.getdata(Data.FindValue("悬挑式阳台作为锚固长度", ""))) & "m;")
-            .InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(Data.getdata(Data.FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & "m;")
+            .InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(Data.getdata(Data.FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & "根;")
             .InsertLineString(" 水平支撑梁悬挑长度：" & Val(Data.getdata(Data.FindValue("悬挑式水平支撑梁悬挑长度", ""))) & "m;")
             .InsertLineString("水平支撑梁锚固长度：" & Val(Data.getdata(Data.FindValue("悬挑式水平支撑梁锚固长度", ""))) & "m;")
             ' Plank codes 0 to 3 each write one sentence. Any other code writes no plank line at
@@ -179,7 +179,7 @@ Partial Public Class clsCalcuOutPut_bak
             .InsertLineString("")
             If strSelectFile <> "" Then
                 Dim bRead As Boolean
-                bRead = System.IO.File.Exists(getWorkPath() & "\" & GetSubStr(strSelectFile, i, ";") & ".wmf")
+                bRead = System.IO.File.Exists(getWorkPath() & "\" & GetSubStr(strSelectFile, i - 1, ";") & ".wmf")
                 If bRead = True Then
                     i1 = i1 + 1
                     .InsertLineString("                      图" & i1 & " 节点图")
