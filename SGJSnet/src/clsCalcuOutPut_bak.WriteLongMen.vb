@@ -93,7 +93,7 @@ Partial Public Class clsCalcuOutPut_bak
             t = c2dbl(GetSubStr(LGANGSJ, 2, "×"))
             ' Annulus area. Example: D = 48, t = 3.5 gives π/4·(48² - 41²) ≈ 489.3 mm².
             modelGA = PI * D2 ^ 2 / 4 - PI * (D2 - 2 * t) ^ 2 / 4
-            modelGAy = (D2 ^ 4 - (D2 - t) ^ 4) * PI / 64 '实腹算法
+            modelGAy = (D2 ^ 4 - (D2 - 2 * t) ^ 4) * PI / 64 '实腹算法
             modelGAx = modelGAy
             ' Radius of gyration of a tube, √(D² + d²)/4 with d = D - 2t. Example: 48×3.5 gives
             ' √(2304 + 1681)/4 ≈ 15.78 mm.
@@ -145,8 +145,8 @@ Partial Public Class clsCalcuOutPut_bak
             λ1 = 2 * JDfy / k
             λ2 = λ1
         Else
-            JDfy = 3 * modelGAx + 4 * modelGA * (k * Sqrt(3) / 6) ^ 2
-            JDfx = 3 * modelGAy + 2 * modelGA * (k / 2)
+            JDfy = 3 * modelGAx + 6 * modelGA * (k * Sqrt(3) / 6) ^ 2
+            JDfx = 3 * modelGAy + 2 * modelGA * (k / 2) ^ 2
             λ1 = 2 * JDfy / k
             λ2 = JDfx / (Sqrt(3) * k / 3)
         End If
@@ -240,7 +240,7 @@ Partial Public Class clsCalcuOutPut_bak
         ' and an angle term. Both use the whole-column slenderness L1/w.
         If N3 = 0 Then
             j1 = ((j2 ^ 2 + 40 * A1 / (A2 / 2)) ^ 0.5)
-            f2 = 4 * JDfy / (k / 2)
+            f2 = JDfy / (k / 2)
         Else
             j1 = ((j2 ^ 2 + 42 * A1 / (A2 * (1.5 - Cos(0.5235983333333333) ^ 2))) ^ 0.5)
             f2 = A1 * k
@@ -336,7 +336,7 @@ Partial Public Class clsCalcuOutPut_bak
         WordApp.SetDownNoteFont()
         WordApp.InsertString("0")
         WordApp.SetDefault()
-        WordApp.InsertLineString("×G=" & Cafa / 1000 & "×" & Wt / 1000 & "=" & Q / 1000 & "kN")
+        WordApp.InsertLineString("×G=" & Cafa & "×" & Wt / 1000 & "=" & Q / 1000 & "kN")
         WordApp.InsertString("3.龙门架自重 G")
         WordApp.SetDownNoteFont()
         WordApp.InsertString("0")
@@ -444,7 +444,7 @@ Partial Public Class clsCalcuOutPut_bak
         WordApp.InsertLineString("/85=" & Format(S1, "0.00") & "N=" & Format(S1 / 1000, "0.00") & "kN")
         WordApp.InsertString("实际剪力 V")
         WordApp.SetDownNoteFont()
-        WordApp.InsertString(Format(N0 - num + 1, "###0"))
+        WordApp.InsertString(Format(N0, "###0"))
         WordApp.SetDefault()
         WordApp.InsertString("=" & Format(ba, "0.00") & "×" & Format(k, "0.00") & "×" & Format(L1, "0.00") & "/(2×1000)")
         WordApp.InsertLineString("=" & Format(MC / 1000, "0.00") & "kN")
@@ -472,7 +472,7 @@ Partial Public Class clsCalcuOutPut_bak
                 WordApp.SetDownNoteFont()
                 WordApp.InsertString(Format(N0 - num + 1, "###0"))
                 WordApp.SetDefault()
-                WordApp.InsertString("=" & Format(Max(Val(GetSubStr(Tyv, N0 - num + 1, ",")), S1) / 1000, "0.00") _
+                WordApp.InsertString("=" & Format(Max(MC, S1) / 1000, "0.00") _
                                    & "/(4×sin" & Format(Atan(L / k) * 180 / PI, "0.00") & "°)")
             End If
             WordApp.InsertLineString("=" & Format(Val(GetSubStr(Tyf, N0 - num + 1, ",")) / 1000, "0.00") & "kN")
@@ -508,7 +508,7 @@ Partial Public Class clsCalcuOutPut_bak
 
             WordApp.InsertString("σ")
             WordApp.SetDownNoteFont()
-            WordApp.InsertString(Format(num, "###0"))
+            WordApp.InsertString(Format(N0 - num + 1, "###0"))
             WordApp.SetDefault()
             WordApp.InsertString("=" & Format(GetSubStr(TYP, N0 - num + 1, ","), "0.00") & "/" & Format(A1, "0.00") & "+" & Format(C1, "0.00") & "/" & Format(λ1, "0.00") & "+" & Format(C2, "0.00") & "/" & Format(λ2, "0.00"))
             WordApp.InsertString("=" & Format(GetSubStr(Tyo, N0 - num + 1, ","), "0.00") & "N/mm")
@@ -605,7 +605,7 @@ Partial Public Class clsCalcuOutPut_bak
         WordApp.SetUpNoteFont()
         WordApp.InsertString("5")
         WordApp.SetDefault()
-        WordApp.InsertString("×" & Format(modelGA * 3, "0.00") & "/" & Format(j1, "0.00"))
+        WordApp.InsertString("×" & Format(A1, "0.00") & "/" & Format(j1, "0.00"))
         WordApp.SetUpNoteFont()
         WordApp.InsertString("2")
         WordApp.SetDefault()
@@ -808,7 +808,7 @@ Partial Public Class clsCalcuOutPut_bak
 
             WordApp.SetDefault()
 
-            WordApp.InsertString("=" & Format(GetSubStr(TYP, N0 - num + 1, ","), "0.00") & "/(" & Format(yTable.GetSteelφ(Pb, L / Min(modelAIX, medelAIY)), "0.00") & "×" & Format(A1 - A2, "0.00"))
+            WordApp.InsertString("=" & Format(GetSubStr(TYP, N0 - num + 1, ","), "0.00") & "/(" & Format(yTable.GetSteelφ(Pb, L / Min(modelGAix, modelGAiy)), "0.00") & "×" & Format(A1 - A2, "0.00"))
             WordApp.InsertString(")=" & Format(GetSubStr(l2, N0 - num + 1, ","), "0.00") & "N/mm")
             WordApp.SetUpNoteFont()
             WordApp.InsertString("2")
@@ -880,9 +880,9 @@ Partial Public Class clsCalcuOutPut_bak
         WordApp.InsertLineString("")
         WordApp.InsertLineString("     K──缆风绳使用安全系数,取" & Format(Ck, "0.00"))
         WordApp.InsertLineString("经过计算: [Fg]=" & Format(D1, "0.00") & "kN")
-        ' Solves 0.5·d² = [Fg] for d. Example: Fg = 20 kN, α = 0.85 and K = 3.5 give [Fg] ≈ 4.86
-        ' kN and d ≈ 3.12 mm.
-        WordApp.InsertLineString("缆风绳的最小直径必须大于" & Format((D1 * 2) ^ 0.5, "0.00") & "mm,才能满足要求")
+        ' Solves 0.5·d² = K·Fg/α for d. Example: Fg = 20 kN, α = 0.85 and K = 3.5 give d ≈ 12.83
+        ' mm.
+        WordApp.InsertLineString("缆风绳的最小直径必须大于" & Format((AY * Ck / Cb * 2) ^ 0.5, "0.00") & "mm,才能满足要求")
         WordApp.InsertLineString("")
         WordApp.SetDefault()
         WordApp.SetDefault()
