@@ -263,7 +263,7 @@ Partial Public Class clsCalcuOutPut_bak
             wwline.InsertLineString("=" & Format(zi, "0.00") & "m")
 
         ElseIf Qd = 2 Then
-            wwline.InsertLineString("=" & Format(S7, "0.00") & "/2=" & Format(zi, "0.00") & "m" & Chr(34))
+            wwline.InsertLineString("=" & Format(S7, "0.00") & "/2=" & Format(zi, "0.00") & "m")
         End If
         wwline.InsertLineString("涌水量计算公式如下：")
         wwline.InsertBmpFile(GetPicture(zQh, H10, 1), 0, 0, True, True)
@@ -289,12 +289,13 @@ Partial Public Class clsCalcuOutPut_bak
 
                     Case 2 '基坑位于两地表水体间
                         ' This position uses the distances to both water bodies instead of R, so
-                        ' this branch neither computes nor prints R.
+                        ' this branch does not print R; R is kept for the centre drawdown check.
+                        Ht = 2 * h * (Ks * Hs) ^ 0.5
                         f = Cos(PI * (Qz - c) / (2 * (Qz + c)))
                         f = 2 * (Qz + c) / (PI * zi) * f
 
                         f = Log(f) / Log(10)
-                        Zt = 1.355 * Ks * (2 * Hs - h) * h / f
+                        Zt = 1.366 * Ks * (2 * Hs - h) * h / f
 
                     Case 3 '基坑靠近隔水边界
                         Ht = 2 * h * (Ks * Hs) ^ 0.5
@@ -358,7 +359,7 @@ Partial Public Class clsCalcuOutPut_bak
                         Ht = 10 * h * Ks ^ 0.5
                         Zt = 2.73 * Ks * H1 * h / (Log(1 + Ht / zi) / Log(10))
 
-                        wwline.InsertString("经计算得：M=" & Format(H1, "0.00") & "m；R=" & Format(Ht, "0.00") & "mm；")
+                        wwline.InsertString("经计算得：M=" & Format(H1, "0.00") & "m；R=" & Format(Ht, "0.00") & "m；")
                         wwline.InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
 
                     Case 1 '岸边降水
@@ -367,12 +368,13 @@ Partial Public Class clsCalcuOutPut_bak
 
                         Zt = 2.73 * Ks * H1 * h / (Log(2 * Qz / zi) / Log(10))
 
-                        wwline.InsertString("经计算得：M=" & Format(H1, "0.00") & "m；R=" & Format(Ht, "0.00") & "mm；")
+                        wwline.InsertString("经计算得：M=" & Format(H1, "0.00") & "m；R=" & Format(Ht, "0.00") & "m；")
                         wwline.InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
 
                     Case 2 '基坑位于两地表水体间
 
                         H1 = Zs - Hc
+                        Ht = 10 * h * Ks ^ 0.5
                         f = Cos(PI * (Qz - c) / (2 * (Qz + c)))
 
                         f = Log(2 * (Qz + c) / (PI * zi) * f) / Log(10)
@@ -389,17 +391,17 @@ Partial Public Class clsCalcuOutPut_bak
                 Zt = 2.73 * Ks * H1 * h / f
 
                 wwline.InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
-                wwline.InsertString("经计算得：M=" & Format(H1, "0.00") & "m；R=" & Format(Ht, "0.00") & "mm；")
+                wwline.InsertString("经计算得：M=" & Format(H1, "0.00") & "m；R=" & Format(Ht, "0.00") & "m；")
 
             Case 4 '承压～潜水非完整井
                 H1 = Zs - Hc
                 Ht = 10 * h * Ks ^ 0.5
                 Zytd = Zd - Hc - Lk
-                Zt = (1.366 * Ks * (2 * Hs - H1) * H1 - Zytd ^ 2) / (Log(1 + Ht / zi) / Log(10))
+                Zt = 1.366 * Ks * ((2 * Hs - H1) * H1 - Zytd ^ 2) / (Log(1 + Ht / zi) / Log(10))
 
                 wwline.InsertBmpFile(My.Application.Info.DirectoryPath & "\bmp\10.1.2.bmp", 0, 0, True, True)
 
-                wwline.InsertString("经计算得：M=" & Format(H1, "0.00") & "m；h=" & Format(Zytd, "0.00") & "mm；R=" & Format(Ht, "0.00") & "m；")
+                wwline.InsertString("经计算得：M=" & Format(H1, "0.00") & "m；h=" & Format(Zytd, "0.00") & "m；R=" & Format(Ht, "0.00") & "m；")
 
         End Select
 
@@ -439,19 +441,27 @@ Partial Public Class clsCalcuOutPut_bak
         wwline.InsertString("n=1.1×Q/q=1.1×" & Format(Zt, "0.00") & "/" & Format(z, "0.00"))
         wwline.InsertLineString("=" & Format(P, "0.00") & "根")
         wwline.InsertLineString("5. 井点间距D")
-        xm = 2 * (S7 + L) / P
-        wwline.InsertString("D=L/n=2×(" & Format(S7, "0.00") & "+" & Format(L, "0.00") & ")/" & Format(P, "0.00"))
+        If Qd = 0 Then
+            xm = 2 * (S7 + L) / P
+            wwline.InsertString("D=L/n=2×(" & Format(S7, "0.00") & "+" & Format(L, "0.00") & ")/" & Format(P, "0.00"))
+        ElseIf Qd = 1 Then
+            xm = L / P
+            wwline.InsertString("D=L/n=" & Format(L, "0.00") & "/" & Format(P, "0.00"))
+        Else
+            xm = 3.14 * S7 / P
+            wwline.InsertString("D=L/n=3.14×" & Format(S7, "0.00") & "/" & Format(P, "0.00"))
+        End If
         wwline.InsertLineString("=" & Format(xm, "0.00") & "m")
         wwline.InsertString("考虑到井管间距应符合0.4m的模数，并且四角井管应加密，最后可取井点管间距在四周中间部分")
         ' Spacing is floored to a 0.4 m module, and the corners go one module closer. Example: xm
-        ' 1.35 gives Int(3.375) = 3, so 1.20 m with corners at 0.80 m. When the floor is exactly
-        ' one module, the corners stay at 0.40 m instead of dropping to zero.
-        If Int(xm / 0.4) <> 1 Then
+        ' 1.35 gives Int(3.375) = 3, so 1.20 m with corners at 0.80 m. When the floor is one
+        ' module or less, both are set to 0.40 m instead of dropping to zero or below.
+        If Int(xm / 0.4) > 1 Then
             wwline.InsertLineString("为" & Format(Int(xm / 0.4) * 0.4, "0.00") & "m，角部分适当")
             wwline.InsertLineString("加密至" & Format((Int(xm / 0.4) - 1) * 0.4, "0.00") & "m。")
         Else
-            wwline.InsertLineString("为" & Format(Int(xm / 0.4) * 0.4, "0.00") & "m，角部分适当")
-            wwline.InsertLineString("加密至" & Format(Int(xm / 0.4) * 0.4, "0.00") & "m。")
+            wwline.InsertLineString("为" & Format(0.4, "0.00") & "m，角部分适当")
+            wwline.InsertLineString("加密至" & Format(0.4, "0.00") & "m。")
         End If
 
         ' Centre drawdown is checked only for complete wells (types 0 and 2). The step number of
@@ -515,7 +525,7 @@ Partial Public Class clsCalcuOutPut_bak
         ' Pump power in kW, with Q taken in L/s; 102 converts kgf·m/s to kW. The next line prints
         ' a and the efficiencies without formatting.
         xx = 2 * Zt * a / (102 * 86.4 * η3 * η2)
-        wwline.InsertString("解得水泵功率　N=2×" & Format(Zt, "0.00") & "×" & a & "/(102×" & η3 & "×" & η2 & ")")
+        wwline.InsertString("解得水泵功率　N=2×" & Format(Zt, "0.00") & "×" & a & "/(102×86.4×" & η3 & "×" & η2 & ")")
         wwline.InsertLineString("=" & Format(xx, "0.00") & "kW")
 
         wwline.SetDefault()
