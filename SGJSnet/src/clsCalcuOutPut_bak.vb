@@ -17,7 +17,7 @@ Partial Public Class clsCalcuOutPut_bak
     Const PI As Double = 3.14159
 
     Public Sub WriteBook(ByVal strCFG_Path As String, ByVal strWork_Path As String, ByVal clsForm As Object)
-        On Error Resume Next
+        On Error GoTo ErrHandler
         strBmpPath = strCFG_Path
         strDataPath = strWork_Path
         ' The selection is cleared first so an earlier call's choice cannot carry into this
@@ -97,6 +97,10 @@ Partial Public Class clsCalcuOutPut_bak
         MdiMain.gObj.WordApp.Activate()
         MdiMain.gObj.WordApp.visible = 0
         MdiMain.gObj.WordApp.visible = 1
+        Exit Sub
+ErrHandler:
+        If Waitdlg IsNot Nothing AndAlso Not Waitdlg.IsDisposed Then Waitdlg.Close()
+        MsgBox("生成计算书出错：" & Err.Description)
     End Sub
    
 
