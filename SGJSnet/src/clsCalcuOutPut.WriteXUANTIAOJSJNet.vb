@@ -50,7 +50,7 @@ Partial Public Class clsCalcuOutPut
                 .InsertLineString(" 横向水平杆外伸长度：" & Val(getdata(FindValue("悬挑式横向水平杆外伸长度", ""))) & "m;")
                 .InsertLineString(" 脚手架搭设高度：" & Val(getdata(FindValue("悬挑式脚手架搭设高度", ""))) & "m;")
                 .InsertLineString(" 阳台作为锚固长度：" & Val(getdata(FindValue("悬挑式阳台作为锚固长度", ""))) & "m;")
-                .InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(getdata(FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & "m;")
+                .InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(getdata(FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & ";")
                 .InsertLineString(" 水平支撑梁悬挑长度：" & Val(getdata(FindValue("悬挑式水平支撑梁悬挑长度", ""))) & "m;")
                 .InsertLineString("水平支撑梁锚固长度：" & Val(getdata(FindValue("悬挑式水平支撑梁锚固长度", ""))) & "m;")
                 ' Codes 0 to 3 each select one board type. Any other value writes no board line at
@@ -191,7 +191,7 @@ Partial Public Class clsCalcuOutPut
                 ' Only one "node diagram" caption and figure number are given for the group. None
                 ' is given when the ini list is empty.
                 If idx <> "" Then
-                    bck = File.Exists(getWorkPath() + "\" + GetSubStr(idx, abandon, ";") & ".wmf")
+                    bck = File.Exists(getWorkPath() + "\" + GetSubStr(idx, getNumStr(idx, ";"), ";") & ".wmf")
                     If bck = True Then
                         num = num + 1
                         .InsertLineString("                      图" & num & " 节点图")
@@ -267,7 +267,7 @@ Partial Public Class clsCalcuOutPut
                 .InsertLineString(" 横向水平杆外伸长度：" & Val(getdata(FindValue("悬挑式横向水平杆外伸长度", ""))) & "m;")
                 .InsertLineString(" 脚手架搭设高度：" & Val(getdata(FindValue("悬挑式脚手架搭设高度", ""))) & "m;")
                 .InsertLineString(" 阳台作为锚固长度：" & Val(getdata(FindValue("悬挑式阳台作为锚固长度", ""))) & "m;")
-                .InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(getdata(FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & "m;")
+                .InsertLineString(" 脚手架每道剪刀撑跨越立杆的根数：" & Val(getdata(FindValue("悬挑式每道剪刀撑跨越立杆的根数", ""))) & ";")
                 .InsertLineString(" 水平支撑梁悬挑长度：" & Val(getdata(FindValue("悬挑式水平支撑梁悬挑长度", ""))) & "m;")
                 .InsertLineString("水平支撑梁锚固长度：" & Val(getdata(FindValue("悬挑式水平支撑梁锚固长度", ""))) & "m;")
                 If Val(getdata(FindValue("悬挑式脚手板类型", ""))) = 0 Then
@@ -383,7 +383,7 @@ Partial Public Class clsCalcuOutPut
                 Next
                 .InsertLineString("")
                 If idx <> "" Then
-                    bck = File.Exists(getWorkPath() + "\" + GetSubStr(idx, abandon, ";") & ".wmf")
+                    bck = File.Exists(getWorkPath() + "\" + GetSubStr(idx, getNumStr(idx, ";"), ";") & ".wmf")
                     If bck = True Then
                         num = num + 1
                         .InsertLineString("                      图" & num & " 节点图")
