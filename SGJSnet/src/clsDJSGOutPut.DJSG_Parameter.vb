@@ -343,7 +343,7 @@ Partial Public Class clsDJSGOutPut
                         WriteSpace(4)
                         WriteZW_U_D("(4) 散热系数α")
                         Input(intFileNum, strPara)
-                        .InsertLineString(") = " & strPara)
+                        .InsertLineString(" = " & strPara)
                     End If
                     WriteSpace(4)
                     .InsertString("(5) 保温材料各层名称: ")
