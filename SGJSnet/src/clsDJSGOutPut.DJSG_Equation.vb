@@ -163,7 +163,7 @@ Partial Public Class clsDJSGOutPut
                 WriteZWL_U_D("          R  ——燃料发热量(kJ/kg)；", True, False)
                 WriteZWL_U_D("          G&p&——单位时间燃料消耗量(kg/h).", True, False)
                 WriteZWL_U_D("", True, False)
-                WriteZWL_U_D("电加热：  N = Q&0& / ηP", True, False)
+                WriteZWL_U_D("电加热：  N = Q&0& / (1000ηP)", True, False)
                 WriteSpace(8, False)
                 WriteZWL_U_D("  式中:", True, False)
                 WriteZWL_U_D("          Q&0&——暖棚总耗热量(W)；", True, False)
