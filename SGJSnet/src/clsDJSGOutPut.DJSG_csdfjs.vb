@@ -833,7 +833,7 @@ Partial Public Class clsDJSGOutPut
 
                     WriteSpace(8)
                     .InsertLineString("解：")
-                    If v = 3 And k = 1 Then
+                    If k <> 0 Then
                         WriteSpace(8)
                         .InsertLineString("①根据表的成熟度－强度数据，经回归分析得：")
                         WriteSpace(12)
