@@ -653,7 +653,7 @@ Partial Public Class clsJSJOutPut
             WriteT3("2.当按三跨连续梁考虑时：", False)
 
             ' Three-span coefficients: M = 0.267Pl, V = 1.267P, w = 1.833Pl³/(100EI). These
-            ' overwrite the two-span results, so the checks below use them, except for shear.
+            ' overwrite the two-span results, so the checks below use them, except for moment and shear.
             m_myd = 0.267 * m_P * m_l
             m_qyd = 1.267 * m_P
             m_wmaxq = 1.833 * m_P * 1000 * ((m_l * 1000) ^ 3) / (100 * m_E * m_mmax)
@@ -680,6 +680,7 @@ Partial Public Class clsJSJOutPut
             Call InsertLineStringEx("(1) 强度验算：", False)
 
             m_Mm = m_width * (m_high ^ 2) / 6
+            m_myd = 0.333 * m_P * m_l
             m_maxW = m_myd * 1000000 / m_Mm
             InsertStringEx("脚手板截面抵抗矩:  W", False)
             WriteDownNote("n", False)
@@ -710,8 +711,8 @@ Partial Public Class clsJSJOutPut
         Call InsertLineStringEx("(2) 抗剪验算：", False)
 
         ' Shear is reset to the two-span value 1.333P, which is larger than the three-span 1.267P.
-        ' Moment and deflection keep the three-span values from the block above, because those
-        ' were the last ones assigned.
+        ' Deflection keeps the three-span value from the block above, because it
+        ' was the last one assigned.
         m_qyd = 1.333 * m_P
         m_tau = m_qyd * 3 * 1000 / (2 * m_width * m_high)
         WSpace(3, False)
@@ -783,7 +784,7 @@ Partial Public Class clsJSJOutPut
         ' In-plane check N/(φA) + M·fc/(Wn·fm), kept as a rounded Double. The out-of-plane value
         ' on the next line is only the axial term N/(φA). Both depend on φ and the section values
         ' set just above.
-        m_Myd_bbwlgpmnwdx = Format(m_Lldds * 1000 / (m_Lbnd * m_lgks) + m_gclyd * m_dhgrfklyd * 1000 / (m_Mm * m_Fsy), "0.000")
+        m_Myd_bbwlgpmnwdx = Format(m_Lldds * 1000 / (m_Lbnd * m_lgks) + m_gclyd * m_dhgrfklyd * 1000000 / (m_Mm * m_Fsy), "0.000")
         m_Mmax_bbwlgpmnlay = Format(m_Lldds * 1000 / (m_Lbnd * m_lgks), "0.000")
         InsertLineStringEx("立杆的轴心压力　N=" & Format(m_Lldds, "####0.00") & "kN", False)
         InsertStringEx("立杆的计算长度　l", False)
@@ -830,11 +831,17 @@ Partial Public Class clsJSJOutPut
         InsertStringEx("f", False)
         WriteDownNote("m", False)
         InsertStringEx("=" & Format(m_Lldds, "0.000") & "×1000/(" & Format(m_Lbnd, "0.000") & "×" & Format(m_lgks, "0.000") & ")+" & Format(m_gclyd, "0.000"), False)
-        InsertStringEx("×" & Format(m_dhgrfklyd, "0.00") & "×1000/(" & Format(m_Mm, "0.000") & "×" & Format(m_Fsy, "0.000") & ")", False)
+        InsertStringEx("×" & Format(m_dhgrfklyd, "0.00") & "×1000000/(" & Format(m_Mm, "0.000") & "×" & Format(m_Fsy, "0.000") & ")", False)
         InsertStringEx("=" & Format(m_Myd_bbwlgpmnwdx, "0.000") & "N/mm", False)
 
         WriteUpNote("2", False)
         InsertLineStringEx("。", False)
+        If m_Myd_bbwlgpmnwdx > m_dhgrfklyd Then
+            WriteW("经过计算立杆平面内稳定性" & Format(m_Myd_bbwlgpmnwdx, "####0.00") & "N/mm#2#,大于允许强度" & m_dhgrfklyd & "N/mm#2#，所以不满足条件!", False, True, True)
+            gblnOpt = False
+        Else
+            WriteW("经过计算立杆平面内稳定性" & Format(m_Myd_bbwlgpmnwdx, "####0.00") & "N/mm#2#,不大于允许强度" & m_dhgrfklyd & "N/mm#2#，所以满足条件!", True, True, False)
+        End If
         InsertLineStringEx("3.弯矩作用平面外的稳定性计算：", False)
 
         WSpace(3, False)
@@ -843,6 +850,12 @@ Partial Public Class clsJSJOutPut
         InsertStringEx("=" & Format(m_Lldds, "0.000") & "×1000/(" & Format(m_Lbnd, "0.000") & "×" & Format(m_lgks, "0.000") & ")=" & Format(m_Mmax_bbwlgpmnlay, "0.000") & "N/mm", False)
         WriteUpNote("2", False)
         InsertLineStringEx("。", False)
+        If m_Mmax_bbwlgpmnlay > m_dhgrfklyd Then
+            WriteW("经过计算立杆平面外稳定性" & Format(m_Mmax_bbwlgpmnlay, "####0.00") & "N/mm#2#,大于允许强度" & m_dhgrfklyd & "N/mm#2#，所以不满足条件!", False, True, True)
+            gblnOpt = False
+        Else
+            WriteW("经过计算立杆平面外稳定性" & Format(m_Mmax_bbwlgpmnlay, "####0.00") & "N/mm#2#,不大于允许强度" & m_dhgrfklyd & "N/mm#2#，所以满足条件!", True, True, False)
+        End If
 
         InsertLineStringEx("", False)
    
