@@ -341,7 +341,7 @@ Public Class clsOtherOutPut
             Call WriteSpaceEx(14, False)
             InsertStringEx("K", False)
             WriteDownNote("3", False)
-            InsertStringEx("──每平方米仓库面积上材料储存量,取 K", False)
+            InsertStringEx("──仓库面积利用系数,取 K", False)
             WriteDownNote("3", False)
             ' The names are swapped relative to the report: P holds the reserve Q, and Q1 holds
             ' the per-square-metre storage P. Q=195, P=1.5 and K=0.6 give 195/(1.5×0.6)=216.67 m².
@@ -1191,9 +1191,9 @@ Public Class clsOtherOutPut
         ' βs is the long-to-short side ratio and is never below 2, so η1 never exceeds 1.0.
         an = Max(2, (Max(d2, bm) / Min(d2, bm)))
 
-        ' um as printed in the report: (a + a·h/b + b + b·h/a)×2. With a=b=400 and h=200 it is
-        ' (400+200+400+200)×2=2400 mm.
-        Acor = (d2 + d2 * hb / bm + bm + bm * hb / d2) * 2
+        ' um as printed in the report: (a + b + 2·h0)×2. With a=b=400 and h0=180 it is
+        ' (400+400+360)×2=2320 mm.
+        Acor = (d2 + bm + 2 * hl) * 2
 
         Φ3 = 0.4 + 1.2 / an     '   φ3=0.4+1.2/βs
         Φ4 = 0.5 + Φs * hl / (4 * Acor)    '   φ4=0.5+ασs×h0/(4×Um)
@@ -1213,8 +1213,8 @@ Public Class clsOtherOutPut
         ft = yTable.GetFt("C" & yTable.GetConcreteDj(DjNum))
 
         ' Punching capacity in N: η·um·h0·(0.7βh·ft + 0.25σpc,m). Worked case: a=b=400, h=200 and
-        ' cover 20 give h0=180 and um=2400. η is min(1.0, 1.25)=1.0. With ft=1.43 and σpc,m=0,
-        ' Rt=1.0×2400×180×1.001=432432 N, about 432.4 kN.
+        ' cover 20 give h0=180 and um=2320. η is min(1.0, 1.28)=1.0. With ft=1.43 and σpc,m=0,
+        ' Rt=1.0×2320×180×1.001=418017.6 N, about 418.0 kN.
         Rt = Φ * Acor * hl * (0.7 * Kc * ft + 0.25 * Φ2)
         Call SetHead_2(False)
         Call WriteZWL("依据规范:", True, False)
@@ -1292,7 +1292,7 @@ Public Class clsOtherOutPut
         Call WriteS_U_D("&s&－－板结构中局部荷载位置的影响系数，本例为" & r & ",其值取" & Φs & "；", True, False)
 
         Call InsertLineStringEx("计算得：", False)
-        Call WriteS_U_D("    u&m&=(a+a×h/b+b+b×h/a)×2=(" & d2 & "+" & d2 & "×" & hb & "/" & bm & "+" & bm & "+" & bm & "×" & hb & "/" & d2 & ")×2=" & Acor & "mm", True, False)
+        Call WriteS_U_D("    u&m&=(a+b+2h&0&)×2=(" & d2 & "+" & bm & "+2×" & hl & ")×2=" & Acor & "mm", True, False)
 
         Call WSpace(3, False)
 
@@ -1316,10 +1316,10 @@ Public Class clsOtherOutPut
         ' Fl is entered in kN, so it is scaled by 1000 before being compared with Rt in N. The
         ' check needs Rt strictly above Fl, so equality counts as a failure.
         If Rt > Fl * 1000 Then
-            Call WriteW("由于上式计算结果" & Rt / 1000 & "N>Fl=" & Fl & "kN,", True, False, False)
+            Call WriteW("由于上式计算结果" & Rt / 1000 & "kN>Fl=" & Fl & "kN,", True, False, False)
             Call WriteW("所以满足要求！", True, True, False)
         Else
-            Call WriteW("由于上式计算结果" & Rt / 1000 & "N≤Fl=" & Fl & "kN,", False, False, False)
+            Call WriteW("由于上式计算结果" & Rt / 1000 & "kN≤Fl=" & Fl & "kN,", False, False, False)
             Call WriteW("冲切计算不满足要求！", False, True, True)
             gblnOpt = False
         End If
