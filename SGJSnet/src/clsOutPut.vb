@@ -43,8 +43,11 @@ Public Class clsOutPut
             ' setting equals 1.
             If MdiMain.BlnWindowsXP = 1 Then
                 MdiMain.frmM.Hide()
-                WriteJSS()
-                MdiMain.frmM.Show()
+                Try
+                    WriteJSS()
+                Finally
+                    MdiMain.frmM.Show()
+                End Try
             Else
                 WriteJSS()
             End If
@@ -562,10 +565,9 @@ Public Class clsOutPut
         Ind = 0
         If m_xmlelem.HasChildNodes Then
             For Each m_xmlnode In m_xmlelem.ChildNodes
-                ' Every child must be an element with at least one attribute. Only the first 100
-                ' characters, trimmed, are checked and shown. For example, a 130-character path is
-                ' checked as its first 100 characters, while the full value still becomes the key.
-                str1 = Trim(Left(m_xmlnode.Attributes.Item(0).Value, 100)) '得到路径
+                ' Every child must be an element with at least one attribute. The value, trimmed,
+                ' is checked and shown, while the untrimmed value becomes the key.
+                str1 = Trim(m_xmlnode.Attributes.Item(0).Value) '得到路径
                 ' Entries whose file no longer exists are dropped silently, and they disappear
                 ' from the file at the next save.
                 If Dir(str1, FileAttribute.Normal) <> "" And str1 <> "" Then
