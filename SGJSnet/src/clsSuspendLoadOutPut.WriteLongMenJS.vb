@@ -71,7 +71,7 @@ Partial Public Class clsSuspendLoadOutPut
             limbLegWidth = c2dbl(GetSubStr(limbModel, 1, "×"))
             limbThickness = c2dbl(GetSubStr(limbModel, 2, "×"))
             limbArea = (PI * limbLegWidth ^ 2 / 4) - (PI * (limbLegWidth - 2 * limbThickness) ^ 2 / 4)
-            limbInertiaY = (limbLegWidth ^ 4 - (limbLegWidth - limbThickness) ^ 4) * PI / 64
+            limbInertiaY = (limbLegWidth ^ 4 - (limbLegWidth - 2 * limbThickness) ^ 4) * PI / 64
             limbInertiaX = limbInertiaY
             limbRadiusX = Math.Sqrt((limbLegWidth * limbLegWidth) + ((limbLegWidth - 2 * limbThickness) * (limbLegWidth - 2 * limbThickness))) / 4
             limbRadiusY = limbRadiusX
@@ -126,8 +126,8 @@ Partial Public Class clsSuspendLoadOutPut
             netModulusX = 2 * inertiaX / sideLength
             netModulusY = netModulusX
         Else
-            inertiaX = 3 * limbInertiaX + 4 * limbArea * (sideLength * Math.Sqrt(3) / 6) ^ 2
-            inertiaY = 3 * limbInertiaY + 2 * limbArea * (sideLength / 2)
+            inertiaX = 3 * limbInertiaX + 6 * limbArea * (sideLength * Math.Sqrt(3) / 6) ^ 2
+            inertiaY = 3 * limbInertiaY + 2 * limbArea * (sideLength / 2) ^ 2
             netModulusX = 2 * inertiaX / sideLength
             netModulusY = inertiaY / (Math.Sqrt(3) * sideLength / 3)
         End If
@@ -221,7 +221,7 @@ Partial Public Class clsSuspendLoadOutPut
         If columnSectionForm = 0 Then
             ' λox = √(λ² + 40·A/A1x), where A1x is taken as half the total lacing area.
             equivalentSlenderness = (Math.Pow(slenderness, 2) + 40 * totalArea / (totalLacingArea / 2)) ^ 0.5
-            sectionModulus = 4 * inertiaX / (sideLength / 2)
+            sectionModulus = inertiaX / (sideLength / 2)
         Else
             ' The angle term is fixed at cos 30°, so 1.5 − 0.75 = 0.75 and the expression equals
             ' √(λ² + 56·A/A1).
@@ -364,7 +364,7 @@ Partial Public Class clsSuspendLoadOutPut
 
         WriteZWL_U_D("  计算剪力 V=" & Format(designStrength, "0.00") & "×" & Format(totalArea - totalLacingArea, "0.00") & "×(" & Format(steelStrength, "0.00") & "/235)#0.5#/85=" & Format(calculatedShear, "0.00") & "N=" & Format(calculatedShear / 1000, "0.00") & "kN", True, False)
 
-        WriteZWL_U_D("  实际剪力 V" & Format(cableCount - cableIndex + 1, "###0") & "=" & Format(windPressure, "0.00") & "×" & Format(sideLength, "0.00") & "×" & Format(frameHeight, "0.00") & "/(2×1000) = " & Format(actualShear / 1000, "0.00") & "kN", True, False)
+        WriteZWL_U_D("  实际剪力 V=" & Format(windPressure, "0.00") & "×" & Format(sideLength, "0.00") & "×" & Format(frameHeight, "0.00") & "/(2×1000) = " & Format(actualShear / 1000, "0.00") & "kN", True, False)
 
         WriteZWL_U_D("由上至下揽风绳与龙门架各截面连接处,缀条实际剪力以及轴力:", True, False)
         For cableIndex = cableCount To 1 Step -1
@@ -372,7 +372,7 @@ Partial Public Class clsSuspendLoadOutPut
             If lacingScheme = 0 Then
                 WriteZW_U_D("斜缀条 N" & Format(cableCount - cableIndex + 1, "###0") & "=" & Format(Max(actualShear, calculatedShear) / 1000, "0.00") & "/(2×sin" & Format(Math.Atan(stepDistance / sideLength) * 180 / PI, "0.00") & "°)", False, False)
             Else
-                WriteZW_U_D("交叉斜缀条 N" & Format(cableCount - cableIndex + 1, "###0") & "=" & Format(Max(Val(GetSubStr(crossShears, cableCount - cableIndex + 1, ",")), calculatedShear) / 1000, "0.00") & "/(4×sin" & Format(Math.Atan(stepDistance / sideLength) * 180 / PI, "0.00") & "°)", False, False)
+                WriteZW_U_D("交叉斜缀条 N" & Format(cableCount - cableIndex + 1, "###0") & "=" & Format(Max(actualShear, calculatedShear) / 1000, "0.00") & "/(4×sin" & Format(Math.Atan(stepDistance / sideLength) * 180 / PI, "0.00") & "°)", False, False)
             End If
             WriteZWL_U_D("=" & Format(Val(GetSubStr(diagonalLacingForces, cableCount - cableIndex + 1, ",")) / 1000, "0.00") & "kN", True, False)
             WriteZW_U_D("横缀条 N" & Format(cableCount - cableIndex + 1, "###0") & "=" & Format(Max(actualShear, calculatedShear) / 1000, "0.00") & "/2", False, False)
@@ -423,7 +423,7 @@ Partial Public Class clsSuspendLoadOutPut
         WriteZWL_U_D("     φ&x&──弯矩作用平面内的轴心受压构件稳定系数,由换算长度比确定；", True, False)
         WriteZWL_U_D("     M&x&──所计算构件段范围内的最大弯矩(N.mm)；", True, False)
         WriteZWL_U_D("     W&1x&──弯矩作用平面内较大受压纤维的毛截面抵抗矩,计算得: W&1x&=" & Format(sectionModulus, "0.00") & "mm#3#；", True, False)
-        WriteZWL_U_D("     N&Ex&──欧拉临界力  N&Ex& = " & Format(PI ^ 2, "0.00") & "×2.1×10#5#×" & Format(limbArea * 3, "0.00") & "/" & Format(equivalentSlenderness, "0.00") & "#2# = " & Format(eulerForce / 1000, "0.00") & "kN", True, False)
+        WriteZWL_U_D("     N&Ex&──欧拉临界力  N&Ex& = " & Format(PI ^ 2, "0.00") & "×2.1×10#5#×" & Format(totalArea, "0.00") & "/" & Format(equivalentSlenderness, "0.00") & "#2# = " & Format(eulerForce / 1000, "0.00") & "kN", True, False)
 
         WriteZWL_U_D("     E──钢材弹性模量,取 2.1×10#5# N/mm#2#。", True, False)
 
@@ -502,7 +502,7 @@ Partial Public Class clsSuspendLoadOutPut
         WriteZWL_U_D("经过计算由上至下揽风绳与龙门架各截面连接处", True, False)
         For cableIndex = cableCount To 1 Step -1
             WriteZWL_U_D("第" & Format(cableCount - cableIndex + 1, "###0") & "道 H" & Format(cableCount - cableIndex + 1, "###0") & "=" & GetSubStr(cableHeights, cableIndex, ",") & "m ", True, False)
-            WriteZW_U_D("σ" & Format(cableCount - cableIndex + 1, "###0") & "=" & Format(Val(GetSubStr(axialForces, cableCount - cableIndex + 1, ",")), "0.00") & "/(" & Format(yTable.GetSteelφ(steelGrade, stepDistance / Min(lacingRadiusX, lacingRadiusY)), "0.00") & "×" & Format(totalArea - totalLacingArea, "0.00"), False, False)
+            WriteZW_U_D("σ" & Format(cableCount - cableIndex + 1, "###0") & "=" & Format(Val(GetSubStr(axialForces, cableCount - cableIndex + 1, ",")), "0.00") & "/(" & Format(yTable.GetSteelφ(steelGrade, stepDistance / Min(limbRadiusX, limbRadiusY)), "0.00") & "×" & Format(totalArea - totalLacingArea, "0.00"), False, False)
             WriteZWL_U_D(")=" & Format(Val(GetSubStr(limbStresses, cableCount - cableIndex + 1, ",")), "0.00") & "N/mm#2#", True, False)
             If c2dbl(GetSubStr(limbStresses, cableCount - cableIndex + 1, ",")) < designStrength Then
                 WriteW("    计算强度小于205N/mm2，满足要求！", True, True, False)
@@ -546,8 +546,9 @@ Partial Public Class clsSuspendLoadOutPut
         WriteZWL_U_D("     K──缆风绳使用安全系数,取" & Format(ropeSafetyFactor, "0.00"), True, False)
         WriteZWL_U_D("经过计算: [Fg]=" & Format(allowableRopeForce, "0.00") & "kN", True, False)
 
-        ' Inverts Fg = 0.5·d², so d = √(2·[Fg]). Example: [Fg] = 8 kN gives 4 mm.
-        WriteZWL_U_D("缆风绳的最小直径必须大于" & Format((allowableRopeForce * 2) ^ 0.5, "0.00") & "mm,才能满足要求。", True, False)
+        ' Inverts Fg = 0.5·d² for the breaking force K·Fg/α, so d = √(2·K·Fg/α). Example: a
+        ' breaking force of 8 kN gives 4 mm.
+        WriteZWL_U_D("缆风绳的最小直径必须大于" & Format((ropeForce * ropeSafetyFactor / loadUnevenFactor * 2) ^ 0.5, "0.00") & "mm,才能满足要求。", True, False)
 
         WriteZWL_U_D("", True, False)
     End Sub
