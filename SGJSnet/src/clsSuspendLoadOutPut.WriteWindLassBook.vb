@@ -130,13 +130,13 @@ Partial Public Class clsSuspendLoadOutPut : Inherits ClsBK
 
             WriteSpaceEx(18, False) : InsertStringEx("解得　", False) : PowerBmp.InsertLaDing(app.path() & "/", 8, False) : InsertStringEx("=" & GetSubStr(eta_, 1, ","), False)
 
-            ' F is reused here as the running product. The first entry goes through c2dbl, but
-            ' later entries go through CDbl, which throws on text it cannot convert. With a single
+            ' F is reused here as the running product. A blank entry, such as one after a trailing
+            ' comma, is skipped; the others go through c2dbl like the first entry. With a single
             ' entry the loop does not run and that entry is the total. For example,
             ' "0.95,0.9,0.98" gives 0.8379, printed as 0.84.
             F = c2dbl(GetSubStr(eta_, 1, ","))
             For j = 2 To getNumStr(eta_, ",") Step 1
-                InsertStringEx("×" & GetSubStr(eta_, j, ","), False) : F = F * CDbl(GetSubStr(eta_, j, ","))
+                If Trim(GetSubStr(eta_, j, ",")) <> "" Then InsertStringEx("×" & GetSubStr(eta_, j, ","), False) : F = F * c2dbl(GetSubStr(eta_, j, ","))
             Next
 
             ' eta must be taken from F before F is reused for the gear products below.
@@ -172,7 +172,7 @@ Partial Public Class clsSuspendLoadOutPut : Inherits ClsBK
             ' same conversion rule per entry.
             F = c2dbl(GetSubStr(z_, 1, ","))
             For j = 2 To getNumStr(z_, ",") Step 1
-                InsertStringEx("×" & GetSubStr(z_, j, ","), False) : F = F * CDbl(GetSubStr(z_, j, ","))
+                If Trim(GetSubStr(z_, j, ",")) <> "" Then InsertStringEx("×" & GetSubStr(z_, j, ","), False) : F = F * c2dbl(GetSubStr(z_, j, ","))
             Next
 
             mi = F : InsertLineStringEx("=" & Format(F, "0.00") & "；", False)
@@ -184,7 +184,7 @@ Partial Public Class clsSuspendLoadOutPut : Inherits ClsBK
             ' of i.
             F = c2dbl(GetSubStr(z_2, 1, ","))
             For j = 2 To getNumStr(z_2, ",") Step 1
-                InsertStringEx("×" & GetSubStr(z_2, j, ","), False) : F = F * CDbl(GetSubStr(z_2, j, ","))
+                If Trim(GetSubStr(z_2, j, ",")) <> "" Then InsertStringEx("×" & GetSubStr(z_2, j, ","), False) : F = F * c2dbl(GetSubStr(z_2, j, ","))
             Next
 
             mm = F : InsertLineStringEx("=" & Format(F, "0.00") & "；", False)
