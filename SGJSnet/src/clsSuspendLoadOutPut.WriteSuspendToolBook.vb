@@ -581,14 +581,13 @@ Partial Public Class clsSuspendLoadOutPut
             InsertLineStringEx("P──钢丝绳上所受综合计算荷载，取 P=" & ropeLoad & "(N)；", False)
             WriteSpaceEx(14, False)
             InsertLineStringEx("T──栓紧绳卡螺帽时，螺栓所受的力，取 T=" & boltForce & "(N)。", False)
-            ' The printed count is CInt(n)+1. CInt rounds to nearest with halves to even, so
-            ' this is not a plain ceiling. With P=50000 and T=10000, n=4.1675 becomes 4, and 5
-            ' is printed. An n of 5.5 would print 7.
+            ' The printed count is n rounded up to the next whole number. With P=50000 and
+            ' T=10000, n=4.1675, and 5 is printed. An n of 5.5 would print 6.
             calcValue = 1.667 * ropeLoad / (2 * boltForce)
             WriteSpaceEx(8, False)
             InsertStringEx("经计算得 n", False)
             WriteDownNote("1", False)
-            InsertLineStringEx("=1.667×" & ropeLoad & "/(2×" & boltForce & ")=" & (CInt(calcValue) + 1) & "个；", False)
+            InsertLineStringEx("=1.667×" & ropeLoad & "/(2×" & boltForce & ")=" & CInt(Math.Ceiling(calcValue)) & "个；", False)
 
             WriteSpaceEx(8, False)
             InsertLineStringEx("2.骑马式绳卡数量可按下式计算:", False)
@@ -599,14 +598,14 @@ Partial Public Class clsSuspendLoadOutPut
             WriteDownNote("2", False)
             InsertLineStringEx("──骑马式绳卡需用数量(个)；", False)
 
-            ' Halves go to even before the +1. With P=50000 and T=10000, n=12.5 becomes 12,
-            ' and 13 is printed. An exact 15 prints 16. A zero T makes n infinite, and CInt
+            ' n is rounded up. With P=50000 and T=10000, n=12.5, and 13 is printed. An exact
+            ' 15 prints 15. A zero T makes n infinite, and CInt
             ' then throws OverflowException.
             calcValue = 2.5 * ropeLoad / boltForce
             WriteSpaceEx(8, False)
             InsertStringEx("经计算得 n", True)
             WriteDownNote("2", True)
-            InsertLineStringEx("=2.5×" & ropeLoad & "/" & boltForce & "=" & (CInt(calcValue) + 1) & "个。", True)
+            InsertLineStringEx("=2.5×" & ropeLoad & "/" & boltForce & "=" & CInt(Math.Ceiling(calcValue)) & "个。", True)
 
         End If
     End Sub
