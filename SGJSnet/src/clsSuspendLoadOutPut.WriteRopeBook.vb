@@ -24,13 +24,12 @@ Partial Public Class clsSuspendLoadOutPut
         dblE0 = c2dbl(getdata(FindValue("吊装索具钢丝绳弹性模量", "")))
         dblAg = c2dbl(getdata(FindValue("吊装索具钢丝绳钢丝载面积总和", "")))
 
-        ' Unlike the other reads, these two use CDbl, which raises InvalidCastException for text
-        ' that is not numeric.
-        dblFs = CDbl(getdata(FindValue("吊装索具作用于钢丝绳上的静荷载", "")))
+        ' These impact-load reads use c2dbl like the other reads.
+        dblFs = c2dbl(getdata(FindValue("吊装索具作用于钢丝绳上的静荷载", "")))
         dblL0 = c2dbl(getdata(FindValue("吊装索具钢丝绳的悬挂长度", "")))
         S = c2dbl(getdata(FindValue("吊装索具钢丝绳的截面面积", "")))
         H = c2dbl(getdata(FindValue("吊装索具落下高度", "")))
-        E = CDbl(getdata(FindValue("吊装索具钢丝绳的弹性模量", "")))
+        E = c2dbl(getdata(FindValue("吊装索具钢丝绳的弹性模量", "")))
 
 
         WriteT1("吊绳计算书", False)
