@@ -338,7 +338,7 @@ Partial Public Class clsTowerOutPut
                     .NK = .NE * 100
                     For i = 1 To .NE
                         For j = 1 To 100
-                            .SE((i - 1) * 100 + j) = i & "," & (j - 1) * B1 / 100
+                            .SE((i - 1) * 100 + j) = i & "," & (j - 1) * B0 / 2 / 100
                         Next
                     Next
                     mPFF2.PFF2()
@@ -382,7 +382,7 @@ Partial Public Class clsTowerOutPut
                 Mneg = Xst * Min(Faib, FaiB2) * (Lgf / 1000 / 2 - L3 / 2)
             End If
             Mmax = Pcmax2
-            P_cil = Max(FaiBj, FaiBj1)
+            P_cil = Xst * Max(FaiBj, FaiBj1)
             ' Without a dark beam, the full cap width is the section width b.
             c1 = Lz * 1000
         End If
@@ -402,6 +402,8 @@ Partial Public Class clsTowerOutPut
             lam2 = a2y / ab
             lam1 = Max(lam1, 0.25) '冲跨比取0.25～1.0
             lam1 = Min(lam1, 1)
+            lam2 = Max(lam2, 0.25)
+            lam2 = Min(lam2, 1)
             beta1x = 0.56 / (lam1 + 0.2)
             beta1y = 0.56 / (lam2 + 0.2)
             B1X = (Lz * 1000 - Lgf) / 2 + lssn * 1000 / 2 '角桩内边缘至承台外边缘的距离
@@ -1219,12 +1221,12 @@ oko1:
             lsa = Min(Barr + jcss - (Barrd - Barrz), jcss)
             If lsa < 0 Then lsa = 0
             ' Pile weight at 25 kN/m³, less 10 kN/m³ on the submerged length.
-            GFZ = aZJ * jcss * 25 - aZJ * lsa * 10
+            GFZ = A_ZJ / 1000000 * jcss * 25 - A_ZJ / 1000000 * lsa * 10
             InsertStringEx("G", False) : WriteDownNote("p", False)
             If lsa <> 0 Then
-                WriteZW("=" & Format(aZJ, "0.000") & "×(" & jcss & "×25-" & lsa & "×10)=" & Format(GFZ, "0.000") & "kN", True, False)
+                WriteZW("=" & Format(A_ZJ / 1000000, "0.000") & "×(" & jcss & "×25-" & lsa & "×10)=" & Format(GFZ, "0.000") & "kN", True, False)
             Else
-                WriteZW("=" & Format(aZJ, "0.00") & "×" & jcss & "×25=" & Format(GFZ, "0.000") & "kN", True, False)
+                WriteZW("=" & Format(A_ZJ / 1000000, "0.00") & "×" & jcss & "×25=" & Format(GFZ, "0.000") & "kN", True, False)
             End If
             ' Passes when side resistance plus pile weight reaches the largest uplift |Sx|.
             If GFZ + Pc7 >= Abs(Sx) Then
