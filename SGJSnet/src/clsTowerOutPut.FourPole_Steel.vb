@@ -456,11 +456,11 @@ Partial Public Class clsTowerOutPut
                 mPFF2.StructureA.MLoadInfo(1) = "1,2," & sngC_f_min & "," & sngL2_ML
                 mPFF2.StructureA.MLoadInfo(2) = "2,2," & sngC_F_MAX & "," & sngL1_ML / 2
                 ' 100 result sections per member. Each SE entry is "member,position", with
-                ' positions stepping by L2/100.
+                ' positions stepping by (L/2)/100, the member length divided by 100.
                 mPFF2.StructureA.NK = mPFF2.StructureA.NE * 100
                 For i = 1 To mPFF2.StructureA.NE
                     For j = 1 To 100
-                        mPFF2.StructureA.SE((i - 1) * 100 + j) = i & "," & (j - 1) * sngL2_ML / 100
+                        mPFF2.StructureA.SE((i - 1) * 100 + j) = i & "," & (j - 1) * sngL_ML / 2 / 100
                     Next
                 Next
                 mPFF2.PFF2()
@@ -501,7 +501,7 @@ Partial Public Class clsTowerOutPut
                 sngM_min = sngC_YS * Min(sngCR_j_P, sngCR_j_P_WORK) * (sngC_PL / 1000 / 2 - sngC_L / 2)
             End If
             sngM_MAX = sngMx_Kn_M
-            sngC_V1 = Max(sngCR_j_M, sngCR_j_M_WORK)
+            sngC_V1 = sngC_YS * Max(sngCR_j_M, sngCR_j_M_WORK)
             ' Without a hidden beam, the section width b becomes the full cap width in
             ' millimetres instead of the pile diameter.
             sngP_D_all = sngC_a * 1000
@@ -1606,14 +1606,14 @@ Partial Public Class clsTowerOutPut
             End If
 
             Dim sngG_p As Double
-            sngG_p = sngP_A * sngP_LM * 25 - sngP_A * sngH_C_Cap * 10
+            sngG_p = sngA_P / 1000000.0 * sngP_LM * 25 - sngA_P / 1000000.0 * sngH_C_Cap * 10
             InsertStringEx("G", False)
             WriteDownNote("p", False)
             If sngH_C_Cap <> 0 Then
-                WriteZW("=" & Format(sngP_A, "0.000") & "×(" & sngP_LM & "×25-" & sngH_C_Cap & "×10)=" & Format(sngG_p, "0.000") & "kN", True, False)
+                WriteZW("=" & Format(sngA_P / 1000000.0, "0.000") & "×(" & sngP_LM & "×25-" & sngH_C_Cap & "×10)=" & Format(sngG_p, "0.000") & "kN", True, False)
             Else
 
-                WriteZW("=" & Format(sngP_A, "0.00") & "×" & sngP_LM & "×25=" & Format(sngG_p, "0.000") & "kN", True, False)
+                WriteZW("=" & Format(sngA_P / 1000000.0, "0.00") & "×" & sngP_LM & "×25=" & Format(sngG_p, "0.000") & "kN", True, False)
             End If
 
             ' Uplift holds when pile weight plus uplift side resistance reaches |Qkmin|.
