@@ -67,13 +67,13 @@ mError:
 
         maxV = 0
 
-        SaveShiClingDataToFile()
+        If Not SaveShiClingDataToFile() Then Exit Function
 
         Dim spath As String
         spath = "\JS.exe 07"
 
         spath = app.path() & spath
-        Shell(spath, AppWinStyle.MinimizedFocus, False)
+        Shell(spath, AppWinStyle.MinimizedFocus, True)
 
         System.Threading.Thread.Sleep(500)
 
@@ -265,15 +265,15 @@ mError:
 
         maxV = 0
 
-        SaveDataToFile()
+        If Not SaveDataToFile() Then Exit Function
 
         Dim spath As String
         spath = "\JS.exe 07"
 
         spath = app.path() & spath
-        ' Shell does not wait for JS.exe. The 500 ms sleep is the only delay before the input file
-        ' is deleted and the result file is read.
-        Shell(spath, AppWinStyle.MinimizedFocus, False)
+        ' Shell waits for JS.exe to exit before the input file is deleted and the result file is
+        ' read.
+        Shell(spath, AppWinStyle.MinimizedFocus, True)
 
         System.Threading.Thread.Sleep(500)
 
@@ -289,14 +289,17 @@ mError:
 
         FileOpen(nB, sTempA + "CAL_XXX1.DAT", OpenMode.Input)
 
-        For i = 0 To KK
-            aa = Val(LineInput(nB))
-            fRR(i) = aa
-            If i > 0 And maxV < fRR(i) Then
-                maxV = fRR(i)
-            End If
-        Next
-        FileClose(nB)
+        Try
+            For i = 0 To KK
+                aa = Val(LineInput(nB))
+                fRR(i) = aa
+                If i > 0 And maxV < fRR(i) Then
+                    maxV = fRR(i)
+                End If
+            Next
+        Finally
+            FileClose(nB)
+        End Try
 
         getNw = maxV
     End Function
