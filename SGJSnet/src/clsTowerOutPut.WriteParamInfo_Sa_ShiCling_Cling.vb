@@ -102,7 +102,7 @@ Partial Public Class clsTowerOutPut
                 ' Layout 0 fills only up to (7,2), matching the 7-row table.
                 WriteCellS(tableId, 6, 2, "附着点1到塔吊的竖向距离:b1=" + Data.getdata(Data.FindValue("四附着附着点1到塔吊的竖向距离b1", "")) + "m", False)
                 WriteCellS(tableId, 7, 1, "附着点1到塔吊的横向距离:a1=" + Data.getdata(Data.FindValue("四附着附着点1到塔吊的横向距离a1", "")) + "m", False)
-                WriteCellS(tableId, 7, 2, "附着点1到中轴线的距离:a2=" + Data.getdata(Data.FindValue("四附着附着点1到附着点2的距离a2", "")) + "m", False)
+                WriteCellS(tableId, 7, 2, "附着点1到附着点2的距离:a2=" + Data.getdata(Data.FindValue("四附着附着点1到附着点2的距离a2", "")) + "m", False)
             Case 1
                 WriteCellS(tableId, 6, 2, "附着点1到塔吊的竖向距离:b1=" + Data.getdata(Data.FindValue("四附附着点1到塔吊的竖向距离b1B", "")) + "m", False)
                 WriteCellS(tableId, 7, 1, "附着点1到塔吊的横向距离:a1=" + Data.getdata(Data.FindValue("四附附着点1到塔吊的横向距离a1B", "")) + "m", False)
