@@ -167,7 +167,7 @@ Partial Public Class clsTowerOutPut
             M = D * 100 / (Sn / (2 * A)) ^ 0.5
             m1 = D * 100 / (Sl / (2 * A)) ^ 0.5
             Imax = (M ^ 2 + 54 * A / (2 * Ft)) ^ 0.5
-            Imin = (m1 ^ 2 + 54 * A / (2 * Ft)) ^ 0.5
+            Imin = m1
             Ed = 21000
             sMaxX = Q * 1000 / (yTable.Getφ1(Imax, -1) * 2 * A * 100)
             sMaxY = Q * 1000 / (yTable.Getφ1(Imin, -1) * 2 * A * 100)
@@ -222,7 +222,7 @@ Partial Public Class clsTowerOutPut
             M = D * 100 / (Sn / (2 * A)) ^ 0.5
             m1 = D * 100 / (Sl / (2 * A)) ^ 0.5
             Imax = (M ^ 2 + 54 * A / (2 * Ft)) ^ 0.5
-            Imin = (m1 ^ 2 + 54 * A / (2 * Ft)) ^ 0.5
+            Imin = m1
             Ed = 21000
             sMaxX = Q * 1000 / (yTable.Getφ1(Imax, -1) * 2 * A * 100)
             sMaxY = Q * 1000 / (yTable.Getφ1(Imin, -1) * 2 * A * 100)
@@ -253,7 +253,7 @@ Partial Public Class clsTowerOutPut
             ' gives 28.6.
             lamda = L0 * 1000 / i1
             phi = yTable.GetSteelφ(1, lamda)
-            B01 = N0 / (phi * A0)
+            B01 = N0 / (phi * Ft * 100)
         ElseIf intSt = 1 Then
             b1 = HX
             V = 2 * A0 * sigma / 85 * (Fymax / 235) ^ 0.5
@@ -264,11 +264,11 @@ Partial Public Class clsTowerOutPut
             Kz_h = yTable.GetModelSteelA(xiewanxing)
             lamda = L0 * 1000 / i1
             phi = yTable.GetSteelφ(1, lamda)
-            B01 = N0 / (phi * A0)
+            B01 = N0 / (phi * Ft * 100)
         ElseIf intSt = 2 Then
             b1 = Max(a1, HX)
             V = 4 * A0 * sigma / 85 * (Fymax / 235) ^ 0.5
-            Ms = V * ls / 4
+            Ms = V * ls * 1000 / 4
             V0 = V * ls / b1 / 2
             ' Bending stress is Ms over the plate section modulus T·H²/6.
             B01 = Ms / (T * H ^ 2 / 6)
@@ -277,7 +277,7 @@ Partial Public Class clsTowerOutPut
         ElseIf intSt = 3 Then
             b1 = HX
             V = 2 * A0 * sigma / 85 * (Fymax / 235) ^ 0.5
-            Ms = V * ls / 4
+            Ms = V * ls * 1000 / 4
             V0 = V * ls / b1 / 2
             B01 = Ms / (T * H ^ 2 / 6)
             h_b = 3 * V0 / (2 * T * H)
@@ -291,7 +291,7 @@ Partial Public Class clsTowerOutPut
             Kz_h = yTable.GetModelSteelA(xiewanxing)
             lamda = L0 * 1000 / i1
             phi = yTable.GetSteelφ(1, lamda)
-            B01 = N0 / (phi * A0)
+            B01 = N0 / (phi * Ft * 100)
         Else
             b1 = HX
             V = 2 * A0 * sigma / 85 * (Fymax / 235) ^ 0.5
@@ -302,7 +302,7 @@ Partial Public Class clsTowerOutPut
             Kz_h = yTable.GetModelSteelA(xiewanxing)
             lamda = L0 * 1000 / i1
             phi = yTable.GetSteelφ(1, lamda)
-            B01 = N0 / (phi * A0)
+            B01 = N0 / (phi * Ft * 100)
         End If
 
         ' Limb slenderness between connections is the panel spacing a2 in m times 1000 over
@@ -797,7 +797,7 @@ Partial Public Class clsTowerOutPut
                 WriteZWL_U_D("      b&1&--分肢型钢形心轴之间的距离(m)；", True)
                 WriteZWL_U_D("      l&1&--格构柱钢柱的一个节间长度，即相邻缀板轴线距离（m）。", True)
 
-                WriteZWL_U_D("  M&0& = " & Format(V, "0.000") & "×" & Format(ls, "0.000") & "/4 = " & Format(Ms, "0.000") & "N.mm", True)
+                WriteZWL_U_D("  M&0& = " & Format(V, "0.000") & "×" & Format(ls, "0.000") & "×1000/4 = " & Format(Ms, "0.000") & "N.mm", True)
                 WriteZWL_U_D("  V&0& = " & Format(V, "0.000") & "×" & Format(ls, "0.000") & "/(2×" & Format(b1, "0.000") & ") = " & Format(V0, "0.000") & "N", True)
                 WriteZWL_U_D("  σ=M&0&/W = " & Format(Ms, "0.000") & "/(" & Format(T, "0.000") & "×" & Format(H, "0.000") & "#2#/6) = " & Format(B01, "0.000") & "N/mm2", True)
                 WriteZWL_U_D("  τ=3V&0&/2bh = 3×" & Format(V0, "0.000") & "/(2×" & Format(T, "0.000") & "×" & Format(H, "0.000") & ") = " & Format(h_b, "0.000") & "N/mm2", True)
