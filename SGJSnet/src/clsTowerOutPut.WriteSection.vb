@@ -115,7 +115,7 @@ Partial Public Class clsTowerOutPut
             iy = CrH * 100 / (A02 / (2 * PA)) ^ 0.5
             ' Two-limb form of the same correction: 54 is 27 times the two-limb area factor.
             Ix1 = (ix ^ 2 + 54 * PA / (2 * AZ)) ^ 0.5
-            Iy1 = (iy ^ 2 + 54 * PA / (2 * AZ)) ^ 0.5
+            Iy1 = iy
             P2 = 21000
             WZ = N_A * 1000 / (yTable.Getφ1(Ix1, -1) * 2 * PA * 100)
             WY = N_A * 1000 / (yTable.Getφ1(Iy1, -1) * 2 * PA * 100)
@@ -165,7 +165,7 @@ Partial Public Class clsTowerOutPut
             ix = CrH * 100 / (A01 / (2 * PA)) ^ 0.5
             iy = CrH * 100 / (A02 / (2 * PA)) ^ 0.5
             Ix1 = (ix ^ 2 + 54 * PA / (2 * AZ)) ^ 0.5
-            Iy1 = (iy ^ 2 + 54 * PA / (2 * AZ)) ^ 0.5
+            Iy1 = iy
             P2 = 21000
             WZ = N_A * 1000 / (yTable.Getφ1(Ix1, -1) * 2 * PA * 100)
             WY = N_A * 1000 / (yTable.Getφ1(Iy1, -1) * 2 * PA * 100)
@@ -197,7 +197,7 @@ Partial Public Class clsTowerOutPut
             ' L0 is converted to mm to match the table radius RZ.
             LamT = L0 * 1000 / RZ
             PhiT = yTable.GetSteelφ(1, LamT)
-            Sigma = N0 / (PhiT * A1)
+            Sigma = N0 / (PhiT * AT)
         ElseIf L_Type = 1 Then
             B1 = CrB
             V = 2 * A1 * fd / 85 * (fy / 235) ^ 0.5
@@ -208,21 +208,21 @@ Partial Public Class clsTowerOutPut
             AT = yTable.GetModelSteelA(Type2)
             LamT = L0 * 1000 / RZ
             PhiT = yTable.GetSteelφ(1, LamT)
-            Sigma = N0 / (PhiT * A1)
+            Sigma = N0 / (PhiT * AT)
         ElseIf L_Type = 2 Then
             B1 = mdlPublic.Max(CrA, CrB)
             V = 4 * A1 * fd / 85 * (fy / 235) ^ 0.5
             ' Batten plate forces come from V: moment M0 = V·l1/4 and shear V0 = V·l1/(2·b1).
             ' Sigma uses the rectangular section modulus bh²/6, and Tau the peak rectangular shear
             ' 3V/(2bh).
-            M0 = V * dL1 / 4
+            M0 = V * dL1 * 1000 / 4
             V0 = V * dL1 / B1 / 2
             Sigma = M0 / (CrW * dClpH ^ 2 / 6)
             Tau = 3 * V0 / (2 * CrW * dClpH)
         ElseIf L_Type = 3 Then
             B1 = CrB
             V = 2 * A1 * fd / 85 * (fy / 235) ^ 0.5
-            M0 = V * dL1 / 4
+            M0 = V * dL1 * 1000 / 4
             V0 = V * dL1 / B1 / 2
             Sigma = M0 / (CrW * dClpH ^ 2 / 6)
             Tau = 3 * V0 / (2 * CrW * dClpH)
@@ -236,7 +236,7 @@ Partial Public Class clsTowerOutPut
             AT = yTable.GetModelSteelA(Type2)
             LamT = L0 * 1000 / RZ
             PhiT = yTable.GetSteelφ(1, LamT)
-            Sigma = N0 / (PhiT * A1)
+            Sigma = N0 / (PhiT * AT)
         Else
             B1 = CrB
             V = 2 * A1 * fd / 85 * (fy / 235) ^ 0.5
@@ -247,7 +247,7 @@ Partial Public Class clsTowerOutPut
             AT = yTable.GetModelSteelA(Type2)
             LamT = L0 * 1000 / RZ
             PhiT = yTable.GetSteelφ(1, LamT)
-            Sigma = N0 / (PhiT * A1)
+            Sigma = N0 / (PhiT * AT)
         End If
 
         '== 写入计算参数 ========================================================
@@ -733,7 +733,7 @@ Partial Public Class clsTowerOutPut
             WriteZWL_U_D("      V&0&--单个缀板承受的剪力(kN)；", True, False)
             WriteZWL_U_D("      b&1&--分肢型钢形心轴之间的距离(m)；", True, False)
             WriteZWL_U_D("      l&1&--格构柱钢柱的一个节间长度，即相邻缀板轴线距离（m）。", True, False)
-            WriteZWL_U_D("  M&0& = " & Format(V, "0.000") & "×" & Format(dL1, "0.000") & "/4 = " & Format(M0, "0.000") & "N.mm", True, False)
+            WriteZWL_U_D("  M&0& = " & Format(V, "0.000") & "×" & Format(dL1, "0.000") & "×1000/4 = " & Format(M0, "0.000") & "N.mm", True, False)
             WriteZWL_U_D("  V&0& = " & Format(V, "0.000") & "×" & Format(dL1, "0.000") & "/(2×" & Format(B1, "0.000") & ") = " & Format(V0, "0.000") & "N", True, False)
             WriteZWL_U_D("  σ=M&0&/W = " & Format(M0, "0.000") & "/(" & Format(CrW, "0.000") & "×" & Format(dClpH, "0.000") & "#2#/6) = " & Format(Sigma, "0.000") & "N/mm2", True, False)
             WriteZWL_U_D("  τ=3V&0&/2bh = 3×" & Format(V0, "0.000") & "/(2×" & Format(CrW, "0.000") & "×" & Format(dClpH, "0.000") & ") = " & Format(Tau, "0.000") & "N/mm2", True, False)
