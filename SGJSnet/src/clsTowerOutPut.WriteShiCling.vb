@@ -269,30 +269,26 @@ Partial Public Class clsTowerOutPut
         ElseIf ARN = 1 Then
             ' δ_I_bk holds the three unknowns of each solve at indices 1–3.
             ReDim δ_I_bk(3)
-            ' When the horizontal offset is 0.05 or less, θ is set to about π/2 instead of taking
-            ' Atan with a near-zero divisor.
-            If Abs(a1 > 0.05) Then
-                CCCC = b1 / a1
-                θ(1) = Math.Atan(CCCC)
+            ' When the horizontal offset is within ±0.05, θ is set to about π/2 instead of taking
+            ' Atan2 with a near-zero offset; Atan2 keeps the rod's direction for either sign.
+            If Abs(a1) > 0.05 Then
+                θ(1) = Math.Atan2(b1, a1)
             Else
                 θ(1) = 1.5707975
             End If
-            If Abs(a2 - a1 > 0.05) Then
-                CCCC = -1 * b1 / (a2 - a1)
-                θ(2) = Math.Atan(CCCC)
+            If Abs(a2 - a1) > 0.05 Then
+                θ(2) = Math.Atan2(-1 * b1, a2 - a1)
             Else
                 θ(2) = 1.5707975
             End If
-            If Abs(RzSl + a1 - a3 > 0.05) Then
-                CCCC = b1 / (RzSl + a1 - a3)
-                θ(3) = Math.Atan(CCCC)
+            If Abs(RzSl + a1 - a3) > 0.05 Then
+                θ(3) = Math.Atan2(b1, RzSl + a1 - a3)
 
             Else
                 θ(3) = 1.5707975
             End If
-            If Abs(a4 - a1 - RzSl > 0.05) Then
-                CCCC = -1 * b1 / (a4 - a1 - RzSl)
-                θ(4) = Math.Atan(CCCC)
+            If Abs(a4 - a1 - RzSl) > 0.05 Then
+                θ(4) = Math.Atan2(-1 * b1, a4 - a1 - RzSl)
             Else
                 θ(4) = 1.5707975
             End If
@@ -302,7 +298,7 @@ Partial Public Class clsTowerOutPut
             CCCC = RzSl / 2 + b1 + (a3 - (RzSl / 2 + a1)) * Math.Tan(θ(3))
             β2 = Abs(CCCC * Math.Cos(θ(3)))
 
-            If Abs(a4 - a1 - RzSl > 0.05) Then
+            If Abs(a4 - a1 - RzSl) > 0.05 Then
                 CCCC = (a4 - a1 - RzSl / 2) * b1 / (a4 - a1 - RzSl)
                 β3 = Abs(-1 * (CCCC - b1 - RzSl / 2) * Math.Cos(θ(4)))
 
@@ -344,28 +340,24 @@ Partial Public Class clsTowerOutPut
             ReDim δ_I_bk(3)
             ' Layout 2 treats the frame as turned 45°. 1.4142135623730951·RzSl/2 is half its
             ' diagonal, and the 0.78539875 used below is about π/4.
-            If Abs(a2 - 1.4142135623730951 * RzSl / 2 > 0.05) Then
-                CCCC = (b1 + 1.4142135623730951 * RzSl / 2) / (a2 - 1.4142135623730951 * RzSl / 2)
-                θ(1) = Math.Atan(CCCC)
+            If Abs(a2 - 1.4142135623730951 * RzSl / 2) > 0.05 Then
+                θ(1) = Math.Atan2(b1 + 1.4142135623730951 * RzSl / 2, a2 - 1.4142135623730951 * RzSl / 2)
             Else
                 θ(1) = 1.5707975
             End If
-            If Abs(a2 - a1 > 0.05) Then
-                CCCC = b1 / (a2 - a1)
-                θ(2) = Math.Atan(CCCC)
+            If Abs(a2 - a1) > 0.05 Then
+                θ(2) = Math.Atan2(b1, a2 - a1)
             Else
                 θ(2) = 1.5707975
             End If
-            If Abs(a3 - a2 > 0.05) Then
-                CCCC = -1 * b1 / (a3 - a2)
-                θ(3) = Math.Atan(CCCC)
+            If Abs(a3 - a2) > 0.05 Then
+                θ(3) = Math.Atan2(-1 * b1, a3 - a2)
             Else
                 θ(3) = 1.5707975
             End If
 
-            If Abs(a4 - a2 - 1.4142135623730951 * RzSl / 2 > 0.05) Then
-                CCCC = -1 * (b1 + 1.4142135623730951 * RzSl / 2) / (a4 - a2 - 1.4142135623730951 * RzSl / 2)
-                θ(4) = Math.Atan(CCCC)
+            If Abs(a4 - a2 - 1.4142135623730951 * RzSl / 2) > 0.05 Then
+                θ(4) = Math.Atan2(-1 * (b1 + 1.4142135623730951 * RzSl / 2), a4 - a2 - 1.4142135623730951 * RzSl / 2)
             Else
                 θ(4) = 1.5707975
             End If
