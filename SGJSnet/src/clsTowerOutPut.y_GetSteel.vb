@@ -2,7 +2,7 @@ Imports TXTextControl
 Partial Public Class clsTowerOutPut : Inherits ClsBK
 
 
-    Private Const PI As Double = 3.141595
+    Private Const PI As Double = Math.PI
 
     ''' <summary>
     ''' Tries the smallest diameter first and, for each, the widest spacing first, so the first pair
