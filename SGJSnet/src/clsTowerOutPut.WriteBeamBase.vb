@@ -18,7 +18,7 @@ Partial Public Class clsTowerOutPut
         Dim GZZ_N, BGZZ_N As Double                     '工作状态竖向力与非工作状态竖向力
         Dim GZH_F, BGZH_F As Double                     '工作状态水平力与非工作状态水平力
 
-        Dim dblGJ As Double, dblGJNum As Double, dblTopGJ As Double, dblTopGJNum As Double
+        Dim dblGJ As Double, dblBotGJ As Double, dblGJNum As Double, dblTopGJ As Double, dblTopGJNum As Double
         Dim dblTowerWeight As Double, dblMaxLoad As Double, dblMaxMoment As Double, dblTowerHeight As Double, dblTowerWidth As Double, dblBaseDepth As Double
         Dim ft As Double, Fc As Double, B As Double, Hs As Double, Ls As Double, La As Double, S11 As Double, h1 As Double, sd As Double
         Dim PjcXg As Double, M1 As Double, MGzZT As Double, Fk1 As Double, Fk As Double, GZS As Double, Gk3 As Double
@@ -45,7 +45,7 @@ Partial Public Class clsTowerOutPut
         GZH_F = c2dbl(getdata(FindValue("工作状态水平力", "")))
         BGZZ_N = c2dbl(getdata(FindValue("非工作状态竖向力", "")))
         BGZH_F = c2dbl(getdata(FindValue("非工作状态水平力", "")))
-        dblGJ = c2dbl(getdata(FindValue("十字梁钢筋直径s", "")))
+        dblBotGJ = c2dbl(getdata(FindValue("十字梁钢筋直径s", "")))
         dblGJNum = c2dbl(getdata(FindValue("十字梁钢筋根数s", "")))
         dblTopGJ = c2dbl(getdata(FindValue("十字梁顶部钢筋直径s", "")))
         dblTopGJNum = c2dbl(getdata(FindValue("十字梁顶部钢筋根数s", "")))
@@ -247,7 +247,7 @@ Partial Public Class clsTowerOutPut
         ' Asv = (V-0.7·βh·ft·b·h0)·s/(fy·h0), with V converted from kN to N and b and h0 in mm. A
         ' result at or below zero means the concrete alone carries the shear, as tested below.
         Qsi1 = (Qs1 * 1000 - 0.7 * Beta * ft * Ls * 1000 * As1 * 1000) * S11 / (sd * As1 * 1000)
-        As_Bottom = PI * dblGJ * dblGJ / 4 * dblGJNum
+        As_Bottom = PI * dblBotGJ * dblBotGJ / 4 * dblGJNum
         As_Top = PI * dblTopGJ * dblTopGJ / 4 * dblTopGJNum
 
         WriteT1("十字形基础的计算书", False)
@@ -588,8 +588,8 @@ Partial Public Class clsTowerOutPut
         InsertStringEx(")=" & Format(Ss1, "####0.00") & "mm", False)
         WriteUpNote("2", False)
         InsertLineStringEx("", False)
-        WriteS_U_D("实际选用钢筋为：钢筋直径" & Format(dblGJ, "0") & "mm，钢筋根数为" & Format(dblGJNum, "0"), True, False)
-        WriteS_U_D("十字梁基础实际配筋面积为A&s0& = 3.14×" & Format(dblGJ, "0") & "#2#/4 × " & Format(dblGJNum, "0") & "=" & Format(As_Bottom, "0") & "mm#2#", True, False)
+        WriteS_U_D("实际选用钢筋为：钢筋直径" & Format(dblBotGJ, "0") & "mm，钢筋根数为" & Format(dblGJNum, "0"), True, False)
+        WriteS_U_D("十字梁基础实际配筋面积为A&s0& = 3.14×" & Format(dblBotGJ, "0") & "#2#/4 × " & Format(dblGJNum, "0") & "=" & Format(As_Bottom, "0") & "mm#2#", True, False)
 
         Ss = As_Bottom
         ' Strict less-than, so a provided area exactly equal to the required one is reported as
