@@ -608,18 +608,17 @@ Partial Public Class clsTowerOutPut
         InsertLineStringEx("由于桩的入土深度为" & PileDepth & "m,所以桩端是在第" & bk & "层土层。", False)
         InsertLineStringEx("最大压力验算:", False)
         ' The printed Ra expression takes its layer thickness, side resistance and soil names
-        ' from the 桩式基础 keys. Ra itself was computed from the 单桩基础 keys. bk and tLast are kept
-        ' from the earlier search, so the printed terms match Ra only when both key sets hold
-        ' the same values.
-        data2 = getdata(FindValue("桩式基础第i层土的厚度", ""))
+        ' from the 单桩基础 keys, the same keys Ra itself was computed from. bk and tLast are kept
+        ' from the earlier search, so the printed terms match Ra.
+        data2 = getdata(FindValue("单桩基础第i层土的厚度", ""))
         For th = 1 To getNumStr(data2, ",")
             S(th) = Val(GetSubStr(data2, th, ","))
         Next th
-        data2 = getdata(FindValue("桩式基础极限侧阻力", ""))
+        data2 = getdata(FindValue("单桩基础极限侧阻力", ""))
         For th = 1 To getNumStr(data2, ",")
             qs0(th) = Val(GetSubStr(data2, th, ","))
         Next th
-        data2 = getdata(FindValue("桩式基础土名称", ""))
+        data2 = getdata(FindValue("单桩基础土名称", ""))
         For th = 1 To getNumStr(data2, ",")
             s_pji(th) = GetSubStr(data2, th, ",")
         Next th
