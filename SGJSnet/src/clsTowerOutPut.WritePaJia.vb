@@ -38,7 +38,7 @@ Partial Public Class clsTowerOutPut
         K = Int(getdata(FindValue("爬架同时施工层数", "")))
         p7_cal = c2dbl(getdata(FindValue("爬架活荷载", "")))
         w0 = c2dbl(getdata(FindValue("爬架基本风压", "")))
-        uz = Int(getdata(FindValue("爬架风荷载高度变化系数", "")))
+        uz = c2dbl(getdata(FindValue("爬架风荷载高度变化系数", "")))
         us = c2dbl(getdata(FindValue("爬架风荷载体型系数", "")))
         Ht25 = getdata(FindValue("爬架脚手板类别1", ""))
         Ht4 = getdata(FindValue("爬架栏杆类型1", ""))
@@ -137,7 +137,7 @@ Partial Public Class clsTowerOutPut
         pm = wk * b * w * J * 100      '脚手板的自重荷载的标准值
         pn = V * b * J * 100     '栏杆与挡脚板的自重荷载标准值
         pe = a * b * O * 100
-        pf = p25 + pm + pn + pe
+        pf = p25 + pm + pn + pe + 120
         pBS = p7_cal * b * w * K                                        '施工荷载标准值
         ' The lifting and falling state uses a fixed 0.5 kN/m² in place of the entered live load.
         pbx = 0.5 * b * w * K
@@ -149,9 +149,9 @@ Partial Public Class clsTowerOutPut
         ' load (×1.2) and pb1 the factored live load (×1.4), both in kN/m.
         pa1 = (wk * w / 2 + Ng1 / 100) * 1.2
         pb1 = p7_cal * w / 2 * 1.4
-        ' Three-span continuous beam coefficients: midspan is 0.08 dead + 0.10 live; support
+        ' Three-span continuous beam coefficients: midspan is 0.08 dead + 0.101 live; support
         ' (negative) is 0.10 dead + 0.117 live.
-        rm1 = 0.08 * pa1 * P * P + 0.1 * pb1 * P * P
+        rm1 = 0.08 * pa1 * P * P + 0.101 * pb1 * P * P
         rm2 = -0.1 * pa1 * P * P - 0.117 * pb1 * P * P
         ' The governing moment is the larger of the midspan moment and the size of the negative
         ' support moment. Multiplying by 10⁶ turns kN·m into N·mm, so dividing by W in mm³ gives
@@ -237,7 +237,7 @@ Partial Public Class clsTowerOutPut
         InsertLineStringEx("    G=" & a * 100 & "×" & b & "×" & O & "=" & Format(pe, "0.00") & "kg", False)
         InsertLineStringEx("（5）固定支架及支座：（一个支座重量60kg）", False)
         InsertLineStringEx("    G=60×2=120kg", False)
-        WriteS_U_D("恒载标准值G&K&：" + "G&K&=" & Format(p25, "0.00") & "+" & Format(pm, "0.00") & "+" & Format(pn, "0.00") & "+" & Format(pe, "0.00") & "=" & Format(pf, "0.00") & "kg", True, False)
+        WriteS_U_D("恒载标准值G&K&：" + "G&K&=" & Format(p25, "0.00") & "+" & Format(pm, "0.00") & "+" & Format(pn, "0.00") & "+" & Format(pe, "0.00") & "+120" & "=" & Format(pf, "0.00") & "kg", True, False)
 
         InsertLineStringEx("", False)
         WriteT3("2、施工活荷载标准值Q&k&", False)
@@ -309,9 +309,9 @@ Partial Public Class clsTowerOutPut
         InsertLineStringEx("三跨连续梁均布荷载作用下的最大挠度:", False)
         WriteS_U_D("    V&max&=(0.667×" & Format(pa1 / 1.2, "0.00") & "+0.99×" & Format(pb1 / 1.4, "0.00") & ")×" & P * 1000 & "#4#/(100×" & Emod & "×" & Format(Pt1, "0.000") & ")=" & Format(rv0, "0.00") & "mm", True, False)
         frmTestMyControl.MyRechTxt1.SelFontSize = 12
-        ' With P = 1.5 m, span/150 is exactly 10 mm. For larger spans span/150 sets the limit, and
-        ' for smaller spans 10 mm does.
-        If rv0 <= Max(P * 1000 / 150, 10) Then
+        ' With P = 1.5 m, span/150 is exactly 10 mm. For larger spans 10 mm sets the limit, and
+        ' for smaller spans span/150 does.
+        If rv0 <= Min(P * 1000 / 150, 10) Then
             WriteW("纵向杆件的最大挠度" & Format(rv0, "0.00") & "小于" & P * 1000 & "/150与10mm，满足要求!", True, True, True)
         Else
             WriteW("纵向杆件的最大挠度" & Format(rv0, "0.00") & "大于" & P * 1000 & "/150与10mm，不满足要求!", False, True, True)
