@@ -292,7 +292,7 @@ Partial Public Class clsTowerOutPut
             mPFF2.StructureA.NK = mPFF2.StructureA.NE * 100
             For n1 = 1 To mPFF2.StructureA.NE
                 For n2 = 1 To 100
-                    mPFF2.StructureA.SE((n1 - 1) * 100 + n2) = n1 & "," & (n2 - 1) * dL2 / 100
+                    mPFF2.StructureA.SE((n1 - 1) * 100 + n2) = n1 & "," & (n2 - 1) * dL0 / 2 / 100
                 Next
             Next
             mPFF2.PFF2()
@@ -327,7 +327,7 @@ Partial Public Class clsTowerOutPut
             dGammaS2 = 1 - dXi2 / 2
             dAsTop = -1 * dMmaxNeg * 1000000.0 / (dGammaS2 * dH0 * dFy)
         End If
-        dShearSpan = (dL - dTowerWidth * 1.414) / 2
+        dShearSpan = (dL - dTowerWidth * 1.414) / 2 * 1000
         dLambda = dShearSpan / dH0
         ' λ is held between 1.5 and 3, so the factor 1.75/(λ+1) stays between 0.7 and 0.4375.
         If dLambda < 1.5 Then
@@ -498,7 +498,7 @@ Partial Public Class clsTowerOutPut
             WriteZW("4) 塔机工作状态竖向荷载标准值", True, False)
             WriteS_U_D("    F&k& = F&k1&+F&qk&=" & dFkWork & "kN", True, False)
             WriteZW("5) 塔机非工作状态竖向荷载标准值", True, False)
-            WriteS_U_D("    F&k& = F&k1&" & dFk & "kN", True, False)
+            WriteS_U_D("    F&k& = F&k1&=" & dFk & "kN", True, False)
             WriteT3("2. 风荷载计算", False)
             InsertLineStringEx("1) 工作状态下塔机塔身截面对角线方向所受风荷载标准值", False)
             WriteS_U_D("a. 塔机所受风均布线荷载标准值 (Wo=0.2kN/m#2#) ", True, False)
@@ -838,7 +838,7 @@ Partial Public Class clsTowerOutPut
             WriteS_U_D("f'&y&──钢筋强度抗压强度设计值，f'&y&=" & dFyPile & "N/mm#2#；", True, False)
             WriteZW("   ", False, False)
             WriteS_U_D("A'&s&──全部纵向钢筋截面面积。", True, False)
-            If dQkminWork >= 0 Then
+            If dQkminAll >= 0 Then
                 WriteS_U_D("经过计算得到全部纵向钢筋截面面积 A'&s&", False, False)
             Else
                 WriteS_U_D("经过计算得到纵向受压钢筋截面面积 A'&s&", False, False)
@@ -977,9 +977,9 @@ Partial Public Class clsTowerOutPut
                         End If
                     Case "粉土或砂土"
                         If dPileDepth / dPileD < 20 Then
-                            dLambdaI = 0.75
-                        Else
                             dLambdaI = 0.7
+                        Else
+                            dLambdaI = 0.75
                         End If
                     Case "非饱和粘性土"
                         If dPileDepth / dPileD < 20 Then
@@ -1035,13 +1035,13 @@ Partial Public Class clsTowerOutPut
             ' Pile self-weight uses 25 kN/m³ over the full length, less 10 kN/m³ over the
             ' wetted length. For example, Ap=0.503, depth 20 m and wetted 19.5 m give 251.3 -
             ' 98.0 = 153.3 kN.
-            dGp = dAp * dPileDepth * 25 - dAp * dWaterDepth * 10
+            dGp = dAps / 1000000.0 * dPileDepth * 25 - dAps / 1000000.0 * dWaterDepth * 10
             InsertStringEx("G", False)
             WriteDownNote("p", False)
             If dWaterDepth <> 0 Then
-                InsertLineStringEx("=" & Format(dAp, "0.000") & "×(" & dPileDepth & "×25-" & dWaterDepth & "×10)=" & Format(dGp, "0.000") & "kN", False)
+                InsertLineStringEx("=" & Format(dAps / 1000000.0, "0.000") & "×(" & dPileDepth & "×25-" & dWaterDepth & "×10)=" & Format(dGp, "0.000") & "kN", False)
             Else
-                InsertLineStringEx("=" & Format(dAp, "0.00") & "×" & dPileDepth & "×25=" & Format(dGp, "0.000") & "kN", False)
+                InsertLineStringEx("=" & Format(dAps / 1000000.0, "0.00") & "×" & dPileDepth & "×25=" & Format(dGp, "0.000") & "kN", False)
             End If
             ' Uplift passes when side resistance times the uplift factors plus the pile weight
             ' reaches |Qkmin|. Equality passes.
