@@ -349,8 +349,8 @@ Partial Public Class clsTowerOutPut
         stripWidth = capWidth * 1.732 / 6
         qkMax = Max(nkMaxWork, nkMaxIdle)
         qkMin = Min(nkMinWork, nkMinIdle)
-        posMomentDesign = posMoment
-        negMomentDesign = negMoment
+        posMomentDesign = 1.35 * posMoment
+        negMomentDesign = 1.35 * negMoment
         ' Multiplying the moment in kN·m by 10⁶ gives N·mm, matching fc in N/mm² and widths in mm.
         ' If alphaS exceeds 0.5, 1−2αs is negative, its square root is NaN, and every steel area
         ' derived from it prints as NaN.
@@ -625,7 +625,7 @@ Partial Public Class clsTowerOutPut
         WriteZW("   ", False)
         WriteS_U_D("N&kmax&=(" & selfWeight & "+" & Format(capWeight, "0.00") & ")/" & pileCount & "+(" & Format(idleMoment + idleHoriz * leverHeight, "0.00") & "×" & pileSpacing & "×1.732/3)/[(" & pileSpacing & "×1.732/3)#2#+2×(" & pileSpacing & "×1.732/6)#2#]=" & Format(nkMaxIdle, "0.00") & "kN", True)
         WriteZW("   ", False)
-        WriteS_U_D("N&kmin&=(" & selfWeight & "+" & Format(capWeight, "0.00") & ")/" & pileCount & "-(" & Format(idleMoment + idleHoriz * leverHeight, "0.00") & "×" & pileSpacing & "×1.732/3)/[(" & pileSpacing & "×1.732/3)#2#+2×(" & pileSpacing & "×1.732/6)#2#]=" & Format(nkMinIdle, "0.00") & "kN", True)
+        WriteS_U_D("N&kmin&=(" & selfWeight & "+" & Format(capWeight, "0.00") & "-" & buoyancy & ")/" & pileCount & "-(" & Format(idleMoment + idleHoriz * leverHeight, "0.00") & "×" & pileSpacing & "×1.732/3)/[(" & pileSpacing & "×1.732/3)#2#+2×(" & pileSpacing & "×1.732/6)#2#]=" & Format(nkMinIdle, "0.00") & "kN", True)
         WriteZW("工作状态下：", True)
         WriteZW("   ", False)
         WriteS_U_D("M&xk&=M&k&+F&vk&×h=" & Format(workMoment, "0.00") & "+" & Format(workHoriz, "0.00") & "×" & Format(leverHeight, "0.00") & "=" & Format(workMoment + workHoriz * leverHeight, "0.00") & " kN.m", True)
@@ -652,11 +652,11 @@ Partial Public Class clsTowerOutPut
         WriteZW("c──塔身宽度。 ", True)
 
         WriteZW("经过计算得到弯矩设计值：", True)
-        InsertStringEx("最大正弯矩：M=(" & Format(Max(nkMaxIdle, nkMaxWork), "####0.00") & "-" & Format(capWeight / pileCount, "0.00"), False)
-        WriteZW(")×(" & Format(pileSpacing, "####0.00") & "-1.732×" & Format(towerWidth, "0.00") & "/4)/3=" & Format(posMoment, "####0.00") & "kN.m")
+        InsertStringEx("最大正弯矩：M=1.35×(" & Format(Max(nkMaxIdle, nkMaxWork), "####0.00") & "-" & Format(capWeight / pileCount, "0.00"), False)
+        WriteZW(")×(" & Format(pileSpacing, "####0.00") & "-1.732×" & Format(towerWidth, "0.00") & "/4)/3=" & Format(posMomentDesign, "####0.00") & "kN.m")
         If Min(nkMinIdle, nkMinWork) - (capWeight - buoyancy) / pileCount < 0 Then
-            InsertStringEx("最大负弯矩：M=(" & Format(Min(nkMinIdle, nkMinWork), "####0.00") & "-" & Format((capWeight - buoyancy) / pileCount, "0.00"), False)
-            WriteZW(")×(" & Format(pileSpacing, "####0.00") & "-1.732×" & Format(towerWidth, "0.00") & "/4)/3=" & Format(negMoment, "####0.00") & "kN.m", True)
+            InsertStringEx("最大负弯矩：M=1.35×(" & Format(Min(nkMinIdle, nkMinWork), "####0.00") & "-" & Format((capWeight - buoyancy) / pileCount, "0.00"), False)
+            WriteZW(")×(" & Format(pileSpacing, "####0.00") & "-1.732×" & Format(towerWidth, "0.00") & "/4)/3=" & Format(negMomentDesign, "####0.00") & "kN.m", True)
         End If
         WriteT3("3. 配筋计算", False)
         WriteZW("根据《混凝土结构设计规范》GB50010-2010第6.2.10条", True)
@@ -990,20 +990,20 @@ Partial Public Class clsTowerOutPut
         WriteZW("由于桩的入土深度为" & pileDepth & "m,所以桩端是在第" & endLayer & "层土层。", True)
 
         WriteZW("最大压力验算:")
-        ' These reads happen after ra was computed, so they change only the printed Ra terms and
-        ' the uplift sum, not ra itself. The end resistance and endLayerThick still come from the
+        ' These reads repeat the three-pile lists read earlier, for the printed Ra terms and the
+        ' uplift sum. The end resistance and endLayerThick still come from the
         ' earlier lists.
-        listText2 = Data.getdata(Data.FindValue("桩式基础第i层土的厚度", ""))
+        listText2 = Data.getdata(Data.FindValue("三桩基础第i层土的厚度", ""))
 
         For idx = 1 To getNumStr(listText2, ",")
             layerThick(idx) = Val(GetSubStr(listText2, idx, ","))
         Next
-        listText2 = Data.getdata(Data.FindValue("桩式基础极限侧阻力", ""))
+        listText2 = Data.getdata(Data.FindValue("三桩基础极限侧阻力", ""))
         For idx = 1 To getNumStr(listText2, ",")
             sideResist(idx) = Val(GetSubStr(listText2, idx, ","))
         Next
 
-        listText2 = Data.getdata(Data.FindValue("桩式基础土名称", ""))
+        listText2 = Data.getdata(Data.FindValue("三桩基础土名称", ""))
 
         For idx = 1 To getNumStr(listText2, ",")
             soilNames(idx) = GetSubStr(listText2, idx, ",")
@@ -1079,9 +1079,9 @@ Partial Public Class clsTowerOutPut
                         End If
                     Case "粉土或砂土"
                         If pileDepth / pileDia < 20 Then
-                            upliftCoef = 0.75
-                        Else
                             upliftCoef = 0.7
+                        Else
+                            upliftCoef = 0.75
                         End If
                     Case "非饱和粘性土"
                         If pileDepth / pileDia < 20 Then
@@ -1136,13 +1136,13 @@ Partial Public Class clsTowerOutPut
             End If
             ' Uses 25 kN/m³ over the full length less 10 kN/m³ on the submerged length, so the
             ' submerged part counts at 15 kN/m³.
-            pileWeight = endArea * pileDepth * 25 - endArea * submergedPile * 10
+            pileWeight = pileArea / 1000000 * pileDepth * 25 - pileArea / 1000000 * submergedPile * 10
             InsertStringEx("G")
             WriteDownNote("p", False)
             If submergedPile <> 0 Then
-                WriteZW("=" & Format(endArea, "0.000") & "×(" & pileDepth & "×25-" & submergedPile & "×10)=" & Format(pileWeight, "0.000") & "kN", True)
+                WriteZW("=" & Format(pileArea / 1000000, "0.000") & "×(" & pileDepth & "×25-" & submergedPile & "×10)=" & Format(pileWeight, "0.000") & "kN", True)
             Else
-                WriteZW("=" & Format(endArea, "0.00") & "×" & pileDepth & "×25=" & Format(pileWeight, "0.000") & "kN", True)
+                WriteZW("=" & Format(pileArea / 1000000, "0.00") & "×" & pileDepth & "×25=" & Format(pileWeight, "0.000") & "kN", True)
             End If
             ' Passes when the side friction sum plus pile weight covers |Qkmin|. Here Qkmin is the
             ' characteristic value, not multiplied by 1.35.
