@@ -336,7 +336,7 @@ Public Class clsWaterOutPut
         If jingdianleixin = 0 Then
             InsertLineStringEx("H──澘水含水层厚度，H=" & Format(hd, "####0.00") & "m", False)
         Else
-            InsertLineStringEx("H'──承压水位至该承压含水层底板的距离，H'=" & Format(hd, "####0.00") & "m", False)
+            InsertLineStringEx("H'──承压水位至该承压含水层底板的距离，H'=" & Format(hds, "####0.00") & "m", False)
         End If
         WriteSpaceEx(10, False)
         InsertLineStringEx("R──降水影响半径，R=" & Format(R, "####0.00") & "m", False)
@@ -518,7 +518,7 @@ Public Class clsWaterOutPut
                         LiFangsj = Math.Cos(3.141592502593994 * (L1 - L2) / (2 * (L1 + L2)))
                         LiFangsj = 2 * (L1 + L2) / (3.141592502593994 * R0) * LiFangsj
                         LiFangsj = Math.Log(LiFangsj) / Math.Log(10)
-                        Qs = 1.355 * k * (2 * hds - Sr) * Sr / LiFangsj
+                        Qs = 1.366 * k * (2 * hds - Sr) * Sr / LiFangsj
                     Case 3
                         LiFangsj = Math.Log(R0 * (2 * L1 + R0)) / Math.Log(10)
                         LiFangsj = 2 * Math.Log(R + R0) / Math.Log(10) - LiFangsj
