@@ -99,10 +99,9 @@ Public Class clsWordApp
         lngHour = Now.Hour
         lngMin = Now.Minute
         lngSec = Now.Second
-        ' Str puts a leading space before positive numbers, which the next line strips. The parts
-        ' are not zero-padded, so title "R" at 9:05:07 gives "R957.docx", and 1:15:03 and 11:05:03
-        ' both give "1153".
-        strFileName = strTitle & Str(lngHour) & Str(lngMin) & Str(lngSec) & ".docx"
+        ' The next line strips any spaces. The parts are zero-padded to two digits, so title "R"
+        ' at 9:05:07 gives "R090507.docx", and 1:15:03 and 11:05:03 give different names.
+        strFileName = strTitle & Format(lngHour, "00") & Format(lngMin, "00") & Format(lngSec, "00") & ".docx"
         strFileName = Replace(strFileName, " ", "")
         strPath = app.path & "\" & strFileName
         checkWordServer()
