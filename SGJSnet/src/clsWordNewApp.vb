@@ -57,7 +57,7 @@ Public Class clsWordNewApp
                 newDoc.Dispose()
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message())
         Finally
             If (newDoc IsNot Nothing) Then
                 newDoc.Dispose()
@@ -74,27 +74,27 @@ Public Class clsWordNewApp
             Dim width1, height1 As Single
             '载入图片，会保持图片原比例并缩放至不能超出页边距
             Dim newFilename As String
-            ' The extension check is case-sensitive, so only lower-case ".wmf" is converted.
-            If (strFileName.EndsWith(".wmf")) Then
+            ' The extension check ignores case, so ".wmf" and ".WMF" are both converted.
+            If (strFileName.EndsWith(".wmf", StringComparison.OrdinalIgnoreCase)) Then
                 '平台不支持wmf文件，读取wmf文件转换成png
-                Dim metafile As Metafile = New Metafile(strFileName)
+                Using metafile As Metafile = New Metafile(strFileName)
                 Dim header As MetafileHeader = metafile.GetMetafileHeader()
                 ' 文件图片尺寸
                 Dim dpiScale As Single = header.DpiX / 96.0F
                 dpiScale = 1.0
                 ' 一般情况下，96dpi下字体图片合适，代码如下
-                Dim bp As Bitmap = New Bitmap(Convert.ToInt32(dpiScale * metafile.Width / header.DpiX * 100), Convert.ToInt32(dpiScale * metafile.Height / header.DpiY * 100))
-                Dim gr As Graphics = Graphics.FromImage(bp)
+                Using bp As Bitmap = New Bitmap(Convert.ToInt32(dpiScale * metafile.Width / header.DpiX * 100), Convert.ToInt32(dpiScale * metafile.Height / header.DpiY * 100))
+                Using gr As Graphics = Graphics.FromImage(bp)
                 gr.Clear(Color.White)
                 gr.ScaleTransform(dpiScale, dpiScale)
                 gr.DrawImage(metafile, 0, 0)
                 ' The PNG is written next to the source with the same base name, and any file
                 ' already there is overwritten.
-                newFilename = strFileName.Replace(".wmf", ".png")
+                newFilename = System.IO.Path.ChangeExtension(strFileName, ".png")
                 bp.Save(newFilename, ImageFormat.Png)
-                gr.Dispose()
-                bp.Dispose()
-                metafile.Dispose()
+                End Using
+                End Using
+                End Using
             Else
                 newFilename = strFileName
             End If
@@ -107,7 +107,8 @@ Public Class clsWordNewApp
             If (pic.Width > width1) Then
                 pic.Height = CInt(pic.Height / CDbl(pic.Width) * width1)
                 pic.Width = CInt(width1)
-            ElseIf (pic.Height > height1) Then
+            End If
+            If (pic.Height > height1) Then
                 pic.Width = CInt(pic.Width / CDbl(pic.Height) * height1)
                 pic.Height = CInt(height1)
             End If
@@ -145,7 +146,7 @@ Public Class clsWordNewApp
             .Size = 12
             .Bold = False
             .Script = Script.None
-            .FontColor = RGB(0, 0, 0)
+            .FontColor = Color.FromArgb(0, 0, 0)
         End With
     End Sub
     Sub SetColorDefault()
@@ -156,7 +157,7 @@ Public Class clsWordNewApp
             .Bold = False
             .Script = Script.None
             ' This green text style is used by the warning writers.
-            .FontColor = RGB(0, 225, 0)
+            .FontColor = Color.FromArgb(0, 225, 0)
         End With
     End Sub
     Public Sub Set_Color(ByVal strT As String)
@@ -187,7 +188,7 @@ Public Class clsWordNewApp
             .Size = 12.5
             .Bold = True
             .Script = Script.None
-            .FontColor = RGB(0, 0, 0)
+            .FontColor = Color.FromArgb(0, 0, 0)
         End With
     End Sub
     Public Sub SetUpNoteFont()
@@ -213,26 +214,26 @@ Public Class clsWordNewApp
     Public Sub InsertWarnString(ByVal strT As String)
         On Error Resume Next
         SetColorDefault()
-        mPara.Append(strT).StyleName = mFormat.StyleName
+        mPara.Append(strT, mFormat).StyleName = mFormat.StyleName
     End Sub
     Public Sub InsertWarnlineString(ByVal strT As String)
         On Error Resume Next
         SetColorDefault()
-        mPara.Append(strT).StyleName = mFormat.StyleName
+        mPara.Append(strT, mFormat).StyleName = mFormat.StyleName
         mPara.InsertParagraphAfterSelf("").StyleName = "a"
     End Sub
     ''' <summary>
-    ''' Only StyleName is copied from mFormat onto the appended text.
+    ''' The formatting in mFormat, including its StyleName, is applied to the appended text.
     ''' </summary>
     Public Sub InsertString(ByVal strT As String)
         On Error Resume Next
-        mPara.Append(strT).StyleName = mFormat.StyleName
+        mPara.Append(strT, mFormat).StyleName = mFormat.StyleName
     End Sub
 
     Public Sub InsertLineString(ByVal strT As String)
         Debug.Print(DateAndTime.Timer)
         Try
-            mPara.Append(strT).StyleName = mFormat.StyleName
+            mPara.Append(strT, mFormat).StyleName = mFormat.StyleName
             mPara.InsertParagraphAfterSelf("").StyleName = "a"
         Catch ex As Exception
             ' Unlike the other writers, this one reports its failure to the user.
@@ -468,10 +469,9 @@ Public Class clsWordNewApp
         S = Now.Second
         On Error Resume Next
 
-        ' Str puts a leading space before each number, and Replace strips it along with any spaces
-        ' in the title. For example, "Plan" saved at 9:05:07 becomes "Plan957.docx" in the
-        ' application directory.
-        strFileName = strTitle & Str(H) & Str(M) & Str(S) & ".docx"
+        ' Each number is written as two digits, and Replace strips any spaces in the title. For
+        ' example, "Plan" saved at 9:05:07 becomes "Plan090507.docx" in the application directory.
+        strFileName = strTitle & Format(H, "00") & Format(M, "00") & Format(S, "00") & ".docx"
         strFileName = Replace(strFileName, " ", "")
         strOut = My.Application.Info.DirectoryPath & "\" & strFileName
 
@@ -501,9 +501,14 @@ Public Class clsWordNewApp
         CreateFace(strTitle)
 
         mDOC.UpdateFields()
+        Err.Clear()
         mDOC.SaveAs(strOut)
         ' gFangAnFileName holds the full path of the last saved file.
         gFangAnFileName = ""
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description)
+            Exit Sub
+        End If
         gFangAnFileName = strOut
     End Sub
     Public Sub SaveDocEX(Optional ByVal strTitle As String = "未命名专项方案")
@@ -515,7 +520,7 @@ Public Class clsWordNewApp
         S = Now.Second
         On Error Resume Next
 
-        strFileName = strTitle & Str(H) & Str(M) & Str(S) & ".docx"
+        strFileName = strTitle & Format(H, "00") & Format(M, "00") & Format(S, "00") & ".docx"
         strFileName = Replace(strFileName, " ", "")
         strOut = My.Application.Info.DirectoryPath & "\" & strFileName
 
@@ -538,8 +543,13 @@ Public Class clsWordNewApp
         Next lIndex
 
         ' Unlike SaveDoc, this fills no cover bookmarks and updates no fields.
+        Err.Clear()
         mDOC.SaveAs(strOut)
         gFangAnFileName = ""
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description)
+            Exit Sub
+        End If
         gFangAnFileName = strOut
     End Sub
 

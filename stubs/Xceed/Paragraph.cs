@@ -53,6 +53,20 @@ namespace Xceed.Document.NET
             return this;
         }
 
+        /// <summary>Adds text at the end with the given size, bold, colour and script.</summary>
+        public Paragraph Append(string text, Formatting formatting)
+        {
+            Append(text);
+            foreach (var r in _last)
+            {
+                if (formatting?.Size != null) Run.SetSize(r, formatting.Size.Value);
+                if (formatting?.Script != null) Run.SetScript(r, formatting.Script.Value);
+                if (formatting?.Bold == true) Run.Props(r).Bold = new W.Bold();
+                if (formatting?.FontColor != null) Run.Props(r).Color = new W.Color { Val = (formatting.FontColor.Value.ToArgb() & 0xFFFFFF).ToString("X6") };
+            }
+            return this;
+        }
+
         /// <summary>Runs the formatting calls apply to: the last Append's, or all runs when nothing
         /// was appended through this object.</summary>
         private IEnumerable<W.Run> Target => _last.Count > 0 ? _last : Xml.Elements<W.Run>().ToList();
