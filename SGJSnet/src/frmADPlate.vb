@@ -23,10 +23,9 @@ Partial Public Class frmADPlate
             End If
 
             Dim RetVal As String = app.path & "\JS.exe 12"
-            ' Shell does not wait for the solver to finish. After the fixed 500 ms pause, the
-            ' output file is checked only once. If it is not there by then, no report is produced
-            ' and no message is shown.
-            Call Shell(RetVal, vbMinimizedFocus, False)
+            ' Shell waits for the solver to finish. After the fixed 500 ms pause, the output file
+            ' is checked once. If it is not there, no report is produced and no message is shown.
+            Call Shell(RetVal, vbMinimizedFocus, True)
             Call Threading.Thread.Sleep(500)  '延时执行
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
