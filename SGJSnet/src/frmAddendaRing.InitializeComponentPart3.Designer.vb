@@ -320,7 +320,7 @@ Partial Class frmAddendaRing
         Me._LabValue1_565.Size = New System.Drawing.Size(40, 12)
         Me._LabValue1_565.TabIndex = 670
         Me._LabValue1_565.Tag = "1"
-        Me._LabValue1_565.Text = "140.0"
+        Me._LabValue1_565.Text = "104.0"
         '
         '_LabValue1_564
         '
