@@ -37,9 +37,9 @@ Partial Public Class frmAlumWall
 
     Public Overrides Sub Calc(calType As Integer)
 
-        ' With Resume Next, a run-time error in any later step does not stop Calc; execution goes
-        ' on with the next statement.
-        On Error Resume Next
+        ' A run-time error in any later step stops Calc; the handler at the end shows its
+        ' message.
+        On Error GoTo LError
 
         If CheckData() = False Then Exit Sub
         If SlabCheckData() = False Then Exit Sub '添加对钢筋级别的检查语句
@@ -62,9 +62,13 @@ Partial Public Class frmAlumWall
 
         Else '数据保存失败
             MsgBox(Err.Description, vbExclamation + vbOKOnly, "错误")
+            Exit Sub
         End If
 
         gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 610, Me, "")
+        Exit Sub
+LError:
+        MsgBox(Err.Description, vbExclamation + vbOKOnly, "错误")
 
     End Sub
 
