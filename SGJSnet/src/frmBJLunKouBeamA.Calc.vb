@@ -25,9 +25,8 @@ Partial Public Class frmBJLunKouBeamA
     End Sub
     ' <param name="calType">0-计算书 1-表格式计算书 2-计算报告书</param>
     Public Overrides Sub Calc(ByVal calType As Integer)
-        ' Any runtime error, such as a failed Kill, moves on to the next statement instead of
-        ' stopping the calculation.
-        On Error Resume Next
+        ' Any runtime error, such as a failed Kill, stops the calculation and is shown to the user.
+        On Error GoTo CalcErr
         ' In this layout mode the spacing is copied from ComboBoxEdit7 before saving, so the
         ' equality rule in CheckData holds here.
         If ComboBoxEdit2.SelectedIndex = 1 Then ButtonEdit4.Text = ComboBoxEdit7.Text
@@ -48,9 +47,8 @@ Partial Public Class frmBJLunKouBeamA
             ' run of the engine produced it.
             If Len(Dir(getCFGPath() & "CAL_XXXX.DAT")) <> 0 Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             Dim strPath As String = app.path & "\JS.exe 707"
-            ' Shell returns without waiting for JS.exe, so the 500 ms pause is the only wait. If
-            ' the engine takes longer, CAL_XXXX.DAT is not there yet and no report is written.
-            Shell(strPath, AppWinStyle.MinimizedFocus, False)
+            ' Shell waits for JS.exe to finish before the result file is checked.
+            Shell(strPath, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
 
             If Len(Dir(getCFGPath() & "CAL_XXXX.DAT")) <> 0 Then
@@ -74,6 +72,9 @@ Partial Public Class frmBJLunKouBeamA
                 Kill(getCFGPath() & "CAL_XXXX.DAT")
             End If
         End If
+        Exit Sub
+CalcErr:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "计算书")
     End Sub
     Private Function CheckData() As Boolean
         CheckData = True
