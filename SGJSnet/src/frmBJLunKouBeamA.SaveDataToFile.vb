@@ -325,13 +325,19 @@ ErrCtrl:
         DRAWOUT(5, strData, strPath)
         ' If the generated WMF does not exist, the static BeamLK.jpg is shown instead.
         If Dir(strPath + "yCAL_BEAM_H.WMF") <> "" Then
-            PictureEdit1.Image = Image.FromFile(strPath + "yCAL_BEAM_H.WMF")
+            SetPicture(PictureEdit1, strPath + "yCAL_BEAM_H.WMF")
         Else
-            PictureEdit1.Image = Image.FromFile(strPath + "bmp\BeamLK.jpg")
+            SetPicture(PictureEdit1, strPath + "bmp\BeamLK.jpg")
 
         End If
-        PictureEdit2.Image = Image.FromFile(strPath + "bmp\BeamLK.jpg")
+        SetPicture(PictureEdit2, strPath + "bmp\BeamLK.jpg")
 
+    End Sub
+
+    Private Sub SetPicture(ByVal pic As DevExpress.XtraEditors.PictureEdit, ByVal strFile As String)
+        Dim imgOld As Image = pic.Image
+        pic.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strFile)))
+        If imgOld IsNot Nothing Then imgOld.Dispose()
     End Sub
 
 
