@@ -35,9 +35,8 @@ Partial Public Class frmBJLunKouBeamGZ
     ''' <param name="calType"></param>
     ''' <remarks></remarks>
     Public Overrides Sub Calc(ByVal calType As Integer)
-        ' Any runtime error moves on to the next statement, so a failing step does not stop the
-        ' steps after it.
-        On Error Resume Next
+        ' Any runtime error stops the calculation and its description is shown to the user.
+        On Error GoTo ErrHandler
 
         ' This copy runs before UpdateData and CheckData, so the equal-spacing check in CheckData
         ' passes for this layout.
@@ -84,9 +83,9 @@ Partial Public Class frmBJLunKouBeamGZ
 
             Dim strExeName As String
             strExeName = app.path & "\JS.exe 709"
-            ' Shell returns without waiting for JS.exe to finish. If the file is not there after
-            ' the 500 ms pause, no report is written and nothing is shown.
-            Call Shell(strExeName, AppWinStyle.MinimizedFocus)
+            ' Shell waits for JS.exe to finish. If the file is not there after that, no report
+            ' is written and nothing is shown.
+            Call Shell(strExeName, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
 
             If Dir(getCFGPath & "CAL_XXXX.DAT", 0) <> "" Then
@@ -122,6 +121,8 @@ Partial Public Class frmBJLunKouBeamGZ
 
         End If
         Exit Sub
+ErrHandler:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "提示")
 
     End Sub
     ''' <summary>
