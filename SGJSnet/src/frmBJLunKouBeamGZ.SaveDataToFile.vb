@@ -269,8 +269,8 @@ ErrorHandler:
         ShowWord("2066")
     End Sub
     Private Sub DrawWMFPic()
-        ' Errors while drawing or loading images are skipped, so a failed draw leaves the previous
-        ' picture in place.
+        ' Errors while drawing or loading images are skipped; a failed image load leaves the beam
+        ' picture empty and the other picture in place.
         On Error Resume Next
         Dim tmppath As String
         Dim tmpval As String
@@ -314,6 +314,9 @@ ErrorHandler:
         tmpval = tmpval & ";" & FrmSecondMatterSel1.RadioGroup1.SelectedIndex
         tmpval = tmpval & ";" & "0"
 
+        Dim oldImg As Image = PictureEdit1.Image
+        PictureEdit1.Image = Nothing
+        If oldImg IsNot Nothing Then oldImg.Dispose()
         MdiMain.DRAWOUT(7, tmpval, tmppath)
 
         ' Falls back to the bitmap when no WMF file was produced.
@@ -322,7 +325,9 @@ ErrorHandler:
         Else
             PictureEdit1.Image = PictureEdit1.Image.FromFile(tmppath & "bmp\BeamLK.jpg")
         End If
+        Dim oldImg2 As Image = PictureEdit2.Image
         PictureEdit2.Image = Image.FromFile(tmppath & "bmp\BeamLK.jpg")
+        If oldImg2 IsNot Nothing AndAlso oldImg2 IsNot PictureEdit2.Image Then oldImg2.Dispose()
     End Sub
     Private Sub SpinEdit3_Leave(sender As System.Object, e As System.EventArgs) Handles SpinEdit3.Leave
         ' A pole count that differs from the one stored in mstrParam no longer matches the manual
