@@ -73,9 +73,9 @@ Partial Public Class frmBJLunKouJSJ
 
         strcmd = app.path() & "\JS.exe BJLKJSJ"
 
-        Call Shell(strcmd, vbMinimizedFocus)
+        Call Shell(strcmd, vbMinimizedFocus, True)
 
-        ' Shell returns without waiting for JS.exe, so this fixed 500 ms pause is the only wait.
+        ' Shell waits for JS.exe to exit before this fixed 500 ms pause.
         ' If CAL_XXXX.DAT is not there afterwards, the method returns with no report and no
         ' message.
         System.Threading.Thread.Sleep(500)
