@@ -53,9 +53,9 @@ Partial Public Class frmBJLunKouManTang
                     ' engine runs reflects only this run and not a stale file from an earlier one.
                     If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
                     CalculateFilePath = app.path & "\JS.exe " & "BJLKManTang"
-                    Call Shell(CalculateFilePath, AppWinStyle.MinimizedFocus)
+                    Call Shell(CalculateFilePath, AppWinStyle.MinimizedFocus, True)
 
-                    ' Shell returns without waiting for JS.exe to finish. The report is written
+                    ' Shell waits for JS.exe to finish. The report is written
                     ' only if CAL_XXXX.DAT exists after this fixed 500 ms pause.
                     Call Threading.Thread.Sleep(500)
                     '不能注释：通过生成的ATS文件是否存在判断输入数据是否合法
