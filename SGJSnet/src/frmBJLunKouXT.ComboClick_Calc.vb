@@ -531,6 +531,7 @@ Partial Public Class frmBJLunKouXT
     ''' </summary>
     Public Overrides Sub Calc(calType As Integer)
         Dim strResult As String = ""
+        Dim bm As Bitmap = Nothing
         ' Any runtime error below, including in Shell, the output writers or Kill, is shown with
         ' its message and ends the method, so every step after the failing one is skipped.
         On Error GoTo err_handle
@@ -636,9 +637,9 @@ Partial Public Class frmBJLunKouXT
             ' This is set before Shell, so the global already holds this form's variant while the
             ' calculator runs and the output is written.
             glngSign = m_glngSign
-            Call Shell(strExec)
-            ' Shell returns without waiting for JS.exe, so the result has only this half second to
-            ' appear. If it is not there yet, nothing is output and no message is shown.
+            Call Shell(strExec, AppWinStyle.MinimizedFocus, True)
+            ' Shell waits for JS.exe to exit before this short pause. If the result is not there,
+            ' nothing is output and no message is shown.
             Thread.Sleep(500)
             If Dir$(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 ' calType 1 with gblnTable set takes the picture route; every other case writes
@@ -647,7 +648,7 @@ Partial Public Class frmBJLunKouXT
                     If gblnTable = True Then '通用图形接口输出
                         ' The snapshot takes Picture1's size and is written to disk before ShowOut
                         ' is called; strResult is still empty at this point.
-                        Dim bm As New Bitmap(Picture1.Width, Picture1.Height)
+                        bm = New Bitmap(Picture1.Width, Picture1.Height)
                         Picture1.DrawToBitmap(bm, Picture1.ClientRectangle)
                         bm.Save(getCFGPath() & "\bmp\XuanTiao.bmp")
                         ShowOut(GetProInfo, "20024", strResult)
@@ -669,6 +670,7 @@ Partial Public Class frmBJLunKouXT
         ' This keeps a successful run from falling through into the error message.
         Exit Sub
 err_handle:
+        If bm IsNot Nothing Then bm.Dispose()
         MsgBox(Err.Description)
     End Sub
 
