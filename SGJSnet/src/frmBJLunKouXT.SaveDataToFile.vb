@@ -368,6 +368,7 @@ errs:
         ' A failure partway through leaves the file holding only the lines written before it, and
         ' the caller gets False.
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
+        If i <> 0 Then FileClose(i)
         Return (False)
     End Function
 
