@@ -37,9 +37,9 @@ Partial Public Class frmBJLunKouZCJA
                 If Not Dir$(getCFGPath() & "CAL_XXXX.DAT") = "" Then Kill((getCFGPath() & "CAL_XXXX.DAT"))
 
                 strComName = app.Path & "\JS.exe" & " 708"
-                ' Shell does not wait for JS.exe to finish, so only the file's presence after the
-                ' 500 ms pause decides whether a report is written.
-                Shell(strComName, AppWinStyle.MinimizedFocus)
+                ' Shell waits for JS.exe to finish, so the file's presence after it returns
+                ' decides whether a report is written.
+                Shell(strComName, AppWinStyle.MinimizedFocus, True)
                 System.Threading.Thread.Sleep(500)
 
                 If Not Dir$(getCFGPath() & "CAL_XXXX.DAT") = "" Then
