@@ -559,7 +559,7 @@ Partial Class frmBaoPoGeneral
         Me.PopupContainerEdit13.Properties.DisplayFormat.FormatType = DevExpress.Utils.FormatType.Numeric
         Me.PopupContainerEdit13.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.PopupContainerEdit13.Properties.Mask.UseMaskAsDisplayFormat = True
-        Me.PopupContainerEdit13.Properties.PopupControl = Me.PopupContainerControl3
+        Me.PopupContainerEdit13.Properties.PopupControl = Me.PopupContainerControl13
         Me.PopupContainerEdit13.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
         Me.PopupContainerEdit13.Size = New System.Drawing.Size(22, 22)
         Me.PopupContainerEdit13.TabIndex = 339
@@ -1503,6 +1503,7 @@ Partial Class frmBaoPoGeneral
         Me.PopupContainerEdit2.Properties.Mask.EditMask = "f"
         Me.PopupContainerEdit2.Properties.Mask.MaskType = DevExpress.XtraEditors.Mask.MaskType.Numeric
         Me.PopupContainerEdit2.Properties.Mask.UseMaskAsDisplayFormat = True
+        Me.PopupContainerEdit2.Properties.PopupControl = Me.PopupContainerControl3
         Me.PopupContainerEdit2.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.Standard
         Me.PopupContainerEdit2.Size = New System.Drawing.Size(101, 22)
         Me.PopupContainerEdit2.TabIndex = 335
