@@ -83,9 +83,9 @@ Partial Public Class frmBeamA
 
             Dim strCmd As String
             strCmd = app.path & "\JS.exe 707"
-            Shell(strCmd, AppWinStyle.MinimizedFocus)
-            ' Shell returns without waiting for JS.exe, so the report is produced only if
-            ' CAL_XXXX.DAT exists after this half-second pause.
+            Shell(strCmd, AppWinStyle.MinimizedFocus, True)
+            ' Shell waits for JS.exe to exit, so the report is produced only if
+            ' CAL_XXXX.DAT exists once the engine has finished.
             Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT", FileAttribute.Normal) <> "" Then
                 ' Only calType 1 with gblnTable set skips the report; every other case writes it.
