@@ -102,7 +102,7 @@ Partial Public Class frmBeamGZ
             TextEdit18.Enabled = True
             TextEdit19.Enabled = True
         End If
-        If ComboBoxEdit1.SelectedIndex = 0 Or 1 Or 3 Then
+        If ComboBoxEdit1.SelectedIndex = 0 Or ComboBoxEdit1.SelectedIndex = 1 Or ComboBoxEdit1.SelectedIndex = 3 Then
             Wind_JSJ1.CheckEdit1.Visible = True
         Else
             Wind_JSJ1.CheckEdit1.Visible = False
@@ -263,7 +263,12 @@ Partial Public Class frmBeamGZ
         ' Loads the picture only when the file exists, so a missing file leaves the current image
         ' unchanged.
         If Dir(strPath + "yCAL_BEAM_H.WMF") <> "" Then
-            PictureEdit1.Image = System.Drawing.Image.FromFile(strPath & "yCAL_BEAM_H.WMF")
+            Dim oldImage As System.Drawing.Image = PictureEdit1.Image
+            Dim newImage As System.Drawing.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(strPath & "yCAL_BEAM_H.WMF")))
+            If newImage IsNot Nothing Then
+                PictureEdit1.Image = newImage
+                If oldImage IsNot Nothing AndAlso oldImage IsNot newImage Then oldImage.Dispose()
+            End If
         End If
 
     End Sub
