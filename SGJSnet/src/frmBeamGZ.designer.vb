@@ -1149,7 +1149,7 @@ Partial Class frmBeamGZ
         Me.ComboBoxEdit5.Properties.Appearance.Font = New System.Drawing.Font("宋体", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(134, Byte))
         Me.ComboBoxEdit5.Properties.Appearance.Options.UseFont = True
         Me.ComboBoxEdit5.Properties.Buttons.AddRange(New DevExpress.XtraEditors.Controls.EditorButton() {New DevExpress.XtraEditors.Controls.EditorButton(DevExpress.XtraEditors.Controls.ButtonPredefines.Combo)})
-        Me.ComboBoxEdit5.Properties.Items.AddRange(New Object() {"            .Add(""国家规程"")", "            .Add(""上海地方规程"")"})
+        Me.ComboBoxEdit5.Properties.Items.AddRange(New Object() {"国家规程", "上海地方规程"})
         Me.ComboBoxEdit5.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.HideTextEditor
         Me.ComboBoxEdit5.Size = New System.Drawing.Size(403, 18)
         Me.ComboBoxEdit5.TabIndex = 81
