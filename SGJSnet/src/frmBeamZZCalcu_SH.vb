@@ -86,8 +86,8 @@ Partial Public Class frmBeamZZCalcu_SH
             ' needs only a diameter, so the height field is disabled and the width label is
             ' renamed.
             If ComboBoxEdit2.SelectedIndex = 0 Then
-                Label20.Enabled = True
-                TextEdit16.Enabled = True
+                Label20.Enabled = (ComboBoxEdit1.SelectedIndex = 2)
+                TextEdit16.Enabled = (ComboBoxEdit1.SelectedIndex = 2)
                 Label17.Text = "梁模板顶撑的截面宽度(mm)"
             Else
                 Label20.Enabled = False
@@ -174,10 +174,10 @@ Partial Public Class frmBeamZZCalcu_SH
             Kill(getCFGPath + "CAL_XXXX.DAT")
         End If
         strReTempFile = app.path + "\JS.exe 02"
-        ' Shell returns at once without waiting for the engine. The only wait is the fixed 500 ms
-        ' pause. If CAL_XXXX.DAT is not there by then, the method returns with no message and the
-        ' input files stay on disk.
-        Shell(strReTempFile, AppWinStyle.MinimizedFocus)
+        ' Shell waits for the engine to finish before the result file is checked. If CAL_XXXX.DAT
+        ' is not there by then, the method returns with no message and the input files stay on
+        ' disk.
+        Shell(strReTempFile, AppWinStyle.MinimizedFocus, True)
         System.Threading.Thread.Sleep(500)
         If Dir(getCFGPath + "CAL_XXXX.DAT") <> "" Then
             If calType = 1 Then
@@ -346,6 +346,7 @@ Partial Public Class frmBeamZZCalcu_SH
         FileClose(ll_fh)
         Exit Function
 lcErr:
+        If ll_fh <> 0 Then FileClose(ll_fh)
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         Return (False)
     End Function
@@ -353,11 +354,13 @@ lcErr:
     Private Sub PopupContainerEdit1_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PopupContainerEdit1.Popup
         ' An exact compare is enough because only 1.4 or 1.3 is ever assigned. The initial 0
         ' selects the second option.
+        RemoveHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
         If m_fLiveL_XiShu = 1.4 Then
             RadioGroup1.SelectedIndex = 0
         Else
             RadioGroup1.SelectedIndex = 1
         End If
+        AddHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
     End Sub
 
     Private Sub RadioGroup1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioGroup1.SelectedIndexChanged
