@@ -80,7 +80,7 @@ Partial Public Class frmBigBeamCM
         End If
         '''内龙骨选择方管时,其宽度必需大于厚度
         If ComboBoxEdit4.SelectedIndex = 7 Then
-            If mdlPublic.c2dbl(CStr(TextEdit10.Text < TextEdit12.Text)) Then
+            If mdlPublic.c2dbl(TextEdit10.Text) < mdlPublic.c2dbl(TextEdit12.Text) Then
                 MsgBox("内龙骨方钢管的宽度必需大于厚度!", MsgBoxStyle.OkOnly, "提示")
                 TextEdit12.Focus()
                 Exit Function
@@ -88,7 +88,7 @@ Partial Public Class frmBigBeamCM
         End If
         '''外龙骨选择方管时,其宽度必需大于厚度
         If ComboBoxEdit7.SelectedIndex = 7 Then
-            If mdlPublic.c2dbl(CStr(TextEdit15.Text < TextEdit13.Text)) Then
+            If mdlPublic.c2dbl(TextEdit15.Text) < mdlPublic.c2dbl(TextEdit13.Text) Then
                 MsgBox("外龙骨方钢管的宽度必需大于厚度!", MsgBoxStyle.OkOnly, "提示")
                 TextEdit13.Focus()
                 Exit Function
@@ -286,10 +286,10 @@ Partial Public Class frmBigBeamCM
             Kill(mdlPublic.getCFGPath & "CAL_XXXX.DAT")
         End If
         strTemp = mdlPublic.app.path & "\JS.exe 22"
-        ' With Wait set to False, Shell returns at once. The check below only sees output the
-        ' engine has written within the 500 ms sleep. Otherwise nothing is printed and no files
+        ' With Wait set to True, Shell returns once the engine has exited. The check below sees
+        ' the output the engine has written. Otherwise nothing is printed and no files
         ' are removed.
-        Shell(strTemp, AppWinStyle.MinimizedFocus, False)
+        Shell(strTemp, AppWinStyle.MinimizedFocus, True)
         Thread.Sleep(500)
         If Dir(mdlPublic.getCFGPath & "CAL_XXXX.DAT") <> "" Then
             ' Only calType 1 with gblnTable shows the table. Every other case writes the report
