@@ -378,6 +378,8 @@ Partial Public Class frmBigBeamCM
             TextEdit11.Enabled = False
             Label18.Enabled = False
             Label19.Enabled = False
+            TextEdit12.Enabled = False
+            Label20.Enabled = False
         End If
         ' ComboBoxEdit7 follows the same rule: indexes 0 and 7 keep TextEdit14 and TextEdit15, and
         ' all others keep the ComboBoxEdit6 list.
@@ -461,7 +463,9 @@ Partial Public Class frmBigBeamCM
         ' The image is loaded only when the file exists, so an earlier error does not lead to a
         ' second failure here.
         If Dir(pathDoc & "CA_BEAM_H.WMF") <> "" Then
-            PictureEdit1.Image = Image.FromFile(pathDoc & "CA_BEAM_H.WMF")
+            Dim oldImage As Image = PictureEdit1.Image
+            PictureEdit1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(pathDoc & "CA_BEAM_H.WMF")))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 End Class
