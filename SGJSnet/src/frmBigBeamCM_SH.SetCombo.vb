@@ -426,7 +426,9 @@ Partial Public Class frmBigBeamCM_SH
         Call MdiMain.DRAWOUT(1, tStr, strDirectory)
         ' Only replaces the picture when the file exists. Otherwise the old image stays.
         If Dir(tmpStr & "CA_BEAM_H.WMF") <> "" Then
-            PictureEdit1.Image = System.Drawing.Image.FromFile(tmpStr & "CA_BEAM_H.WMF")
+            Dim oldImg As System.Drawing.Image = PictureEdit1.Image
+            PictureEdit1.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(tmpStr & "CA_BEAM_H.WMF")))
+            If oldImg IsNot Nothing Then oldImg.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -500,7 +502,7 @@ Partial Public Class frmBigBeamCM_SH
         ' The width-against-thickness rule applies only to support type 7, the only type whose
         ' thickness field is enabled.
         If ComboBoxEdit4.SelectedIndex = 7 Then
-            If c2dbl(TextEdit10.Text < TextEdit12.Text) <> 0 Then
+            If c2dbl(TextEdit10.Text) < c2dbl(TextEdit12.Text) Then
                 MsgBox("内龙骨方钢管的宽度必需大于厚度!", MsgBoxStyle.OkOnly, "提示")
                 TextEdit12.Focus()
                 Exit Function
@@ -508,7 +510,7 @@ Partial Public Class frmBigBeamCM_SH
         End If
         If ComboBoxEdit7.SelectedIndex = 7 Then
 
-            If c2dbl(TextEdit15.Text < TextEdit13.Text) <> 0 Then
+            If c2dbl(TextEdit15.Text) < c2dbl(TextEdit13.Text) Then
                 MsgBox("外龙骨方钢管的宽度必需大于厚度!", MsgBoxStyle.OkOnly, "提示")
                 TextEdit13.Focus()
                 Exit Function
