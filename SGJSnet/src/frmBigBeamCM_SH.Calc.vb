@@ -77,9 +77,9 @@ Partial Public Class frmBigBeamCM_SH : Inherits BaseForm
             Kill(mdlPublic.getCFGPath() & "CAL_XXXX.DAT")
         End If
         result = app.path & "\JS.exe 22"
-        ' Shell does not wait for the engine. The pause gives it 500 ms to write CAL_XXXX.DAT. If
+        ' Shell waits for the engine to exit, so CAL_XXXX.DAT is written before the check. If
         ' the file is not there by then, no result is shown and no message appears.
-        Call Shell(result, AppWinStyle.MinimizedFocus, False)
+        Call Shell(result, AppWinStyle.MinimizedFocus, True)
         Threading.Thread.Sleep(500)
 
         If Dir$(mdlPublic.getCFGPath() & "CAL_XXXX.DAT") <> "" Then
