@@ -260,7 +260,7 @@ Partial Public Class frmBigBeamCM_SH
 
         End If
 
-        PrintLine(ff, formatStr(getdata(FindValue("大梁侧模上下位置考虑压角龙骨")), 15, "#"))
+        PrintLine(ff, formatStr(getdata(FindValue(If(glngSign = 31, "大梁侧模上下位置考虑压角龙骨", "墙梁侧模上下位置考虑压角龙骨"))), 15, "#"))
         PrintLine(ff, formatStr(getdata(FindValue("结构重要性系数")), 15, "#"))
         gfImp_XiShu = c2dbl(getdata(FindValue("结构重要性系数")))
 
