@@ -13,11 +13,13 @@ Partial Public Class frmBigBeamCM_SH
     Private Sub PopupContainerEdit1_Popup(sender As Object, e As EventArgs) Handles PopupContainerEdit1.Popup
         ' Only a factor of exactly 1.4 selects item 0; any other value, including the unset
         ' default 0, shows 1.3.
+        RemoveHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
         If Me.m_fLiveL_XiShu = 1.4 Then
             Me.RadioGroup1.SelectedIndex = 0
         Else
             Me.RadioGroup1.SelectedIndex = 1
         End If
+        AddHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
     End Sub
 
     Private Sub RadioGroup1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles RadioGroup1.SelectedIndexChanged
