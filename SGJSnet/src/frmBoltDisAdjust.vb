@@ -186,7 +186,7 @@ Partial Public Class frmBoltDisAdjust
 
 
     Private Sub TextEdit1_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextEdit1.Leave
-        If Me.TextEdit1.Text.IndexOf("，") <> 0 Then
+        If Me.TextEdit1.Text.IndexOf("，") <> -1 Then
             Me.TextEdit1.Text = Me.TextEdit1.Text.Replace("，", ",")
             DealPic()
             Picture1.Refresh()
