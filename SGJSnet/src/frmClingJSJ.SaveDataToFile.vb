@@ -124,10 +124,13 @@ errhand:
         UpdateData(True, Me)
         If SaveDataToFile_M() Then
             path = app.path & "\JS.exe 101"
-            ' Shell is called with Wait set to False and returns at once. The 500 ms sleep gives
-            ' JS.exe time to write its pictures before loadMainPic reads them. Nothing checks that
-            ' the engine has finished.
-            Shell(path, AppWinStyle.MinimizedFocus, False)
+            ' The current pictures are released first so that JS.exe can overwrite its files.
+            ' Shell is called with Wait set to True and returns only when JS.exe has exited, so
+            ' its pictures are written before loadMainPic reads them. The 500 ms sleep follows.
+            ReleasePic(PictureEdit1)
+            ReleasePic(PictureEdit2)
+            ReleasePic(PictureEdit3)
+            Shell(path, AppWinStyle.MinimizedFocus, True)
             Threading.Thread.Sleep(500)
             Call loadMainPic()
         End If
@@ -144,6 +147,11 @@ errhand:
         PictureEdit3.Image = Image.FromFile(filepath & "Kuang2_LBEAM.WMF")
         PictureEdit1.Image = Image.FromFile(filepath & "Kuang1_LBEAM.WMF")
         PictureEdit2.Image = Image.FromFile(filepath & "bmp\35.0.6.bmp")
+    End Sub
+    Private Sub ReleasePic(ByVal pe As DevExpress.XtraEditors.PictureEdit)
+        Dim old As Image = pe.Image
+        pe.Image = Nothing
+        If old IsNot Nothing Then old.Dispose()
     End Sub
     ''' <summary>
     ''' Writes CAL_ToolJSJ_SP_Frame.DAT in the same padded, position-based format: the constant 2
