@@ -340,9 +340,10 @@ Err_Handle:
 
         FileClose(iFileNoCLING)
         Exit Function
-' Unlike SaveDataToFile, no message is shown here. The caller only sees False and silently skips
-' the calculation.
+' As in SaveDataToFile, the error message is shown here before False is returned and the caller
+' skips the calculation.
 Err_Handle:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         SaveDataToFile_M = False
         FileClose(iFileNoCLING)
     End Function
