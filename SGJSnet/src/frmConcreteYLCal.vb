@@ -1,5 +1,6 @@
 Partial Public Class frmConcreteYLCal
     Dim mVal As Integer
+    Dim mPic As System.Drawing.Image
 
     Private Sub loadpic()
         Dim mypath As String
@@ -11,7 +12,12 @@ Partial Public Class frmConcreteYLCal
         Else
             mypath = mypath & "/bmp/"
         End If
-        PictureEdit1.Image = System.Drawing.Image.FromFile(mypath & "WLOAD.bmp")
+        Dim oldPic As System.Drawing.Image = mPic
+        Using img As System.Drawing.Image = System.Drawing.Image.FromFile(mypath & "WLOAD.bmp")
+            mPic = New System.Drawing.Bitmap(img)
+        End Using
+        PictureEdit1.Image = mPic
+        If oldPic IsNot Nothing Then oldPic.Dispose()
 
     End Sub
 
@@ -30,6 +36,13 @@ Partial Public Class frmConcreteYLCal
 
     Private Sub frmConcreteYLCal_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
         loadpic()
+    End Sub
+
+    Private Sub frmConcreteYLCal_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
+        If mPic IsNot Nothing Then
+            mPic.Dispose()
+            mPic = Nothing
+        End If
     End Sub
 
     Private Sub SimpleButton1_Click(ByVal sender As Object, ByVal e As EventArgs) Handles SimpleButton1.Click
@@ -137,9 +150,13 @@ Partial Public Class frmConcreteYLCal
             TextEdit2.Enabled = True
         Else
             TextEdit3.Enabled = True
-            ' t0 is derived once, when the box is unchecked, and does not follow later edits to T.
+            ' t0 is derived from T while the box is unchecked, and follows later edits to T.
             TextEdit2.Text = Format(200 / (Val(TextEdit3.Text) + 15), "##0.00")
         End If
 
+    End Sub
+
+    Private Sub TextEdit3_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles TextEdit3.TextChanged
+        If Not CheckBox2.Checked Then TextEdit2.Text = Format(200 / (Val(TextEdit3.Text) + 15), "##0.00")
     End Sub
 End Class
