@@ -185,6 +185,7 @@ Err_Handle:
 
                 ' The equivalent-age method always fits from test cubes, so the regression choice
                 ' is locked.
+                Me.cbo_ab.SelectedIndex = 0
                 Me.cbo_ab.Enabled = False
                 Me.fra_ab1.Visible = True
                 Me.fra_ab2.Visible = False
@@ -402,7 +403,7 @@ Err_Handle:
                 ' Column 7 is (T+15)·t for each interval. With the sample log the intervals give
                 ' 64, 76, 86, 92, 98, 106 and 1430 (40 °C for 26 h), so M = 1952 °C·h.
                 For i = 1 To dt2.Rows.Count - 1
-                    sum_M = sum_M + dt2.Rows(i).Item(7).ToString
+                    sum_M = sum_M + Val(dt2.Rows(i).Item(7).ToString)
                 Next
                 m_d = sum_M
                 Me.lblCSD.Text = Format(m_d, "0.000000")
