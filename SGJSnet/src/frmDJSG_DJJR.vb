@@ -4,8 +4,8 @@ Partial Public Class frmDJSG_DJJR
 
     Private Sub cmdCal_Click(sender As Object, e As EventArgs) Handles cmdCal.Click
         ' Val turns empty or non-numeric text into 0, and Double division by zero gives Infinity
-        ' or NaN without raising an error, so blank inputs reach the result labels instead of this
-        ' handler.
+        ' or NaN without raising an error, so the results are checked and sent to this handler
+        ' when they are not finite.
         On Error GoTo ErrorHandle
         Dim qz As Double               '     qz――――混凝土加热养护所需热量(kJ)
         Dim t As Double                '      t――――混凝土加热养护所需时间(h)
@@ -28,12 +28,13 @@ Partial Public Class frmDJSG_DJJR
         h = Val(h_c.Text)
         d = Val(d_c.Text)
         re = Val(r_c.Text)
-        p1 = qz / (3.617 * t)
-        ' p2 is p1 spread over the volume v.
+        p1 = 1.25 * qz / (3.617 * t)
+        ' p2 is the power without the 1.25 factor, spread over the volume v.
         p2 = qz / (3.617 * t * v)
         ' With the defaults, ln(0.075/π/0.006) = 1.381 and πb/h = 15.08, so p3 = 0.314159·65² /
         ' (0.36·0.075·500·16.46) = 5.97.
         p3 = 0.314159 * u ^ 2 / (b * h * re * (Math.Log(h / 3.14159 / d) + 3.14159 * b / h))
+        If Double.IsNaN(p1 + p2 + p3) OrElse Double.IsInfinity(p1 + p2 + p3) Then GoTo ErrorHandle
         p1_c.Text = Format(p1, "###0.00")
         p2_c.Text = Format(p2, "###0.00")
         p3_c.Text = Format(p3, "###0.00")
