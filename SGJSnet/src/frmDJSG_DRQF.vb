@@ -35,6 +35,9 @@ Partial Public Class frmDJSG_DRQF
         XtraTabControl1.TabPages(1).PageEnabled = True
         XtraTabControl1.TabPages(2).PageEnabled = False
         XtraTabControl1.TabPages(3).PageEnabled = False
+        cmdOutPut_0.Enabled = False
+        cmdOutPut_1.Enabled = False
+        cmdOutPut_3.Enabled = False
         ' Every step deletes and rewrites both temp files. They hold only the latest step's
         ' values, one per line in this order.
         strTmpTxtNm = app.path & "\tmppara.tmp"
