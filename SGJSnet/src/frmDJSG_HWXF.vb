@@ -18,12 +18,13 @@ Partial Public Class frmDJSG_HWXF
 
         '输入数据赋值
         Dim q, t_s, d, v, lmd, F, lmd_m, P, l As Double
-        ' Val returns 0 for text with no leading number, so bad input raises no error here.
-        q = Val(q_c.Text)
+        ' Val returns 0 for text with no leading number, so bad input raises no error there;
+        ' CDbl raises an error for the heat and wavelength fields.
+        q = CDbl(q_c.Text)
         t_s = Val(ts_c.Text)
         d = Val(d_c.Text)
         v = Val(v_c.Text)
-        lmd = Val(lmd_c.Text)
+        lmd = CDbl(lmd_c.Text)
 
         '计算
         lmd_m = 2897 / lmd
