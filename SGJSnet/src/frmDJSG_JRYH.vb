@@ -64,8 +64,8 @@ Partial Public Class frmDJSG_JRYH
                 ' With the defaults, (20 - 10) / 5 = 2.00 h. Val turns a blank or non-numeric
                 ' field into 0, so a zero rate gives Infinity or NaN instead of reaching mndErr.
                 j = (i - m) / n        '计算升温养护时间
-                ' The result is copied to pages 2 and 4 only in this case. The back-calculations
-                ' below leave t1_cc and t1_ccc unchanged.
+                ' The result is copied to pages 2 and 4 here. After the Select the heating time is
+                ' copied again, so the back-calculations below pass on the entered value as well.
                 t1_c.Text = Format(j, "###0.00")
                 t1_cc.Text = Format(j, "###0.00")
                 t1_ccc.Text = Format(j, "###0.00")
@@ -92,6 +92,8 @@ Partial Public Class frmDJSG_JRYH
                 strExpName = "d2.1.4.bmp"
                 PrintLine(intFileNum, "升温养护速度 = " & v1_c.Text)
         End Select
+        t1_cc.Text = t1_c.Text
+        t1_ccc.Text = t1_c.Text
         '结果
         tz_c.Text = ""
         FileClose(intFileNum)
@@ -135,6 +137,7 @@ mndErr:
         k = Val(ts_c.Text)
         p1 = Val(p1_c.Text)
         p2 = Val(p2_c.Text)
+        cmdOutPut_0.Enabled = False
 
         strExpName = ""        '定义输出图片名
         '给临时文件tmpresult赋值
@@ -207,6 +210,7 @@ mndErr:
         u = (i - j) / m        '计算降温养护时间
         t3_c.Text = Format(u, "###0.00")
         t3_ccc.Text = Format(u, "###0.00")
+        cmdOutPut_0.Enabled = False
         tz_c.Text = ""
         XtraTabControl1.TabPages(3).PageEnabled = True
 
@@ -260,6 +264,7 @@ mndErr:
         ' Str puts a leading space before non-negative numbers, so this text starts with " " where
         ' the other results use Format.
         tz_c.Text = Str(u)
+        cmdOutPut_0.Enabled = False
 
         strExpName = ""        '定义输出图片名
         '给临时文件tmppara赋值
@@ -295,7 +300,7 @@ mndErr:
     Private Sub cmdOutPut_0_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOutPut_0.Click
         Tag = "yhsj1"
         ' strExpName and both temporary files are shared by every page. They hold whatever the
-        ' most recent calculation wrote, which may belong to another page.
+        ' most recent calculation wrote, so this button is disabled whenever another page calculates.
         gclsOutPut.WriteBook(app.path() & "\bmp\", app.path() & "\", 100, Me, strExpName)
     End Sub
     Private Sub cmdOutPut_1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOutPut_1.Click
