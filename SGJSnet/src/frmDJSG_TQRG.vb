@@ -38,6 +38,7 @@ Partial Public Class frmDJSG_TQRG
         kp = Val(kp_c.Text)     '传热系数
         tq = Val(tq_c.Text)     '室外大气温度
         r = Val(r_c.Text)       '孔道直径
+        If r = 0 Or tk = th Then GoTo err_cmdCal
         ' With the default 76000 kJ this gives 1.25 * 76000 / 2500 = 38 kg.
         Qz = 1.25 * qh / 2500   '蒸气用量
         ' With the defaults, 20 * 0.17 * (45 - (-10)) / (31.39 * (70 - 45)) = 187 / 784.75, about
