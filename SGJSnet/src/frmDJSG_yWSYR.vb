@@ -53,13 +53,14 @@ Partial Public Class frmDJSG_yWSYR
         ' average of about 6.80 ℃.
         seta = w * k * Ms / (Vce * Cc * Pc)
         ' When Vce·Cc·Pc equals w·k·Ms the divisor is zero, and Single division then yields
-        ' Infinity or NaN without raising, so errmsg is not reached.
+        ' Infinity or NaN without raising, so such results are sent to errmsg below.
         fai = Vce * Qce * Ce / (Vce * Cc * Pc - w * k * Ms)
         eta = t3 - Ta + fai
         ' tmpTm is the temperature at t3Hours and is shown in Label2_3 beside the T4 caption,
         ' while tmpT4 is the mean over the curing time and is shown in Label2_4 beside Tm.
         tmpTm = eta * Math.Exp(-(seta) * Vce * t3Hours) - fai * Math.Exp(-(Vce) * t3Hours) + Ta
         tmpT4 = (fai * Math.Exp(-(Vce) * t3Hours) - eta * Math.Exp(-(seta) * Vce * t3Hours) / (seta) + eta / (seta) - fai) / (Vce * t3Hours) + Ta
+        If Not (zIsFinite(seta) AndAlso zIsFinite(fai) AndAlso zIsFinite(eta) AndAlso zIsFinite(tmpTm) AndAlso zIsFinite(tmpT4)) Then GoTo errmsg
 
         Label2_0.Text = Format(seta, "####0.000")
         Label2_1.Text = Format(fai, "####0.000")
@@ -108,4 +109,7 @@ errmsg:
     Private Sub cmdExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExit.Click
         Me.Close()
     End Sub
+    Private Function zIsFinite(ByVal v As Single) As Boolean
+        Return Not (Single.IsNaN(v) OrElse Single.IsInfinity(v))
+    End Function
 End Class
