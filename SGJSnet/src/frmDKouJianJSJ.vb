@@ -74,11 +74,14 @@ Partial Public Class frmDKouJianJSJ
             strPath += "/bmp/"
         End If
 
+        Dim oldPic1 As Image = PictureEdit1.Image
+        Dim oldPic2 As Image = PictureEdit2.Image
         If m_PK_WK = 0 Then
             PictureEdit2.Image = Image.FromFile(strPath & "小横杆在上.jpg")
         Else
             PictureEdit2.Image = Image.FromFile(strPath & "WK-JSJ-1.bmp")
         End If
+        If oldPic2 IsNot Nothing AndAlso oldPic2 IsNot PictureEdit2.Image Then oldPic2.Dispose()
 
         ' The tie connection index selects the picture, the name and the rectangle. These are
         ' later written as strPicName and strOther. Cases 0 to 2 also depend on the row type,
@@ -147,6 +150,7 @@ Partial Public Class frmDKouJianJSJ
 
 
         End Select
+        If oldPic1 IsNot Nothing AndAlso oldPic1 IsNot PictureEdit1.Image Then oldPic1.Dispose()
     End Sub
 
     Private Sub ComboBoxEdit2_EditValueChanged(sender As Object, e As EventArgs) Handles ComboBoxEdit2.EditValueChanged
@@ -410,21 +414,20 @@ Partial Public Class frmDKouJianJSJ
         strString = getData(strValue)
         strHi = ""
         For i = 1 To getNumStr(strString, ",")
-            ' CInt(True) is -1, so an entry with a fractional part lowers its step count by one.
-            ' The fraction is tested on the entry itself, not on the quotient. Example: entries
-            ' "9,4.5" with a step of "1.5" give 9/1.5 = 6 and Int(3) - 1 = 2.
-            If Int(c2dbl(GetSubStr(strString, i, ","))) < c2dbl(GetSubStr(strString, i, ",")) Then
+            ' A quotient with a fractional part is rounded up to the next whole step; rounding to
+            ' six places keeps 8.4/1.2 at 7. Example: "9,4.5" with a step of "1.5" give 6 and 3.
+            If Int(c2dbl(GetSubStr(strString, i, ",")) / dlbhi) < Math.Round(c2dbl(GetSubStr(strString, i, ",")) / dlbhi, 6) Then
                 blnQiao = True
             Else
                 blnQiao = False
             End If
             If strHi = "" Then
-                strHi = Int(c2dbl(GetSubStr(strString, i, ",")) / dlbhi) + CInt(blnQiao)
+                strHi = Int(c2dbl(GetSubStr(strString, i, ",")) / dlbhi) - CInt(blnQiao)
             Else
                 ' Str puts a leading space before a non-negative number, while the first item has
-                ' none. So "9,4.5" becomes "6, 2", and the reader of hii must accept spaces after
+                ' none. So "9,4.5" becomes "6, 3", and the reader of hii must accept spaces after
                 ' commas.
-                strHi = strHi & "," & Str(Int(c2dbl(GetSubStr(strString, i, ",")) / dlbhi) + CInt(blnQiao))
+                strHi = strHi & "," & Str(Int(c2dbl(GetSubStr(strString, i, ",")) / dlbhi) - CInt(blnQiao))
             End If
         Next
         objINI.WriString("hii", strHi)
@@ -434,18 +437,18 @@ Partial Public Class frmDKouJianJSJ
         strString = getData(strValue)
         strBi = ""
         For i = 1 To getNumStr(strString, ",")
-            If Int(c2dbl(GetSubStr(strString, i, ","))) < c2dbl(GetSubStr(strString, i, ",")) Then
+            If Int(c2dbl(GetSubStr(strString, i, ",")) / dlbui) < Math.Round(c2dbl(GetSubStr(strString, i, ",")) / dlbui, 6) Then
                 blnQiao = True
             Else
                 blnQiao = False
             End If
             If strBi = "" Then
-                strBi = Int(c2dbl(GetSubStr(strString, i, ",")) / dlbui) + CInt(blnQiao)
+                strBi = Int(c2dbl(GetSubStr(strString, i, ",")) / dlbui) - CInt(blnQiao)
             Else
-                strBi = strBi & "," & Str(Int(c2dbl(GetSubStr(strString, i, ",")) / dlbui) + CInt(blnQiao))
+                strBi = strBi & "," & Str(Int(c2dbl(GetSubStr(strString, i, ",")) / dlbui) - CInt(blnQiao))
             End If
         Next
-        objINI.WriString("bii", strString)
+        objINI.WriString("bii", strBi)
 
         strValue = FindValue("扣件式连墙件布置", "")
         strString = getData(strValue)
