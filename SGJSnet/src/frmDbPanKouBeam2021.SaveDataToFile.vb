@@ -413,7 +413,9 @@ L0:
         ' The picture is replaced only if DRAWOUT produced the WMF file.
         If Dir(strPath & "yCAL_BEAM_H.WMF") <> "" Then
             '设置picturebox的照片
-            PictureEdit1.Image = Image.FromFile(strPath & "yCAL_BEAM_H.WMF")
+            Dim oldImage As Image = PictureEdit1.Image
+            PictureEdit1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(strPath & "yCAL_BEAM_H.WMF")))
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureEdit1.Image Then oldImage.Dispose()
         End If
 
 
