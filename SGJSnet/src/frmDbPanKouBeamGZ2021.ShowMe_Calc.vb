@@ -100,9 +100,9 @@ Partial Public Class frmDbPanKouBeamGZ2021
         ' run wrote it.
         If Not (Dir(getCFGPath() + "CAL_XXXX.DAT") = "") Then Kill(getCFGPath() + "CAL_XXXX.DAT")
         Dim strFileNameTemp As String = app.path() + "\JS.exe PKBEAMGZ"
-        ' The engine is started without waiting. A report follows only if the result file exists
-        ' after the 500 ms pause; a slower run produces none.
-        Shell(strFileNameTemp, AppWinStyle.MinimizedFocus, False)
+        ' The engine is run and waited on until it exits. A report follows only if the result file
+        ' exists after the 500 ms pause that follows.
+        Shell(strFileNameTemp, AppWinStyle.MinimizedFocus, True)
         System.Threading.Thread.Sleep(500)
 
         If Not (Dir(getCFGPath() + "CAL_XXXX.DAT") = "") Then
