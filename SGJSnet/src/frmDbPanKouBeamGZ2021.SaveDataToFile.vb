@@ -319,7 +319,7 @@ L0:
             Else
                 path = path & "\bmp\"
             End If
-            PictureEdit1.Image = System.Drawing.Image.FromFile(path & "pk_bmp.bmp")
+            SetPreviewImage(path & "pk_bmp.bmp")
 
         Else
             lng = 0
@@ -360,9 +360,15 @@ L0:
             ' The image is replaced only when the drawing file exists. Otherwise the previous
             ' preview stays.
             If Dir(path & "yCAL_BEAM_H.WMF") <> "" Then
-                PictureEdit1.Image = System.Drawing.Image.FromFile(path & "yCAL_BEAM_H.WMF")
+                SetPreviewImage(path & "yCAL_BEAM_H.WMF")
             End If
         End If
+    End Sub
+    Private Sub SetPreviewImage(ByVal file As String)
+        ' The image is read into memory so the file stays free for the next drawing.
+        Dim old As System.Drawing.Image = PictureEdit1.Image
+        PictureEdit1.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(file)))
+        If old IsNot Nothing Then old.Dispose()
     End Sub
     Private Sub SpinEdit3_Leave(sender As Object, e As EventArgs) Handles SpinEdit3.Leave
         ' When the count no longer matches the one stored in mstrParam, a manual spacing no longer
