@@ -42,11 +42,15 @@ Partial Public Class frmDbPanKouJSJ2021
         If lngSign = 1 Then
             Me.Text = "插卡型钢管脚手架计算"
             Me.Label_GuiFan.Text = "规范依据:建筑施工插卡型钢管脚手架安全技术规程T/CCES 37-2022 "
+            Dim oldPic3 As Image = Me.PictureEdit3.Image
             Me.PictureEdit3.Image = Image.FromFile(path + "WK-JSJ-3.jpg")
+            If oldPic3 IsNot Nothing Then oldPic3.Dispose()
             glngSign = 101
         Else
             ' In the other variant this replaces the picture loaded by loadpic.
+            Dim oldPic2 As Image = Me.PictureEdit2.Image
             Me.PictureEdit2.Image = Image.FromFile(path + "SlabManT3.png")
+            If oldPic2 IsNot Nothing Then oldPic2.Dispose()
             glngSign = 102
         End If
         Me.MdiParent = MdiMain.frmM
@@ -95,10 +99,9 @@ Partial Public Class frmDbPanKouJSJ2021
             End If
 
             Dim strEXE As String = app.path + "\JS.exe DBJSJ"
-            ' Shell does not wait for the solver. The check below relies on the result file
-            ' appearing within the 500 ms pause, so a slower solver run is reported as a parameter
-            ' error.
-            Shell(strEXE, AppWinStyle.MinimizedFocus, False)
+            ' Shell waits for the solver to finish, so the check below sees the result file of
+            ' this run however long the solver takes.
+            Shell(strEXE, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
 
             '--------------判断JS是否在工作--------------
