@@ -52,9 +52,9 @@ Partial Public Class frmDbPanKouManTang2021
             ' result produce a report.
             If Dir(getCFGPath() & "CAL_XXXX.DAT", FileAttribute.Normal) <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             cmd = app.path() & "\JS.exe PKMANT"
-            ' Shell returns without waiting for JS.exe. The fixed 500 ms pause is the only wait.
+            ' Shell waits for JS.exe to exit before the result file is checked.
             ' If the result file is not there by then, Calc exits without a report or a message.
-            Shell(cmd, AppWinStyle.MinimizedFocus)
+            Shell(cmd, AppWinStyle.MinimizedFocus, True)
             Threading.Thread.Sleep(500)
             ' The presence of CAL_XXXX.DAT is the only success signal read from the engine.
             If Dir(SGJSnet.getCFGPath() & "CAL_XXXX.DAT", FileAttribute.Normal) <> "" Then
