@@ -146,12 +146,13 @@ Partial Public Class frmDbPanKouXT2021
     End Function
 
     ''' <summary>
-    ''' Label21, TextEdit9 and SpinEdit1 serve both CheckEdit1 and CheckEdit2; they are enabled
-    ''' first and turned off below only when neither box is checked.
+    ''' Label21, TextEdit9, Label22 and SpinEdit1 serve both CheckEdit1 and CheckEdit2; they are
+    ''' enabled first and turned off below only when neither box is checked.
     ''' </summary>
     Private Sub setControl()
         Me.Label21.Enabled = True
         Me.TextEdit9.Enabled = True
+        Me.Label22.Enabled = True
         Me.SpinEdit1.Enabled = True
 
         If CheckEdit1.Checked = False Then
