@@ -189,10 +189,10 @@ Partial Public Class frmDbPanKouXT2021
                 End If
                 ' The mode is copied to the shared glngSign before the engine and the report run.
                 glngSign = m_glngSign
-                ' Shell does not wait for JS.exe. After the fixed 500 ms pause, the report is
-                ' written only if CAL_XXXX.DAT already exists; otherwise Calc returns with no
+                ' Shell waits for JS.exe to exit. After a further 500 ms pause, the report is
+                ' written only if CAL_XXXX.DAT exists; otherwise Calc returns with no
                 ' message.
-                Shell(s, 2)
+                Shell(s, 2, True)
                 Call Sleep(500)
                 If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                     ' A drawing report is produced only when calType is 1 and gblnTable is set.
