@@ -74,9 +74,9 @@ Partial Public Class frmDbPanKouZCJ2021
         ' calculator wrote it.
         If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() + "CAL_XXXX.DAT")
         Dim shellReturn As String = app.path + "\JS.exe PKZCJ"
-        ' The calculator is started without waiting. The report is written only if CAL_XXXX.DAT
-        ' exists after the 500 ms pause below.
-        Shell(shellReturn, vbMinimizedFocus, False)
+        ' The calculator is run and waited on until it exits. The report is written only if
+        ' CAL_XXXX.DAT exists after that.
+        Shell(shellReturn, vbMinimizedFocus, True)
         System.Threading.Thread.Sleep(500)
 
         If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then
