@@ -289,6 +289,11 @@ Partial Public Class frmDiaoDian
         Exit Sub
 L0:
         Label46.Text = "计算结果"
+        Label47.Visible = False
+        Label48.Visible = False
+        TextEdit41.Visible = False
+        Label49.Visible = False
+        TextEdit42.Visible = False
     End Sub
 
     Public Overrides Sub Calc(ByVal calType As Integer)
