@@ -104,6 +104,7 @@ Partial Public Class frmDiaoDian
         End If
 
         ' If no item is selected, no case matches and the previous image stays.
+        Dim oldImage As System.Drawing.Image = Me.PictureEdit1.Image
         Select Case Me.ComboBoxEdit1.SelectedIndex
             Case 0
                 Me.PictureEdit1.Image = System.Drawing.Image.FromFile(spath + "20.5.10.bmp")
@@ -124,6 +125,9 @@ Partial Public Class frmDiaoDian
             Case 5
                 Me.PictureEdit1.Image = System.Drawing.Image.FromFile(spath + "20.5.16.bmp")
         End Select
+        If oldImage IsNot Nothing AndAlso oldImage IsNot Me.PictureEdit1.Image Then
+            oldImage.Dispose()
+        End If
 
     End Sub
     Private Sub frmDiaoDian_Load(sender As Object, e As EventArgs) Handles MyBase.Load
