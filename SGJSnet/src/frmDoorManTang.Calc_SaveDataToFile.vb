@@ -28,8 +28,8 @@ Partial Public Class frmDoorManTang
             ' The argument 201 is passed as given to JS.exe, which runs after its input file has
             ' been written.
             strExec = app.path() & "\JS.exe 201"
-            Shell(strExec, AppWinStyle.MinimizedFocus, False)
-            ' Shell is started with Wait set to False, so the calculator runs alongside this form.
+            Shell(strExec, AppWinStyle.MinimizedFocus, True)
+            ' Shell is started with Wait set to True, so Calc continues once the calculator exits.
             ' After the fixed 500 ms pause, the report is built only if CAL_XXXX.DAT already
             ' exists. Otherwise Calc ends without any message.
             Thread.Sleep(500)
