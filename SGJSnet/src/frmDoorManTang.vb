@@ -89,11 +89,16 @@ Partial Public Class frmDoorManTang
         Else
             appname = appname & "/bmp/"
         End If
-        ' Image.FromFile throws when a bitmap is missing and keeps the file open while the image
-        ' is in use.
-        PictureEdit1.Image = Image.FromFile(appname & "23.0.2.bmp")
-        PictureEdit2.Image = Image.FromFile(appname & "SlDoorM.bmp")
+        ' Image.FromFile throws when a bitmap is missing; the file is closed once its copy is made.
+        PictureEdit1.Image = LoadBmpCopy(appname & "23.0.2.bmp")
+        PictureEdit2.Image = LoadBmpCopy(appname & "SlDoorM.bmp")
     End Sub
+
+    Private Function LoadBmpCopy(ByVal path As String) As Image
+        Using img As Image = Image.FromFile(path)
+            Return New Bitmap(img)
+        End Using
+    End Function
 #End Region
     Private Sub frmDoorBeamTemplate_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         '审核标记
@@ -114,6 +119,15 @@ Partial Public Class frmDoorManTang
         Wind_JSJ1.CheckEdit1.Checked = True
         Wind_JSJ1.CheckEdit1.Visible = False
         Call loadpic()
+    End Sub
+
+    Private Sub frmDoorManTang_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Dim img1 As Image = PictureEdit1.Image
+        Dim img2 As Image = PictureEdit2.Image
+        PictureEdit1.Image = Nothing
+        PictureEdit2.Image = Nothing
+        If img1 IsNot Nothing Then img1.Dispose()
+        If img2 IsNot Nothing Then img2.Dispose()
     End Sub
 
     Private Sub ButtonEdit1_ButtonClick(ByVal sender As Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs)
