@@ -90,10 +90,9 @@ Partial Public Class frmDoorSpec
                 Kill(getCFGPath & "CAL_XXXX.DAT")
             End If
             path = app.path & "\JS.exe 18"
-            Shell(path)
-            ' Shell returns without waiting for JS.exe to finish, so the check below only sees
-            ' output written within this 500 ms pause. If the file is not there yet, no report is
-            ' produced and no temporary files are deleted.
+            Shell(path, AppWinStyle.MinimizedFocus, True)
+            ' Shell waits for JS.exe to finish, so the check below sees its complete output. If the
+            ' file is not there, no report is produced and no temporary files are deleted.
             Threading.Thread.Sleep(500)
             If Dir(getCFGPath & "CAL_XXXX.DAT", vbNormal) <> "" Then
                 ' The report is shown on screen only when calType is 1 and gblnTable is set. Every
