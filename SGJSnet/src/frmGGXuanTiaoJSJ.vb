@@ -186,9 +186,9 @@ Partial Public Class frmGGXuanTiaoJSJ
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
         ''建立数据文件
         strResult = app.path & "\JS.exe 21"
-        ' Shell returns without waiting for the solver. The only wait is the fixed 500 ms sleep
-        ' below. If the result file is not there by then, Calc ends with no report and no message.
-        Call Shell(strResult, vbMinimizedFocus)
+        ' Shell waits for the solver to exit, and the fixed 500 ms sleep follows. If the result
+        ' file is not there by then, Calc ends with no report and no message.
+        Call Shell(strResult, vbMinimizedFocus, True)
         System.Threading.Thread.Sleep(500)
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
             ' calType 1 with gblnTable goes to the table output under "20024". Every other case
@@ -473,6 +473,7 @@ Err1:
         ' support type is checked.
         Label21.Enabled = True
         TextEdit9.Enabled = True
+        Label22.Enabled = True
         SpinEdit1.Enabled = True
 
         If CheckEdit1.Checked = False Then
