@@ -138,7 +138,7 @@ Public Class clsSteelOutPut
         Qd2 = 1.5 * T * (Q3 * D + Q2 * D)
 
         '跨中弯矩和支座弯矩
-        M1 = 0.08 * Qd1 * L1 ^ 2 + 0.1 * Qd2 * L1 ^ 2
+        M1 = 0.08 * Qd1 * L1 ^ 2 + 0.101 * Qd2 * L1 ^ 2
         ' The support moment of the three-span beam is negative. Only its magnitude is compared
         ' with the midspan moment M1 to choose Mmax.
         M2 = -0.1 * Qd1 * L1 ^ 2 - 0.117 * Qd2 * L1 ^ 2
@@ -162,7 +162,7 @@ Public Class clsSteelOutPut
         ' Velmax comes out in mm, since loads in kN/m equal N/mm and the span is raised to the
         ' fourth power in mm. Deflect is stored as 1 for pass and 0 for fail and is read back from
         ' position 13.
-        If Velmax > L1 / 150 And Velmax > 10 Then
+        If Velmax > L1 * 1000 / 150 Or Velmax > 10 Then
             Deflect = 0
         Else
             Deflect = 1
@@ -389,7 +389,7 @@ Public Class clsSteelOutPut
         WriteZWL_U_D("采用第二步的荷载组合计算方法，可得到支架立柱对支架横梁的最大支座反力为", True, False)
         WriteSpaceEx(25, False)
         PowerBmp.Pow_InsertBmpFile(strBmpPath + "14.0.8.bmp", 100, 100, True, False)
-        WriteZWL_U_D("经计算得到 N = 1.1×" & Format(Qd1, "####0.000") & "×" & Format(L1, "####0.000") & "+1.2×" & Format(Qd2, "####0.000") & "×" & Format(L1, "####0.000") & "=" & GetSubStr(strResult, 8, ",") & "kN", True, False)
+        WriteZWL_U_D("经计算得到 N = 1.1×" & Format(Qd1, "####0.000") & "×" & Format(L1 / 1000, "####0.000") & "+1.2×" & Format(Qd2, "####0.000") & "×" & Format(L1 / 1000, "####0.000") & "=" & GetSubStr(strResult, 8, ",") & "kN", True, False)
         WriteZWL_U_D("         σ = " & Format(Nmax, "####0.000") & "×1000/(" & Format(End0, "####0.000") & "×" & Format(A1, "####0.000") & "×100) = " & GetSubStr(strResult, 11, ",") & "N/mm#2#；", True, False)
         ' The test uses the stored text of Sigma, which is already rounded to three decimals.
         If GetSubStr(strResult, 11, ",") <= Fc Then
@@ -544,9 +544,9 @@ Public Class clsSteelOutPut
                     PowerBmp.InsertLaDing(App.Path() & "/", 1, False)
                     InsertStringEx(">90 度，所以取 h", False)
                     WriteDownNote("e", False)
-                    InsertStringEx("=0.7h", False)
+                    InsertStringEx("=h", False)
                     WriteDownNote("f", False)
-                    InsertLineStringEx("cos(α/2)=" & 0.7 * Sng_hf * Cos(tt * PI / 360) & "mm", False)
+                    InsertLineStringEx("cos(α/2)=" & Sng_hf * Cos(tt * PI / 360) & "mm", False)
                 Else
                     InsertStringEx("──角焊缝的有效厚度，由于", False)
                     PowerBmp.InsertLaDing(App.Path() & "/", 1, False)
@@ -760,6 +760,7 @@ Public Class clsSteelOutPut
                 InsertLineStringEx("；", False)
                 ' Combined fillet stress √((σ_f/β_f)²+τ_f²). Example: σ_f=120, β_f=1.22 and τ_f=50
                 ' give √(98.36²+50²) ≈ 110.3 N/mm².
+                If sngSta = 2 Or sngSta = 3 Then TC = 1.0
                 Sngc = (((Sngs1 / TC) ^ 2 + Sngs2 ^ 2)) ^ 0.5
                 InsertStringEx("3,  综合应力 [(", False)
                 PowerBmp.InsertLaDing(App.Path() & "/", 23, False)
