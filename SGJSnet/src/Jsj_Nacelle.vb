@@ -324,7 +324,7 @@ Public Class Jsj_Nacelle
                 '
                 Azi1 = Lq2 * 1000 / (Jm10 * 10)
                 If Azi1 > 250 Then
-                    azi2 = 7320 / Pow((Jm5), 2)
+                    azi2 = 7320 / Pow((Azi1), 2)
                 Else
                     azi2 = epFai(Int(Azi1))
                 End If
@@ -361,7 +361,7 @@ Public Class Jsj_Nacelle
                 J_SGQ = (J_N1 / J_Fai3) / jm11 * 10 '悬挂机构横梁抗压强度
                 Azi1 = Lq2 * 1000 / (Jm10 * 10)
                 If Azi1 > 250 Then
-                    azi2 = 7320 / Pow((Jm5), 2)
+                    azi2 = 7320 / Pow((Azi1), 2)
                 Else
                     azi2 = epFai(Int(Azi1))
                 End If

@@ -210,7 +210,7 @@ Partial Public Class clsCalcuOutPut
             .InsertLineString("断面跨度方向的间距" & getdata(FindValue("大梁侧模对拉螺栓断面跨度方向间距", "")) & "mm。")
             .InsertString("承重架采用" & getdata(FindValue("梁底是否增加承重立杆21", "")))
             .InsertLineString("支设方式;")
-            .InsertLineString("梁底增加" & getdata(FindValue("梁底增加承重立杆根数", "")))
+            .InsertString("梁底增加" & getdata(FindValue("梁底增加承重立杆根数", "")))
             .InsertLineString("根承重立杆，承重杆间距" & getdata(FindValue("梁高梁底增加承重杆间距", "")) & "mm;")
             .InsertString("梁底采用" & getdata(FindValue("梁底木方根数", "")))
             .InsertString("根" & getdata(FindValue("梁底木方宽度", "")))
