@@ -82,6 +82,7 @@ Partial Class frmPanKouXT
     Private Sub setControl()
         Label21.Enabled = True
         TextEdit9.Enabled = True
+        Label22.Enabled = True
         SpinEdit1.Enabled = True
         If CheckEdit1.Checked = False Then
             Label19.Enabled = False

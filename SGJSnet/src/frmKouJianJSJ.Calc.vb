@@ -51,10 +51,10 @@ Partial Public Class frmKouJianJSJ
             ' this run of the engine produced it.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             Dim Path As String = app.path & "\JS.exe 12"
-            Call Shell(Path, AppWinStyle.MinimizedFocus, False)
-            ' Shell is called with Wait=False and returns at once, so this 500 ms pause is the
-            ' only wait. If the engine has not written CAL_XXXX.DAT by then, no report is written
-            ' and the method ends without a message.
+            Call Shell(Path, AppWinStyle.MinimizedFocus, True)
+            ' Shell is called with Wait=True and returns once the engine has finished. If the
+            ' engine has not written CAL_XXXX.DAT, no report is written and the method ends
+            ' without a message.
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 ' A calType of 1 with gblnTable set goes to ShowOut. Every other case writes

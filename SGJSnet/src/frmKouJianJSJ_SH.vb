@@ -13,9 +13,9 @@ Partial Public Class frmKouJianJSJ_SH
             If Dir(getCFGPath() + "CAL_XXXX.DAT", FileAttribute.Normal) <> "" Then Kill(getCFGPath() + "CAL_XXXX.DAT")
             Dim StrName1 As String
             StrName1 = app.path() & "\JS.exe 12"
-            Shell(StrName1, AppWinStyle.MinimizedFocus)
-            ' Shell returns without waiting for the engine, and this fixed 500 ms pause is the
-            ' only wait. If the result file is not there by then, no report or table is produced.
+            Shell(StrName1, AppWinStyle.MinimizedFocus, True)
+            ' Shell waits for the engine. If the result file is not there by then, no report or
+            ' table is produced.
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() + "CAL_XXXX.DAT", FileAttribute.Normal) <> "" Then
                 ' Only calType 1 with gblnTable set shows the result table. Every other case

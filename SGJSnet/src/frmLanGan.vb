@@ -26,11 +26,11 @@ Partial Public Class frmLanGan
             ' taken as the output of this one.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             str = app.path & "\JS.exe 12"
-            ' Window style 2 starts the engine minimized with focus. Wait = False returns at once
-            ' without waiting for the engine to finish.
-            Shell(str, 2, False)
-            ' This fixed 500 ms pause is the only wait. If the engine has not written CAL_XXXX.DAT
-            ' by then, the method ends with no output and no message.
+            ' Window style 2 starts the engine minimized with focus. Wait = True returns once the
+            ' engine has finished.
+            Shell(str, 2, True)
+            ' If the engine has not written CAL_XXXX.DAT, the method ends with no output and no
+            ' message.
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 ' A calType of 1 with gblnTable set gives table output through ShowOut. Every

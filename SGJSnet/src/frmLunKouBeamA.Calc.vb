@@ -26,9 +26,9 @@ Partial Public Class frmLunKouBeamA
     End Sub
 
     Public Overrides Sub Calc(ByVal calType As Integer)
-        ' Any runtime error skips to the next statement, so a failed delete or launch does not
-        ' stop the later steps.
-        On Error Resume Next
+        ' Any runtime error, such as a failed delete or launch, stops the calculation and is shown
+        ' to the user.
+        On Error GoTo CalcErr
         If ComboBoxEdit2.SelectedIndex = 1 Then ButtonEdit4.Text = ComboBoxEdit7.Text                                       '当梁底支撑为独立钢管支撑的时候，立杆梁跨度方向的间距与梁底支撑顶托梁间距保持一致
 
         ' This runs after the spacing copy above, so the copied value is what gets saved and then
@@ -45,10 +45,9 @@ Partial Public Class frmLunKouBeamA
             ' taken as this run's output.
             If Dir$(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             Dim strFileName As String = app.path & "\JS.exe 707"
-            ' Shell returns without waiting for JS.exe to finish, so the half-second pause is the
-            ' only wait before the result file is checked. If the engine has not written
-            ' CAL_XXXX.DAT by then, no report is written.
-            Shell(strFileName, vbMinimizedFocus, False)
+            ' Shell waits for JS.exe to finish before the result file is checked. If the engine
+            ' has not written CAL_XXXX.DAT, no report is written.
+            Shell(strFileName, vbMinimizedFocus, True)
             Thread.Sleep(500)
 
             If Dir$(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
@@ -73,6 +72,9 @@ Partial Public Class frmLunKouBeamA
                 Kill(getCFGPath() & "CAL_XXXX.DAT")
             End If
         End If
+        Exit Sub
+CalcErr:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "计算书")
     End Sub
 
     ''' <summary>

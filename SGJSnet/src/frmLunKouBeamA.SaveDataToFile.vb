@@ -238,8 +238,8 @@ Line1:
         ShowWord("2066")
     End Sub
     Private Sub DrawWMFPic()
-        ' Any failure while drawing or loading an image is skipped, so a bad input leaves the
-        ' preview as it was instead of raising an error.
+        ' Any failure while drawing or loading an image is skipped instead of raising an error; a
+        ' failed load leaves the beam picture empty and the other picture as it was.
         On Error Resume Next
         Dim i As Long = 0
         Dim paramString, mstrPath As String
@@ -269,6 +269,9 @@ Line1:
         paramString = paramString & ";" & mstrDis
         paramString = paramString & ";" & FrmTopMatterSel1.RadioGroup1.SelectedIndex
         paramString = paramString & ";" & FrmSecondMatterSel1.RadioGroup1.SelectedIndex
+        Dim oldImg As Image = Me.PictureEdit1.Image
+        Me.PictureEdit1.Image = Nothing
+        If oldImg IsNot Nothing Then oldImg.Dispose()
         MdiMain.DRAWOUT(5, paramString, (mstrPath))
         ' When the drawing produced no WMF file, the fixed picture is shown instead.
         If Dir(mstrPath & "yCAL_BEAM_H.WMF") <> "" Then
@@ -278,7 +281,9 @@ Line1:
         End If
 
 
+        Dim oldImg2 As Image = Me.PictureEdit2.Image
         Me.PictureEdit2.Image = Image.FromFile(mstrPath & "bmp\BeamLK.jpg")
+        If oldImg2 IsNot Nothing AndAlso oldImg2 IsNot PictureEdit2.Image Then oldImg2.Dispose()
     End Sub
     ''' <summary>
     ''' A pole count different from the one stored with the manual distances makes those distances

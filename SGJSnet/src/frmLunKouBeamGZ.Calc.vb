@@ -29,7 +29,7 @@ Partial Public Class frmLunKouBeamGZ
 
     Public Overrides Sub Calc(ByVal calType As Integer)
         '计算
-        On Error Resume Next
+        On Error GoTo CalcErr
         '立杆纵横纵距立杆和顶托一致
         If ComboBoxEdit2.SelectedIndex = 1 Then
             ButtonEdit4.Text = ComboBoxEdit7.Text
@@ -63,9 +63,9 @@ Partial Public Class frmLunKouBeamGZ
             ' of JS.exe wrote it.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             Dim a As String = app.path() & "\JS.exe 709"
-            Shell(a, AppWinStyle.MinimizedFocus)
-            ' Shell does not wait for JS.exe; the report is written only if the result file exists
-            ' after this 500 ms pause.
+            Shell(a, AppWinStyle.MinimizedFocus, True)
+            ' Shell waits for JS.exe; the report is written only if the result file exists after
+            ' that.
             Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 If calType = 1 Then
@@ -84,6 +84,9 @@ Partial Public Class frmLunKouBeamGZ
                 Kill(getCFGPath() & "CAL_XXXX.DAT")
             End If
         End If
+        Exit Sub
+CalcErr:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "计算书")
     End Sub
     ''' <summary>
     ''' Every check runs even after one fails, so several messages can appear and focus ends on the

@@ -269,7 +269,7 @@ LH:
 
     Private Sub DrawWMFPic()
         ' Errors are ignored so that drawing failures or missing image files never interrupt
-        ' editing. Whatever image was set last stays shown.
+        ' editing. A failed load leaves the beam picture empty and the other picture as it was.
         On Error Resume Next
         Dim strBMPpath As String
         Dim strParam As String
@@ -309,6 +309,9 @@ LH:
         strParam = strParam & ";" & CStr(FrmSecondMatterSel1.RadioGroup1.SelectedIndex)
         strParam = strParam & ";" & "0"
 
+        Dim oldImg As Image = PictureEdit1.Image
+        PictureEdit1.Image = Nothing
+        If oldImg IsNot Nothing Then oldImg.Dispose()
         MdiMain.DRAWOUT(7, strParam, strBMPpath)
         ' If DRAWOUT produced no WMF file, the fixed beam picture is shown instead.
         If FileIsExist(strBMPpath + "yCAL_BEAM_H.wmf") Then
@@ -316,7 +319,9 @@ LH:
         Else
             PictureEdit1.Image = Image.FromFile(strBMPpath + "bmp\BeamLK.jpg")
         End If
+        Dim oldImg2 As Image = PictureEdit2.Image
         PictureEdit2.Image = Image.FromFile(strBMPpath + "bmp\BeamLK.jpg")
+        If oldImg2 IsNot Nothing AndAlso oldImg2 IsNot PictureEdit2.Image Then oldImg2.Dispose()
     End Sub
 
     Private Sub SpinEdit3_Leave(sender As Object, e As EventArgs) Handles SpinEdit3.Leave

@@ -33,10 +33,9 @@ Partial Public Class frmLunKouBeam
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             Dim xx As String = app.path & "\JS.exe 33"
 
-            ' Shell returns without waiting for JS.exe to finish. The 500 ms sleep is the only
-            ' wait, so if the program has not written CAL_XXXX.DAT by then, no report or sketch is
-            ' produced.
-            Shell(xx, vbMinimizedFocus)
+            ' Shell waits for JS.exe to finish, so if the program has not written CAL_XXXX.DAT by
+            ' then, no report or sketch is produced.
+            Shell(xx, vbMinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then

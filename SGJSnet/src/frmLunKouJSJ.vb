@@ -20,10 +20,10 @@ Partial Public Class frmLunKouJSJ
 
             s = app.path & "\JS.exe 1121"
 
-            ' Shell with Wait set to False returns at once, without waiting for JS.exe to finish.
-            Shell(s, AppWinStyle.MinimizedFocus, False)
-            ' JS.exe gets a fixed 500 ms. If its result file appears later, the check below fails
-            ' and Calc returns with no report and no message.
+            ' Shell with Wait set to True returns once JS.exe has finished.
+            Shell(s, AppWinStyle.MinimizedFocus, True)
+            ' If JS.exe wrote no result file, the check below fails and Calc returns with no
+            ' report and no message.
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
 

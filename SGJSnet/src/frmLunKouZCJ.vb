@@ -25,10 +25,10 @@ Partial Public Class frmLunKouZCJ
         ' it.
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
         strle = app.path() & "\JS.exe 34"
-        ' Shell returns without waiting for the process to finish.
-        Shell(strle, AppWinStyle.MinimizedFocus)
-        ' The result file is checked only once, half a second after launch. If it is absent then,
-        ' no report is written.
+        ' Shell waits for the process to finish.
+        Shell(strle, AppWinStyle.MinimizedFocus, True)
+        ' The result file is checked only once, after the process has finished. If it is absent
+        ' then, no report is written.
         Threading.Thread.Sleep(500)
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
             ' With calType 1 and gblnTable set, only a message is shown. Every other case writes

@@ -38,10 +38,9 @@ Partial Public Class frmLunKouZCJA
             ' The calculator reads CAL_TLUNKOUZCJA.DAT from the CFG path. Argument 708 is passed
             ' as it stands. Window style 2 starts it minimized with focus.
             strK = app.path & "\JS.exe 708"
-            Shell(strK, 2)
-            ' Shell returns without waiting for JS.exe, so this fixed 500 ms wait is the only
-            ' pause. The report is built only if the result file exists by then, and nothing is
-            ' shown if it does not.
+            Shell(strK, 2, True)
+            ' Shell waits for JS.exe to finish. The report is built only if the result file exists
+            ' by then, and nothing is shown if it does not.
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 ' With calType 1 and table mode on, only the message is shown. The result and

@@ -142,10 +142,9 @@ Partial Public Class frmMainBeam
             ElseIf glngSign = 20 Then
                 strCmd = app.path & "\JS.exe 118"
             End If
-            Shell(strCmd, , False)
-            ' Shell returns at once without waiting, so this pause is the only time the calculator
-            ' gets before its result file is checked. If the run takes longer, no report is
-            ' written and no message is shown.
+            Shell(strCmd, , True)
+            ' Shell waits for the calculator to finish before its result file is checked. If it
+            ' wrote none, no report is written and no message is shown.
             Threading.Thread.Sleep(500)
             If Dir$(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 If calType = 1 Then

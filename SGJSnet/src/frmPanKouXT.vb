@@ -18,6 +18,7 @@ Partial Class frmPanKouXT
     ''' </summary>
     Public Overrides Sub Calc(calType As Integer)
         Dim sError As String = ""
+        Dim objBmp As Bitmap = Nothing
         On Error GoTo err_Renamed
         ' Index 0 is the hinged calculation, so the anchorage checks below apply only to it.
         If ComboBoxEdit6.SelectedIndex = 0 Then
@@ -129,14 +130,14 @@ Partial Class frmPanKouXT
             ' Sets the global sign before JS.exe starts, so later code sees which beam type was
             ' calculated.
             glngSign = m_glngSign
-            ' Shell returns without waiting, and the 500 ms sleep is the only wait. If
-            ' CAL_XXXX.DAT is not there by then, no report is produced and no message is shown.
-            Shell(app_Renamed, AppWinStyle.MinimizedFocus, False)
+            ' Shell waits for JS.exe to finish. If CAL_XXXX.DAT is not there by then, no report is
+            ' produced and no message is shown.
+            Shell(app_Renamed, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
             If Dir$(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 If calType = 1 Then
                     If gblnTable Then
-                        Dim objBmp As New Bitmap(Picture1.Width, Picture1.Height)
+                        objBmp = New Bitmap(Picture1.Width, Picture1.Height)
                         Me.Picture1.DrawToBitmap(objBmp, Me.Picture1.ClientRectangle)
                         ' The saved drawing is used by the table view that ShowOut builds.
                         objBmp.Save(getCFGPath() & "\bmp\XuanTiao.bmp")
@@ -162,6 +163,7 @@ Partial Class frmPanKouXT
         Exit Sub
 ' A runtime error anywhere above ends the calculation with its message.
 err_Renamed:
+        If objBmp IsNot Nothing Then objBmp.Dispose()
         MsgBox(Err.Description)
     End Sub
 

@@ -4,6 +4,7 @@ Partial Public Class frmPanKouXT2021
     Public Overrides Sub Calc(ByVal calType As Integer)
         Dim bmpName As String = ""
         Dim tableName As String = ""
+        Dim bmp_new As Bitmap = Nothing
         ' Any runtime error shows Err.Description and ends the calculation.
         On Error GoTo ErrHandle
 
@@ -112,16 +113,15 @@ Partial Public Class frmPanKouXT2021
                 End If
             End If
             glngSign = m_glngSign
-            ' Shell returns without waiting for JS.exe to finish. The 500 ms sleep is the only
-            ' wait, so if the engine takes longer, CAL_XXXX.DAT is not there yet and no output is
+            ' Shell waits for JS.exe to finish, so if CAL_XXXX.DAT is not there then, no output is
             ' written, with no message.
-            Shell(bmpName, AppWinStyle.MinimizedFocus)
+            Shell(bmpName, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 If calType = 1 Then
                     If gblnTable Then
-                        Dim bmp_new As New Bitmap(Me.Picture1.Width, Me.Picture1.Height)
+                        bmp_new = New Bitmap(Me.Picture1.Width, Me.Picture1.Height)
                         Me.Picture1.DrawToBitmap(bmp_new, Me.Picture1.ClientRectangle)
                         bmp_new.Save(getCFGPath() & "\bmp\XuanTiao.bmp")
                         Dim str1 As String = GetProInfo()
@@ -146,6 +146,7 @@ Partial Public Class frmPanKouXT2021
 
         Exit Sub
 ErrHandle:
+        If bmp_new IsNot Nothing Then bmp_new.Dispose()
         MsgBox(Err.Description)
     End Sub
 

@@ -17,9 +17,9 @@ Partial Public Class frmPengJSJ_SH
                 Kill((getCFGPath() & "CAL_XXXX.DAT"))
             End If
             Dim buffer4 As String = (app.path & "\JS.exe 12")
-            Shell(buffer4, 2, False, -1)
-            ' Shell does not wait for the engine, so this only pauses 500 ms. If the engine takes
-            ' longer, the result file is not found yet and no output or message appears.
+            Shell(buffer4, 2, True, -1)
+            ' Shell waits for the engine. If the engine wrote no result file, no output or message
+            ' appears.
             Thread.Sleep(&H1F4)
             If (Dir((getCFGPath() & "CAL_XXXX.DAT")) <> "") Then
                 ' Only calType 1 with gblnTable set shows the table. Every other case writes the

@@ -19,10 +19,9 @@ Partial Public Class frmSmallLargeJSJ_SH
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             '调用计算程序进行计算
             mdbPath = app.path & "\JS.exe " & "12"
-            ' Shell does not wait for JS.exe. The result file is checked after a fixed 500 ms
-            ' pause, so a run that takes longer shows no report. Argument "12" selects the
-            ' calculation in JS.exe.
-            Shell(mdbPath, AppWinStyle.MinimizedFocus, False)
+            ' Shell waits for JS.exe to finish before the result file is checked. Argument "12"
+            ' selects the calculation in JS.exe.
+            Shell(mdbPath, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
             ' The result file was deleted before the launch, so finding it here means this run
             ' produced it.

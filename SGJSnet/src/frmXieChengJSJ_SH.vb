@@ -18,11 +18,10 @@ Partial Public Class frmXieChengJSJ_SH
 
         Dim sProc As String
         sProc = app.path + "\JS.exe 12"
-        Shell(sProc)
+        Shell(sProc, AppWinStyle.MinimizedFocus, True)
 
-        ' Shell returns without waiting for the engine. Only whether the result file exists after
-        ' this fixed 500 ms pause decides if any output is produced. If it is absent, the method
-        ' ends silently.
+        ' Shell waits for the engine. Only whether the result file exists after that decides if
+        ' any output is produced. If it is absent, the method ends silently.
         System.Threading.Thread.Sleep(500)
 
         If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then

@@ -15,6 +15,7 @@ Partial Public Class frmXuanTiaoJSJ
 
         Dim mMsg As String = ""
         Dim rptName As String = ""
+        Dim bmp As Bitmap = Nothing
 
         ' Any runtime error, including a Kill on a missing file, shows its description and ends
         ' Calc at once.
@@ -53,9 +54,9 @@ Partial Public Class frmXuanTiaoJSJ
 
             ' The shared glngSign takes this form's sign before the engine and output run.
             glngSign = m_glngSign
-            ' Shell returns without waiting for the engine. The code then waits a fixed 0.5 s, and
-            ' if CAL_XXXX.DAT is not there by then, no output is written.
-            Shell(mMsg, 2)
+            ' Shell waits for the engine to finish, and if CAL_XXXX.DAT is not there by then, no
+            ' output is written.
+            Shell(mMsg, 2, True)
             System.Threading.Thread.Sleep(500) '休眠0.5秒 释放资源
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
@@ -63,7 +64,7 @@ Partial Public Class frmXuanTiaoJSJ
                 If calType = 1 Then
                     If gblnTable Then
                         '添加pic
-                        Dim bmp As New Bitmap(Picture1.Width, Picture1.Height)
+                        bmp = New Bitmap(Picture1.Width, Picture1.Height)
                         Picture1.DrawToBitmap(bmp, Picture1.ClientRectangle)
                         bmp.Save(getCFGPath() & "\bmp\XuanTiao.bmp")
 
@@ -92,6 +93,7 @@ Partial Public Class frmXuanTiaoJSJ
 
         Exit Sub
 err_py:
+        If bmp IsNot Nothing Then bmp.Dispose()
         MsgBox(Err.Description)
     End Sub
 

@@ -35,8 +35,8 @@ Partial Public Class frmXuanTiaoJSJMore
 		Me.Show()
 	End Function
     ''' <summary>
-    ''' Enables the load inputs from the two check boxes. Label21 and SpinEdit1 are enabled first
-    ''' and only the final block turns them off, so that block must stay last.
+    ''' Enables the load inputs from the two check boxes. Label21, Label22 and SpinEdit1 are enabled
+    ''' first and only the final block turns them off, so that block must stay last.
     ''' </summary>
     Private Sub setControl()
         '脚手架类型 '单选
@@ -46,6 +46,7 @@ Partial Public Class frmXuanTiaoJSJMore
         If Val(SpinEdit1.Text > 1) Then
             TextEdit9.Enabled = True
         End If
+        Label22.Enabled = True
         SpinEdit1.Enabled = True
         ' Each check box owns its own label, text box, popup and combo. The two groups are set
         ' independently of each other.
@@ -72,8 +73,7 @@ Partial Public Class frmXuanTiaoJSJMore
             ComboBoxEdit12.Enabled = True
         End If
 
-        ' This overrides the enabling done at the top of the method. Label22 is only ever disabled
-        ' here, never enabled.
+        ' This overrides the enabling done at the top of the method.
         If CheckEdit1.Checked = False And CheckEdit2.Checked = False Then '之间及之上均无荷载
             Label21.Enabled = False
             TextEdit9.Enabled = False

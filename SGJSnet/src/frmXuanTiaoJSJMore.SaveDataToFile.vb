@@ -168,9 +168,9 @@ Partial Public Class frmXuanTiaoJSJMore
                 strPath = app.path & "\JS.exe 118"
             End If
 
-            ' Shell returns as soon as JS.exe starts. The report is built only if the result file
-            ' exists after the fixed 500 ms pause.
-            Call Shell(strPath, AppWinStyle.NormalFocus)
+            ' Shell returns once JS.exe has finished. The report is built only if the result file
+            ' exists then.
+            Call Shell(strPath, AppWinStyle.NormalFocus, True)
             System.Threading.Thread.Sleep(500)
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
