@@ -177,11 +177,13 @@ PrintError:
     ''' Only an exact 1.4 selects the first option. Any other value shows the 1.3 option.
     ''' </summary>
     Private Sub PopupContainerEdit1_Popup(ByVal sender As Object, ByVal e As EventArgs) Handles PopupContainerEdit1.Popup
+        RemoveHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
         If m_fLiveL_XiShu = 1.4 Then
             Me.RadioGroup1.SelectedIndex = 0
         Else
             Me.RadioGroup1.SelectedIndex = 1
         End If
+        AddHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
     End Sub
 
     ''' <summary>

@@ -161,12 +161,14 @@ L0:
     Private Sub PopupContainerEdit1_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles PopupContainerEdit1.Popup
         ' The factor is only ever assigned the literals 1.4 or 1.3, so exact comparison holds; any
         ' other value, including the initial 0, selects the second option.
+        RemoveHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
         If m_fLiveL_XiShu = 1.4 Then
             RadioGroup1.SelectedIndex = 0
         Else
             RadioGroup1.SelectedIndex = 1
 
         End If
+        AddHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
     End Sub
 
     Private Sub RadioGroup1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioGroup1.SelectedIndexChanged

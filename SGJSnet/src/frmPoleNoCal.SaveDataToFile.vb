@@ -306,7 +306,9 @@ Err_Handle:
     Private Sub PopupContainerEdit1_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles PopupContainerEdit1.Popup
 
         ' A factor of exactly 1.4 selects the first option. Any other value selects the second.
+        RemoveHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
         If m_fLiveL_XiShu = 1.4 Then RadioGroup1.SelectedIndex = 0 Else RadioGroup1.SelectedIndex = 1
+        AddHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
 
     End Sub
 

@@ -140,11 +140,13 @@ Save_GoTo:     '数据出错转到这里处理
     Private Sub PopupContainerEdit1_Popup(ByVal sender As Object, ByVal e As System.EventArgs) Handles PopupContainerEdit1.Popup
         ' The value is only ever assigned the literals 1.4 or 1.3, so exact comparison works. Its
         ' initial 0 selects the 1.3 option.
+        RemoveHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
         If m_fLiveL_XiShu = 1.4 Then
             RadioGroup1.SelectedIndex = 0
         Else
             RadioGroup1.SelectedIndex = 1
         End If
+        AddHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
 
     End Sub
     Private Sub RadioGroup1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioGroup1.SelectedIndexChanged

@@ -77,7 +77,9 @@ Partial Public Class frmWallMP
         ' The picture is replaced only if the drawing file exists. Otherwise the previous sketch
         ' stays on screen.
         If Dir(strPdmPath & "CA_BEAM_H.WMF") <> "" Then
-            Me.PictureEdit1.Image = Image.FromFile(strPdmPath & "CA_BEAM_H.WMF")
+            Dim oldImage As Image = Me.PictureEdit1.Image
+            Me.PictureEdit1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strPdmPath & "CA_BEAM_H.WMF")))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 

@@ -170,11 +170,13 @@ errHandle:
     Private Sub PopupContainerEdit1_Popup(sender As Object, e As System.EventArgs) Handles PopupContainerEdit1.Popup
         ' Only exactly 1.4 selects the first option. Any other value, including the initial 0,
         ' selects the second option (1.3).
+        RemoveHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
         If m_fLiveL_XiShu = 1.4 Then
             RadioGroup1.SelectedIndex = 0
         Else
             RadioGroup1.SelectedIndex = 1
         End If
+        AddHandler RadioGroup1.SelectedIndexChanged, AddressOf RadioGroup1_SelectedIndexChanged
     End Sub
 
     Private Sub RadioGroup1_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles RadioGroup1.SelectedIndexChanged

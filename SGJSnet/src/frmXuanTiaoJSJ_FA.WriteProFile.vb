@@ -143,10 +143,10 @@ Partial Public Class frmXuanTiaoJSJ_FA
         strhifa = ""
         ' If the list is empty, the loop does not run and "hii" is written as an empty string.
         For j As Integer = 1 To getNumStr(strValue, ",")
-            ' k is 1 only when the unit height itself has a fractional part, not the quotient. For
-            ' example, 10.5 m with a 1.8 m step gives Int(5.83)+1 = 6, while 10 m gives
-            ' Int(5.55)+0 = 5.
-            If Int(c2dbl(GetSubStr(strValue, j, ","))) < c2dbl(GetSubStr(strValue, j, ",")) Then
+            ' k is 1 when the quotient has a fractional part, so the count is rounded up. For
+            ' example, 10 m with a 1.8 m step gives Int(5.55)+1 = 6, while 4.5 m with a 1.5 m step
+            ' gives 3.
+            If Int(c2dbl(GetSubStr(strValue, j, ",")) / strHi) < Math.Round(c2dbl(GetSubStr(strValue, j, ",")) / strHi, 6) Then
                 k = 1
             Else
                 k = 0
@@ -169,7 +169,7 @@ Partial Public Class frmXuanTiaoJSJ_FA
         For j As Integer = 1 To getNumStr(strValue, ",")
             ' This uses the same rounding rule as the step counts, but divides by the pole spacing
             ' in metres. For example, 4.5 m over 1.5 m gives 3 bays.
-            If Int(c2dbl(GetSubStr(strValue, j, ","))) < c2dbl(GetSubStr(strValue, j, ",")) Then
+            If Int(c2dbl(GetSubStr(strValue, j, ",")) / strySTr) < Math.Round(c2dbl(GetSubStr(strValue, j, ",")) / strySTr, 6) Then
                 k = 1
             Else
                 k = 0
