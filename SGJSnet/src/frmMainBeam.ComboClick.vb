@@ -61,6 +61,7 @@ Partial Public Class frmMainBeam
     Private Sub setControl()
         '改变有关复选项的标签属性
         Me.Label21.Enabled = True  '上层立杆与悬条中心距
+        Me.Label22.Enabled = True
         If Val(Me.SpinEdit1.Text > 1) Then
             Me.TextEdit9.Enabled = True '与次梁中心距
         End If

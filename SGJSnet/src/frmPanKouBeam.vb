@@ -47,9 +47,9 @@ Partial Public Class frmPanKouBeam
             ' file from this run.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             strCmd = app.path() & "\JS.exe 31"
-            ' Shell returns without waiting for the engine. The fixed 500 ms pause is the only
-            ' wait, so a slower engine leaves no file and no report, with no message.
-            Shell(strCmd, AppWinStyle.MinimizedFocus)
+            ' Shell waits for the engine to exit; with no file after the 500 ms pause there is no
+            ' report and no message.
+            Shell(strCmd, AppWinStyle.MinimizedFocus, True)
             Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 ' The table-format report is refused only when calType is 1. Other calType values

@@ -38,10 +38,9 @@ Partial Public Class frmPanKouBeam2018
                 Kill(getCFGPath() & "CAL_XXXX.DAT")
             End If
             strCal = app.Path & "\JS.exe 311"
-            ' Shell returns at once and does not wait for the program to finish. The 500 ms pause
-            ' is the only wait, so a run slower than that leaves no result file, and no report is
-            ' produced or message shown.
-            Shell(strCal, 2)
+            ' Shell waits for the program to finish before the 500 ms pause. With no result file,
+            ' no report is produced or message shown.
+            Shell(strCal, 2, True)
             Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 ' A type-1 run in table mode only shows a message. Every other case writes report

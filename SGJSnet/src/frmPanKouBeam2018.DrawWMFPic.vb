@@ -141,7 +141,11 @@ Partial Public Class frmPanKouBeam2018
 
 
         ' The picture is replaced only if the output file exists. Otherwise the last image stays.
-        If Dir(mypath & "yCAL_BEAM_H.WMF") <> "" Then PictureEdit1.Image = Image.FromFile(mypath & "yCAL_BEAM_H.WMF")
+        If Dir(mypath & "yCAL_BEAM_H.WMF") <> "" Then
+            Dim oldImage As Image = PictureEdit1.Image
+            PictureEdit1.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(mypath & "yCAL_BEAM_H.WMF")))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
+        End If
 
     End Sub
 

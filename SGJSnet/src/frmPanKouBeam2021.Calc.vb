@@ -86,9 +86,8 @@ Partial Public Class frmPanKouBeam2021
         ' launch only passes for a file written by this run.
         If Len(Dir(getCFGPath() & "CAL_XXXX.DAT")) Then Kill(getCFGPath() & "CAL_XXXX.DAT")  '删除老的输入文件
         Dim CmdFile = app.path & "\JS.exe PKBEAM"
-        ' Style 2 starts the engine minimized and does not wait for it. The 500 ms sleep is the
-        ' only wait, so a slower engine makes the check below exit with no message and no report.
-        Shell(CmdFile, 2, False)
+        ' Style 2 starts the engine minimized and waits for it to exit before the 500 ms sleep.
+        Shell(CmdFile, 2, True)
         Threading.Thread.Sleep(500)
         ' A missing result file ends the run silently.
         If Len(Dir(getCFGPath() & "CAL_XXXX.DAT")) = 0 Then Exit Sub

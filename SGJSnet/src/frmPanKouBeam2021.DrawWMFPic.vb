@@ -68,7 +68,9 @@ Partial Public Class frmPanKouBeam2021
         Call MdiMain.DRAWOUT(5, strPicName, d$)
         ' Dir$ returns "" when the file is absent. The picture is then left as it was.
         If Dir$(d$ & "yCAL_BEAM_H.WMF") <> "" Then
-            Me.PictureEdit1.Image = Image.FromFile((d$ & "yCAL_BEAM_H.WMF"))
+            Dim oldImage As Image = Me.PictureEdit1.Image
+            Me.PictureEdit1.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(d$ & "yCAL_BEAM_H.WMF")))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 

@@ -110,7 +110,9 @@ Partial Public Class frmPanKouBeamGZ2018
         MdiMain.DRAWOUT(7, strParam, strTemp)
         ' The image is loaded only if the drawing step actually produced the file.
         If Dir(curpath & "yCAL_BEAM_H.WMF") <> "" Then
-            PictureEdit1.Image = System.Drawing.Image.FromFile(curpath & "yCAL_BEAM_H.WMF")
+            Dim oldImage As System.Drawing.Image = PictureEdit1.Image
+            PictureEdit1.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(curpath & "yCAL_BEAM_H.WMF")))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
 
 

@@ -64,9 +64,9 @@ Partial Public Class frmPanKouBeamGZ2021
 
         Dim ffile As String
         ffile = app.path & "\JS.exe PKBEAMGZ"
-        ' Wait is False, so the engine runs on its own. Only a 500 ms pause is given; if the file
-        ' is not there by then, no report is written and no message is shown.
-        Shell(ffile, AppWinStyle.MinimizedFocus, False)
+        ' Wait is True, so the engine has exited before the 500 ms pause; if the file is not
+        ' there then, no report is written and no message is shown.
+        Shell(ffile, AppWinStyle.MinimizedFocus, True)
 
         System.Threading.Thread.Sleep(500)
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then

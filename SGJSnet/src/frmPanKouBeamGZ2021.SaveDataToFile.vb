@@ -378,7 +378,9 @@ local_error:
 
         ' The picture is replaced only if DRAWOUT produced the file.
         If Dir$(strPath & "yCAL_BEAM_H.WMF") <> "" Then
-            PictureEdit1.Image = System.Drawing.Image.FromFile(strPath & "yCAL_BEAM_H.WMF")
+            Dim oldImage As System.Drawing.Image = PictureEdit1.Image
+            PictureEdit1.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strPath & "yCAL_BEAM_H.WMF")))
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
 
 

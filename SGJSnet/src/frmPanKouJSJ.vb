@@ -30,9 +30,8 @@ Partial Public Class frmPanKouJSJ
 
             gstrT = App.Path & "\JS.exe 112"
 
-            ' Shell returns as soon as JS.exe starts and does not wait for it to finish. The 500
-            ' ms sleep below is the only wait.
-            Shell(gstrT, AppWinStyle.MinimizedFocus)
+            ' Shell waits for JS.exe to finish before the 500 ms sleep below.
+            Shell(gstrT, AppWinStyle.MinimizedFocus, True)
 
             System.Threading.Thread.Sleep(500)
 

@@ -71,10 +71,9 @@ Partial Public Class frmPanKouJSJ2021
             ' afterwards means this run's solver wrote it.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             strPath = app.path() + "\JS.exe PKJSJ"
-            Shell(strPath)
-            ' Shell returns without waiting for the solver. The results file is checked only once,
-            ' 500 ms after the launch. If the solver has not written it by then, the error message
-            ' is shown instead of a report.
+            Shell(strPath, AppWinStyle.MinimizedFocus, True)
+            ' Shell waits for the solver to exit. The results file is checked once, 500 ms later.
+            ' If the solver has not written it, the error message is shown instead of a report.
             Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 ' Only calType 1 looks at gblnTable. Every other calType always writes the text

@@ -41,9 +41,8 @@ Partial Public Class frmPanKouManTang
 
         Dim strShellCommand As String
         strShellCommand = app.path & "\JS.exe 114"
-        ' Shell returns at once without waiting for the engine. The check below sees the result
-        ' file only if the engine has written it within the 500 ms pause.
-        Shell(strShellCommand, vbMinimizedFocus, False)
+        ' Shell waits for the engine to exit before the 500 ms pause and the check below.
+        Shell(strShellCommand, vbMinimizedFocus, True)
 
         System.Threading.Thread.Sleep(500)
 

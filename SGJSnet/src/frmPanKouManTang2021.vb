@@ -158,9 +158,8 @@ Partial Public Class frmPanKouManTang2021
             Kill(getCFGPath() + ("CAL_XXXX.DAT"))
         End If
         str = app.path() & "\JS.exe PKMANT"
-        ' With Wait set to False, Shell returns at once. The engine gets only the fixed 500 ms
-        ' pause below to write its result.
-        Shell(str, AppWinStyle.MinimizedFocus, False, -1)
+        ' With Wait set to True, Shell returns once the engine has exited.
+        Shell(str, AppWinStyle.MinimizedFocus, True, -1)
         System.Threading.Thread.Sleep(500)
 
         ' If the result file is not there yet, no report is written and no message is shown.

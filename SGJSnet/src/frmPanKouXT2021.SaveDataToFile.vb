@@ -332,6 +332,7 @@ Partial Public Class frmPanKouXT2021
         FileClose(FS)
         Exit Function
 OkError:
+        If FS <> 0 Then FileClose(FS)
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         SaveDataToFile = False
     End Function

@@ -128,6 +128,7 @@ Partial Public Class frmPanKouXT2021
         ' This keeps the shared inputs usable while either box is checked.
         Me.Label21.Enabled = True
         Me.TextEdit9.Enabled = True
+        Me.Label22.Enabled = True
         Me.SpinEdit1.Enabled = True
 
         If Me.CheckEdit1.Checked = False Then

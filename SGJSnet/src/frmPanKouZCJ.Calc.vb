@@ -59,10 +59,9 @@ Partial Public Class frmPanKouZCJ
             ' would pass the check below.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             strfile = app.path & "\JS.exe 32"
-            Shell(strfile, 2)
-            ' Shell returns without waiting for JS.exe to finish. This fixed 500 ms pause is the
-            ' only wait. If the engine takes longer, the check below finds no file and nothing is
-            ' written, with no message.
+            Shell(strfile, 2, True)
+            ' Shell waits for JS.exe to finish, then this fixed 500 ms pause follows. If the engine
+            ' wrote no file, the check below finds none and nothing is written, with no message.
             Threading.Thread.Sleep(500)
             ' The report is written only when the engine has produced CAL_XXXX.DAT. If it has not,
             ' the method ends silently.

@@ -37,9 +37,9 @@ Partial Public Class frmPanKouZCJ2021
             '计算
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             strPath = app.path() & "\JS.exe PKZCJ"
-            Shell(strPath, AppWinStyle.MinimizedFocus, False)
-            ' Shell returns at once, so this 500 ms pause is the only wait; if the calculator has
-            ' not written its result file by then, no report is produced.
+            Shell(strPath, AppWinStyle.MinimizedFocus, True)
+            ' Shell waits for the calculator to exit; if it has not written its result file by the
+            ' end of this 500 ms pause, no report is produced.
             System.Threading.Thread.Sleep(500)
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then

@@ -41,6 +41,7 @@ Partial Public Class frmXuanTiaoJSJMore
     Private Sub setControl()
         '脚手架类型 '单选
         Label21.Enabled = True
+        Label22.Enabled = True
         ' This branch only ever enables TextEdit9. Only the final block disables it, when both
         ' boxes are clear, so while either box is checked TextEdit9 keeps its earlier state.
         If Val(SpinEdit1.Text > 1) Then
