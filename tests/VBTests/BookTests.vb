@@ -116,6 +116,137 @@ Public Class BookTests
         frmBk.Close()
     End Sub
 
+    ' A 1.2 m support-frame beam sagging about 8.64 mm is over 1200/150 = 8 mm, though under 10 mm.
+    <Fact>
+    Public Sub SteelSupportBookFailsADeflectionOverSpanOver150()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "20001&1&P1&工程一"
+        For Each kv As String() In {({"钢筋支架支架横梁间距", "1"}), ({"钢筋支架上层钢筋自重荷载标准值", "9"}),
+                ({"钢筋支架施工设备荷载标准值", "2"}), ({"钢筋支架施工人员荷载标准值", "3"}),
+                ({"钢筋支架横梁与立柱节点类型", "0"}), ({"钢筋支架扣件顶托支撑力", "8"}), ({"钢筋支架荷载折减系数", "1"}),
+                ({"钢筋支架钢材强度设计值", "205"}), ({"钢筋支架立柱钢材强度设计值", "205"}), ({"钢筋支架立柱允许长细比", "150"}),
+                ({"钢筋支架截面抵抗矩", "5.08"}), ({"钢筋支架立柱的高度", "1"}), ({"钢筋支架截面惯性矩", "12.19"}),
+                ({"钢筋支架立柱的间距", "1.2"}), ({"钢筋支架支架立柱的截面积", "4.89"}), ({"钢筋支架截面回转半径", "1.58"}),
+                ({"钢筋支架立柱的截面抵抗矩", "5.08"}), ({"钢筋支架钢管直径", "48"}), ({"钢筋支架钢管壁厚", "3.5"}),
+                ({"钢筋支架截面特征s", "钢管"}), ({"钢筋支架工字钢型号s", ""}), ({"钢筋支架立柱钢管直径", "48"}),
+                ({"钢筋支架立柱钢管壁厚", "3.5"}), ({"钢筋支架立柱截面特征s", "钢管"}), ({"钢筋支架立柱工字钢型号s", ""})}
+            Data.SetValue(kv(0), kv(1), "")
+        Next
+        app = New App1
+        MdiMain.frmM = Nothing
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        blnWordBook = True
+        gblnOpt = True
+        gclsOutPut = New clsOutPut
+        Using frm As New Form
+            frm.Name = "frmSteelSupport"
+            gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 6, frm)
+        End Using
+
+        Assert.Contains("支架横梁的最大挠度大于1200.0/150与10mm，不满足要求", frmBk.frmBookOut.Text)
+        frmBk.Close()
+    End Sub
+
+    ' A 800×200 load on a 200 mm slab (cover 20, C30): the critical perimeter 2(a+b+2h0) = 2720 mm
+    ' gives about 343 kN, under Fl = 400 kN.
+    <Fact>
+    Public Sub PunchingBookUsesTheCriticalPerimeterOfTheEffectiveDepth()
+        Dim strBmp As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(strBmp)
+        For Each strName As String In {"CQ_A.bmp", "CQ_B.bmp", "CQ_1.bmp", "CQ_2.bmp", "CQ_3.bmp"}
+            Using bmp As New Bitmap(40, 20)
+                bmp.Save(strBmp & strName)
+            End Using
+        Next
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "10043&1&P1&工程一"
+        For Each kv As String() In {({"冲切局部荷载设计值Fl", "400"}), ({"冲切楼板截面高度h", "200"}), ({"冲切局部荷载边长a", "800"}),
+                ({"冲切局部荷载边长b", "200"}), ({"冲切混凝土有效预压力加权平均值", "0"}), ({"冲切楼板混凝土保护层厚度", "20"}),
+                ({"冲切冲切类型", "0"}), ({"冲切混凝土强度等级", "5"}), ({"冲切柱类型", "0"})}
+            Data.SetValue(kv(0), kv(1), "")
+        Next
+        app = New App1
+        MdiMain.frmM = Nothing
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        blnWordBook = True
+        gclsOutPut = New clsOutPut
+        Using frm As New Form
+            frm.Name = "frmChongQie"
+            gclsOutPut.WriteBook(strBmp, strBmp, 24, frm)
+        End Using
+
+        Dim strBook As String = frmBk.frmBookOut.Text
+        Assert.Contains("=(800+200+2×180)×2=2720mm", strBook)
+        Assert.Contains("kN≤Fl=400kN,冲切计算不满足要求！", strBook)
+        frmBk.Close()
+        Directory.Delete(strBmp, True)
+    End Sub
+
+    ' Gantry frame, one guy level at 45°, α = 0.85, K = 3.5: Fg = 10/sin45° = 14.14 kN needs a rope
+    ' whose breaking force K·Fg/α = 0.5d², so d > 10.79 mm.
+    <Fact>
+    Public Sub GantryBookSizesTheGuyRopeForTheBreakingForce()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "20080&1&P1&工程一"
+        For Each kv As String() In {({"龙门架龙门架自重", "5"}), ({"龙门架最大起重荷载", "10"}), ({"龙门架吊篮自重", "2"}),
+                ({"龙门架架设高度", "20"}), ({"龙门架龙门架步距", "1.5"}), ({"龙门架三角形边长", "1"}),
+                ({"龙门架吊篮尺寸长", "2"}), ({"龙门架吊篮尺寸宽", "1.5"}), ({"龙门架滑轮组引出绳拉力系数", "1.1"}),
+                ({"龙门架风荷载", "0.5"}), ({"龙门架揽风绳与井架夹角", "45"}), ({"龙门架缆风绳之间的荷载不均匀系数", "0.85"}),
+                ({"龙门架缆风绳道数", "1"}), ({"龙门架缆风绳试用安全系数", "3.5"}), ({"龙门架缆风绳的高度", "20"}),
+                ({"龙门架立杆截面特征", "3"}), ({"龙门架立杆工字钢型号", "48×3.5"}), ({"龙门架缀条方案", "0"}),
+                ({"龙门架缀条截面特征", "3"}), ({"龙门架缀条工字钢型号", "30×3"}), ({"龙门架钢材", "0"}), ({"格构柱截面形式", "0"})}
+            Data.SetValue(kv(0), kv(1), "")
+        Next
+        app = New App1
+        MdiMain.frmM = Nothing
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        blnWordBook = True
+        gclsOutPut = New clsOutPut
+        Using frm As New Form
+            frm.Name = "frmLongMenJS"
+            gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 25, frm)
+        End Using
+
+        Assert.Contains("缆风绳的最小直径必须大于10.79mm,才能满足要求。", frmBk.frmBookOut.Text)
+        frmBk.Close()
+    End Sub
+
+    ' A 2 m × 2 m footing is four 1 m × 1 m corner rectangles: at z = 1 m the corner
+    ' coefficient is read at z/b = 1 (0.2252), and the layered sum stops at 4 m with 36.36 mm.
+    <Fact>
+    Public Sub NaturalFoundationSettlementReadsTheCornerCoefficientByTheHalfWidth()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "20101&1&P1&工程一"
+        For Each kv As String() In {({"天然基础沉降上部结构传至基础顶面的竖向力", "400"}), ({"天然基础沉降基底以上填土的平均重度", "18"}),
+                ({"天然基础沉降基础与填土的平均重度", "20"}), ({"天然基础沉降基础截面长度", "2"}), ({"天然基础沉降基础截面宽度", "2"}),
+                ({"天然基础沉降基础埋深", "1"}), ({"天然基础沉降相邻基础的距离", "0"}), ({"天然基础沉降基底以下的下水标高", "0"}),
+                ({"天然基础沉降基底处地基承载力特征值", "150"}), ({"天然基础沉降计算土层厚度", "1"}), ({"天然基础沉降是否考虑相邻基础影响", "0"}),
+                ({"土层参数表土层的厚度", "10"}), ({"土层参数表土层的重度", "18"}), ({"土层参数表土层的压缩模量", "5"})}
+            Data.SetValue(kv(0), kv(1), "")
+        Next
+        app = New App1
+        MdiMain.frmM = Nothing
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        blnWordBook = True
+        gclsOutPut = New clsOutPut
+        Using frm As New Form
+            frm.Name = "frmBaseSedimentation"
+            gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 999, frm)
+        End Using
+
+        Dim strBook As String = frmBk.frmBookOut.Text
+        Assert.Matches("1\.00\s*4×0\.2252", strBook)
+        Assert.Contains("=36.36mm。", strBook)
+        frmBk.Close()
+    End Sub
+
     <Fact>
     Public Sub SchemeDocxHoldsTheWritersHeadingsAndFigures()
         Dim w As New clsWordNewApp

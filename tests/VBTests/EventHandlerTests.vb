@@ -42,6 +42,38 @@ Public Class EventHandlerTests
     End Sub
 
     <Fact>
+    Public Sub ElectricHeatingPowerOnTheDefaultsIncludesTheReserveFactor()
+        MdiMain.frmM = Nothing
+        app = New App1
+        Dim frm As New frmDJSG_DJJR
+        Try
+            frm.Show()                                       ' Load: qz = 15700, t = 5
+            frm.cmdCal.PerformClick()
+            ' p1 = 1.25·qz / (3.617·t) = 1.25·15700 / 18.085, the default result Load shows
+            Assert.Equal("1085.15", frm.p1_c.Text)
+        Finally
+            frm.Dispose()
+            zKilltmpFile()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub SteamPipeTotalHeatAddsTheIsothermalLossOnce()
+        MdiMain.frmM = Nothing
+        app = New App1
+        Dim frm As New frmDJSG_MGMB
+        Try
+            frm.Show()                                       ' Load: z1 = z2 = 10
+            frm.cmdCal.PerformClick()
+            ' q6 = q4 + q5·z2 = 50859.20 + 535.936·10
+            Assert.Equal("56218.56", frm.q6_c.Text)
+        Finally
+            frm.Dispose()
+            zKilltmpFile()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub BeamSupportLoadCodeLocksItsFactorsAndDataTakesTheForm()
         ReDim Data.mstrdata(0)
         Data.CurSubPro = "10021&1&P1&工程一"

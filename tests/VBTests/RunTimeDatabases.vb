@@ -15,12 +15,13 @@ Module RunTimeDatabases
 
     ' The forms and book writers read their pictures from app.path's bmp folder (the book writers
     ' name it BMP), which the test host's folder lacks: the blank picture under each name of
-    ' RunTime/bmp.txt in both, as RunTime.targets places them beside SGJSnet.exe.
+    ' RunTime/bmp.txt in both, as RunTime.targets places them beside SGJSnet.exe; and in the bmp
+    ' folder beside the loaded SGJSnet (My.Application.Info.DirectoryPath), which some writers read.
     Public Sub PlaceRunTimePictures()
         Dim strBlank As String = RunTimeFile("blank.bmp")
         Dim strNames() As String = File.ReadAllLines(RunTimeFile("bmp.txt"))
-        For Each strDir As String In New String() {"bmp", "BMP"}
-            Dim strBmp As String = Path.Combine(System.Windows.Forms.Application.StartupPath, strDir)
+        For Each strBmp As String In New String() {Path.Combine(System.Windows.Forms.Application.StartupPath, "bmp"), Path.Combine(System.Windows.Forms.Application.StartupPath, "BMP"),
+                                                   Path.Combine(Path.GetDirectoryName(GetType(SGJSnet.clsOutPut).Assembly.Location), "bmp")}
             Directory.CreateDirectory(strBmp)
             For Each strName As String In strNames
                 If strName <> "" AndAlso Not File.Exists(Path.Combine(strBmp, strName)) Then File.Copy(strBlank, Path.Combine(strBmp, strName))
