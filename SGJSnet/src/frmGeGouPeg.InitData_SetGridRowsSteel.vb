@@ -38,51 +38,51 @@ Partial Public Class frmGeGouPeg
         ' already entered. All cells are typed as String.
         If dt1 Is Nothing Then
             dt1 = New DataTable("纵向钢筋")
-            dt1.Columns.Add("序号", Type.GetType("System.String"))
-            dt1.Columns.Add("纵向钢筋直径(mm)", Type.GetType("System.String"))
-            dt1.Columns.Add("纵向钢筋根数", Type.GetType("System.String"))
+            dt1.Columns.Add("C0", Type.GetType("System.String")) '序号
+            dt1.Columns.Add("C1", Type.GetType("System.String")) '纵向钢筋直径(mm)
+            dt1.Columns.Add("C2", Type.GetType("System.String")) '纵向钢筋根数
         End If
         If dt2 Is Nothing Then
             dt2 = New DataTable("拉筋")
-            dt2.Columns.Add("序号", Type.GetType("System.String"))
-            dt2.Columns.Add("拉筋直径(mm)", Type.GetType("System.String"))
-            dt2.Columns.Add("梁宽(mm)", Type.GetType("System.String"))
-            dt2.Columns.Add("单位梁长度拉筋根数", Type.GetType("System.String"))
+            dt2.Columns.Add("C0", Type.GetType("System.String")) '序号
+            dt2.Columns.Add("C1", Type.GetType("System.String")) '拉筋直径(mm)
+            dt2.Columns.Add("C2", Type.GetType("System.String")) '梁宽(mm)
+            dt2.Columns.Add("C3", Type.GetType("System.String")) '单位梁长度拉筋根数
         End If
         If dt3 Is Nothing Then
             dt3 = New DataTable("吊筋")
-            dt3.Columns.Add("序号", Type.GetType("System.String"))
-            dt3.Columns.Add("吊筋直径(mm)", Type.GetType("System.String"))
-            dt3.Columns.Add("吊筋根数", Type.GetType("System.String"))
-            dt3.Columns.Add("钢筋长度(mm)", Type.GetType("System.String"))
+            dt3.Columns.Add("C0", Type.GetType("System.String")) '序号
+            dt3.Columns.Add("C1", Type.GetType("System.String")) '吊筋直径(mm)
+            dt3.Columns.Add("C2", Type.GetType("System.String")) '吊筋根数
+            dt3.Columns.Add("C3", Type.GetType("System.String")) '钢筋长度(mm)
         End If
         If dt4 Is Nothing Then
             dt4 = New DataTable("箍筋")
-            dt4.Columns.Add("序号", Type.GetType("System.String"))
-            dt4.Columns.Add("箍筋直径(mm)", Type.GetType("System.String"))
-            dt4.Columns.Add("箍筋宽度b1(mm)", Type.GetType("System.String"))
-            dt4.Columns.Add("箍筋高度h1(mm)", Type.GetType("System.String"))
-            dt4.Columns.Add("箍筋间距(mm)", Type.GetType("System.String"))
+            dt4.Columns.Add("C0", Type.GetType("System.String")) '序号
+            dt4.Columns.Add("C1", Type.GetType("System.String")) '箍筋直径(mm)
+            dt4.Columns.Add("C2", Type.GetType("System.String")) '箍筋宽度b1(mm)
+            dt4.Columns.Add("C3", Type.GetType("System.String")) '箍筋高度h1(mm)
+            dt4.Columns.Add("C4", Type.GetType("System.String")) '箍筋间距(mm)
         End If
         If dt5 Is Nothing Then
             dt5 = New DataTable("次梁钢筋")
-            dt5.Columns.Add("序号", Type.GetType("System.String"))
-            dt5.Columns.Add("次梁钢筋直径(mm)", Type.GetType("System.String"))
-            dt5.Columns.Add("次梁钢筋根数", Type.GetType("System.String"))
-            dt5.Columns.Add("主梁宽(mm)", Type.GetType("System.String"))
+            dt5.Columns.Add("C0", Type.GetType("System.String")) '序号
+            dt5.Columns.Add("C1", Type.GetType("System.String")) '次梁钢筋直径(mm)
+            dt5.Columns.Add("C2", Type.GetType("System.String")) '次梁钢筋根数
+            dt5.Columns.Add("C3", Type.GetType("System.String")) '主梁宽(mm)
         End If
         If dt6 Is Nothing Then
             dt6 = New DataTable("板钢筋")
-            dt6.Columns.Add("序号", Type.GetType("System.String"))
-            dt6.Columns.Add("板钢筋直径(mm)", Type.GetType("System.String"))
-            dt6.Columns.Add("板钢筋间距(mm)", Type.GetType("System.String"))
-            dt6.Columns.Add("主梁宽(mm)", Type.GetType("System.String"))
+            dt6.Columns.Add("C0", Type.GetType("System.String")) '序号
+            dt6.Columns.Add("C1", Type.GetType("System.String")) '板钢筋直径(mm)
+            dt6.Columns.Add("C2", Type.GetType("System.String")) '板钢筋间距(mm)
+            dt6.Columns.Add("C3", Type.GetType("System.String")) '主梁宽(mm)
         End If
         If dt7 Is Nothing Then
             dt7 = New DataTable("预埋件")
-            dt7.Columns.Add("序号", Type.GetType("System.String"))
-            dt7.Columns.Add("埋件重量(kg)", Type.GetType("System.String"))
-            dt7.Columns.Add("埋件数量", Type.GetType("System.String"))
+            dt7.Columns.Add("C0", Type.GetType("System.String")) '序号
+            dt7.Columns.Add("C1", Type.GetType("System.String")) '埋件重量(kg)
+            dt7.Columns.Add("C2", Type.GetType("System.String")) '埋件数量
         End If
 
         ' With the default arguments, every table is brought to exactly one row, whatever it held
@@ -100,10 +100,13 @@ Partial Public Class frmGeGouPeg
             GridView1.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
+        GridView1.Columns("C0").Caption = "序号"
         GridView1.Columns("C0").Width = 15
         GridView1.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox2
+        GridView1.Columns("C1").Caption = "纵向钢筋直径(mm)"
         GridView1.Columns("C1").Width = 50
         GridView1.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit1
+        GridView1.Columns("C2").Caption = "纵向钢筋根数"
         GridView1.Columns("C2").Width = 40
 
         For i = 0 To 3
@@ -112,12 +115,16 @@ Partial Public Class frmGeGouPeg
             GridView3.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
+        GridView3.Columns("C0").Caption = "序号"
         GridView3.Columns("C0").Width = 15
         GridView3.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox4
+        GridView3.Columns("C1").Caption = "拉筋直径(mm)"
         GridView3.Columns("C1").Width = 40
         GridView3.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit2
+        GridView3.Columns("C2").Caption = "梁宽(mm)"
         GridView3.Columns("C2").Width = 30
         GridView3.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit2
+        GridView3.Columns("C3").Caption = "单位梁长度拉筋根数"
         GridView3.Columns("C3").Width = 50
 
 
@@ -127,12 +134,16 @@ Partial Public Class frmGeGouPeg
             GridView5.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
+        GridView5.Columns("C0").Caption = "序号"
         GridView5.Columns("C0").Width = 15
         GridView5.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox6
+        GridView5.Columns("C1").Caption = "吊筋直径(mm)"
         GridView5.Columns("C1").Width = 40
         GridView5.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit3
+        GridView5.Columns("C2").Caption = "吊筋根数"
         GridView5.Columns("C2").Width = 30
         GridView5.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit3
+        GridView5.Columns("C3").Caption = "钢筋长度(mm)"
         GridView5.Columns("C3").Width = 50
 
         For i = 0 To 4
@@ -141,14 +152,19 @@ Partial Public Class frmGeGouPeg
             GridView7.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
+        GridView7.Columns("C0").Caption = "序号"
         GridView7.Columns("C0").Width = 12
         GridView7.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox8
+        GridView7.Columns("C1").Caption = "箍筋直径(mm)"
         GridView7.Columns("C1").Width = 45
         GridView7.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit4
+        GridView7.Columns("C2").Caption = "箍筋宽度b1(mm)"
         GridView7.Columns("C2").Width = 55
         GridView7.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit4
+        GridView7.Columns("C3").Caption = "箍筋高度h1(mm)"
         GridView7.Columns("C3").Width = 45
         GridView7.Columns("C4").ColumnEdit = Me.RepositoryItemTextEdit4
+        GridView7.Columns("C4").Caption = "箍筋间距(mm)"
         GridView7.Columns("C4").Width = 45
 
         For i = 0 To 3
@@ -157,12 +173,16 @@ Partial Public Class frmGeGouPeg
             GridView9.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
+        GridView9.Columns("C0").Caption = "序号"
         GridView9.Columns("C0").Width = 15
         GridView9.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox10
+        GridView9.Columns("C1").Caption = "次梁钢筋直径(mm)"
         GridView9.Columns("C1").Width = 60
         GridView9.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit5
+        GridView9.Columns("C2").Caption = "次梁钢筋根数"
         GridView9.Columns("C2").Width = 45
         GridView9.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit5
+        GridView9.Columns("C3").Caption = "主梁宽(mm)"
         GridView9.Columns("C3").Width = 45
 
         For i = 0 To 3
@@ -171,12 +191,16 @@ Partial Public Class frmGeGouPeg
             GridView11.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
+        GridView11.Columns("C0").Caption = "序号"
         GridView11.Columns("C0").Width = 15
         GridView11.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox12
+        GridView11.Columns("C1").Caption = "板钢筋直径(mm)"
         GridView11.Columns("C1").Width = 50
         GridView11.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit6
+        GridView11.Columns("C2").Caption = "板钢筋间距(mm)"
         GridView11.Columns("C2").Width = 50
         GridView11.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit6
+        GridView11.Columns("C3").Caption = "主梁宽(mm)"
         GridView11.Columns("C3").Width = 45
 
         For i = 0 To 2
@@ -185,10 +209,13 @@ Partial Public Class frmGeGouPeg
             GridView13.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
+        GridView13.Columns("C0").Caption = "序号"
         GridView13.Columns("C0").Width = 20
         GridView13.Columns("C1").ColumnEdit = Me.RepositoryItemTextEdit7
+        GridView13.Columns("C1").Caption = "埋件重量(kg)"
         GridView13.Columns("C1").Width = 45
         GridView13.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit7
+        GridView13.Columns("C2").Caption = "埋件数量"
         GridView13.Columns("C2").Width = 45
 
     End Sub
@@ -220,9 +247,10 @@ Partial Public Class frmGeGouPeg
             Values1(2) = "6"
 
             If Rows > dt1.Rows.Count Then
-                ' Grows the table up to Rows rows, and every added row is filled from the same
-                ' Values1 array.
+                ' Grows the table up to Rows rows. Each added row takes its position as sequence
+                ' number and its other values from the Values1 array.
                 For i = dt1.Rows.Count To Rows - 1
+                    Values1(0) = i + 1
                     dt1.Rows.Add(Values1)
                 Next
             Else
@@ -248,6 +276,7 @@ Partial Public Class frmGeGouPeg
 
             If Rows > dt2.Rows.Count Then
                 For i = dt2.Rows.Count To Rows - 1
+                    Values2(0) = i + 1
                     dt2.Rows.Add(Values2)
                 Next
             Else
@@ -267,6 +296,7 @@ Partial Public Class frmGeGouPeg
 
             If Rows > dt3.Rows.Count Then
                 For i = dt3.Rows.Count To Rows - 1
+                    Values3(0) = i + 1
                     dt3.Rows.Add(Values3)
                 Next
             Else
@@ -287,6 +317,7 @@ Partial Public Class frmGeGouPeg
 
             If Rows > dt4.Rows.Count Then
                 For i = dt4.Rows.Count To Rows - 1
+                    Values4(0) = i + 1
                     dt4.Rows.Add(Values4)
                 Next
             Else
@@ -306,6 +337,7 @@ Partial Public Class frmGeGouPeg
 
             If Rows > dt5.Rows.Count Then
                 For i = dt5.Rows.Count To Rows - 1
+                    Values5(0) = i + 1
                     dt5.Rows.Add(Values5)
                 Next
             Else
@@ -325,6 +357,7 @@ Partial Public Class frmGeGouPeg
 
             If Rows > dt6.Rows.Count Then
                 For i = dt6.Rows.Count To Rows - 1
+                    Values6(0) = i + 1
                     dt6.Rows.Add(Values6)
                 Next
             Else
@@ -342,6 +375,7 @@ Partial Public Class frmGeGouPeg
 
             If Rows > dt7.Rows.Count Then
                 For i = dt7.Rows.Count To Rows - 1
+                    Values7(0) = i + 1
                     dt7.Rows.Add(Values7)
                 Next
             Else
@@ -392,7 +426,7 @@ Partial Public Class frmGeGouPeg
         dr = Me.GridView1.GetDataRow(Me.GridView1.GetSelectedRows(0))
 
         ' Writes into column 1, the diameter column, of the first selected row.
-        dr(1) = Me.RepositoryItemComboBox2.Buttons.Item(0).Caption
+        dr(1) = CType(sender, ComboBoxEdit).SelectedItem
         dt1.AcceptChanges()
 
     End Sub
@@ -401,7 +435,7 @@ Partial Public Class frmGeGouPeg
         Dim dr As System.Data.DataRow
         dr = Me.GridView3.GetDataRow(Me.GridView3.GetSelectedRows(0))
 
-        dr(1) = Me.RepositoryItemComboBox4.Buttons.Item(0).Caption
+        dr(1) = CType(sender, ComboBoxEdit).SelectedItem
         dt2.AcceptChanges()
 
     End Sub
@@ -410,7 +444,7 @@ Partial Public Class frmGeGouPeg
         Dim dr As System.Data.DataRow
         dr = Me.GridView5.GetDataRow(Me.GridView5.GetSelectedRows(0))
 
-        dr(1) = Me.RepositoryItemComboBox6.Buttons.Item(0).Caption
+        dr(1) = CType(sender, ComboBoxEdit).SelectedItem
         dt3.AcceptChanges()
 
     End Sub
@@ -419,7 +453,7 @@ Partial Public Class frmGeGouPeg
         Dim dr As System.Data.DataRow
         dr = Me.GridView7.GetDataRow(Me.GridView7.GetSelectedRows(0))
 
-        dr(1) = Me.RepositoryItemComboBox8.Buttons.Item(0).Caption
+        dr(1) = CType(sender, ComboBoxEdit).SelectedItem
         dt4.AcceptChanges()
 
     End Sub
@@ -428,7 +462,7 @@ Partial Public Class frmGeGouPeg
         Dim dr As System.Data.DataRow
         dr = Me.GridView9.GetDataRow(Me.GridView9.GetSelectedRows(0))
 
-        dr(1) = Me.RepositoryItemComboBox10.Buttons.Item(0).Caption
+        dr(1) = CType(sender, ComboBoxEdit).SelectedItem
         dt5.AcceptChanges()
 
     End Sub
@@ -437,7 +471,7 @@ Partial Public Class frmGeGouPeg
         Dim dr As System.Data.DataRow
         dr = Me.GridView11.GetDataRow(Me.GridView11.GetSelectedRows(0))
 
-        dr(1) = Me.RepositoryItemComboBox12.Buttons.Item(0).Caption
+        dr(1) = CType(sender, ComboBoxEdit).SelectedItem
         dt6.AcceptChanges()
 
     End Sub
