@@ -246,7 +246,11 @@ Partial Public Class frmGeGouPeg
 
                         '显示值,设定拉筋类型数
                         lngIndex = Data.FindValue("拉筋类型数", "")
-                        .SpinEdit2.Text = "1"
+                        If lngIndex <> -1 Then
+                            .SpinEdit2.Text = Data.getdata(lngIndex)
+                        Else
+                            .SpinEdit2.Text = "1"
+                        End If
                         arySel(0) = "序号"
                         arySel(1) = "直径"
                         arySel(2) = "梁宽"
@@ -283,7 +287,11 @@ Partial Public Class frmGeGouPeg
 
                         '显示值,设定吊筋筋类型数
                         lngIndex = Data.FindValue("吊筋类型数", "")
-                        .SpinEdit3.Text = "1"
+                        If lngIndex <> -1 Then
+                            .SpinEdit3.Text = Data.getdata(lngIndex)
+                        Else
+                            .SpinEdit3.Text = "1"
+                        End If
                         arySel(0) = "序号"
                         arySel(1) = "直径"
                         arySel(2) = "根数"
@@ -320,7 +328,11 @@ Partial Public Class frmGeGouPeg
 
                         '显示值,设定箍筋筋类型数
                         lngIndex = Data.FindValue("箍筋类型数", "")
-                        .SpinEdit4.Text = "1"
+                        If lngIndex <> -1 Then
+                            .SpinEdit4.Text = Data.getdata(lngIndex)
+                        Else
+                            .SpinEdit4.Text = "1"
+                        End If
                         arySel(0) = "序号"
                         arySel(1) = "直径"
                         arySel(2) = "宽度"
@@ -363,7 +375,11 @@ Partial Public Class frmGeGouPeg
 
                         '显示值,设定次梁钢筋筋类型数
                         lngIndex = Data.FindValue("次梁钢筋类型数", "")
-                        .SpinEdit5.Text = "1"
+                        If lngIndex <> -1 Then
+                            .SpinEdit5.Text = Data.getdata(lngIndex)
+                        Else
+                            .SpinEdit5.Text = "1"
+                        End If
                         arySel(0) = "序号"
                         arySel(1) = "直径"
                         arySel(2) = "根数"
@@ -398,7 +414,11 @@ Partial Public Class frmGeGouPeg
 
                         '显示值,设定板钢筋筋类型数
                         lngIndex = Data.FindValue("板钢筋类型数", "")
-                        .SpinEdit6.Text = "1"
+                        If lngIndex <> -1 Then
+                            .SpinEdit6.Text = Data.getdata(lngIndex)
+                        Else
+                            .SpinEdit6.Text = "1"
+                        End If
                         arySel(0) = "序号"
                         arySel(1) = "直径"
                         arySel(2) = "间距"
@@ -433,7 +453,11 @@ Partial Public Class frmGeGouPeg
 
                         '显示值,设定预埋件类型数
                         lngIndex = Data.FindValue("预埋件类型数", "")
-                        .SpinEdit7.Text = "1"
+                        If lngIndex <> -1 Then
+                            .SpinEdit7.Text = Data.getdata(lngIndex)
+                        Else
+                            .SpinEdit7.Text = "1"
+                        End If
                         arySel(0) = "序号"
                         arySel(1) = "重量"
                         arySel(2) = "数量"
