@@ -24,22 +24,28 @@ Partial Public Class frmHangjiaPole
             Case "普1"
                 ' Image.FromFile throws if the bitmap is missing from the bmp folder, and it keeps
                 ' the file open while the image is in use.
-                PictureEdit2.Image = Image.FromFile(Path + "HangJiaA.bmp")
+                setPic(PictureEdit2, Path + "HangJiaA.bmp")
             Case "普2"
-                PictureEdit2.Image = Image.FromFile(Path + "HangJiaB.bmp")
+                setPic(PictureEdit2, Path + "HangJiaB.bmp")
             Case "格1"
-                PictureEdit2.Image = Image.FromFile(Path + "HangJiaC.bmp")
+                setPic(PictureEdit2, Path + "HangJiaC.bmp")
             Case "格2"
-                PictureEdit2.Image = Image.FromFile(Path + "HangJiaD.bmp")
+                setPic(PictureEdit2, Path + "HangJiaD.bmp")
             Case "角钢缀条"
-                PictureEdit1.Image = Image.FromFile(Path + "X_Bmp_JT.bmp")
+                setPic(PictureEdit1, Path + "X_Bmp_JT.bmp")
             Case "槽钢缀条"
-                PictureEdit1.Image = Image.FromFile(Path + "X_Bmp_CT.bmp")
+                setPic(PictureEdit1, Path + "X_Bmp_CT.bmp")
             Case "角钢缀板"
-                PictureEdit1.Image = Image.FromFile(Path + "X_Bmp_JB.bmp")
+                setPic(PictureEdit1, Path + "X_Bmp_JB.bmp")
             Case "槽钢缀板"
-                PictureEdit1.Image = Image.FromFile(Path + "X_Bmp_CB.bmp")
+                setPic(PictureEdit1, Path + "X_Bmp_CB.bmp")
         End Select
+    End Sub
+
+    Private Sub setPic(ByVal pe As PictureEdit, ByVal file As String)
+        Dim old As Image = pe.Image
+        pe.Image = Image.FromFile(file)
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
     ''' <summary>
@@ -100,8 +106,8 @@ Partial Public Class frmHangjiaPole
             Me.TextEdit13.Enabled = False
             Me.TextEdit14.Enabled = False
         ElseIf strT = "格构柱" Then
-            ' Batten width and height (Label15/TextEdit9, Label20/TextEdit14) are not enabled
-            ' here. Their state is left to setCtrEnable through the ComboBoxEdit4 handler.
+            ' Batten width and height (Label15/TextEdit9, Label20/TextEdit14) are enabled here
+            ' only through setCtrEnable, when ComboBoxEdit4 selects battens.
             Me.Label12.Enabled = True
             Me.Label13.Enabled = True
             Me.Label14.Enabled = True
@@ -116,6 +122,7 @@ Partial Public Class frmHangjiaPole
             Me.TextEdit11.Enabled = True
             Me.TextEdit12.Enabled = True
             Me.TextEdit13.Enabled = True
+            If ComboBoxEdit4.SelectedIndex = 2 Or ComboBoxEdit4.SelectedIndex = 3 Then setCtrEnable("缀板")
         End If
     End Sub
 
@@ -402,11 +409,10 @@ Partial Public Class frmHangjiaPole
 
             strePath = app.path() + "\JSSZ.exe 81"
 
-            Call Shell(strePath, AppWinStyle.MinimizedFocus)
+            Call Shell(strePath, AppWinStyle.MinimizedFocus, True)
 
-            ' Shell returns as soon as JSSZ.exe starts and does not wait for it to exit. Only this
-            ' fixed 500 ms pause comes before the result check, so a run that has not yet written
-            ' CAL_XXXX.DAT is treated as producing no result.
+            ' Shell waits for JSSZ.exe to exit, so CAL_XXXX.DAT is complete before this fixed
+            ' 500 ms pause and the result check.
             System.Threading.Thread.Sleep(500)
 
             ' The report is written and both exchange files are deleted only when a result file
