@@ -66,7 +66,9 @@ Partial Public Class frmKouJianJSJ
         ' The file's presence is checked before loading, so a missing picture shows a message and
         ' leaves the old image in place.
         If Dir(strPicName) <> "" Then
+            Dim oldImage As System.Drawing.Image = Me.LPictureEdit1.Image
             Me.LPictureEdit1.Image = System.Drawing.Image.FromFile(strPicName)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Else
             MsgBox("加载示意图失败，请查看是否文件缺失。")
         End If
