@@ -45,7 +45,9 @@ Friend Class frmKsExplan
                 strDirect = strDirect & "\bmp\"
             End If
             ' Image.FromFile throws if the bitmap is missing from the bmp folder.
-            PictureEdit2.Image = Image.FromFile(strDirect & "19.1.15.bmp")
+            Using bmpFile As Image = Image.FromFile(strDirect & "19.1.15.bmp")
+                PictureEdit2.Image = New Bitmap(bmpFile)
+            End Using
         ElseIf mlngSign = 4 Then
             Me.Text = "水泥实际强度"
             Frame4.Visible = True
@@ -55,7 +57,9 @@ Friend Class frmKsExplan
             Else
                 strDirect = strDirect & "\bmp\"
             End If
-            PictureEdit1.Image = Image.FromFile(strDirect & "19.1.16.bmp")
+            Using bmpFile As Image = Image.FromFile(strDirect & "19.1.16.bmp")
+                PictureEdit1.Image = New Bitmap(bmpFile)
+            End Using
         End If
     End Sub
 
