@@ -10,6 +10,7 @@ Partial Public Class frmLunKouBeam
     Private Sub ComboBoxEdit2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEdit2.SelectedIndexChanged
         Dim mstrImage As String
         Dim nIndex As Integer
+        Dim oldImage As Image
 
         mstrImage = app.path
         ' Avoids a doubled or missing separator whether or not app.path ends in a backslash.
@@ -27,7 +28,9 @@ Partial Public Class frmLunKouBeam
                 Label63.Text = "梁底支撑龙骨间距(m)"
                 Label50.Text = "梁底支撑龙骨长度(m)"
                 ' Throws if the bitmap is missing from the bmp folder.
+                oldImage = PictureEdit1.Image
                 PictureEdit1.Image = Image.FromFile(mstrImage + "WK-Beam-1.bmp")
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 ButtonEdit7.Text = "软件自动调整"
                 ' A manual spacing choice is reset in the stored string too, matching the field
                 ' text.
@@ -35,7 +38,9 @@ Partial Public Class frmLunKouBeam
             Case 1
                 Label63.Text = "梁底支撑顶托梁间距(m)"
                 Label50.Text = "梁底支撑托梁长度(m)"
+                oldImage = PictureEdit1.Image
                 PictureEdit1.Image = Image.FromFile(mstrImage + "WK-Beam-2.bmp")
+                If oldImage IsNot Nothing Then oldImage.Dispose()
                 ButtonEdit7.Text = "软件自动调整"
                 mstrParam = Replace(mstrParam, "手工设置间距", "软件自动调整")
                 ButtonEdit4.Text = ButtonEdit3.Text
