@@ -315,13 +315,17 @@ LH:
         MdiMain.DRAWOUT(7, strParam, strBMPpath)
         ' If DRAWOUT produced no WMF file, the fixed beam picture is shown instead.
         If FileIsExist(strBMPpath + "yCAL_BEAM_H.wmf") Then
-            PictureEdit1.Image = Image.FromFile(strBMPpath + "yCAL_BEAM_H.wmf")
+            SetPicImage(PictureEdit1, strBMPpath + "yCAL_BEAM_H.wmf")
         Else
-            PictureEdit1.Image = Image.FromFile(strBMPpath + "bmp\BeamLK.jpg")
+            SetPicImage(PictureEdit1, strBMPpath + "bmp\BeamLK.jpg")
         End If
-        Dim oldImg2 As Image = PictureEdit2.Image
-        PictureEdit2.Image = Image.FromFile(strBMPpath + "bmp\BeamLK.jpg")
-        If oldImg2 IsNot Nothing AndAlso oldImg2 IsNot PictureEdit2.Image Then oldImg2.Dispose()
+        SetPicImage(PictureEdit2, strBMPpath + "bmp\BeamLK.jpg")
+    End Sub
+
+    Private Sub SetPicImage(ByVal pic As PictureEdit, ByVal strFile As String)
+        Dim oldImg As Image = pic.Image
+        pic.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(strFile)))
+        If oldImg IsNot Nothing Then oldImg.Dispose()
     End Sub
 
     Private Sub SpinEdit3_Leave(sender As Object, e As EventArgs) Handles SpinEdit3.Leave
