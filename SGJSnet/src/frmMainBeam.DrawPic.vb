@@ -16,9 +16,9 @@ Partial Public Class frmMainBeam
     Public Overrides Sub InitData()
         If dt1 Is Nothing Then
             dt1 = New DataTable("多排架悬挑梁荷载")
-            dt1.Columns.Add("序号", Type.GetType("System.String"))
-            dt1.Columns.Add("悬挑梁荷载位置与墙支点的距离(mm)", Type.GetType("System.String"))
-            dt1.Columns.Add("悬挑梁荷载大小(kN)", Type.GetType("System.String"))
+            dt1.Columns.Add("C0", Type.GetType("System.String")) '序号
+            dt1.Columns.Add("C1", Type.GetType("System.String")) '悬挑梁荷载位置与墙支点的距离(mm)
+            dt1.Columns.Add("C2", Type.GetType("System.String")) '悬挑梁荷载大小(kN)
         End If
 
         ' dt1 must exist before this call because SetGridRowsSteel reads its row count.
@@ -32,10 +32,13 @@ Partial Public Class frmMainBeam
             Me.GridView1.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
             Me.GridView1.Columns(i).DisplayFormat.FormatString = "0.000"
         Next
+        Me.GridView1.Columns("C0").Caption = "序号"
         Me.GridView1.Columns("C0").Width = 15
         Me.GridView1.Columns("C1").ColumnEdit = RepositoryItemTextEdit1
+        Me.GridView1.Columns("C1").Caption = "悬挑梁荷载位置与墙支点的距离(mm)"
         Me.GridView1.Columns("C1").Width = 50
         Me.GridView1.Columns("C2").ColumnEdit = RepositoryItemTextEdit1
+        Me.GridView1.Columns("C2").Caption = "悬挑梁荷载大小(kN)"
         Me.GridView1.Columns("C2").Width = 40
     End Sub
 
@@ -123,7 +126,7 @@ Partial Public Class frmMainBeam
         ' This handler needs at least one selected row, because index 0 of an empty selection
         ' throws.
         Dim row As DataRow = CType(GridView1.GetDataRow(GridView1.GetSelectedRows()(0)), DataRow)
-        row(1) = Me.RepositoryItemComboBox2.Buttons(0).Caption
+        row(1) = CType(sender, DevExpress.XtraEditors.ComboBoxEdit).SelectedItem
         dt1.AcceptChanges()
     End Sub
 
