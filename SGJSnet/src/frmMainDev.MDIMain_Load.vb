@@ -366,7 +366,12 @@ Partial Public Class frmMainDev
                 LoadPro()
                 If Dir(mstrFileName, FileAttribute.Normal) <> "" And mstrFileName <> "" Then
                     bLoad = Loadata(mstrFileName, True)
-                    Me.Text = AppTitle & "(" & mstrFileName & ")"
+                    If bLoad Then
+                        Me.Text = AppTitle & "(" & mstrFileName & ")"
+                    Else
+                        mstrFileName = ""
+                        Me.Text = AppTitle & "(未保存)"
+                    End If
                 Else
                     mstrFileName = ""
                     Me.Text = AppTitle & "(未保存)"
@@ -411,10 +416,11 @@ Partial Public Class frmMainDev
         Select Case iResult
             Case vbYes
                 If CmdArr(0) <> "/PKPM_WEBCMIS" Then
-                    ' A False result from SaveFile still lets the close go ahead; only Cancel
-                    ' keeps the form open.
+                    ' A False result from SaveFile keeps the form open, as Cancel does.
                     If SaveFile(False) Then
                         Me.Text = AppTitle & "(" & mstrFileName & ")"
+                    Else
+                        e.Cancel = True
                     End If
                 End If
             Case vbNo
