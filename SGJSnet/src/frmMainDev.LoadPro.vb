@@ -338,7 +338,7 @@ Partial Public Class frmMainDev
                         End If
                     Else
                         oNode = oT
-                        Exit For
+                        Continue For
                     End If
                 End If
             Next
