@@ -77,8 +77,8 @@ Partial Public Class frmMainDev
                                 strCaption = gMenuItem(0, intI).Substring(0, Len(gMenuItem(0, intI)) - 4)
                                 If strCaption = "脚手架" Or strCaption = "模板" Or strCaption = "塔吊基础" Or strCaption = "结构吊装" Or strCaption = "降排水" Then strCaption = strCaption & "工程"
                                 ' A header needs field 4 equal to 1. CDbl throws if that field is
-                                ' not numeric. When a header is skipped, tNode stays on the
-                                ' previous one.
+                                ' not numeric. When a header is skipped, tNode is cleared so its
+                                ' items are dropped.
                                 If CDbl(GetSubStr(gMenuItem(1, intI), 4, ",")) = 1 Then
                                     tNode = .AppendNode(New Object() {strCaption}, -1)
 
@@ -86,6 +86,8 @@ Partial Public Class frmMainDev
                                     strTemp(0) = "D"
                                     strTemp(1) = Change2Key(GetSubStr(gMenuItem(1, intI), 3, ","), True)
                                     tNode.Tag = strTemp
+                                Else
+                                    tNode = Nothing
                                 End If
                             ElseIf GetSubStr(gMenuItem(1, intI), 1, ",").Substring(0, 1) = "A" Then
                                 If Not tNode Is Nothing Then
@@ -215,9 +217,10 @@ Partial Public Class frmMainDev
             End If
 
         Catch ex As Exception
-            ' Any exception is swallowed. The method returns quietly with whatever was bound
-            ' before the failure.
+            ' Any exception is reported to the user. The method then returns with whatever was
+            ' bound before the failure.
             Dim errInfo As String = ex.Message
+            MsgBox(errInfo, MsgBoxStyle.Exclamation, AppTitle)
         End Try
     End Sub
 
