@@ -303,14 +303,15 @@ Partial Public Class frmMainDev
     Private Sub iGraph_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles iGraph.ItemClick
 
         ' vdconv.exe is started only if it exists in the startup folder.
+        Dim lngConvId As Integer = 0
         If Dir$(Application.StartupPath + "\vdconv.exe") <> "" Then
-            Shell(Application.StartupPath + "\vdconv.exe", AppWinStyle.MinimizedFocus)
+            lngConvId = Shell(Application.StartupPath + "\vdconv.exe", AppWinStyle.MinimizedFocus)
         End If
         Dim p As System.Diagnostics.Process
         Dim objProcess = System.Diagnostics.Process.GetProcesses
         '遍历所有进程
         For Each p In objProcess
-            If p.ProcessName = "vdconv" Then
+            If p.ProcessName = "vdconv" AndAlso p.Id <> lngConvId Then
                 p.Kill()
             End If
         Next
@@ -416,7 +417,7 @@ Partial Public Class frmMainDev
 
     Private Sub iHelp_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles iHelp.ItemClick
 
-        Call Shell("hh.exe " & app.path() & "\TowerHelp.chm", AppWinStyle.NormalFocus)
+        Call Shell("hh.exe """ & app.path() & "\TowerHelp.chm""", AppWinStyle.NormalFocus)
 
     End Sub
 
@@ -555,6 +556,7 @@ Partial Public Class frmMainDev
             End If
         End If
         blnOpen = Loadata(strTemp, True)
+        If blnOpen = False Then Exit Function
         '更新当前窗口的数据到全局数据结构
         If Not ActiveMdiChild Is Nothing Then
             UpdateData(False, ActiveMdiChild)
@@ -603,7 +605,7 @@ Partial Public Class frmMainDev
                 SaveFileDialog1.InitialDirectory = InitialDir
             End If
             SaveFileDialog1.Filter = "Contoso安全计算新版 (*.XAJS)|*.XAJS"
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Function '保存取消
             strFileName = SaveFileDialog1.FileName
             If Trim(strFileName) = "" Then Exit Function '保存取消
             If InStr(1, strFileName, ".") = 0 Then strFileName = strFileName + "."
