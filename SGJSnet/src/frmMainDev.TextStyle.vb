@@ -47,6 +47,9 @@ Partial Public Class frmMainDev
         blnItalic = GetSubStr(GetSubStr(tst, 2, ";"), 4, ",")
         dblRowSpacing = GetSubStr(tst, 3, ";")
         For Each oItem In gddFont.Gallery.Groups(0).Items
+            oItem.Checked = False
+        Next oItem
+        For Each oItem In gddFont.Gallery.Groups(0).Items
             ' Only the first gallery item whose caption matches the stored font name is checked
             ' and scrolled into view.
             If oItem.Caption.Equals(strFont) Then
@@ -88,7 +91,7 @@ Partial Public Class frmMainDev
         objTble.Columns.Add("标题3", Type.GetType("System.String"))
         objTble.Columns.Add("正文", Type.GetType("System.String"))
         objTble.Columns.Add("其他", Type.GetType("System.String"))
-        Dim objColl(5) As Object
+        Dim objColl(4) As Object
         If System.IO.File.Exists(Application.StartupPath & "\BKSet.xml") Then
             Dim xmlSettings As New System.Xml.XmlReaderSettings()
             ' With DTDs prohibited and no resolver, reading the file cannot pull in DTDs or
@@ -130,14 +133,20 @@ Partial Public Class frmMainDev
             ' This entry holds two colours in the conclusion format, not a font style.
             objColl(4) = "0,100,0;255,0,0"
             strStyle = objColl(intIndex)
-            strFont = GetSubStr(GetSubStr(strStyle, 2, ";"), 3, ",")
-            oColor = Color.FromArgb(GetSubStr(GetSubStr(strStyle, 1, ";"), 1, ","), GetSubStr(GetSubStr(strStyle, 1, ";"), 2, ","), GetSubStr(GetSubStr(strStyle, 1, ";"), 3, ","))
-            intSize = GetSubStr(GetSubStr(strStyle, 2, ";"), 1, ",")
-            blnBold = GetSubStr(GetSubStr(strStyle, 2, ";"), 2, ",")
-            blnItalic = GetSubStr(GetSubStr(strStyle, 2, ";"), 4, ",")
-            ' dblRowSpacing is never read in this branch, so it is still 0, the same value the
-            ' default strings carry.
-            objColl(intIndex) = cp.ResultColor.R & "," & cp.ResultColor.G & "," & cp.ResultColor.B & ";" & Me.SelectFont.Size.ToString & "," & IIf(Me.SelectFont.Bold, "TRUE", "FALSE") & "," & Me.SelectFont.Name & "," & IIf(Me.SelectFont.Italic, "TRUE", "FALSE") & ";" & dblRowSpacing
+            If StyleName = "结论" Then
+                Dim Colors1 As Color = iConColor1.EditValue
+                Dim Colors2 As Color = iConColor2.EditValue
+                objColl(intIndex) = Colors1.R & "," & Colors1.G & "," & Colors1.B & ";" & Colors2.R & "," & Colors2.G & "," & Colors2.B
+            Else
+                strFont = GetSubStr(GetSubStr(strStyle, 2, ";"), 3, ",")
+                oColor = Color.FromArgb(GetSubStr(GetSubStr(strStyle, 1, ";"), 1, ","), GetSubStr(GetSubStr(strStyle, 1, ";"), 2, ","), GetSubStr(GetSubStr(strStyle, 1, ";"), 3, ","))
+                intSize = GetSubStr(GetSubStr(strStyle, 2, ";"), 1, ",")
+                blnBold = GetSubStr(GetSubStr(strStyle, 2, ";"), 2, ",")
+                blnItalic = GetSubStr(GetSubStr(strStyle, 2, ";"), 4, ",")
+                ' dblRowSpacing is never read in this branch, so it is still 0, the same value the
+                ' default strings carry.
+                objColl(intIndex) = cp.ResultColor.R & "," & cp.ResultColor.G & "," & cp.ResultColor.B & ";" & Me.SelectFont.Size.ToString & "," & IIf(Me.SelectFont.Bold, "TRUE", "FALSE") & "," & Me.SelectFont.Name & "," & IIf(Me.SelectFont.Italic, "TRUE", "FALSE") & ";" & dblRowSpacing
+            End If
 
             objTble.Rows.Add(objColl)
         End If
@@ -154,10 +163,11 @@ Partial Public Class frmMainDev
         FontInfo = Nothing
         ' The dialog works on a copy, so SelectFont changes only when the user presses OK.
         FontInfo = SelectFont.Clone()
-        Dim fontDialog As New XtraFontDialog(FontInfo)
-        If fontDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            Me.SelectFont = fontDialog.ResultFont
-        End If
+        Using fontDialog As New XtraFontDialog(FontInfo)
+            If fontDialog.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
+                Me.SelectFont = fontDialog.ResultFont
+            End If
+        End Using
     End Sub
     Private Sub iTextStyle_EditValueChanged(sender As Object, e As EventArgs) Handles iTextStyle.EditValueChanged
         ' The designer's empty value names no style (as in ShowFontDialog).
@@ -358,8 +368,9 @@ Partial Public Class frmMainDev
     End Sub
 
     Private Sub RibbonPageGroup5_CaptionButtonClick(sender As Object, e As RibbonPageGroupEventArgs) Handles RibbonPageGroup5.CaptionButtonClick
-        Dim frmBKSet As New frmBKSet
-        frmBKSet.ShowDialog()
+        Using frmBKSet As New frmBKSet
+            frmBKSet.ShowDialog()
+        End Using
         ' The dialog may have rewritten the settings, so the current style is reloaded.
         LoadStyle(CStr(iTextStyle.EditValue))
     End Sub

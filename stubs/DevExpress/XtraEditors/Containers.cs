@@ -140,7 +140,7 @@ namespace DevExpress.XtraEditors
     }
 
     /// <summary>A font dialog that starts from a font and hands back the chosen one.</summary>
-    public partial class XtraFontDialog
+    public partial class XtraFontDialog : IDisposable
     {
         readonly Font font;
         public XtraFontDialog(Font font) { this.font = font; }
@@ -155,5 +155,8 @@ namespace DevExpress.XtraEditors
                 return r;
             }
         }
+
+        // The font dialog lives only inside ShowDialog, so there is nothing left to release.
+        public void Dispose() { }
     }
 }
