@@ -134,15 +134,17 @@ Partial Public Class frmMainDevTest
         Select Case MsgBox("是否保存对当前工程的更改并退出?" & vbCrLf & vbCrLf & "【是】保存退出,【否】不保存退出,【取消】不退出", MsgBoxStyle.YesNoCancel, AppTitle)
             Case MsgBoxResult.Yes
                 If CmdArr(0) <> "/PKPM_WEBCMIS" Then
-                    ' If SaveFile returns False, closing is not cancelled here. The title is
+                    ' If SaveFile returns False, closing is cancelled. The title is
                     ' updated only after a successful save.
                     If SaveFile(False) = True Then
                         Me.Text = AppTitle & "(" & mstrFileName & ")"
+                    Else
+                        e.Cancel = True
                     End If
                 End If
             Case MsgBoxResult.No
             Case MsgBoxResult.Cancel
-                ' Only Cancel keeps the form open. No closes without saving.
+                ' Cancel keeps the form open. No closes without saving.
                 e.Cancel = True
         End Select
 
@@ -233,7 +235,7 @@ Partial Public Class frmMainDevTest
                         Return nodA
                     End If
                 Else
-                    Return nodA
+                    Continue For
                 End If
             End If
         Next
