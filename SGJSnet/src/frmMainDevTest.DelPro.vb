@@ -43,7 +43,7 @@ Partial Public Class frmMainDevTest
                     ' Form tags hold the project name after "〗". The new tag keeps the part before
                     ' "〗" and puts NewName after it. Only the first matching form is handled.
                     If GetSubStr(Me.MdiChildren(i).Tag.ToString(), 2, "〗") = GetSubStr(OldName, 2, "〗") Then
-                        Me.ActiveMdiChild.Tag = GetSubStr(Me.MdiChildren(i).Tag.ToString(), 1, "〗") & NewName
+                        Me.MdiChildren(i).Tag = GetSubStr(Me.MdiChildren(i).Tag.ToString(), 1, "〗") & NewName
                         Exit For
                     End If
                 End If
@@ -176,7 +176,7 @@ Partial Public Class frmMainDevTest
                 If UCase(Me.MdiChildren(i).Name) = "FRMDEFAULT" Then
                 Else
                     If Me.MdiChildren(i).Tag.ToString() = GetSubStr(strParam, 2, ",") & "&" & pKey Then
-                        Me.ActiveMdiChild.Close()
+                        Me.MdiChildren(i).Close()
                         Exit For
                     End If
                 End If
@@ -259,7 +259,7 @@ Partial Public Class frmMainDevTest
         strItemTag = GetSubStr(strTag, 2, ",")
         ' A non-default form is closed before another opens, so at most one item form is shown
         ' beside frmDefault.
-        If Not Me.ActiveMdiChild Is Nothing Then
+        If Not Me.ActiveMdiChild Is Nothing And ItemType <> "I" Then
             If UCase(Me.ActiveMdiChild.Name) <> "FRMDEFAULT" Then
                 '非默认窗体，先关闭
                 Me.ActiveMdiChild.Close()
@@ -276,6 +276,7 @@ Partial Public Class frmMainDevTest
             If Not CurObj Is Nothing Then
                 '保存原有子窗体的数据
                 UpdateData(True, CurObj)
+                If UCase(CurObj.Name) <> "FRMDEFAULT" Then CurObj.Close()
             Else
                 CurSubPro = ""
             End If
