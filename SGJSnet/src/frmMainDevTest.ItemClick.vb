@@ -13,14 +13,14 @@ Partial Public Class frmMainDevTest
     Private Sub iGraph_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iGraph.ItemClick
         If blnMsgboxTest Then MsgBox("iGraph_ItemClick")
 
-        ' vdconv.exe is started only when it sits next to the executable.
-        If Dir$(Application.StartupPath & "\vdconv.exe", vbNormal) <> "" Then Shell(Application.StartupPath & "\vdconv.exe", AppWinStyle.MinimizedFocus)
-
         Dim p As Process
         ' Every running process named vdconv is ended here.
         For Each p In Process.GetProcesses
             If p.ProcessName = "vdconv" Then p.Kill()
         Next
+
+        ' vdconv.exe is started only when it sits next to the executable.
+        If Dir$(Application.StartupPath & "\vdconv.exe", vbNormal) <> "" Then Shell(Application.StartupPath & "\vdconv.exe", AppWinStyle.MinimizedFocus)
 
         ' The first Show passes this form as owner and exits. The restore steps below apply only
         ' to a window that is already shown.
@@ -92,7 +92,7 @@ Partial Public Class frmMainDevTest
         frmAboutUpdate.ShowDialog()
     End Sub
     Private Sub iHelp_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iHelp.ItemClick
-        Shell("hh.exe " & app.path & "\TowerHelp.chm", AppWinStyle.NormalFocus)
+        Shell("hh.exe """ & app.path & "\TowerHelp.chm""", AppWinStyle.NormalFocus)
     End Sub
     Private Sub iAbout_ItemClick(sender As Object, e As ItemClickEventArgs) Handles iAbout.ItemClick
         frmAbout.ShowDialog()
@@ -203,7 +203,7 @@ Partial Public Class frmMainDevTest
             SaveFileDialog1.Filter = "PKPM安全计算新版 (*.XAJS)|*.XAJS"
 
 
-            SaveFileDialog1.ShowDialog()
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Function
             strTemp = SaveFileDialog1.FileName
             If Trim(strTemp) = "" Then Exit Function
             If InStr(1, strTemp, ".", 0) = 0 Then
