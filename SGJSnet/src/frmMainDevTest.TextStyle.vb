@@ -65,7 +65,7 @@ Partial Public Class frmMainDevTest
         dt.Columns.Add("标题3", Type.GetType("System.String"))
         dt.Columns.Add("正文", Type.GetType("System.String"))
         dt.Columns.Add("其他", Type.GetType("System.String"))
-        ReDim arrColor(5)
+        ReDim arrColor(4)
 
         If System.IO.File.Exists(Application.StartupPath + "\BKSet.xml") Then
             dt.ReadXml(Application.StartupPath + "\BKSet.xml")
@@ -101,15 +101,21 @@ Partial Public Class frmMainDevTest
             arrColor(2) = "0,0,0;14.25,True,宋体,False;0"
             arrColor(3) = "0,0,0;12,False,宋体,False;0"
             arrColor(4) = "0,100,0;255,0,0"
-            mStyle = arrColor(mIndex)
-            mFontName = GetSubStr(GetSubStr(mStyle, 2, ";"), 3, ",")
-            myFontColor = Color.FromArgb(GetSubStr(GetSubStr(mStyle, 1, ";"), 1, ","), GetSubStr(GetSubStr(mStyle, 1, ";"), 2, ","), GetSubStr(GetSubStr(mStyle, 1, ";"), 3, ","))
-            myFontSize = GetSubStr(GetSubStr(mStyle, 2, ";"), 1, ",")
-            myBold = GetSubStr(GetSubStr(mStyle, 2, ";"), 2, ",")
-            myItalic = GetSubStr(GetSubStr(mStyle, 2, ";"), 4, ",")
-            ' ShareSize is not read in this branch, so it is written as 0, the same as the
-            ' defaults.
-            arrColor(mIndex) = cp.ResultColor.R & "," & cp.ResultColor.G & "," & cp.ResultColor.B & ";" & SelectFont.Size.ToString() & "," & IIf(SelectFont.Bold, "TRUE", "FALSE") & "," & SelectFont.Name & "," & IIf(SelectFont.Italic, "TRUE", "FALSE") & ";" & ShareSize
+            If StyleName = "结论" Then
+                myConColor1 = iConColor1.EditValue
+                myConColor2 = iConColor2.EditValue
+                arrColor(mIndex) = myConColor1.R & "," & myConColor1.G & "," & myConColor1.B & ";" & myConColor2.R & "," & myConColor2.G & "," & myConColor2.B
+            Else
+                mStyle = arrColor(mIndex)
+                mFontName = GetSubStr(GetSubStr(mStyle, 2, ";"), 3, ",")
+                myFontColor = Color.FromArgb(GetSubStr(GetSubStr(mStyle, 1, ";"), 1, ","), GetSubStr(GetSubStr(mStyle, 1, ";"), 2, ","), GetSubStr(GetSubStr(mStyle, 1, ";"), 3, ","))
+                myFontSize = GetSubStr(GetSubStr(mStyle, 2, ";"), 1, ",")
+                myBold = GetSubStr(GetSubStr(mStyle, 2, ";"), 2, ",")
+                myItalic = GetSubStr(GetSubStr(mStyle, 2, ";"), 4, ",")
+                ' ShareSize is not read in this branch, so it is written as 0, the same as the
+                ' defaults.
+                arrColor(mIndex) = cp.ResultColor.R & "," & cp.ResultColor.G & "," & cp.ResultColor.B & ";" & SelectFont.Size.ToString() & "," & IIf(SelectFont.Bold, "TRUE", "FALSE") & "," & SelectFont.Name & "," & IIf(SelectFont.Italic, "TRUE", "FALSE") & ";" & ShareSize
+            End If
             dt.Rows.Add(arrColor)
         End If
         dt.WriteXml(Application.StartupPath + "\BKSet.xml")
@@ -186,7 +192,7 @@ Partial Public Class frmMainDevTest
             ' matching RGB is checked, in both groups.
             If tempColor.R = cp.ResultColor.R And tempColor.G = cp.ResultColor.G And tempColor.B = cp.ResultColor.B Then
                 iItem.Checked = True
-                gddFont.Gallery.MakeVisible(iItem)
+                gddFontColor.Gallery.MakeVisible(iItem)
             End If
         Next
         For Each iItem In gddFontColor.Gallery.Groups(1).Items
@@ -194,7 +200,7 @@ Partial Public Class frmMainDevTest
             Dim tempColor As Color = iItem.Tag
             If tempColor.R = cp.ResultColor.R And tempColor.G = cp.ResultColor.G And tempColor.B = cp.ResultColor.B Then
                 iItem.Checked = True
-                gddFont.Gallery.MakeVisible(iItem)
+                gddFontColor.Gallery.MakeVisible(iItem)
             End If
         Next
     End Sub
