@@ -203,7 +203,7 @@ Partial Public Class frmMainMatterSel
                 ' Keeps the division by dh in W from dividing by zero.
                 If dh <= 0 Then dh = 0.0001
                 fmat_I = (db * dh * dh * dh - (db - dc * 2) * (dh - dc * 2) * (dh - dc * 2) * (dh - dc * 2)) / 12 - dc * (dh - dt * 2) * (dh - dt * 2) * (dh - dt * 2) / 12
-                ' W = I / (h/2), taken about the height in both orientations.
+                ' W = I / (h/2), taken about the height in this orientation.
                 fmat_W = fmat_I / dh * 2
                 fmat_f = 205 : fmat_t = 125 : fmat_E = 206000
                 ' Example with the default 80×40×20×3: (80 + 80 + 40 − 12) × 3 = 564 mm².
@@ -215,7 +215,7 @@ Partial Public Class frmMainMatterSel
                 dhIn = fCTubeH - fCTubeT * 2 : dc = fCTubeT : dt = fCTubeC
                 If dh <= 0 Then dh = 0.0001
                 fmat_I = (dh * db * db * db - (dh - dc * 2) * (db - dc * 2) * (db - dc * 2) * (db - dc * 2)) / 12 - ((dh - dt * 2) * dc * dc * dc / 12 + (db / 2 - dc / 2) * (db / 2 - dc / 2) * (dh - dt * 2) * dc)
-                fmat_W = fmat_I / dh * 2
+                fmat_W = fmat_I / db * 2
                 fmat_f = 205 : fmat_t = 125 : fmat_E = 206000
                 fmat_A = (dh + db * 2 + dt * 2 - dc * 4) * dc
                 fmat_G = fmat_A * 7.85 / 1000 / 1000 * 10
@@ -336,7 +336,7 @@ Partial Public Class frmMainMatterSel
         matCalculation()
     End Sub
 
-    Private Sub Tuozuo_conf_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tuozuo_conf.EditValueChanged
+    Private Sub Tuozuo_conf_EditValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tuozuo_conf.Validated
         ' Only values from 0.5 to 1.0 are accepted. An out-of-range value is not reset; the user
         ' is warned and focus returns to the box.
         If Val(Tuozuo_conf.Text) > 1 Or Val(Tuozuo_conf.Text) < 0.5 Then
