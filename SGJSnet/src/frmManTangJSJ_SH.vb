@@ -20,9 +20,9 @@ Partial Public Class frmManTangJSJ_SH
             ' never taken for the output of this one.
             If Len(Dir(getCFGPath() & "CAL_XXXX.DAT", FileAttribute.Normal)) <> 0 Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             Dim str As String = app.path & "\JS.exe 16"
-            ' Shell returns without waiting for the engine, so the result check after the 500 ms
-            ' pause only finds the file if the engine has written it by then.
-            Call Shell(str, AppWinStyle.Hide)
+            ' Shell waits for the engine to exit, so the result check runs after the engine has
+            ' finished writing its file.
+            Call Shell(str, AppWinStyle.Hide, True)
             Call System.Threading.Thread.Sleep(500)
             If Len(Dir(getCFGPath() & "CAL_XXXX.DAT", FileAttribute.Normal)) <> 0 Then
                 ' Only calType 1 with gblnTable set produces the table; every other case writes
@@ -39,8 +39,10 @@ Partial Public Class frmManTangJSJ_SH
                 End If
                 ' The input file is removed only when a result was found.
                 Kill(getCFGPath() & "CAL_TBAN.DAT")
+            Else
+                MsgBox(IIf(Err.Number <> 0, Err.Description, "计算错误，未生成计算结果!"), vbExclamation, "错误")
             End If
-        Else
+        ElseIf Err.Number <> 0 Then
             MsgBox(Err.Description, vbExclamation, "错误")
         End If
     End Sub
