@@ -74,6 +74,12 @@ Partial Public Class frmNewPro
             Dim i As Integer, strProjectName As String
             Dim strSaveString As String
             If mblnNewFile Then
+                strProjectName = IO.Path.Combine(txtPath.Text, TextEdit1.Text & ".XAJS")
+                If IO.File.Exists(strProjectName) Then
+                    TextEdit1.Focus()
+                    MsgBox("该工程文件已经存在！")
+                    Exit Sub
+                End If
                 ' A new file starts with only the unused index 0 in each array. The loops from 1
                 ' then see no entries, so any name passes.
                 ReDim Data.mDirData(0), Data.mProData(0), Data.mSubProData(0), Data.mProItemData(0), Data.mstrdata(0)
@@ -104,7 +110,7 @@ Partial Public Class frmNewPro
                 Next i
             Else              '保存新建工程数据
                 ReDim Preserve Data.mProData(UBound(Data.mProData) + 1)
-                strReturnVal = mParma & "〗" & TextEdit1.Text
+                strReturnVal = GetSubStr(mParma, 1, "〗") & "〗" & Trim(TextEdit1.Text)
                 Data.mProData(UBound(Data.mProData)).strName = GetSubStr(mParma, 1, "〗") & "〗" & Trim(TextEdit1.Text)
                 ' i still holds the new upper bound here because the duplicate-check loop above
                 ' ran to completion without Exit, so this writes to the element just added.
