@@ -44,11 +44,13 @@ Partial Public Class frmOneBase_GF
         Else
             sPath = sPath & "/bmp/"
         End If
+        Dim oldImage As Image = PictureEdit1.Image
         If CheckEdit1.Checked = False Then
             PictureEdit1.Image = Image.FromFile(sPath & "3.0.20c.BMP")
         Else
             PictureEdit1.Image = Image.FromFile(sPath & "3.0.20d.BMP")
         End If
+        If oldImage IsNot Nothing AndAlso oldImage IsNot PictureEdit1.Image Then oldImage.Dispose()
 
 
     End Sub
