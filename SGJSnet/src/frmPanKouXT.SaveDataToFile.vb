@@ -316,6 +316,7 @@ Partial Class frmPanKouXT
 
         Exit Function
 errHandle:
+        If iFile <> 0 Then FileClose(iFile)
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         SaveDataToFile = False
     End Function
