@@ -130,9 +130,9 @@ Partial Public Class frmPanKouXT2021
         d6 = 0.5
         ' Only the Select Case loops below count o0. The green loop above leaves it at 0.
         o0 = 0
-        ' d8 must be above zero. With zero or a negative step, d6 never passes 7.5 and this loop
-        ' does not end, unlike the capped loops below.
-        Do Until d6 > 7.5
+        ' d8 must be above zero. With zero or a negative step, this loop draws nothing and ends at
+        ' once, unlike the capped loops below.
+        Do Until d6 > 7.5 Or d8 <= 0
             m_clsDraw.LineP2P(d4, d6, d5, d6, ColorTranslator.ToWin32(RGB(0, 225, 0)), 2)
             d6 = d6 + d8
         Loop
