@@ -83,11 +83,16 @@ Partial Public Class frmPanKouXT2021
 
         ' There is no existence check here. Image.FromFile throws FileNotFoundException for a
         ' missing file and keeps the file locked while the image is in use.
+        Dim oldImage As Image = PictureEdit1.Image
         PictureEdit1.Image = Image.FromFile(str & "Z4.0.1.bmp")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
+        oldImage = PictureEdit2.Image
         PictureEdit2.Image = Image.FromFile(str & "XuanT.2.JJ.jpg")
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
         ' Indexes 0 and 1 pick JJ and GJ, and any other index, including -1, gets LJ.
+        oldImage = PictureEdit2.Image
         If ComboBoxEdit6.SelectedIndex = 0 Then
             PictureEdit2.Image = Image.FromFile(str & "XuanT.2.JJ.jpg")
         ElseIf ComboBoxEdit6.SelectedIndex = 1 Then
@@ -95,6 +100,7 @@ Partial Public Class frmPanKouXT2021
         Else
             PictureEdit2.Image = Image.FromFile(str & "XuanT.2.LJ.jpg")
         End If
+        If oldImage IsNot Nothing Then oldImage.Dispose()
 
     End Sub
     Private Sub ComboBoxEdit15_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles ComboBoxEdit15.SelectedIndexChanged
@@ -343,7 +349,9 @@ Partial Public Class frmPanKouXT2021
         ' Dir returns "" when the file is missing. The old image then stays and only a message is
         ' shown.
         If Dir(strFile) <> "" Then
+            Dim oldImage As Image = LPictureEdit1.Image
             LPictureEdit1.Image = Image.FromFile(strFile)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Else
             MsgBox("加载示意图失败，请查看是否文件缺失。")
         End If
