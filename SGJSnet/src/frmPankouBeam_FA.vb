@@ -107,7 +107,7 @@ Partial Public Class frmPankouBeam_FA
         ' file is removed after loading so the next call never shows a stale picture.
         DRAWOUT(4, strParam, strExeName)
         If System.IO.File.Exists(getpath & "yCAL_BEAM_H.WMF") Then
-            PictureEdit2.Image = Image.FromFile(getpath & "yCAL_BEAM_H.WMF")
+            PictureEdit2.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(getpath & "yCAL_BEAM_H.WMF")))
             System.IO.File.Delete(getpath & "yCAL_BEAM_H.WMF")
         End If
     End Sub
@@ -174,6 +174,7 @@ Partial Public Class frmPankouBeam_FA
 
             dblSum = 0
         ElseIf strValue = "8" Then
+            tmp1 = c2dbl(getdata(FindValue("梁两侧立杆间距", ""))) * 1000
             tmp1 = (tmp1 - dblKua) / 2
             dblSum = 0
             str = ""
