@@ -272,7 +272,7 @@ Partial Public Class frmParamShow
             Dim EndText As Double
             pText = Replace(pText, "～", "&")
             pText = Replace(pText, "~", "&")
-            pText = Replace(pText, "-", "&")
+            If InStr(1, pText, "&") = 0 Then pText = Strings.Left(pText, 1) & Replace(pText, "-", "&", 2, 1)
             ' The text before the first "&" and the text after it are each converted to Double for
             ' the midpoint.
             BegText = Strings.Left(pText, InStr(1, pText, "&") - 1)
