@@ -141,10 +141,10 @@ Partial Friend Class frmParamTable11
         Line7(k).Top = t - 35
         Line7(k + 1).Left = l - 35
         Line7(k + 1).Top = t - 35
-        Line7(k + 1).Height = t - 35
+        Line7(k + 1).Height = H + 70
         Line7(k + 2).Left = l - 35
         Line7(k + 2).Width = w + 70
-        Line7(k + 2).Height = t + H + 35
+        Line7(k + 2).Top = t + H + 35
         Line7(k + 3).Left = l + w + 35
         Line7(k + 3).Top = t - 35
         Line7(k + 3).Height = H + 70
