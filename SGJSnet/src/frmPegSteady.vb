@@ -50,9 +50,9 @@ Partial Public Class frmPegSteady
         ' for this run's output.
         If Dir(getCFGPath() & "DangXXXX.TXT") <> "" Then Kill(getCFGPath() & "DangXXXX.TXT")
         tstr = app.path & "\JS.exe 14"
-        ' Shell does not wait for the solver to finish. The result file is checked once, after the
-        ' 500 ms pause below. If the file is not there yet, no report is built.
-        Shell(tstr, AppWinStyle.MinimizedFocus, False)
+        ' Shell waits for the solver to exit, so the result file is complete when it is checked
+        ' after the 500 ms pause below. If the file is not there, no report is built.
+        Shell(tstr, AppWinStyle.MinimizedFocus, True)
         Threading.Thread.Sleep(500)
 
         ' The existence of the result file is the only success signal checked here.
@@ -72,20 +72,20 @@ Partial Public Class frmPegSteady
         CheckAllData = False
 
         '基坑开挖深度标高
-        If CDbl(TextEdit1.Text) > 0 Then
+        If Not IsNumeric(TextEdit1.Text) OrElse CDbl(TextEdit1.Text) > 0 Then
             MsgBox("基坑开挖深度标高必须为负数!")
             Exit Function
         End If
 
 
         '桩与土接触点标高
-        If CDbl(TextEdit6.Text) > 0 Then
+        If Not IsNumeric(TextEdit6.Text) OrElse CDbl(TextEdit6.Text) > 0 Then
             MsgBox("桩与土接触点标高必须为负数!")
             Exit Function
         End If
 
         '水压标高
-        If CDbl(TextEdit8.Text) > 0 Then
+        If Not IsNumeric(TextEdit8.Text) OrElse CDbl(TextEdit8.Text) > 0 Then
             MsgBox("水压标高必须为负数!")
             Exit Function
         End If
@@ -322,7 +322,7 @@ cleanup:
         On Error Resume Next
         Dim rowhandle As Integer = GridView1.GetSelectedRows()(0)
         Dim selectedrow As DataRow = GridView1.GetDataRow(rowhandle)
-        If selectedrow(1) = "满布" Then
+        If selectedrow(1).ToString() = "满布" Then
             ' The dashes fill the cells so CheckAllData's empty-cell check passes for full-area
             ' loads. Switching back to 局布 clears them, so real values must then be entered.
             selectedrow(3) = "---------"
