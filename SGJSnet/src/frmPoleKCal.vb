@@ -284,10 +284,9 @@ Partial Public Class frmPoleKCal
             If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() + "CAL_XXXX.DAT")
             strPrg = app.path & "\JS.exe 01"
 
-            ' Shell does not wait for the engine to finish, and the code only pauses half a second
-            ' before checking. If the file is not there by then, no report is produced and no
-            ' message is shown.
-            Shell(strPrg, AppWinStyle.MinimizedFocus, False, -1)
+            ' Shell waits for the engine to finish before the result file is checked. If the file
+            ' is not there, no report is produced and no message is shown.
+            Shell(strPrg, AppWinStyle.MinimizedFocus, True, -1)
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then
                 ' Only calType 1 can show the table, and only when gblnTable is set. Every other
@@ -328,12 +327,12 @@ Partial Public Class frmPoleKCal
 
         ' Both limits are inclusive, from 100 to 50000. Width is checked before height, and focus
         ' goes to the first field that fails.
-        If CDbl(TextEdit1.Text) > 50000 Or CDbl(TextEdit1.Text) < 100 Then
+        If c2dbl(TextEdit1.Text) > 50000 Or c2dbl(TextEdit1.Text) < 100 Then
             MsgBox("柱截面宽度B必须在100到50000之间!", , "提示")
             TextEdit1.Focus()
             Exit Function
         End If
-        If CDbl(TextEdit4.Text) > 50000 Or CDbl(TextEdit4.Text) < 100 Then
+        If c2dbl(TextEdit4.Text) > 50000 Or c2dbl(TextEdit4.Text) < 100 Then
             MsgBox("柱截面高度H必须在100到50000之间!", , "提示")
             TextEdit4.Focus()
             Exit Function
@@ -390,7 +389,9 @@ Partial Public Class frmPoleKCal
         strTmp = strTmp & ";" & FrmSecondMatterSel1.RadioGroup1.SelectedIndex
         MdiMain.DRAWOUT(2, strTmp, strPath)
         If (Dir(strPath + "CAL_COL0_2018.WMF") <> "") Then
-            PictureEdit1.Image = Image.FromFile(strPath + "CAL_COL0_2018.WMF")
+            Dim oldImage As Image = PictureEdit1.Image
+            PictureEdit1.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strPath + "CAL_COL0_2018.WMF")))
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureEdit1.Image Then oldImage.Dispose()
         End If
 
     End Sub
@@ -448,14 +449,14 @@ Partial Public Class frmPoleKCal
     Private Sub ButtonEdit5_ButtonClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles ButtonEdit5.ButtonClick
         frmBoltDisAdjust.ShowMe(c2dbl(TextEdit4.Text), mstrDisH, mstrParamH, False)
         If gstrReturnVal <> "" Then ButtonEdit5.Text = GetSubStr(gstrReturnVal, 1, ",")
-        ' On the H side the stored strings change only for a user-set mode. Automatic mode or an
-        ' empty return re-enables SpinEdit4 and keeps the old mstrParamH and mstrDisH.
+        ' On the H side the stored strings change only for a user-set mode. Automatic mode
+        ' re-enables SpinEdit4; an empty return leaves it as it is. Both keep the old mstrParamH and mstrDisH.
         If gstrReturnVal <> "" And GetSubStr(gstrReturnVal, 1, ",") <> "软件自动调整" Then
             If GetSubStr(gstrReturnVal, 1, ",") <> "软件自动调整" Then SpinEdit4.Text = GetSubStr(gstrReturnVal, 2, ",")
             mstrParamH = gstrReturnVal
             mstrDisH = gstrReturnVal1
             SpinEdit4.Enabled = False
-        Else
+        ElseIf gstrReturnVal <> "" Then
             SpinEdit4.Enabled = True
         End If
         DrawWMFPic()
