@@ -310,9 +310,9 @@ Partial Public Class frmPoleNoCal
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
 
             tmpFsql = app.path & "\JS.exe 01"
-            ' Shell returns at once without waiting for JS.exe; the half-second pause is the only
-            ' wait, and the result is used only if CAL_XXXX.DAT exists by then.
-            Shell(tmpFsql, 2)
+            ' Shell waits for JS.exe to exit, and the result is used only if CAL_XXXX.DAT exists
+            ' by then.
+            Shell(tmpFsql, 2, True)
             System.Threading.Thread.Sleep(500)
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
