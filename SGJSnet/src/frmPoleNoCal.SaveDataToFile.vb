@@ -8,13 +8,13 @@ Partial Public Class frmPoleNoCal
         CheckData = False
 
         ' Values from 100 to 50000 inclusive are accepted.
-        If CDbl(TextEdit1.Text) > 50000 Or CDbl(TextEdit1.Text) < 100 Then
+        If c2dbl(TextEdit1.Text) > 50000 Or c2dbl(TextEdit1.Text) < 100 Then
             MsgBox("柱截面宽度B必须在100到50000之间!", MsgBoxStyle.OkOnly, "提示")
             TextEdit1.Focus()
             Exit Function
         End If
 
-        If CDbl(TextEdit4.Text) > 50000 Or CDbl(TextEdit4.Text) < 100 Then
+        If c2dbl(TextEdit4.Text) > 50000 Or c2dbl(TextEdit4.Text) < 100 Then
             MsgBox("柱截面高度H必须在100到50000之间!", MsgBoxStyle.OkOnly, "提示")
             TextEdit4.Focus()
             Exit Function
@@ -75,10 +75,16 @@ Partial Public Class frmPoleNoCal
         Call MdiMain.DRAWOUT(2, Strin, (tmpStr))
         ' Dir returns an empty string when the file does not exist, so the image is loaded only if
         ' DRAWOUT produced it.
-        If Dir(tmpStr & "CAL_COL0" & "_2018.WMF") <> "" Then PictureEdit1.Image = Image.FromFile(tmpStr & "CAL_COL0_2018.WMF")
+        If Dir(tmpStr & "CAL_COL0" & "_2018.WMF") <> "" Then SetPreviewImage(PictureEdit1, tmpStr & "CAL_COL0_2018.WMF")
 
-        If Dir(tmpStr & "BMP\PolePng.png") <> "" Then PictureEdit2.Image = Image.FromFile(tmpStr & "BMP\PolePng.png")
+        If Dir(tmpStr & "BMP\PolePng.png") <> "" Then SetPreviewImage(PictureEdit2, tmpStr & "BMP\PolePng.png")
 
+    End Sub
+
+    Private Sub SetPreviewImage(ByVal pic As PictureEdit, ByVal path As String)
+        Dim old As Image = pic.Image
+        pic.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(path)))
+        If old IsNot Nothing Then old.Dispose()
     End Sub
 
     Private Sub ComboBoxEdit2_SelectedIndexChanged_1(sender As Object, e As EventArgs) Handles ComboBoxEdit2.SelectedIndexChanged
@@ -149,7 +155,7 @@ Partial Public Class frmPoleNoCal
             mstrParamH = gstrReturnVal
             mstrDisH = gstrReturnVal1
             SpinEdit4.Enabled = False
-        Else
+        ElseIf gstrReturnVal <> "" Then
             SpinEdit4.Enabled = True
         End If
         DrawWMFPic()
