@@ -52,7 +52,7 @@ Partial Public Class frmProManiger
                         DeleteSetting(ThisApp, ThisKey, aa(i, 0).ToString)
                     End If
                 Next
-                LastFile = aa(0, 1).ToString
+                If lvLastFile.Items.Count > 0 Then LastFile = lvLastFile.Items.Item(0).Text
 
                 If lvLastFile.Items.Count > 0 Then
                     lvLastFile.Items.Item(0).Selected = True
@@ -60,7 +60,7 @@ Partial Public Class frmProManiger
             End If
         End If
 
-        ' The recent-file option is enabled only when the first saved path still exists.
+        ' The recent-file option is enabled only when the first listed path still exists.
         If LastFile = "" Or Dir(LastFile) = "" Then
             RadioGroup1.Properties.Items.Item(2).Enabled = False
         Else
