@@ -209,9 +209,8 @@ Partial Public Class frmQianYinRope
 
             Dim sXXCalPath As String = app.path & "\JSSZ.exe 86"
 
-            ' Shell returns without waiting for the solver. The fixed 500 ms pause is all the time
-            ' it gets before its output is looked for.
-            Shell(sXXCalPath, AppWinStyle.MinimizedFocus)
+            ' Shell waits for the solver to exit before its output is looked for.
+            Shell(sXXCalPath, AppWinStyle.MinimizedFocus, True)
 
             Call Threading.Thread.Sleep(500)
 
