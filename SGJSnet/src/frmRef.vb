@@ -144,7 +144,7 @@ Partial Public Class frmRef
     Private Sub tvRef_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles tvRef.MouseDoubleClick
         Dim nodeSpread As TreeViewHitTestInfo
         nodeSpread = tvRef.HitTest(e.X, e.Y)
-
+        If nodeSpread.Node Is Nothing Then Exit Sub
         ShowRef(nodeSpread.Node)
     End Sub
 
