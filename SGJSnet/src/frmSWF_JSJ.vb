@@ -27,16 +27,20 @@ Partial Public Class frmSWF_JSJ
             Dim FileNumber As Integer = FreeFile()
             ' Every animation goes to the same tmp.doc beside the program, so only one can be
             ' loaded at a time.
+            If File.Exists(app.path() & "\tmp.doc") Then File.Delete(app.path() & "\tmp.doc")
             FileOpen(FileNumber, app.path() & "\tmp.doc", OpenMode.Binary, OpenAccess.Default, OpenShare.Default)
-            ' The strText column must hold the animation bytes; a null value cannot convert to a
-            ' byte array.
-            Dim ByteArray As Byte() = DT.Rows(0).Item("strText")
-            DT.Dispose()
-            FilePut(FileNumber, ByteArray)
-            Dim ary() As Integer
-            ReDim ary(0)
-            ary(0) = FileNumber
-            FileClose(ary)
+            Try
+                ' The strText column must hold the animation bytes; a null value cannot convert to a
+                ' byte array.
+                Dim ByteArray As Byte() = DT.Rows(0).Item("strText")
+                DT.Dispose()
+                FilePut(FileNumber, ByteArray)
+            Finally
+                Dim ary() As Integer
+                ReDim ary(0)
+                ary(0) = FileNumber
+                FileClose(ary)
+            End Try
             AxShockwaveFlash1.Movie = app.path() & "\tmp.doc"
             AxShockwaveFlash1.ScaleMode = 0
         End If
