@@ -97,10 +97,10 @@ Partial Public Class frmSecondMatterSel
                 gstrReturnVal1 = "6," & TextEdit3.Text & "," & TextEdit4.Text & "," & TextEdit5.Text
             Case 7
                 gstrReturnVal = "C型钢水平:" & TextEdit6.Text & "×" & TextEdit7.Text & "×" & TextEdit8.Text & "×" & TextEdit12.Text
-                gstrReturnVal1 = "7," & TextEdit6.Text & "," & TextEdit7.Text & "," & TextEdit8.Text
+                gstrReturnVal1 = "7," & TextEdit6.Text & "," & TextEdit7.Text & "," & TextEdit8.Text & "," & TextEdit12.Text
             Case 8
                 gstrReturnVal = "C型钢竖向:" & TextEdit9.Text & "×" & TextEdit10.Text & "×" & TextEdit11.Text & "×" & TextEdit13.Text
-                gstrReturnVal1 = "8," & TextEdit9.Text & "," & TextEdit10.Text & "," & TextEdit11.Text
+                gstrReturnVal1 = "8," & TextEdit9.Text & "," & TextEdit10.Text & "," & TextEdit11.Text & "," & TextEdit13.Text
             Case 9
                 ' The description uses TextEdit14. The code carries I, W, E and f from TextEdit15
                 ' to TextEdit18, in that order. Those fields have no change handlers, so their
