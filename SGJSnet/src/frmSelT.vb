@@ -88,7 +88,7 @@ Partial Public Class frmSelT
                 End If
             Case 6
                 If mblnMG Then
-                    strLoadJieDian = "JieDian00;JieDian01;JieDian2;JieDian4;JieDian5;"
+                    strLoadJieDian = "JieDian00;JieDian01;JieDian2;JieDian4;JieDian5"
                 Else
                     strLoadJieDian = "JieDian00;JieDian01;JieDian2;JieDian6;JieDian9;JieDian10"
                 End If
@@ -131,6 +131,7 @@ Partial Public Class frmSelT
         For Each itemShower As GalleryItem In mainGallery.Gallery.Groups.Item(0).Items
             If itemShower.Tag.ToString.Equals(CurItem2) Then
                 itemShower.Checked = True
+                mSelectItem = CurItem2
                 LabelControl2.Text = itemShower.Caption
                 ' A redrawn drawing in the work folder takes priority over the untouched template
                 ' in the source folder.
@@ -172,6 +173,7 @@ Partial Public Class frmSelT
                 ' "JieDian01" gives 图二.
                 item.Caption = "图" & GetNum(GetSubStr(strSource, I, ";"))
                 Dim pic As FileStream = New FileStream(strPic, FileMode.Open, FileAccess.Read)
+                pic.Close()
                 item.Image = Image.FromFile(strPic)
                 item.Tag = GetSubStr(strSource, I, ";")
                 mainGallery.Gallery.Groups.Item(0).Items.Add(item)
