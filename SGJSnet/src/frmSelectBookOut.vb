@@ -20,6 +20,8 @@ Partial Public Class frmSelectBookOut
             ' documents; anything else returns the cancel marker.
             If msgRes <> MsgBoxResult.Ok Then gstrSelected = "-00"
         Else
+            ' Closing the window without either button counts as cancel.
+            strSelectResult = "-00"
             Me.ShowDialog(MdiMain.frmM)
             gstrSelected = strSelectResult
         End If
