@@ -103,9 +103,9 @@ Partial Public Class frmShiClingCalcu
 
         If Not ClingGrid1.CheckAllData() Then Exit Function
 
-        ' A point at exactly the crane height is also rejected. CDbl raises an error on text that
-        ' is not numeric.
-        If ClingGrid1.GetMaxHeight >= CDbl(TowerParam1.TextEdit3.Text) Then
+        ' A point at exactly the crane height is also rejected. The crane height is read with
+        ' c2dbl, as the other fields are.
+        If ClingGrid1.GetMaxHeight >= c2dbl(TowerParam1.TextEdit3.Text) Then
             MsgBox("附着点高度超过了塔吊高度!")
             ClingGrid1.Focus()
             Exit Function
