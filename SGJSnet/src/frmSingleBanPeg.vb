@@ -143,8 +143,8 @@ Partial Public Class frmSingleBanPeg
                     vItem = New Object() {"填土", "5.00", "19.00", "16.00", "27.00", "35000.00", "水土合算"}
                 End If
             Case 3
-                ' Every row added in one call gets the same values, computed from the target
-                ' count. For example, Rows = 2 gives serial 2 and elevation 1 - 2*3 = -5.
+                ' Each added row gets its serial and elevation from its own position. For
+                ' example, the second row gets serial 2 and elevation 1 - 2*3 = -5.
                 vItem = New Object() {Rows, 1 - Rows * 3, "15.00", "1500.00", "11000.00", "0.00"}
             Case Else
                 vItem = New Object() {"主动区", "满布", "20.00", "－－", "－－", "0.00"}
@@ -152,6 +152,7 @@ Partial Public Class frmSingleBanPeg
         Dim dt As DataTable = GetDT(GridIndex)
         If Rows > dt.Rows.Count Then
             For i = dt.Rows.Count To Rows - 1
+                If GridIndex = 3 Then vItem = New Object() {i + 1, 1 - (i + 1) * 3, "15.00", "1500.00", "11000.00", "0.00"}
                 dt.Rows.Add(vItem)
             Next
         Else
@@ -189,13 +190,13 @@ Partial Public Class frmSingleBanPeg
 
     Private Sub RepositoryItemComboBox1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepositoryItemComboBox1.SelectedIndexChanged
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.GetSelectedRows(0))
-        dr(0) = RepositoryItemComboBox1.Buttons(0).Caption
+        dr(0) = CType(sender, DevExpress.XtraEditors.ComboBoxEdit).SelectedItem
         dt1.AcceptChanges()
     End Sub
 
     Private Sub RepositoryItemComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepositoryItemComboBox2.SelectedIndexChanged
         Dim dr As DataRow = GridView1.GetDataRow(GridView1.GetSelectedRows(0))
-        dr(1) = RepositoryItemComboBox2.Buttons(0).Caption
+        dr(1) = CType(sender, DevExpress.XtraEditors.ComboBoxEdit).SelectedItem
         ' Index 1 is full coverage, where distance and width do not apply. Local coverage gets
         ' editable defaults of 1.00 and 1.30.
         If sender.selectedindex = 1 Then
@@ -210,13 +211,13 @@ Partial Public Class frmSingleBanPeg
 
     Private Sub RepositoryItemComboBox3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepositoryItemComboBox3.SelectedIndexChanged
         Dim dr As DataRow = GridView2.GetDataRow(GridView2.GetSelectedRows(0))
-        dr(0) = RepositoryItemComboBox3.Buttons(0).Caption
+        dr(0) = CType(sender, DevExpress.XtraEditors.ComboBoxEdit).SelectedItem
         dt2.AcceptChanges()
     End Sub
 
     Private Sub RepositoryItemComboBox4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RepositoryItemComboBox4.SelectedIndexChanged
         Dim dr As DataRow = GridView2.GetDataRow(GridView2.GetSelectedRows(0))
-        dr(6) = RepositoryItemComboBox4.Buttons(0).Caption
+        dr(6) = CType(sender, DevExpress.XtraEditors.ComboBoxEdit).SelectedItem
         dt2.AcceptChanges()
     End Sub
 
@@ -303,9 +304,9 @@ Partial Public Class frmSingleBanPeg
                 Kill(getCFGPath() & "DangXXXX.TXT")
             End If
             s = app.Path & "\JSSZ.exe 90"
-            ' Shell returns without waiting for JSSZ.exe. The result file is checked once, after
-            ' 500 ms, so a report is written only if the engine has produced its output by then.
-            Shell(s, AppWinStyle.MinimizedFocus)
+            ' Shell waits for JSSZ.exe to exit. The result file is then checked, so a report is
+            ' written whenever the engine has produced its output.
+            Shell(s, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "DangXXXX.TXT", vbNormal) <> "" Then
                 s = getCFGPath() & "DangXXXX.TXT"
@@ -580,9 +581,9 @@ err_proc:
         End If
         n = Convert.ToInt16(SpinEdit3.Value)
         For i = 0 To n - 1
-            ' Each anchor elevation is compared with -hbbd. Only the first SpinEdit3.Value rows
-            ' are checked, so a count of 0 checks none.
-            If Val(dt3.Rows(i).Item(1).ToString) < -hbbd Then
+            ' Each anchor elevation is compared with the pile tip elevation, val1 - hbbd. Only the
+            ' first SpinEdit3.Value rows are checked, so a count of 0 checks none.
+            If Val(dt3.Rows(i).Item(1).ToString) < val1 - hbbd Then
                 MsgBox("锚杆标高应高于桩底标高！")
                 Exit Function
             End If
