@@ -110,6 +110,11 @@ Partial Public Class frmSlotSpace
             End If
         End If
 
+        If yglPN < 1 Then
+            MsgBox("温差应变不大于徐变倍数与极限变形值之积，无法计算伸缩缝间距，请重新输入!", 0 + 0, "错误")
+            Exit Sub
+        End If
+
         Dim result As Double
         result = 1.5 * (gaoduhoudu * 1000 * Ec / jinghuliuliang) ^ (1 / 2) * Math.Log(yglPN + (yglPN ^ 2 - 1) ^ (1 / 2)) / Math.Log(2.718)
 
