@@ -67,17 +67,17 @@ Partial Public Class frmSuportDisAdjust
 
 
     Private Sub ComboBoxEdit1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEdit1.SelectedIndexChanged
-        ' Index 0 is automatic and nothing is editable. Index 1 is manual and only the spacing
-        ' list opens; the pole count stays at the value loaded from mstrParam. The redraw is
-        ' needed because DrawPic builds the spacing differently for each mode.
+        ' Index 0 is automatic and nothing is editable, since the callers keep their own pole
+        ' count then. Index 1 is manual and opens the pole count and the spacing list. The redraw
+        ' is needed because DrawPic builds the spacing differently for each mode.
         If Me.ComboBoxEdit1.SelectedIndex = 0 Then
             Me.Label2.Enabled = False
             Me.TextEdit20.Enabled = False
             Me.Label3.Enabled = False
             Me.TextEdit1.Enabled = False
         ElseIf Me.ComboBoxEdit1.SelectedIndex = 1 Then
-            Me.Label2.Enabled = False
-            Me.TextEdit20.Enabled = False
+            Me.Label2.Enabled = True
+            Me.TextEdit20.Enabled = True
             Me.Label3.Enabled = True
             Me.TextEdit1.Enabled = True
         End If
@@ -166,6 +166,7 @@ Partial Public Class frmSuportDisAdjust
                 ' In automatic mode this appends the remainder, so the gaps add up to the span. In
                 ' manual mode dblWood is 0, so the whole span is appended and the running total
                 ' below always reaches the span.
+                Dim strPoleDis As String = strDis
                 strDis = strDis & "," & dblSumDis - dblWood '最后一根立杆
                 dblWood = 0
                 DV.LineP2P(-80 * beishu_WZ, -65 * beishu_WZ, dblSumDis + 80 * beishu_WZ, -65 * beishu_WZ, ColorTranslator.ToWin32(RGB(0, 255, 255)), 3)
@@ -224,6 +225,7 @@ Partial Public Class frmSuportDisAdjust
                         DV.LineP2P(dblWood, 0, dblWood + 60 * beishu_WZ, -60 * beishu_WZ, ColorTranslator.ToWin32(RGB(0, 255, 255)), 1)
                     End If
                 Next
+                strDis = strPoleDis
             Case 6
                 dblWood = 0
                 If Me.ComboBoxEdit1.SelectedIndex = 0 Then
@@ -418,8 +420,8 @@ Partial Public Class frmSuportDisAdjust
         Dim n As Integer
         Dim dblFact As Double = 0
         CheckNumPole = True
-        ' i is a Long, so the running total is rounded to a whole number after each addition.
-        Dim i As Long
+        ' i holds the running total of the spacings.
+        Dim i As Double
         Dim nNum As Integer = 0
         Dim dblSumDis As Double = mfDistLG
         Dim strDis1 As String = TextEdit1.Text
@@ -554,10 +556,13 @@ Partial Public Class frmSuportDisAdjust
     End Sub
 
     Private Sub TextEdit1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextEdit1.KeyPress
-        ' A typed full-width comma becomes ",", and the caret then moves to the end of the text.
+        ' A typed full-width comma becomes ",", and the caret then moves past it.
         If e.KeyChar = "，" Then
             e.KeyChar = ","
-            Me.TextEdit1.SelectionStart = Me.TextEdit1.Text.Length
+            Dim nPos As Integer = Me.TextEdit1.SelectionStart
+            Me.TextEdit1.Text = Me.TextEdit1.Text.Remove(nPos, Me.TextEdit1.SelectionLength).Insert(nPos, ",")
+            Me.TextEdit1.SelectionStart = nPos + 1
+            e.Handled = True
         End If
     End Sub
 End Class
