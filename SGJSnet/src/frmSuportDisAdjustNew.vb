@@ -40,15 +40,16 @@ Partial Public Class frmSuportDisAdjustNew
     End Function
     
     Private Sub ComboBoxEdit1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxEdit1.SelectedIndexChanged
-        ' Both modes keep the pole count read-only; only manual mode unlocks the spacing field.
+        ' Auto mode keeps the pole count read-only, since the callers keep their own count then;
+        ' manual mode unlocks the pole count and the spacing field.
         If ComboBoxEdit1.SelectedIndex = 0 Then
             Label2.Enabled = False
             TextEdit20.Enabled = False
             Label3.Enabled = False
             TextEdit1.Enabled = False
         ElseIf ComboBoxEdit1.SelectedIndex = 1 Then
-            Label2.Enabled = False
-            TextEdit20.Enabled = False
+            Label2.Enabled = True
+            TextEdit20.Enabled = True
             Label3.Enabled = True
             TextEdit1.Enabled = True
         End If
@@ -275,7 +276,7 @@ Partial Public Class frmSuportDisAdjustNew
         Dim i As Integer
         Dim fclearance As Double '净宽
         Dim sReturnVal1, sDis As String
-        Dim nJian As Long = 0
+        Dim nJian As Double = 0
         Dim nType As Long = 0
         Dim nNum As Integer = 0
         fclearance = mfDistLG
@@ -290,8 +291,7 @@ Partial Public Class frmSuportDisAdjustNew
                 For i = 1 To mdlPublic.getNumStr(sDis, ",")
                     sReturnVal1 = mdlPublic.GetSubStr(sDis, i, ",")
                     If sReturnVal1 <> "" Then
-                        ' nJian is Long, so each running sum is rounded to a whole number. A pole
-                        ' counts only while the running sum stays within the support range.
+                        ' A pole counts only while the running sum stays within the support range.
                         nJian = nJian + mdlPublic.c2dbl(sReturnVal1)
                         If nJian <= fclearance Then
                             nNum = nNum + 1
