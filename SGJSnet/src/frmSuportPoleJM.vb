@@ -43,10 +43,10 @@ Partial Public Class frmSuportPoleJM
                 gstrReturnVal1 = "2," & TextEdit4.Text & "," & TextEdit1.Text
             Case 3   '圆钢
                 gstrReturnVal = "圆钢: " & TextEdit2.Text & "mm"
-                gstrReturnVal1 = "2," & TextEdit2.Text & "," & TextEdit1.Text
+                gstrReturnVal1 = "3," & TextEdit2.Text
             Case 4
                 gstrReturnVal = "" & ComboBoxEdit3.Text
-                gstrReturnVal1 = "1," & ComboBoxEdit1.SelectedIndex
+                gstrReturnVal1 = "4," & ComboBoxEdit3.SelectedIndex
         End Select
     End Sub
 
