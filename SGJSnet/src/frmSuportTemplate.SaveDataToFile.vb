@@ -380,7 +380,7 @@ errLine:
     Private Sub ComboBoxEdit4_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBoxEdit4.SelectedIndexChanged
         ' Only indices 0 to 2 set a value. Any other index leaves the text unchanged, but the
         ' popup is still closed.
-        Select Case ComboBoxEdit2.SelectedIndex
+        Select Case ComboBoxEdit4.SelectedIndex
             Case 0
                 PopupContainerEdit5.Text = "0.4"
             Case 1
