@@ -23,6 +23,7 @@ Partial Public Class frmSuportTemplate
     Public Function ShowMe(Optional blnWK As Integer = 0) As Boolean
         ' Mode 1 is the WK layout, 2 is JG, and 3 is JG plus the Shanghai rules. Any other value
         ' clears WK and JG.
+        mblnShangHai = False
         If blnWK = 1 Then
             mblnWK = True
             mblnJG = False
@@ -229,7 +230,7 @@ Partial Public Class frmSuportTemplate
             ' Both spacings are scaled by 100 so that two-decimal values compare as whole numbers.
             ' For example, 1.20 and 0.30 become 120 Mod 30 = 0, which passes; 1.00 and 0.30 become
             ' 100 Mod 30 = 10, which is rejected.
-            If (c2dbl(ButtonEdit4.Text) * 100) Mod (c2dbl(TextEdit2.Text) * 100) <> 0 Then
+            If CLng(Math.Round(c2dbl(ButtonEdit4.Text) * 100)) Mod CLng(Math.Round(c2dbl(TextEdit2.Text) * 100)) <> 0 Then
                 MsgBox("立杆纵向间距应该为板底横向钢管间距的整数倍！", MsgBoxStyle.OkOnly, "提示")
                 TextEdit2.Focus()
                 Exit Sub
@@ -241,9 +242,9 @@ Partial Public Class frmSuportTemplate
             ' from this run and not an earlier one.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             cPath = app.path & "\JS.exe 04" '临时操作
-            sResult = Shell(cPath, vbHide)
-            ' There is a fixed 500 ms wait. The report step below runs only if JS.exe has written
-            ' CAL_XXXX.DAT by then; otherwise nothing is shown.
+            sResult = Shell(cPath, vbHide, True)
+            ' Shell waits for JS.exe to exit, followed by a short 500 ms pause. The report step below
+            ' runs only if JS.exe has written CAL_XXXX.DAT; otherwise nothing is shown.
             System.Threading.Thread.Sleep(500)
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
@@ -441,7 +442,8 @@ Partial Public Class frmSuportTemplate
         Else
             ComboBoxEdit9.Enabled = True
         End If
-        If Not ComboBoxEdit1.SelectedIndex = 2 Or (Not ComboBoxEdit1.SelectedIndex = 3) Then
+        ' The structural importance factor is used by codes 2 to 4 only, as in frmBeamGZ.
+        If ComboBoxEdit1.SelectedIndex = 2 Or ComboBoxEdit1.SelectedIndex = 3 Or ComboBoxEdit1.SelectedIndex = 4 Then
             TextEdit23.Enabled = True
             Label37.Enabled = True
         Else
@@ -522,17 +524,23 @@ Partial Public Class frmSuportTemplate
         ' For a layout index outside 0–2, the current picture is kept.
         Select Case ComboBoxEdit2.SelectedIndex
             Case 0
-                PictureEdit1.Image = Image.FromFile(strpath & "SlabHigh1.bmp")
+                SetPic(strpath & "SlabHigh1.bmp")
             Case 1
-                PictureEdit1.Image = Image.FromFile(strpath & "SlabHgh5.bmp")
+                SetPic(strpath & "SlabHgh5.bmp")
             Case 2
                 If mblnWK Then
-                    PictureEdit1.Image = Image.FromFile(strpath & "SlabWK1.bmp")
+                    SetPic(strpath & "SlabWK1.bmp")
                 Else
-                    PictureEdit1.Image = Image.FromFile(strpath & "SlabHgh6.bmp")
+                    SetPic(strpath & "SlabHgh6.bmp")
                 End If
 
         End Select
+    End Sub
+
+    Private Sub SetPic(ByVal strFile As String)
+        Dim oldImage As Image = PictureEdit1.Image
+        PictureEdit1.Image = Image.FromFile(strFile)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
 
