@@ -121,7 +121,7 @@ Partial Public Class frmSuportTemplate_SH
         ' spacing. Scaling by 100 compares at two decimals: 0.90 and 0.45 give 90 Mod 45 = 0 and
         ' pass, while 1.00 and 0.30 give 100 Mod 30 = 10 and are rejected.
         If Me.ComboBoxEdit2.SelectedIndex = 0 Then
-            If (c2dbl(Me.ButtonEdit4.Text) * 100) Mod (c2dbl(Me.TextEdit2.Text) * 100) <> 0 Then
+            If Math.Round(c2dbl(Me.ButtonEdit4.Text) * 100) Mod Math.Round(c2dbl(Me.TextEdit2.Text) * 100) <> 0 Then
                 MsgBox("立杆纵向间距应该为板底横向钢管间距的整数倍！", MsgBoxStyle.OkOnly, "提示")
                 Me.TextEdit2.Focus()
                 Exit Sub
@@ -136,9 +136,9 @@ Partial Public Class frmSuportTemplate_SH
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             Dim strFile As String
             strFile = app.path & "\JS.exe 04"
-            ' Shell returns at once, so the calculator gets only 500 ms. If the result file is not
+            ' Shell waits for the calculator to finish. If the result file is not
             ' there by then, no report is written and no files are deleted.
-            Shell(strFile, AppWinStyle.MinimizedFocus, False)
+            Shell(strFile, AppWinStyle.MinimizedFocus, True)
             Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 ' The report goes through ShowOut only for calType 1 with gblnTable set. Every
@@ -310,6 +310,7 @@ Partial Public Class frmSuportTemplate_SH
         End If
 
         ' With no layout selected (index -1), the diagram is left as it was.
+        Dim oldImg As Image = PictureEdit1.Image
         Select Case ComboBoxEdit2.SelectedIndex
             Case 0 '木方置于钢管上
                 PictureEdit1.Image = Image.FromFile(strFile & "SlabHigh1_ZJ.bmp")
@@ -325,6 +326,7 @@ Partial Public Class frmSuportTemplate_SH
 
 
         End Select
+        If oldImg IsNot Nothing AndAlso oldImg IsNot PictureEdit1.Image Then oldImg.Dispose()
     End Sub
 
     ''' <summary>
