@@ -199,7 +199,7 @@ ErrorHandler:
     Private Sub btCal_Click(sender As System.Object, e As System.EventArgs) Handles btCal.Click
         '在已经设置了的时候，退出界面时不再修改
         If TextEdit17.Tag = "Q" Then
-            If MsgBox(Label21.Text & "的值已经判断过，是否继续？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, MdiMain.AppTitle) = MsgBoxResult.Yes Then
+            If MsgBox(Label21.Text & "的值已经判断过，是否继续？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, MdiMain.AppTitle) = MsgBoxResult.No Then
                 Exit Sub
             End If
         End If
