@@ -22,6 +22,7 @@ Partial Public Class frmSupportBan
         '1:碗扣
         '2：计规
         '3:上海规范
+        mblnShangHai = False
         If blnWK = 1 Then
             mblnWK = True
             mblnJG = False
@@ -258,8 +259,10 @@ Partial Public Class frmSupportBan
         strCalculationChapter = ""
         varTmp = ""
         strText = ""
-        ' Because of On Error Resume Next, a failing step does not stop the sequence.
-        ' Err.Description is only shown when SaveDataToFile returns something other than True.
+        ' Because of On Error Resume Next, a failing step does not stop the sequence unless Err is
+        ' checked after it.
+        ' Err.Description is shown when SaveDataToFile returns something other than True, and when
+        ' the old result file cannot be deleted or the engine cannot be started.
         On Error Resume Next
 
         If CheckData() = False Then
@@ -276,7 +279,7 @@ Partial Public Class frmSupportBan
             ' Both spacings are scaled by 100 so Mod compares them to two decimals. For example,
             ' 1.5 and 0.5 give 150 Mod 50 = 0 and pass, while 1.5 and 0.4 give 150 Mod 40 = 30 and
             ' are rejected.
-            If c2dbl(ButtonEdit4.Text) * 100 Mod (c2dbl(TextEdit2.Text) * 100) <> 0 Then
+            If Math.Round(c2dbl(ButtonEdit4.Text) * 100) Mod Math.Round(c2dbl(TextEdit2.Text) * 100) <> 0 Then
                 MsgBox("立杆纵向间距应该为板底横向钢管间距的整数倍！", vbOKOnly, "提示")
                 TextEdit2.Focus()
                 Exit Sub
@@ -290,12 +293,20 @@ Partial Public Class frmSupportBan
         If SaveDataToFile() = True Then
             ' The old result file is deleted first, so finding it after the engine runs shows that
             ' this run produced it.
+            Err.Clear()
             If Dir$(getCFGPath & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath & "CAL_XXXX.DAT")  '删除计算数据文件
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
+                Exit Sub
+            End If
             strCau_Name = app.path & "\JS.exe 04"
-            ' Shell is called with Wait set to False, so it returns at once. The result file is
-            ' only checked after the fixed 500 ms sleep. If the engine has not written it by then,
-            ' no report is produced and no message is shown.
-            nTmp = Shell(strCau_Name, AppWinStyle.MinimizedFocus, False)
+            ' Shell is called with Wait set to True, so it returns only after the engine has
+            ' exited. The result file is checked after that.
+            nTmp = Shell(strCau_Name, AppWinStyle.MinimizedFocus, True)
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
+                Exit Sub
+            End If
 
             Call System.Threading.Thread.Sleep(500)
             If Dir$(getCFGPath & "CAL_XXXX.DAT") <> "" Then  '生成计算结果或生成简图
@@ -542,7 +553,8 @@ Partial Public Class frmSupportBan
             Label20.Enabled = False
         End If
 
-        If ComboBoxEdit1.SelectedIndex = 2 Or 3 Then
+        ' The structural importance factor is used by codes 2 to 4 only, as in frmBeamGZ.
+        If ComboBoxEdit1.SelectedIndex = 2 Or ComboBoxEdit1.SelectedIndex = 3 Or ComboBoxEdit1.SelectedIndex = 4 Then
             TextEdit23.Enabled = True
             Label37.Enabled = True
         Else
@@ -639,19 +651,27 @@ Partial Public Class frmSupportBan
         ' is missing.
         Select Case ComboBoxEdit2.SelectedIndex
             Case 0
-                Me.PictureEdit1.Image = Image.FromFile(strPath & "SlabHigh1.bmp")
+                SetPic(strPath & "SlabHigh1.bmp")
             Case 1
-                Me.PictureEdit1.Image = Image.FromFile(strPath & "SlabHgh5.bmp")
+                SetPic(strPath & "SlabHgh5.bmp")
             Case 2
                 If mblnWK Then
 
-                    Me.PictureEdit1.Image = Image.FromFile(strPath & "SlabWK1.bmp")
+                    SetPic(strPath & "SlabWK1.bmp")
                 Else
-                    Me.PictureEdit1.Image = Image.FromFile(strPath & "SlabHgh6.bmp")
+                    SetPic(strPath & "SlabHgh6.bmp")
                 End If
         End Select
 
 
+    End Sub
+
+    Private Sub SetPic(ByVal strFile As String)
+        Dim imgOld As Image = Me.PictureEdit1.Image
+        Using imgFile As Image = Image.FromFile(strFile)
+            Me.PictureEdit1.Image = New Bitmap(imgFile)
+        End Using
+        If imgOld IsNot Nothing Then imgOld.Dispose()
     End Sub
 
 
