@@ -16,6 +16,7 @@ Partial Public Class frmSupportBan_SH
     Public WithEvents ComboBoxEdit4 As DevExpress.XtraEditors.ComboBoxEdit
     Public WithEvents TextEdit19 As DevExpress.XtraEditors.TextEdit
     Public WithEvents ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
+    Private mblnActivated As Boolean
 
     ''' <summary>
     ''' blnSH = 1 selects the SH/T 3608 standard with module sign 9; any other value selects
@@ -23,6 +24,7 @@ Partial Public Class frmSupportBan_SH
     ''' </summary>
     Public Sub ShowMe(Optional ByVal blnSH As Integer = 0)
         mblnSH = blnSH
+        mblnActivated = False
 
         If mblnSH = 1 Then
             glngModSign = 9
@@ -185,9 +187,9 @@ Partial Public Class frmSupportBan_SH
             End If
             '运行计算
             strCmd = app.path + "\JS.exe " & "05"
-            ' Shell returns without waiting for JS.exe; results are read only if the file exists
-            ' after the fixed 500 ms pause.
-            Shell(strCmd, AppWinStyle.NormalFocus)
+            ' Shell waits for JS.exe to exit; results are read only if the file exists
+            ' after that and the fixed 500 ms pause.
+            Shell(strCmd, AppWinStyle.NormalFocus, True)
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then
                 ' Only calType 1 with gblnTable set shows the table output; every other case
@@ -279,7 +281,7 @@ Partial Public Class frmSupportBan_SH
         mblnShow = True
         Label2.Visible = True
         If mblnSH = 0 Then
-            ComboBoxEdit5.SelectedIndex = 2
+            If Not mblnActivated Then ComboBoxEdit5.SelectedIndex = 2
             RadioGroup1.Visible = True
             ComboBoxEdit5.Visible = False
             Label24.Visible = False
@@ -287,11 +289,11 @@ Partial Public Class frmSupportBan_SH
         Else
             ' Only when gPublicType is 14 is ComboBoxEdit5 left visible in SH mode.
             If MdiMain.gPublicType = 14 Then
-                ComboBoxEdit5.SelectedIndex = 0
+                If Not mblnActivated Then ComboBoxEdit5.SelectedIndex = 0
                 RadioGroup1.Visible = False
                 Label24.Visible = True
             Else
-                ComboBoxEdit5.SelectedIndex = 0
+                If Not mblnActivated Then ComboBoxEdit5.SelectedIndex = 0
                 RadioGroup1.Visible = False
                 ComboBoxEdit5.Visible = False
                 Label24.Visible = False
@@ -301,12 +303,13 @@ Partial Public Class frmSupportBan_SH
             SimpleButton1.Visible = False
         End If
         Call setControl()
+        mblnActivated = True
     End Sub
     Private Sub setControl()
 
         Label19.Visible = False
         ComboBoxEdit2.Visible = True
-        SimpleButton1.Visible = True
+        SimpleButton1.Visible = Not MdiMain.gCFGLoad_No
         Label4.Enabled = True
         TextEdit11.Enabled = True
         ' The picker buttons on the spacing fields are hidden each time setControl runs.
@@ -315,6 +318,8 @@ Partial Public Class frmSupportBan_SH
         ButtonEdit5.Properties.Buttons(0).Visible = False
         If ComboBoxEdit1.SelectedIndex = 1 Then
             Label20.Enabled = False
+        Else
+            Label20.Enabled = True
         End If
         ' TextEdit5 is editable only for the second code in ComboBoxEdit1.
         If ComboBoxEdit1.SelectedIndex = 1 Then
@@ -346,6 +351,7 @@ Partial Public Class frmSupportBan_SH
         Else
             strTmp = strTmp + "\bmp\"
         End If
+        Dim oldImg As System.Drawing.Image = PictureEdit1.Image
         Select Case ComboBoxEdit2.SelectedIndex
             Case 0
                 PictureEdit1.Image = System.Drawing.Image.FromFile(strTmp + "SlabHigh1_ZJ.bmp")
@@ -358,6 +364,7 @@ Partial Public Class frmSupportBan_SH
                     PictureEdit1.Image = System.Drawing.Image.FromFile(strTmp + "SlabHgh6_ZJ.bmp")
                 End If
         End Select
+        If oldImg IsNot Nothing AndAlso oldImg IsNot PictureEdit1.Image Then oldImg.Dispose()
     End Sub
     Private Sub setCombo1()
         With ComboBoxEdit1.Properties.Items
