@@ -244,9 +244,9 @@ Line_Error:
 
     Private Sub btCal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btCal.Click
         If Me.TextEdit17.Tag = "Q" Then
-            ' Answering Yes keeps the value already judged and skips SetJBHZ. Any other answer
+            ' Answering No keeps the value already judged and skips SetJBHZ. Answering Yes
             ' recomputes it.
-            If MsgBox(Me.Label21.Text & "的值已经判断过，是否继续？", vbQuestion + vbYesNo, MdiMain.AppTitle) = vbYes Then
+            If MsgBox(Me.Label21.Text & "的值已经判断过，是否继续？", vbQuestion + vbYesNo, MdiMain.AppTitle) = vbNo Then
                 Exit Sub
             End If
         End If
