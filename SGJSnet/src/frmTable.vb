@@ -139,7 +139,7 @@ Partial Friend Class frmTable
         If InStr(1, pText, "-") > 1 Or InStr(1, pText, "～") <> 0 Or InStr(1, pText, "~") <> 0 Then
             pText = Replace(pText, "～", "&")
             pText = Replace(pText, "~", "&")
-            pText = Replace(pText, "-", "&")
+            If InStr(1, pText, "&") = 0 Then pText = Strings.Left(pText, 1) & Replace(pText, "-", "&", 2, 1)
             firstVal = Strings.Left(pText, InStr(1, pText, "&") - 1)
             lastVal = Strings.Right(pText, Len(pText) - InStr(1, pText, "&"))
             Return firstVal
