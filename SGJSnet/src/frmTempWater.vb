@@ -63,9 +63,8 @@ Partial Public Class frmTempWater
             ' Delete any old output first, so that finding CAL_XXXX.DAT after the run means this
             ' run wrote it.
             If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() + "CAL_XXXX.DAT")
-            ' Shell returns without waiting for JS.exe; the output is checked only after the fixed
-            ' 500 ms pause below.
-            Shell(app.path & "\JS.exe 10", AppWinStyle.MinimizedFocus)
+            ' Shell waits for JS.exe to exit before the output is checked below.
+            Shell(app.path & "\JS.exe 10", AppWinStyle.MinimizedFocus, True)
             Thread.Sleep(500)
             If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then
                 If IsTableJSS(calType) = False Then
@@ -157,6 +156,7 @@ Partial Public Class frmTempWater
         FileClose(cmd)
         Return ret
 Error_Handle:
+        If cmd <> 0 Then FileClose(cmd)
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         Return False
     End Function
