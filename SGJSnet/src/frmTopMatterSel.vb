@@ -98,10 +98,10 @@ Partial Public Class frmTopMatterSel
                 mdlPublic.gstrReturnVal1 = "6," & TextEdit3.Text & "," & TextEdit4.Text & "," & TextEdit5.Text
             Case 7
                 mdlPublic.gstrReturnVal = "C型钢水平:" & TextEdit6.Text & "×" & TextEdit7.Text & "×" & TextEdit8.Text & "×" & TextEdit12.Text
-                mdlPublic.gstrReturnVal1 = "7," & TextEdit6.Text & "," & TextEdit7.Text & "," & TextEdit8.Text
+                mdlPublic.gstrReturnVal1 = "7," & TextEdit6.Text & "," & TextEdit7.Text & "," & TextEdit8.Text & "," & TextEdit12.Text
             Case 8
                 mdlPublic.gstrReturnVal = "C型钢竖向:" & TextEdit9.Text & "×" & TextEdit10.Text & "×" & TextEdit11.Text & "×" & TextEdit13.Text
-                mdlPublic.gstrReturnVal1 = "8," & TextEdit9.Text & "," & TextEdit10.Text & "," & TextEdit11.Text
+                mdlPublic.gstrReturnVal1 = "8," & TextEdit9.Text & "," & TextEdit10.Text & "," & TextEdit11.Text & "," & TextEdit13.Text
             Case 9
                 mdlPublic.gstrReturnVal = "自定义类型:" & TextEdit14.Text
                 mdlPublic.gstrReturnVal1 = "9," & TextEdit15.Text & "," & TextEdit16.Text & "," & TextEdit17.Text & "," & TextEdit18.Text
