@@ -26,6 +26,9 @@ Partial Public Class frmTowerFA
         Else
             sPath = sPath & "/bmp/"
         End If
+        Dim oldPic1 As Image = PictureEdit1.Image
+        Dim oldPic2 As Image = PictureEdit2.Image
+        Dim oldPic3 As Image = PictureEdit3.Image
         ' Each tie type has its own picture. With no selection (index -1), PictureEdit1 keeps its
         ' current image.
         If ComboBoxEdit1.SelectedIndex = 0 Then
@@ -41,6 +44,9 @@ Partial Public Class frmTowerFA
         ' reloaded on every change.
         PictureEdit2.Image = Image.FromFile(sPath & "Z2.0.3.bmp")
         PictureEdit3.Image = Image.FromFile(sPath & "Z2.0.4.bmp")
+        If oldPic1 IsNot Nothing AndAlso oldPic1 IsNot PictureEdit1.Image Then oldPic1.Dispose()
+        If oldPic2 IsNot Nothing Then oldPic2.Dispose()
+        If oldPic3 IsNot Nothing Then oldPic3.Dispose()
     End Sub
 
     Private Sub BarSubItem1_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarSubItem1.ItemClick
@@ -190,6 +196,7 @@ Partial Public Class frmTowerFA
                         lngV = CInt(ClingGrid1.dt.Rows(i)(1).ToString())
                     Else
                         If CInt(ClingGrid1.dt.Rows(i)(1).ToString()) <= lngV Then MsgBox(ClingGrid1.dt.Rows(i)(0).ToString() & "的附着高度h" & CStr(i) & "必须大于" & ClingGrid1.dt.Rows(i - 1)(0) & "的附着高度h" & CStr(i - 1) & "!") : Exit Function
+                        lngV = CInt(ClingGrid1.dt.Rows(i)(1).ToString())
                     End If
                     If i = ClingGrid1.dt.Rows.Count - 1 Then
                         ' The last, highest attachment must stay below the total tower height
@@ -200,9 +207,9 @@ Partial Public Class frmTowerFA
             Case 3
                 ' 1.414 approximates the square root of 2. For t = 300, a must be at least 424.2,
                 ' and l2 below must not exceed 424.2.
-                If CDbl(TextEdit16.Text) < 1.414 * CDbl(TextEdit13.Text) Then MsgBox("a必须大于t的1.414倍!") : TextEdit13.Focus() : Exit Function
-                If CDbl(TextEdit12.Text) < 1.414 * CDbl(TextEdit15.Text) Then MsgBox("b必须大于c!") : TextEdit15.Focus() : Exit Function
-                If CDbl(TextEdit21.Text) > 1.414 * CDbl(TextEdit13.Text) Then MsgBox("l2必须小于t的1.414倍!") : TextEdit21.Focus() : Exit Function
+                If c2dbl(TextEdit16.Text) < 1.414 * c2dbl(TextEdit13.Text) Then MsgBox("a必须大于t的1.414倍!") : TextEdit13.Focus() : Exit Function
+                If c2dbl(TextEdit12.Text) < 1.414 * c2dbl(TextEdit15.Text) Then MsgBox("b必须大于c!") : TextEdit15.Focus() : Exit Function
+                If c2dbl(TextEdit21.Text) > 1.414 * c2dbl(TextEdit13.Text) Then MsgBox("l2必须小于t的1.414倍!") : TextEdit21.Focus() : Exit Function
         End Select
         CheckData = True
     End Function
