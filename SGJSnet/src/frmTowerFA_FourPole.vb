@@ -253,6 +253,7 @@ Partial Public Class frmTowerFA_FourPole
                             MsgBox(ClingGrid1.dt.Rows(i).Item(0).ToString + "的附着高度h" & i & "必须大于" & ClingGrid1.dt.Rows(i - 1).Item(0) & "的附着高度h" & i - 1 & "!")
                             Exit Function
                         End If
+                        intDH = CInt(ClingGrid1.dt.Rows(i).Item(1).ToString)
                     End If
                     ' Only the last row is compared with the total crane height h in TextEdit1,
                     ' and it must be strictly lower.
