@@ -35,6 +35,9 @@ Partial Public Class frmTowerFA_Sa
 
         ' When no tie type is chosen (index -1), PictureEdit1 keeps whatever it showed before. The
         ' two lines below still reload their pictures on every call.
+        Dim oldPic1 As Image = PictureEdit1.Image
+        Dim oldPic2 As Image = PictureEdit2.Image
+        Dim oldPic3 As Image = PictureEdit3.Image
         If ComboBoxEdit1.SelectedIndex = 0 Then
             PictureEdit1.Image = Image.FromFile(strPicPath & "Z2.0.2.bmp")
         ElseIf ComboBoxEdit1.SelectedIndex = 1 Then
@@ -47,6 +50,9 @@ Partial Public Class frmTowerFA_Sa
 
         PictureEdit2.Image = Image.FromFile(strPicPath & "Z2.0.3.bmp")
         PictureEdit3.Image = Image.FromFile(strPicPath & "Z2.0.6.bmp")
+        If oldPic1 IsNot Nothing AndAlso PictureEdit1.Image IsNot oldPic1 Then oldPic1.Dispose()
+        If oldPic2 IsNot Nothing AndAlso PictureEdit2.Image IsNot oldPic2 Then oldPic2.Dispose()
+        If oldPic3 IsNot Nothing AndAlso PictureEdit3.Image IsNot oldPic3 Then oldPic3.Dispose()
     End Sub
 
     ''' <summary>
@@ -109,7 +115,7 @@ Partial Public Class frmTowerFA_Sa
     End Sub
 
     Private Sub BarSubItem3_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarSubItem3.ItemClick
-        LoadOnePic("BanShiJiChu_Sa" & gCurFileName)
+        LoadOnePic("SavageJiChu_Sa" & gCurFileName)
     End Sub
 
     ''' <summary>
