@@ -235,7 +235,7 @@ Partial Public Class frmTowerFA_ShiZi
     ''' unchecked. On the first failing rule it shows a message and returns False.
     ''' </summary>
     Private Function CheckData(Optional ByVal lngT As Long = 1) As Boolean
-        Dim ia As Integer, lngOld As Integer
+        Dim ia As Integer, lngOld As Double
         CheckData = False
         Select Case lngT
             Case 1
@@ -270,15 +270,16 @@ Partial Public Class frmTowerFA_ShiZi
                 '构件依次向下校核附着高度
                 For ia = 0 To ClingGrid1.dt.Rows.Count - 1
                     If ia = 0 Then
-                        ' CInt rounds the cell value to a whole number before comparing, so 20.4
-                        ' and 20.2 both become 20 and the second fails.
-                        lngOld = CInt(ClingGrid1.dt.Rows(ia).Item(1).ToString())
+                        ' The cell value is compared as a decimal number, so 20.2 followed by
+                        ' 20.4 passes.
+                        lngOld = c2dbl(ClingGrid1.dt.Rows(ia).Item(1).ToString())
                     Else
-                        If CInt(ClingGrid1.dt.Rows(ia).Item(1).ToString()) <= lngOld Then
+                        If c2dbl(ClingGrid1.dt.Rows(ia).Item(1).ToString()) <= lngOld Then
                             ' h indices in the message are zero-based row positions.
                             MsgBox(ClingGrid1.dt.Rows(ia).Item(0).ToString() + "的附着高度h" & ia & "必须大于" & ClingGrid1.dt.Rows(ia - 1).Item(0) & "的附着高度h" & ia - 1 & "!")
                             Exit Function
                         End If
+                        lngOld = c2dbl(ClingGrid1.dt.Rows(ia).Item(1).ToString())
                     End If
                     If ia = ClingGrid1.dt.Rows.Count - 1 Then
                         ' Only the last row is compared with h. Because heights rise strictly,
