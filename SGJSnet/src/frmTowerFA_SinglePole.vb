@@ -270,6 +270,7 @@ Partial Public Class frmTowerFA_SinglePole
                             MsgBox((ClingGrid1.dt.Rows(i).Item(0).ToString & "的附着高度h" & i & "必须大于" & ClingGrid1.dt.Rows(i - 1).Item(0) & "的附着高度h" & (i - 1) & "!"))
                             Exit Function
                         End If
+                        lngTemp = CInt(ClingGrid1.dt.Rows(i).Item(1).ToString)
                     End If
                     If i = ClingGrid1.dt.Rows.Count - 1 Then
                         ' Only the last row is compared with the total height. Since the rows rise
