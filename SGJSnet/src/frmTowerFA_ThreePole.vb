@@ -314,6 +314,7 @@ Partial Public Class frmTowerFA_ThreePole
                         MsgBox(ClingGrid1.dt.Rows(i).Item(0).ToString & "的附着高度h" & CStr(i) & "必须大于" & ClingGrid1.dt.Rows(i - 1).Item(0) & "的附着高度h" & (i - 1) & "!")
                         Exit Function
                     End If
+                    intBeiKongH = ClingGrid1.dt.Rows(i).Item(1).ToString
 
                     ' Only the last row is compared with the tower's total height h, so the rule
                     ' holds only when the rows are in ascending order. For example, with h = 40 a
