@@ -44,10 +44,10 @@ Partial Public Class frmUnloadMatterL
                 Kill(getCFGPath() & "CAL_XXXX.DAT")
             End If
             Dim buf As String = app.path & "\JS.exe 16"
-            ' Shell returns at once and does not wait for JS.exe to finish. The result file is
-            ' checked only once, half a second later. If it is not there by then, nothing is shown
+            ' Shell waits for JS.exe to finish, and the result file is checked half a second
+            ' later. If it is not there by then, nothing is shown
             ' and CAL_TBAN.DAT is left in place.
-            Shell(buf, AppWinStyle.MaximizedFocus)
+            Shell(buf, AppWinStyle.MaximizedFocus, True)
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") = "" Then
 
@@ -67,7 +67,7 @@ Partial Public Class frmUnloadMatterL
                 Kill(getCFGPath() & "CAL_TBAN.DAT")
             End If
         Else
-            MsgBox(Err.Description, vbExclamation, "错误")
+            If Err.Description <> "" Then MsgBox(Err.Description, vbExclamation, "错误")
         End If
         Exit Sub
 err:    MsgBox(Err.Description)
