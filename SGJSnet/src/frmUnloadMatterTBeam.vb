@@ -67,11 +67,10 @@ Partial Public Class frmUnloadMatterTBeam
             ' pass the existence check below.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Call Kill(getCFGPath() & "CAL_XXXX.DAT") '删除
             CommandLine = app.path & "\" & "JS.exe PKZCJ"
-            ' Wait is False, so Shell returns at once and does not wait for JS.exe to finish.
-            Call Shell(CommandLine, AppWinStyle.MinimizedFocus, False, -1)
+            ' Wait is True, so Shell returns only after JS.exe has finished.
+            Call Shell(CommandLine, AppWinStyle.MinimizedFocus, True, -1)
 
-            ' The result file is checked only once, after half a second. If the engine takes
-            ' longer, no report is written for this run.
+            ' The result file is checked once the engine has finished, after a further half second.
             Threading.Thread.Sleep(500)  '暂停0.5秒
             ' The report is written only when the engine has produced CAL_XXXX.DAT.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
