@@ -254,7 +254,7 @@ next_i:
         If Val(sSQL) > 0 Then
             HasChildCell = True
         Else
-            dt = GetSQLiteData(aqSysConn, "select sn,haschild " & strSQL & " and haschild=1", "Table")
+            Dim dt As DataTable = GetSQLiteData(aqSysConn, "select sn,haschild " & strSQL & " and haschild=1", "Table")
             Dim i As Integer
             If dt.Rows.Count > 0 Then
                 For i = 0 To dt.Rows.Count - 1
@@ -346,7 +346,7 @@ next_i:
                 biDel.Enabled = True
             End If
         Catch ex As Exception
-            Dim str As String = ex.Message
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -421,7 +421,7 @@ next_i:
             cmd.Dispose()
             SaveData = True
         Catch ex As Exception
-            Dim str As String = ex.Message
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
             SaveData = False
         End Try
     End Function
@@ -628,7 +628,10 @@ next_i:
                 '显示"效果"控件组
                 .ShowEffects = True
                 '显示"颜色"控件
-                .ShowColor = False
+                .ShowColor = True
+                Dim txtColor As Integer = AxCell1.GetCellTextColor(startCol, startRow, curSheet)
+                If txtColor = -1 Then txtColor = 0
+                .Color = ColorTranslator.FromWin32(AxCell1.GetColor(txtColor))
                 .Font = m_Font
                 Dim result As DialogResult
                 result = .ShowDialog
@@ -923,7 +926,7 @@ EndSub:
             biDel.Enabled = False
             SetWorkState(WorkState)
         End If
-        AxCell1.SetModified(1)
+        AxCell1.SetModified(0)
         AxCell1.ReDraw()
     End Sub
 
@@ -1258,9 +1261,9 @@ CheckDelPic:
                     End If
                     di = .GetSheetLabel(curSheet)
                     Call .InsertSheet(curSheet + 1, 1)
-                    Call .CopySheet(curSheet, curSheet - 1)
+                    Call .CopySheet(curSheet + 1, curSheet)
                     Call .ReDraw()
-                    Call .SetSheetLabel(curSheet, "第" & (curSheet + 1) & "页")
+                    Call .SetSheetLabel(curSheet + 1, "第" & (curSheet + 2) & "页")
                 Case 1044       '重命名表页
                     di = InputBox("请输入页签名称", "页签", .GetSheetLabel(curSheet))
                     If di <> "" Then
@@ -1501,9 +1504,11 @@ GetCellRang:
                 Exit Sub
             End If
         End If
-        e.Graphics.FillRectangle(New SolidBrush(Color.LightSkyBlue), e.Bounds)
-        TextRenderer.DrawText(e.Graphics, e.Item.SubItems.Item(1).Text, New Font(lvCell.Font, FontStyle.Regular), New Point(e.Bounds.Left + 3, e.Bounds.Top + 2), Color.Blue)
-        TextRenderer.DrawText(e.Graphics, e.Item.SubItems.Item(2).Text, New Font(lvCell.Font, FontStyle.Regular), New Point(e.Bounds.Left + lvCell.Columns(1).Width + 3, e.Bounds.Top + 2), Color.Blue)
+        Using br As New SolidBrush(Color.LightSkyBlue), fnt As New Font(lvCell.Font, FontStyle.Regular)
+            e.Graphics.FillRectangle(br, e.Bounds)
+            TextRenderer.DrawText(e.Graphics, e.Item.SubItems.Item(1).Text, fnt, New Point(e.Bounds.Left + 3, e.Bounds.Top + 2), Color.Blue)
+            TextRenderer.DrawText(e.Graphics, e.Item.SubItems.Item(2).Text, fnt, New Point(e.Bounds.Left + lvCell.Columns(1).Width + 3, e.Bounds.Top + 2), Color.Blue)
+        End Using
         If e.Item.ForeColor <> Color.Blue Then e.Item.ForeColor = Color.Blue
     End Sub
 
