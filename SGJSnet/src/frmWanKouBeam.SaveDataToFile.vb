@@ -12,11 +12,11 @@ Partial Public Class frmWanKouBeam
     Inherits BaseForm
 
     ''' <summary>
-    ''' Errors are suppressed for the whole run, so a failed step silently moves on to the next one.
+    ''' An error stops the run and is reported in a message.
     ''' A report is produced only when the result file is found.
     ''' </summary>
     Public Overrides Sub Calc(ByVal calType As Integer)
-        On Error Resume Next
+        On Error GoTo errProc
         ' In support-spacing layout (index 1) the two spacings must be equal, so copying one into
         ' the other first keeps CheckData's equality test from rejecting it.
         If ComboBoxEdit2.SelectedIndex = 1 Then ButtonEdit4.Text = ButtonEdit3.Text
@@ -29,9 +29,8 @@ Partial Public Class frmWanKouBeam
             ' the engine produced it.
             If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() + "CAL_XXXX.DAT")
             Dim path As String = app.path & "\JS.exe 702"
-            Shell(path, AppWinStyle.MinimizedFocus, False)
-            ' Shell does not wait for the engine. If it has not written CAL_XXXX.DAT within 500
-            ' ms, no report is written and no message is shown.
+            Shell(path, AppWinStyle.MinimizedFocus, True)
+            ' Shell waits for the engine to finish before CAL_XXXX.DAT is checked.
             Threading.Thread.Sleep(500) '0.5秒
             If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then
                 If calType = 1 Then
@@ -52,6 +51,9 @@ Partial Public Class frmWanKouBeam
                 Kill(getCFGPath() + "CAL_XXXX.DAT")
             End If
         End If
+        Exit Sub
+errProc:
+        MsgBox(Err.Description, vbExclamation, "错误")
 
 
     End Sub
@@ -452,7 +454,9 @@ errProc:
 
         ' The picture is replaced only when DRAWOUT has produced the WMF file.
         If Dir(strPath & "yCAL_BEAM_H.WMF") <> "" Then
-            PictureEdit1.Image = Image.FromFile(strPath & "yCAL_BEAM_H.WMF") '添加计算简图
+            Dim oldImage As Image = PictureEdit1.Image
+            PictureEdit1.Image = Image.FromStream(New MemoryStream(File.ReadAllBytes(strPath & "yCAL_BEAM_H.WMF"))) '添加计算简图
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureEdit1.Image Then oldImage.Dispose()
             Return
         End If
 
