@@ -12,7 +12,7 @@ Partial Public Class frmWanKouBeamGZ
         Call setControl()
     End Sub
     Public Overrides Sub Calc(ByVal calType As Integer)
-        On Error Resume Next
+        On Error GoTo Calc_Error
         ' In mode 1 the two spacings must be equal, so ButtonEdit4 is copied from ButtonEdit3
         ' before UpdateData and CheckData.
         If ComboBoxEdit2.SelectedIndex = 1 Then ButtonEdit4.Text = ButtonEdit3.Text
@@ -43,10 +43,10 @@ Partial Public Class frmWanKouBeamGZ
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
         Dim Strs As String
         Strs = app.path() & "\JS.exe 704"
-        Call Shell(Strs, AppWinStyle.MinimizedFocus)
+        Call Shell(Strs, AppWinStyle.MinimizedFocus, True)
         Call System.Threading.Thread.Sleep(500)
-        ' Shell does not wait for JS.exe to finish. Only the half-second pause comes before this
-        ' check, so the report is written only if CAL_XXXX.DAT exists by then.
+        ' Shell waits for JS.exe to finish before this check, so the report is written only if
+        ' JS.exe produced CAL_XXXX.DAT.
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
             If calType = 1 Then
                 If gblnTable = True Then
@@ -64,6 +64,9 @@ Partial Public Class frmWanKouBeamGZ
             ' Deleted after the report so that the next run's existence check starts clean.
             Kill(getCFGPath() & "CAL_XXXX.DAT")
         End If
+        Exit Sub
+Calc_Error:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
     End Sub
     Private Function CheckData() As Boolean
         ' Each of the three positive-value checks runs even after an earlier one fails, so several
