@@ -71,7 +71,11 @@ Partial Public Class frmWanKouBeamGZ
         ' The image is loaded only if the file exists in the program folder; otherwise the old
         ' image is kept.
         If Dir(strPath & "yCAL_BEAM_H.WMF") <> "" Then
-            PictureEdit1.Image = System.Drawing.Image.FromFile(strPath & "yCAL_BEAM_H.WMF")
+            Dim oldImage As System.Drawing.Image = PictureEdit1.Image
+            PictureEdit1.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strPath & "yCAL_BEAM_H.WMF")))
+            If oldImage IsNot Nothing AndAlso PictureEdit1.Image IsNot oldImage Then
+                oldImage.Dispose()
+            End If
         End If
 		
 		
