@@ -40,9 +40,9 @@ Partial Public Class frmWanKouJSJ
         Dim Fname As String
         Fname = app.path() & "\JS.exe 701"
 
-        ' Shell does not wait for the program to exit. The result file is checked once, 500 ms
-        ' after launch, and if it is not there yet no report is written and no message is shown.
-        Shell(Fname, AppWinStyle.MinimizedFocus, False)
+        ' Shell waits for the program to exit. The result file is checked once, 500 ms after
+        ' that, and if it is not there no report is written and no message is shown.
+        Shell(Fname, AppWinStyle.MinimizedFocus, True)
         Threading.Thread.Sleep(500)
 
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
