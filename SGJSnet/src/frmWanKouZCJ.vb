@@ -49,9 +49,9 @@ Partial Public Class frmWanKouZCJ
     ''' </summary>
     Public Overrides Sub Calc(ByVal calType As Integer)
 
-        ' With On Error Resume Next, any runtime error below moves on to the next statement, so a
-        ' failing step shows no error here.
-        On Error Resume Next
+        ' Any runtime error below jumps to CalcError, which shows the error message and stops the
+        ' routine.
+        On Error GoTo CalcError
         Dim file As String
 
         If Not CheckData() Then Exit Sub
@@ -72,10 +72,9 @@ Partial Public Class frmWanKouZCJ
         ' it came from this run.
         If Dir(getCFGPath() & file, FileAttribute.Normal) <> "" Then Kill(getCFGPath() & file)
         cmd = app.Path & "\JS.exe 703"
-        ' Shell with Wait set to False returns at once, and the engine keeps running on its own.
-        Call Shell(cmd, AppWinStyle.MinimizedFocus, False)
-        ' This is a fixed 500 ms wait. If CAL_XXXX.DAT is not written by then, no report is
-        ' produced and no message is shown.
+        ' Shell with Wait set to True returns only after the engine has exited.
+        Call Shell(cmd, AppWinStyle.MinimizedFocus, True)
+        ' A short pause follows the engine's exit before CAL_XXXX.DAT is checked.
         System.Threading.Thread.Sleep(500)
         If Dir(getCFGPath() & file, FileAttribute.Normal) <> "" Then
             ' For calType 1 with gblnTable set, a notice says this module has no tabular report.
@@ -93,6 +92,9 @@ Partial Public Class frmWanKouZCJ
 
             End If
         End If
+        Exit Sub
+CalcError:
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "计算书")
     End Sub
     Private Function CheckData() As Boolean
         CheckData = False
