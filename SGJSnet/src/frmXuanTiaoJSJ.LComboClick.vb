@@ -152,17 +152,23 @@ Partial Class frmXuanTiaoJSJ
         End If
         ' FromFile is called without an existence check, so a missing bitmap raises an exception
         ' here, unlike Lloadpic.
-        Me.PictureEdit1.Image = System.Drawing.Bitmap.FromFile(patch & "Z4.0.1.bmp")
-        Me.PictureEdit2.Image = System.Drawing.Bitmap.FromFile(patch & "XuanT.1.JJ.wmf")
+        SetPicImage(Me.PictureEdit1, patch & "Z4.0.1.bmp")
+        SetPicImage(Me.PictureEdit2, patch & "XuanT.1.JJ.wmf")
         ' The diagram follows ComboBoxEdit6: index 0 gives JJ, 1 gives GJ, and anything else gives
         ' LJ.
         If ComboBoxEdit6.SelectedIndex = 0 Then
-            Me.PictureEdit2.Image = System.Drawing.Bitmap.FromFile(patch & "XuanT.1.JJ.wmf")
+            SetPicImage(Me.PictureEdit2, patch & "XuanT.1.JJ.wmf")
         ElseIf ComboBoxEdit6.SelectedIndex = 1 Then
-            Me.PictureEdit2.Image = System.Drawing.Bitmap.FromFile(patch & "XuanT.1.GJ.wmf")
+            SetPicImage(Me.PictureEdit2, patch & "XuanT.1.GJ.wmf")
         Else
-            Me.PictureEdit2.Image = System.Drawing.Bitmap.FromFile(patch & "XuanT.1.LJ.wmf")
+            SetPicImage(Me.PictureEdit2, patch & "XuanT.1.LJ.wmf")
         End If
+    End Sub
+
+    Private Sub SetPicImage(ByVal edit As DevExpress.XtraEditors.PictureEdit, ByVal file As String)
+        Dim oldImage As System.Drawing.Image = edit.Image
+        edit.Image = System.Drawing.Bitmap.FromFile(file)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     '------------扣件脚手架设置新规范（由于设置立杆不同规格时，载荷永久/施工有变化，在上面和扣件脚手架荷载设置公用同一变量）--------------------------
@@ -329,7 +335,9 @@ Partial Class frmXuanTiaoJSJ
         filename = patch & filename
         ' When the file is missing, a message is shown and the previous picture stays in place.
         If Dir(filename) <> "" Then
+            Dim oldImage As System.Drawing.Image = LPictureEdit1.Image
             LPictureEdit1.Image = System.Drawing.Bitmap.FromFile(filename)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Else
             MsgBox("加载示意图失败，请查看是否文件缺失。")
         End If
