@@ -27,8 +27,8 @@ Partial Public Class frmXuanTiaoJSJ
             Case 2 '梅花2行布置
                 Me.LTextEdit5.Enabled = False
                 Me.LTextEdit6.Enabled = False
-                Me.LTextEdit6.Text = Val(Me.Txt_La.Text) * 3
-                Me.LTextEdit5.Text = Val(Me.Txt_h.Text) * 3
+                Me.LTextEdit6.Text = Val(Me.Txt_h.Text) * 3
+                Me.LTextEdit5.Text = Val(Me.Txt_La.Text) * 3
             ' Also reached when nothing is selected (index -1). The fields are unlocked but keep
             ' their last derived values.
             Case Else 
