@@ -44,7 +44,7 @@ Partial Public Class frmXuanTiaoJSJMore
         Label22.Enabled = True
         ' This branch only ever enables TextEdit9. Only the final block disables it, when both
         ' boxes are clear, so while either box is checked TextEdit9 keeps its earlier state.
-        If Val(SpinEdit1.Text > 1) Then
+        If Val(SpinEdit1.Text) > 1 Then
             TextEdit9.Enabled = True
         End If
         Label22.Enabled = True
