@@ -110,6 +110,7 @@ Partial Public Class frmXuanTiaoJSJ_FA
 
         ' Image.FromFile throws if the bitmap is missing. An index outside 0 to 8, including -1
         ' for no selection, leaves the previous picture, mstrFileName and mstrPicRect unchanged.
+        Dim oldImage As Image = PictureEdit1.Image
         Select Case ComboBoxEdit2.SelectedIndex
             Case 0
                 If ComboBoxEdit4.SelectedIndex = 0 Then
@@ -169,6 +170,7 @@ Partial Public Class frmXuanTiaoJSJ_FA
                 mstrFileName = "LianQiang13"
                 mstrPicRect = "23745,20473,28511,27298"
         End Select
+        If oldImage IsNot Nothing AndAlso oldImage IsNot PictureEdit1.Image Then oldImage.Dispose()
     End Sub
 
     '输入合理性检查
