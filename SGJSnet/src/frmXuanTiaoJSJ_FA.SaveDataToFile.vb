@@ -331,6 +331,7 @@ Partial Public Class frmXuanTiaoJSJ_FA
 ' Any error while reading or writing shows its message and reports failure to the caller.
 ERR_HANDLE:
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
+        If fn <> 0 Then FileClose(fn)
         SaveDataToFile = False
     End Function
 
