@@ -52,7 +52,7 @@ Partial Public Class frmXuanTiaoJSJ_FA
         ''0 表示中间剪力撑 1 表示整体剪刀撑
         strValue = nType
         IniStr.WriString("m_JSJ_Type", strValue)
-        If strValue = "LianQiang07" Then
+        If (strName = "" AndAlso mstrFileName = "LianQiang07") OrElse strName = "LianQiang07" Then
             strValue = "8000,-2500,10700,360"
         Else
             strValue = mstrPicRect
