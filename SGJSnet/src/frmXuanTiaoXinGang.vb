@@ -130,9 +130,9 @@ Partial Public Class frmXuanTiaoXinGang
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             ' Argument 17 is passed unchanged to JS.exe.
             bmpPath = app.path + "\JS.exe 17"
-            Shell(bmpPath, AppWinStyle.MinimizedFocus, False, -1)
-            ' Shell does not wait for JS.exe. The result file is checked only once, 500 ms after
-            ' launch. If it is absent, no report is written and the input file is left in place.
+            Shell(bmpPath, AppWinStyle.MinimizedFocus, True, -1)
+            ' Shell waits for JS.exe to exit. The result file is checked only once, 500 ms after
+            ' that. If it is absent, no report is written and the input file is left in place.
             Call System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 If calType = 1 Then '计算书
@@ -181,13 +181,17 @@ Partial Public Class frmXuanTiaoXinGang
             abc = abc & "/bmp/"
         End If
         ' Image.FromFile keeps the file open until the image is disposed.
+        Dim oldImg1 As Image = PictureEdit1.Image, oldImg2 As Image = PictureEdit2.Image, oldImg3 As Image = PictureEdit3.Image
         PictureEdit1.Image = Image.FromFile(abc & "XuanYaA.bmp")
+        If oldImg1 IsNot Nothing Then oldImg1.Dispose()
         PictureEdit3.Image = Image.FromFile(abc & "XuanYangF.jpg")
+        If oldImg3 IsNot Nothing Then oldImg3.Dispose()
         If ComboBoxEdit1.SelectedIndex = 0 Then
             PictureEdit2.Image = Image.FromFile(abc & "XuanYangL.jpg")
         Else
             PictureEdit2.Image = Image.FromFile(abc & "XuanYangZ.jpg")
         End If
+        If oldImg2 IsNot Nothing Then oldImg2.Dispose()
     End Sub
     Private Function SaveDataToFile() As Boolean
         On Error GoTo wrong
@@ -250,6 +254,7 @@ Partial Public Class frmXuanTiaoXinGang
         FileClose(FileNum)
         Exit Function
 wrong:
+        If FileNum <> 0 Then FileClose(FileNum)
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         SaveDataToFile = False
     End Function
