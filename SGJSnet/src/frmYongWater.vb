@@ -128,6 +128,8 @@ Partial Public Class frmYongWater
 
         ' Case n loads "9.n.1.bmp" and "a9.n.1.bmp"; a new combo item needs both files and a case
         ' here.
+        Dim oldImg1 As Image = Me.PictureEdit1.Image
+        Dim oldImg2 As Image = Me.PictureEdit2.Image
         Select Case ComboBoxEdit1.SelectedIndex
             Case 0
                 Me.PictureEdit1.Image = Image.FromFile(ImgPath & "9.0.1.bmp")
@@ -145,6 +147,8 @@ Partial Public Class frmYongWater
                 Me.PictureEdit1.Image = Image.FromFile(ImgPath & "9.4.1.bmp")
                 Me.PictureEdit2.Image = Image.FromFile(ImgPath & "a9.4.1.bmp")
         End Select
+        If oldImg1 IsNot Nothing AndAlso oldImg1 IsNot Me.PictureEdit1.Image Then oldImg1.Dispose()
+        If oldImg2 IsNot Nothing AndAlso oldImg2 IsNot Me.PictureEdit2.Image Then oldImg2.Dispose()
     End Sub
 
     Private Sub ComboBoxEdit1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBoxEdit1.SelectedIndexChanged
