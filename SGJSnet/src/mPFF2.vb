@@ -611,8 +611,8 @@ Module mPFF2
         jp = PF(i, 2)
         QQ = PF(i, 3)
         C = PF(i, 4)
-        ' b and T are set only for types up to 6. For higher types they keep 0.
-        If jp <= 6 Then
+        ' b and T are set only for types up to 6 and type 11. For other types they keep 0.
+        If jp <= 6 Or jp = 11 Then
             b = bl - C
             T = C / bl
             T1 = T * T
@@ -694,7 +694,7 @@ Module mPFF2
                 T7 = System.Math.Sqrt(12.0 * AI(imt, 2) / AI(imt, 1))
                 FO(1) = 0.5 * E * AI(imt, 1) * PF(i, 4) * (PF(i, 2) + PF(i, 3))
                 FO(2) = 0.0#
-                FO(3) = -3.0 * AI(imt, 2) * PF(i, 4) * (PF(i, 2) - PF(i, 3)) / T7
+                FO(3) = -3.0 * E * AI(imt, 2) * PF(i, 4) * (PF(i, 2) - PF(i, 3)) / T7
                 FO(4) = -FO(1)
                 FO(5) = 0.0#
                 FO(6) = -FO(3)
