@@ -935,8 +935,9 @@ Label_GetEfficientD:
 
         For I = 1 To n
             ' Same idea during elimination: for row 2 or 3, another row is added until the pivot's
-            ' magnitude reaches 0.0001.
+            ' magnitude reaches 0.0001 or an addition moves it by less than that.
             Do While Abs(b(I, I)) < 0.0001
+                d = CSng(b(I, I))
                 If I = 2 Then
                     If Abs(b(3, 2)) > 0.0001 Then
                         For J = 0 To 4
@@ -958,6 +959,7 @@ Label_GetEfficientD:
                         Next J
                     End If
                 End If
+                If Abs(b(I, I) - d) < 0.0001 Then Exit Do
             Loop
             ' The pivot is held in Single, so each row is divided by a value with about seven
             ' significant digits.
@@ -1392,7 +1394,7 @@ Err_IsWordInstall:
             a2 = CDbl(GetInsertValue(500, b1, 550, b2, yl))
             Getab = a1 & "," & a2
         ElseIf yl > 500 Then
-            Getab = Getab1(strS, 500)
+            Getab = Getab1(strS, 550)
         Else
             Getab = Getab1(strS, 500)
         End If
@@ -1720,10 +1722,10 @@ Err_IsWordInstall:
                     PrintLine(nFileNum, formatStr(Data.getdata(Data.FindValue("次龙骨C钢管卷高", "")), 15))
                     PrintLine(nFileNum, formatStr(Data.getdata(Data.FindValue("次龙骨C钢管壁厚", "")), 15))
                 ElseIf Val(Data.getdata(Data.FindValue("次龙骨材料类型", ""))) = 8 Then
-                    PrintLine(nFileNum, Data.getdata(Data.FindValue("次龙骨C钢管高竖直", "")))
-                    PrintLine(nFileNum, Data.getdata(Data.FindValue("次龙骨C钢管宽竖直", "")))
-                    PrintLine(nFileNum, Data.getdata(Data.FindValue("次龙骨C钢管卷高竖直", "")))
-                    PrintLine(nFileNum, Data.getdata(Data.FindValue("次龙骨C钢管壁厚竖直", "")))
+                    PrintLine(nFileNum, formatStr(Data.getdata(Data.FindValue("次龙骨C钢管高竖直", "")), 15))
+                    PrintLine(nFileNum, formatStr(Data.getdata(Data.FindValue("次龙骨C钢管宽竖直", "")), 15))
+                    PrintLine(nFileNum, formatStr(Data.getdata(Data.FindValue("次龙骨C钢管卷高竖直", "")), 15))
+                    PrintLine(nFileNum, formatStr(Data.getdata(Data.FindValue("次龙骨C钢管壁厚竖直", "")), 15))
                 ElseIf Val(Data.getdata(Data.FindValue("次龙骨材料类型", ""))) = 9 Then
                     PrintLine(nFileNum, formatStr(Data.getdata(Data.FindValue("次龙骨I", "")), 15))
                     PrintLine(nFileNum, formatStr(Data.getdata(Data.FindValue("次龙骨W", "")), 15))
