@@ -90,9 +90,10 @@ Module mduWriteBookNew
             mDOC.Save()
         Catch ex As Exception
             Debug.Print(ex.Message)
+            Throw
         Finally
-            ' This runs even after a failed save. Errors only go to debug output, so the caller
-            ' never sees them.
+            ' This runs even after a failed save. Errors are printed to debug output and then
+            ' passed on to the caller.
             mDOC.Dispose()
         End Try
 
@@ -172,11 +173,11 @@ Module mduWriteBookNew
     Public Sub WritCellText(ByVal TableIndex As Short, ByVal row As Short, ByVal col As Short, ByVal Text As String)
         Try
             ' All indices are zero-based. col selects a paragraph within the row, which matches
-            ' the cell only while each cell holds one paragraph. Errors are ignored.
+            ' the cell only while each cell holds one paragraph. Errors are passed on to the caller.
             mDOC.Tables.Item(TableIndex).Rows.Item(row).Paragraphs.Item(col).Append(Text).FontSize(9)
 
         Catch ex As Exception
-
+            Throw
         End Try
     End Sub
     '插入BMP FILE
@@ -186,7 +187,7 @@ Module mduWriteBookNew
 
             Dim strOutFile As String '输出文件名称
             If strFileName.EndsWith(".wmf") Then
-                Dim mMetaFile As New System.Drawing.Imaging.Metafile(strFileName)
+                Using mMetaFile As New System.Drawing.Imaging.Metafile(strFileName)
 
                 '得到原文件中的内容
                 Dim mmH As System.Drawing.Imaging.MetafileHeader = mMetaFile.GetMetafileHeader()
@@ -198,9 +199,9 @@ Module mduWriteBookNew
 
                 ' 100 pixels per inch of metafile. For example, Width 960 at DpiX 96 gives 960 /
                 ' 96 * 100 = 1000 pixels.
-                Dim meBitMap As Bitmap = New Bitmap(Convert.ToInt32(k * mMetaFile.Width / mmH.DpiX * 100), Convert.ToInt32(k * mMetaFile.Height / mmH.DpiY * 100))
+                Using meBitMap As Bitmap = New Bitmap(Convert.ToInt32(k * mMetaFile.Width / mmH.DpiX * 100), Convert.ToInt32(k * mMetaFile.Height / mmH.DpiY * 100))
 
-                Dim g As Graphics = Graphics.FromImage(meBitMap)
+                Using g As Graphics = Graphics.FromImage(meBitMap)
                 ' A new Bitmap starts transparent. Clearing it to white gives the PNG an opaque
                 ' background.
                 g.Clear(Color.White)
@@ -211,9 +212,9 @@ Module mduWriteBookNew
                 ' existing file. EndsWith is case-sensitive, so ".WMF" files take the Else branch.
                 strOutFile = strFileName.Replace(".wmf", ".png")
                 meBitMap.Save(strOutFile, System.Drawing.Imaging.ImageFormat.Png)
-                g.Dispose()
-                meBitMap.Dispose()
-                mMetaFile.Dispose()
+                End Using
+                End Using
+                End Using
             Else
                 strOutFile = strFileName
             End If
@@ -231,7 +232,8 @@ Module mduWriteBookNew
                 'y2 = y1 / x1 * x2
                 p1.Height = CInt(p1.Height / p1.Width * PageWidth)
                 p1.Width = CInt(PageWidth)
-            ElseIf p1.Height > PageHeight Then
+            End If
+            If p1.Height > PageHeight Then
                 'x2=x1/y1*y2
                 p1.Width = CInt(p1.Width / p1.Height * PageHeight)
                 p1.Height = CInt(PageHeight)
@@ -242,6 +244,7 @@ Module mduWriteBookNew
 
             mDOC.Pictures(mDOC.Pictures.Count - 1).WrappingStyle = PictureWrappingStyle.WrapTopAndBottom '不知道是否其它格式也如此，目前看只有TopAndBottom即可，否则不正常
         Catch ex As Exception
+            Throw
         Finally
         End Try
     End Sub
@@ -265,6 +268,7 @@ Module mduWriteBookNew
                 g.Dispose()
             End If
         Catch ex As Exception
+            Throw
         Finally
             If g IsNot Nothing Then g.Dispose()
         End Try
@@ -342,10 +346,10 @@ Module mduWriteBookNew
                     mDOC.Bookmarks("List").Paragraph.StyleName = "a"
 
                     mDOC.InsertTableOfContents(mDOC.Bookmarks("List").Paragraph, "", TableOfContentsSwitches.A Or TableOfContentsSwitches.H Or TableOfContentsSwitches.O Or TableOfContentsSwitches.U Or TableOfContentsSwitches.Z, "a", 2)
-                    Exit For
+                    Exit Sub
                 End If
             Next
-            ' This runs whether or not the List bookmark was found.
+            ' This runs only when the List bookmark was not found.
             mDOC.InsertTableOfContents(mPara(), "", TableOfContentsSwitches.A Or TableOfContentsSwitches.H Or TableOfContentsSwitches.O Or TableOfContentsSwitches.U Or TableOfContentsSwitches.Z, "a", 2)
         Catch ex As Exception
             MsgBox("生成目录" & ex.Message)
