@@ -247,10 +247,10 @@ Partial Module yTable
         If blnLS = True Then
             ' Sizes are snapped to the table columns before lookup. When blnLS is True, below 15
             ' becomes 10 and below 25 becomes 20. Otherwise, below 18 becomes 16 and below 25
-            ' becomes 20. Everything else becomes 40, so 30 reads as 40.
-            If intZJ < 15 Then intZJ = 10 Else If intZJ < 25 Then intZJ = 20 Else intZJ = 40
+            ' becomes 20. For the upper table, below 36 then becomes 32. Everything else becomes 40.
+            If intZJ < 15 Then intZJ = 10 Else If intZJ < 25 Then intZJ = 20 Else If intZJ < 36 And strHgyy = "朔性混凝土" Then intZJ = 32 Else intZJ = 40
         Else
-            If intZJ < 18 Then intZJ = 16 Else If intZJ < 25 Then intZJ = 20 Else intZJ = 40
+            If intZJ < 18 Then intZJ = 16 Else If intZJ < 25 Then intZJ = 20 Else If intZJ < 36 And strHgyy = "朔性混凝土" Then intZJ = 32 Else intZJ = 40
         End If
         ' Only an exact match on this literal uses the upper table with slump bands up to 30, 50
         ' and 70. Any other string, including empty, uses the lower table with bands up to 10 and
@@ -371,8 +371,8 @@ Partial Module yTable
     Public Function getFitSa(ByVal blnLS As Boolean, ByVal intZJ As Integer, ByVal dblSHB As Double) As String
         getFitSa = ""
         If blnLS = True Then
-            ' The snapping here matches getWaterWeight, and every snapped size has a case below,
-            ' so the result is never left as the empty string.
+            ' The snapping here matches getWaterWeight less its 32 step for 朔性混凝土, and every
+            ' snapped size has a case below, so the result is never left as the empty string.
             If intZJ < 15 Then intZJ = 10 Else If intZJ < 25 Then intZJ = 20 Else intZJ = 40
         Else
             If intZJ < 18 Then intZJ = 16 Else If intZJ < 25 Then intZJ = 20 Else intZJ = 40
