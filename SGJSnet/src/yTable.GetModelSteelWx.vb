@@ -272,7 +272,7 @@ Partial Module yTable
             Case "12.5号角钢b×d×r=125×10×14mm"
                 GetModelSteelWx = 39.97
             Case "12.5号角钢b×d×r=125×12×14mm"
-                GetModelSteelWx = 41.17
+                GetModelSteelWx = 47.17
             Case "12.5号角钢b×d×r=125×14×14mm"
                 GetModelSteelWx = 54.16
             Case "14号角钢b×d×r=140×10×14mm"
