@@ -276,7 +276,7 @@ Partial Module yTable
             Case "12.5号角钢b×d×r=125×10×14mm"
                 GetModelSteelWy = 39.97
             Case "12.5号角钢b×d×r=125×12×14mm"
-                GetModelSteelWy = 41.17
+                GetModelSteelWy = 47.17
             Case "12.5号角钢b×d×r=125×14×14mm"
                 GetModelSteelWy = 54.16
             Case "14号角钢b×d×r=140×10×14mm"
