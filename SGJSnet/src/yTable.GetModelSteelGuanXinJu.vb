@@ -92,7 +92,7 @@ Partial Module yTable
             Case "[8槽钢"
                 GetModelSteelGuanXinJu = 101.3
             Case "[10槽钢"
-                GetModelSteelGuanXinJu = 193.3
+                GetModelSteelGuanXinJu = 198.3
             Case "[12.6槽钢"
                 GetModelSteelGuanXinJu = 391.466
             Case "[14a槽钢"
