@@ -353,7 +353,7 @@ Partial Module yTable
         ElseIf λ <= 250 Then
             Return 0.144 - (λ - 240) * 0.013999999999999985 / 10
         ElseIf λ <= 10000 Then
-            Return 0.13 - (λ - 250) * 0.125 / 10
+            Return 0.13 - (λ - 250) * 0.125 / (10000 - 250)
         Else
             Return 0.005
         End If
