@@ -141,7 +141,9 @@ Partial Public Class frmLianQ
         ' PictureEdit1.
         If Dir(strTuPianName) <> "" Then
 
+            Dim oldImage As Image = PictureEdit1.Image
             PictureEdit1.Image = Image.FromFile(strTuPianName)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
         Else
             MsgBox("加载示意图失败，请查看是否文件缺失。")

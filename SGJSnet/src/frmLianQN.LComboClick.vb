@@ -120,7 +120,9 @@ Partial Public Class frmLianQN
         ' A missing file shows a message and leaves the previous picture in place instead of
         ' throwing.
         If Dir(bmp) <> "" Then
+            Dim oldImage As System.Drawing.Image = LPictureEdit1.Image
             LPictureEdit1.Image = System.Drawing.Image.FromFile(bmp)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         Else
             MsgBox("加载示意图失败，请查看是否文件缺失。")
         End If

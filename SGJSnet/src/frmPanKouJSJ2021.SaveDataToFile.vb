@@ -370,7 +370,9 @@ L0:
         b = A & b
         If Dir(b, vbNormal) <> "" Then
             ' Bitmap.FromFile keeps the image file open for as long as the bitmap is in use.
+            Dim oldImage As System.Drawing.Image = LPictureEdit1.Image
             LPictureEdit1.Image = System.Drawing.Bitmap.FromFile(b)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
 
         Else
             MsgBox("加载示意图失败，请查看是否文件缺失。")
