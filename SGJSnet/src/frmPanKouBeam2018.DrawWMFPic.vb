@@ -109,8 +109,10 @@ Partial Public Class frmPanKouBeam2018
         If ComboBoxEdit2.SelectedIndex = 2 Or ComboBoxEdit2.SelectedIndex = 3 Then
             mypath = app.path
             If Strings.Right(mypath, 1) = "\" Then mypath = mypath & "bmp\" Else mypath = mypath & "\bmp\"
+            Dim oldBmp As Image = PictureEdit1.Image
             If ComboBoxEdit2.SelectedIndex = 2 Then PictureEdit1.Image = Image.FromFile(mypath & "pk_bmp.bmp")
             If ComboBoxEdit2.SelectedIndex = 3 Then PictureEdit1.Image = Image.FromFile(mypath & "pk2_bmp.bmp")
+            If oldBmp IsNot Nothing AndAlso oldBmp IsNot PictureEdit1.Image Then oldBmp.Dispose()
             Exit Sub
         End If
 
@@ -144,7 +146,7 @@ Partial Public Class frmPanKouBeam2018
         If Dir(mypath & "yCAL_BEAM_H.WMF") <> "" Then
             Dim oldImage As Image = PictureEdit1.Image
             PictureEdit1.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(mypath & "yCAL_BEAM_H.WMF")))
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureEdit1.Image Then oldImage.Dispose()
         End If
 
     End Sub
@@ -163,8 +165,8 @@ Partial Public Class frmPanKouBeam2018
     Private Sub TextEdit23_Leave(sender As System.Object, e As System.EventArgs) Handles TextEdit23.Leave
         Dim old_d As Double
         old_d = c2dbl(getdata(FindValue("盘扣式梁底支撑龙骨长度", "")))
-        ' The comparison is with TextEdit4, not with the field being left.
-        If old_d <> c2dbl(TextEdit4.Text) Then
+        ' The comparison is with the field being left.
+        If old_d <> c2dbl(TextEdit23.Text) Then
             ButtonEdit7.Text = "软件自动调整"
             mstrParam = Replace(mstrParam, "手工设置间距", "软件自动调整")
         End If
