@@ -55,11 +55,11 @@ Partial Public Class frmPanKouBeam2021
         If MbL < 0.05 Then
             If ggg = 7 Then
                 MsgBox("梁底支撑龙骨长度不够，至少应超出梁宽10cm!", MsgBoxStyle.Information, "数据错误")
-                TextEdit30.Focus()
+                TextEdit23.Focus()
                 Exit Sub
             ElseIf ggg = 8 Then
                 MsgBox("梁底支撑顶托梁长度不够，至少应超出梁宽10cm!", MsgBoxStyle.Information, "数据错误")
-                TextEdit30.Focus()
+                TextEdit23.Focus()
                 Exit Sub
             End If
             MsgBox("梁两侧立杆距离太近，至少应超出梁宽10cm!", MsgBoxStyle.Information, "数据错误")
