@@ -70,7 +70,7 @@ Partial Public Class frmPanKouBeam2021
         If Dir$(d$ & "yCAL_BEAM_H.WMF") <> "" Then
             Dim oldImage As Image = Me.PictureEdit1.Image
             Me.PictureEdit1.Image = Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(d$ & "yCAL_BEAM_H.WMF")))
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            If oldImage IsNot Nothing AndAlso oldImage IsNot Me.PictureEdit1.Image Then oldImage.Dispose()
         End If
     End Sub
 
