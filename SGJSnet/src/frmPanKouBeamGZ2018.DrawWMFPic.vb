@@ -112,7 +112,7 @@ Partial Public Class frmPanKouBeamGZ2018
         If Dir(curpath & "yCAL_BEAM_H.WMF") <> "" Then
             Dim oldImage As System.Drawing.Image = PictureEdit1.Image
             PictureEdit1.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(curpath & "yCAL_BEAM_H.WMF")))
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureEdit1.Image Then oldImage.Dispose()
         End If
 
 
@@ -133,7 +133,7 @@ Partial Public Class frmPanKouBeamGZ2018
         Dim dblDefault As Double
         dblDefault = c2dbl(getdata(FindValue("盘扣式梁底支撑龙骨长度", "")))
 
-        If dblDefault <> c2dbl(TextEdit4.Text) Then
+        If dblDefault <> c2dbl(TextEdit23.Text) Then
             ButtonEdit7.Text = "软件自动调整"
             mstrParam = Replace(mstrParam, "手工设置间距", "软件自动调整")
         End If
