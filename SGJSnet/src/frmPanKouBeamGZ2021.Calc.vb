@@ -27,11 +27,11 @@ Partial Public Class frmPanKouBeamGZ2021
         setControl()
     End Sub
     Public Overrides Sub Calc(calType As Integer)
-        ' When ComboBoxEdit2 is 1, this copy is made before UpdateData so the saved data carries
-        ' the same spacing in both fields.
-        If ComboBoxEdit2.SelectedIndex = 1 Then ButtonEdit4.Text = ButtonEdit3.Text
         ' CInt throws on text that is not numeric.
         If CInt(SpinEdit3.Text) = 0 Then ButtonEdit3.Text = TextEdit33.Text
+        ' When ComboBoxEdit2 is 1, this copy is made after ButtonEdit3 is set and before UpdateData,
+        ' so the saved data carries the same spacing in both fields.
+        If ComboBoxEdit2.SelectedIndex = 1 Then ButtonEdit4.Text = ButtonEdit3.Text
         UpdateData(True, Me)
         gstrReturnVal = ""
         If CheckData() = False Then Exit Sub
