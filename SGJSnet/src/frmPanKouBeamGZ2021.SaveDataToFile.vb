@@ -331,7 +331,9 @@ local_error:
             Else
                 strPath = strPath & "/bmp/"
             End If
+            Dim oldBmp As System.Drawing.Image = PictureEdit1.Image
             PictureEdit1.Image = System.Drawing.Bitmap.FromFile(strPath & "pk_bmp.bmp")
+            If oldBmp IsNot Nothing AndAlso oldBmp IsNot PictureEdit1.Image Then oldBmp.Dispose()
             Exit Sub
         End If
         lngType = 0
@@ -380,7 +382,7 @@ local_error:
         If Dir$(strPath & "yCAL_BEAM_H.WMF") <> "" Then
             Dim oldImage As System.Drawing.Image = PictureEdit1.Image
             PictureEdit1.Image = System.Drawing.Image.FromStream(New System.IO.MemoryStream(System.IO.File.ReadAllBytes(strPath & "yCAL_BEAM_H.WMF")))
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            If oldImage IsNot Nothing AndAlso oldImage IsNot PictureEdit1.Image Then oldImage.Dispose()
         End If
 
 
