@@ -369,12 +369,14 @@ L0:
                 str1 = str1 & "\bmp\"
             End If
 
+            Dim oldBmp As Image = PictureEdit1.Image
             If (ComboBoxEdit2.SelectedIndex = 2) Then
                 PictureEdit1.Image = Image.FromFile(str1 & "pk_bmp.bmp")
             End If
             If (ComboBoxEdit2.SelectedIndex = 3) Then
                 PictureEdit1.Image = Image.FromFile(str1 & "pk2_bmp.bmp")
             End If
+            If oldBmp IsNot Nothing AndAlso oldBmp IsNot PictureEdit1.Image Then oldBmp.Dispose()
             Exit Sub
         End If
 

@@ -19,12 +19,14 @@ Partial Public Class frmPanKouBeam2021
                 d$ = d$ & "\bmp\"
             End If
 
+            Dim oldBmp As Image = Me.PictureEdit1.Image
             If ComboBoxEdit2.SelectedIndex = 2 Then
                 Me.PictureEdit1.Image = Image.FromFile((d$ & "pk_bmp.bmp"))
             End If
             If ComboBoxEdit2.SelectedIndex = 3 Then
                 Me.PictureEdit1.Image = Image.FromFile((d$ & "pk2_bmp.bmp"))
             End If
+            If oldBmp IsNot Nothing AndAlso oldBmp IsNot Me.PictureEdit1.Image Then oldBmp.Dispose()
             Exit Sub
         End If
 

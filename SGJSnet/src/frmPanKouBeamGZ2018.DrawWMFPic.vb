@@ -64,7 +64,9 @@ Partial Public Class frmPanKouBeamGZ2018
                 curpath = curpath + "/bmp/"
             End If
 
+            Dim oldBmp As System.Drawing.Image = PictureEdit1.Image
             PictureEdit1.Image = System.Drawing.Image.FromFile(curpath & "pk_bmp.bmp")
+            If oldBmp IsNot Nothing AndAlso oldBmp IsNot PictureEdit1.Image Then oldBmp.Dispose()
             Exit Sub
         End If
 
