@@ -340,6 +340,7 @@ errHandle:
         FileClose(nFile)
         Exit Function
 ERR_:
+        If nFile <> 0 Then FileClose(nFile)
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         Return False
     End Function
