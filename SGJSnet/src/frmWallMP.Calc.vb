@@ -92,35 +92,35 @@ Partial Public Class frmWallMP
         Dim i As Long
         Dim nSL As Long
         CheckData = False
-        If CDbl(Me.TextEdit4.Text) > 10000 Or CDbl(Me.TextEdit4.Text) < 10 Then
+        If c2dbl(Me.TextEdit4.Text) > 10000 Or c2dbl(Me.TextEdit4.Text) < 10 Then
             MsgBox("外龙骨间距必须在10到10000之间!")
             Me.TextEdit4.Focus()
             Exit Function
         End If
-        If CDbl(Me.TextEdit5.Text) > 10000 Or CDbl(Me.TextEdit5.Text) < 10 Then
+        If c2dbl(Me.TextEdit5.Text) > 10000 Or c2dbl(Me.TextEdit5.Text) < 10 Then
             MsgBox("内龙骨间距必须在10到10000之间!")
             Me.TextEdit5.Focus()
             Exit Function
         End If
-        If CDbl(Me.TextEdit6.Text) > 10000 Or CDbl(Me.TextEdit6.Text) < 10 Then
+        If c2dbl(Me.TextEdit6.Text) > 10000 Or c2dbl(Me.TextEdit6.Text) < 10 Then
             MsgBox("对拉螺栓断面跨度方向间距必须在10到10000之间!")
             Me.TextEdit6.Focus()
             Exit Function
         End If
 
-        If CDbl(Me.TextEdit7.Text) > 50 Or CDbl(Me.TextEdit7.Text) < 2 Then
+        If c2dbl(Me.TextEdit7.Text) > 50 Or c2dbl(Me.TextEdit7.Text) < 2 Then
             MsgBox("对拉螺栓直径必须在2到50之间!")
             Me.TextEdit7.Focus()
             Exit Function
         End If
 
-        If CDbl(Me.SpinEdit2.Text) > 50 Or CDbl(Me.SpinEdit2.Text) < 2 Then
+        If c2dbl(Me.SpinEdit2.Text) > 50 Or c2dbl(Me.SpinEdit2.Text) < 2 Then
             MsgBox("内龙骨支撑数量必须在2到50之间!")
             Me.SpinEdit2.Focus()
             Exit Function
         End If
 
-        If CDbl(Me.SpinEdit1.Text) > 40 Then
+        If c2dbl(Me.SpinEdit1.Text) > 40 Then
             MsgBox("对拉螺栓道数不能大于40!")
             Me.SpinEdit1.Focus()
             Exit Function
@@ -129,7 +129,7 @@ Partial Public Class frmWallMP
         DealStr(Me.TextEdit8.Text, nSL)
 
         ' The bolt row count must match the number of entries in the vertical spacing list.
-        If CDbl(Me.SpinEdit1.Text) <> nSL Then
+        If c2dbl(Me.SpinEdit1.Text) <> nSL Then
             MsgBox("对拉螺栓道数必须与对拉螺栓竖向间距中的道数保持一致!")
             Me.SpinEdit1.Focus()
             Exit Function
@@ -155,14 +155,14 @@ Partial Public Class frmWallMP
             End If
         End If
         If Me.ComboBoxEdit4.SelectedIndex = 7 Then
-            If c2dbl(Me.TextEdit10.Text < Me.TextEdit12.Text) Then
+            If c2dbl(Me.TextEdit10.Text) < c2dbl(Me.TextEdit12.Text) Then
                 MsgBox("内龙骨方钢管的宽度必需大于厚度!")
                 Me.TextEdit12.Focus()
                 Exit Function
             End If
         End If
         If Me.ComboBoxEdit7.SelectedIndex = 7 Then
-            If c2dbl(Me.TextEdit15.Text < Me.TextEdit13.Text) Then
+            If c2dbl(Me.TextEdit15.Text) < c2dbl(Me.TextEdit13.Text) Then
                 MsgBox("外龙骨方钢管的宽度必需大于厚度!")
                 Me.TextEdit13.Focus()
                 Exit Function
@@ -280,10 +280,9 @@ Partial Public Class frmWallMP
             ' produced it.
             If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() + "CAL_XXXX.DAT")
             strTmoep = app.path() & "\JS.exe 03"
-            ' Shell returns without waiting for the engine to finish. If the result file is not
-            ' there after the fixed 500 ms pause, no output is produced and no temporary files are
-            ' deleted.
-            Shell(strTmoep, AppWinStyle.MinimizedFocus)
+            ' Shell waits for the engine to finish. If the result file is not there after the
+            ' 500 ms pause, no output is produced and no temporary files are deleted.
+            Shell(strTmoep, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then
                 ' Table output through ShowOut is used only for calType 1 with gblnTable set.
