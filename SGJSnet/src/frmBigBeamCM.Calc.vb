@@ -9,36 +9,34 @@ Partial Public Class frmBigBeamCM
         Dim i As Long, v As Long
         Dim lngTemp As Long
         CheckData = False
-        ' CDbl raises an exception on empty or non-numeric text instead of failing this range
-        ' check.
-        If CDbl(TextEdit4.Text) > 10000 Or CDbl(TextEdit4.Text) < 10 Then
+        If mdlPublic.c2dbl(TextEdit4.Text) > 10000 Or mdlPublic.c2dbl(TextEdit4.Text) < 10 Then
             MsgBox("外龙骨间距必须在10到10000之间!", MsgBoxStyle.OkOnly, "提示")
             TextEdit4.Focus()
             Exit Function
         End If
-        If CDbl(TextEdit5.Text) > 10000 Or CDbl(TextEdit5.Text) < 10 Then
+        If mdlPublic.c2dbl(TextEdit5.Text) > 10000 Or mdlPublic.c2dbl(TextEdit5.Text) < 10 Then
             MsgBox("内龙骨间距必须在10到10000之间!", MsgBoxStyle.OkOnly, "提示")
             TextEdit5.Focus()
             Exit Function
         End If
-        If CDbl(TextEdit6.Text) > 10000 Or CDbl(TextEdit6.Text) < 10 Then
+        If mdlPublic.c2dbl(TextEdit6.Text) > 10000 Or mdlPublic.c2dbl(TextEdit6.Text) < 10 Then
             MsgBox("对拉螺栓断面跨度方向间距必须在10到10000之间!", MsgBoxStyle.OkOnly, "提示")
             TextEdit6.Focus()
             Exit Function
         End If
-        If CDbl(TextEdit7.Text) > 50 Or CDbl(TextEdit7.Text) < 2 Then
+        If mdlPublic.c2dbl(TextEdit7.Text) > 50 Or mdlPublic.c2dbl(TextEdit7.Text) < 2 Then
             MsgBox("对拉螺栓直径必须在2到50之间!", MsgBoxStyle.OkOnly, "提示")
             TextEdit7.Focus()
             Exit Function
         End If
-        If CDbl(SpinEdit2.Text) > 50 Or CDbl(SpinEdit2.Text) < 2 Then
+        If mdlPublic.c2dbl(SpinEdit2.Text) > 50 Or mdlPublic.c2dbl(SpinEdit2.Text) < 2 Then
             MsgBox("内龙骨支撑数量必须在2到50之间!", MsgBoxStyle.OkOnly, "提示")
             SpinEdit2.Focus()
             Exit Function
         End If
         ' Only the upper bound is checked here. The lower bound of 2 applies only in the unchecked
         ' branch below.
-        If CDbl(SpinEdit1.Text) > 40 Then
+        If mdlPublic.c2dbl(SpinEdit1.Text) > 40 Then
             MsgBox("对拉螺栓道数不能大于40!", MsgBoxStyle.OkOnly, "提示")
             SpinEdit1.Focus()
             Exit Function
@@ -46,7 +44,7 @@ Partial Public Class frmBigBeamCM
         mdlPublic.DealStr(TextEdit8.Text, lngTemp)
         ' The bolt count has to match the number of entries that DealStr reports for the spacing
         ' list.
-        If CDbl(SpinEdit1.Text) <> lngTemp Then
+        If mdlPublic.c2dbl(SpinEdit1.Text) <> lngTemp Then
             MsgBox("对拉螺栓道数必须与对拉螺栓竖向间距中的道数保持一致!", MsgBoxStyle.OkOnly, "提示")
             SpinEdit1.Focus()
             Exit Function
