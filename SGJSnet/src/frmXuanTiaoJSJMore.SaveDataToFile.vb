@@ -359,6 +359,7 @@ Err_:
         FileClose(ff)
         Exit Function
 Err_:
+        If ff <> 0 Then FileClose(ff)
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         SaveDataToFile = False
     End Function
