@@ -223,7 +223,7 @@ Partial Public Class frmTowerFA_SinglePole
     ''' involved. Code 1 checks widths, 2 checks attachment heights and 3 checks the two diameters.
     ''' </summary>
     Private Function CheckData(Optional ByVal lngT As Long = 1) As Boolean
-        Dim i, lngTemp As Integer
+        Dim i As Integer, lngTemp As Double
         CheckData = False
         Select Case lngT
             Case 1
@@ -263,14 +263,13 @@ Partial Public Class frmTowerFA_SinglePole
                 For i = 0 To ClingGrid1.dt.Rows.Count - 1
 
                     If i = 0 Then
-                        ' CInt rounds a fractional entry, so 12.4 is compared as 12.
-                        lngTemp = CInt(ClingGrid1.dt.Rows(i).Item(1).ToString)
+                        lngTemp = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
                     Else
-                        If CInt(ClingGrid1.dt.Rows(i).Item(1).ToString) <= lngTemp Then
+                        If c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString) <= lngTemp Then
                             MsgBox((ClingGrid1.dt.Rows(i).Item(0).ToString & "的附着高度h" & i & "必须大于" & ClingGrid1.dt.Rows(i - 1).Item(0) & "的附着高度h" & (i - 1) & "!"))
                             Exit Function
                         End If
-                        lngTemp = CInt(ClingGrid1.dt.Rows(i).Item(1).ToString)
+                        lngTemp = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
                     End If
                     If i = ClingGrid1.dt.Rows.Count - 1 Then
                         ' Only the last row is compared with the total height. Since the rows rise
