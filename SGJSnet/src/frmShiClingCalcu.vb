@@ -67,6 +67,8 @@ Partial Public Class frmShiClingCalcu
             ll = ll & "/bmp/"
         End If
 
+        Dim oldPic2 As Image = PictureEdit2.Image
+        Dim oldPic1 As Image = PictureEdit1.Image
         ' Indexes 0 to 2 load .bmp files and 3 to 7 load .jpg files. Any other index, including -1
         ' for no selection, falls back to FuZhao41D.bmp.
         Select Case ComboBoxEdit4.SelectedIndex
@@ -91,6 +93,8 @@ Partial Public Class frmShiClingCalcu
         End Select
 
         PictureEdit1.Image = System.Drawing.Image.FromFile(ll & "2.6.1.bmp")
+        If oldPic2 IsNot Nothing AndAlso PictureEdit2.Image IsNot oldPic2 Then oldPic2.Dispose()
+        If oldPic1 IsNot Nothing AndAlso PictureEdit1.Image IsNot oldPic1 Then oldPic1.Dispose()
         setContolEnabled()
     End Sub
 

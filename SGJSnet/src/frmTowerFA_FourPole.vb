@@ -30,6 +30,9 @@ Partial Public Class frmTowerFA_FourPole
             strPicPath = strPicPath & "/bmp/"
         End If
 
+        Dim oldPic1 As Image = PictureEdit1.Image
+        Dim oldPic2 As Image = PictureEdit2.Image
+        Dim oldPic3 As Image = PictureEdit3.Image
         ' A SelectedIndex outside 0 to 3, such as -1 with nothing chosen, leaves PictureEdit1
         ' unchanged.
         If ComboBoxEdit1.SelectedIndex = 0 Then
@@ -44,6 +47,9 @@ Partial Public Class frmTowerFA_FourPole
         PictureEdit2.Image = Image.FromFile(strPicPath & "Z2.0.3.bmp")
 
         PictureEdit3.Image = Image.FromFile(strPicPath & "Z2.0.16.bmp")
+        If oldPic1 IsNot Nothing AndAlso PictureEdit1.Image IsNot oldPic1 Then oldPic1.Dispose()
+        If oldPic2 IsNot Nothing AndAlso PictureEdit2.Image IsNot oldPic2 Then oldPic2.Dispose()
+        If oldPic3 IsNot Nothing AndAlso PictureEdit3.Image IsNot oldPic3 Then oldPic3.Dispose()
     End Sub
 
     Private Sub BarSubItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarSubItem1.ItemClick

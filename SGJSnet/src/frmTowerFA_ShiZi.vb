@@ -52,6 +52,9 @@ Partial Public Class frmTowerFA_ShiZi
         Else
             strPath = strPath & "/bmp/"
         End If
+        Dim oldPic1 As Image = PictureEdit1.Image
+        Dim oldPic2 As Image = PictureEdit2.Image
+        Dim oldPic3 As Image = PictureEdit3.Image
         ' An index outside 0 to 3, such as -1 with nothing selected, leaves PictureEdit1
         ' unchanged.
         If Me.ComboBoxEdit1.SelectedIndex = 0 Then
@@ -66,6 +69,9 @@ Partial Public Class frmTowerFA_ShiZi
 
         PictureEdit2.Image = Image.FromFile(strPath + "Z2.0.3.bmp")
         PictureEdit3.Image = Image.FromFile(strPath + "Z2.0.11.bmp")
+        If oldPic1 IsNot Nothing AndAlso PictureEdit1.Image IsNot oldPic1 Then oldPic1.Dispose()
+        If oldPic2 IsNot Nothing AndAlso PictureEdit2.Image IsNot oldPic2 Then oldPic2.Dispose()
+        If oldPic3 IsNot Nothing AndAlso PictureEdit3.Image IsNot oldPic3 Then oldPic3.Dispose()
     End Sub
 
 

@@ -42,6 +42,9 @@ Partial Public Class frmTowerFA_SinglePole
             strPatch = strPatch & "/bmp/"
 
         End If
+        Dim oldPic1 As Image = PictureEdit1.Image
+        Dim oldPic2 As Image = PictureEdit2.Image
+        Dim oldPic3 As Image = PictureEdit3.Image
         ' An index outside 0 to 3 leaves PictureEdit1 unchanged.
         If (ComboBoxEdit1.SelectedIndex = 0) Then
             ' Image.FromFile throws if the bitmap is missing from the bmp folder.
@@ -56,6 +59,9 @@ Partial Public Class frmTowerFA_SinglePole
         PictureEdit2.Image = System.Drawing.Image.FromFile(strPatch & "Z2.0.3.bmp")
         PictureEdit3.Image = System.Drawing.Image.FromFile(strPatch & "Z2.0.18.bmp")
 
+        If oldPic1 IsNot Nothing AndAlso PictureEdit1.Image IsNot oldPic1 Then oldPic1.Dispose()
+        If oldPic2 IsNot Nothing AndAlso PictureEdit2.Image IsNot oldPic2 Then oldPic2.Dispose()
+        If oldPic3 IsNot Nothing AndAlso PictureEdit3.Image IsNot oldPic3 Then oldPic3.Dispose()
     End Sub
 
     ''' <summary>

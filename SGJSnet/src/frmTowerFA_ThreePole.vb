@@ -45,6 +45,9 @@ Partial Public Class frmTowerFA_ThreePole
             sPath = sPath & "/bmp/"
         End If
 
+        Dim oldPic1 As Image = PictureEdit1.Image
+        Dim oldPic2 As Image = PictureEdit2.Image
+        Dim oldPic3 As Image = PictureEdit3.Image
         ' Only indexes 0 to 3 have an image. Any other selection leaves PictureEdit1 showing
         ' whatever image it had before.
         If ComboBoxEdit1.SelectedIndex = 0 Then
@@ -61,6 +64,9 @@ Partial Public Class frmTowerFA_ThreePole
         ' Image.FromFile throws if any of these bitmaps is missing from the bmp folder.
         PictureEdit2.Image = Image.FromFile(sPath + "Z2.0.3.bmp")
         PictureEdit3.Image = Image.FromFile(sPath + "Z2.0.17.bmp")
+        If oldPic1 IsNot Nothing AndAlso PictureEdit1.Image IsNot oldPic1 Then oldPic1.Dispose()
+        If oldPic2 IsNot Nothing AndAlso PictureEdit2.Image IsNot oldPic2 Then oldPic2.Dispose()
+        If oldPic3 IsNot Nothing AndAlso PictureEdit3.Image IsNot oldPic3 Then oldPic3.Dispose()
     End Sub
 
     Private Sub BarSubItem1_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarSubItem1.ItemClick
