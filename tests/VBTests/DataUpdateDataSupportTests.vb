@@ -47,4 +47,17 @@ Public Class DataUpdateDataSupportTests
         End Try
     End Sub
 
+    ' 悬挑式脚手架 (frmXuanTiaoJSJ): the wall ties' "3步3跨" pattern (index 2) spaces them three
+    ' steps high and three bays wide.
+    <Fact>
+    Public Sub CantileverWallTiesOfThreeStepsAndBaysTakeTheirSpacing()
+        Using frm As New frmXuanTiaoJSJ
+            frm.Txt_h.Text = "1.8"
+            frm.Txt_La.Text = "1.5"
+            frm.LComboBoxEdit1.SelectedIndex = 2
+            Assert.Equal("5.4", frm.LTextEdit6.Text)     ' vertical: 3 × h
+            Assert.Equal("4.5", frm.LTextEdit5.Text)     ' horizontal: 3 × La
+        End Using
+    End Sub
+
 End Class

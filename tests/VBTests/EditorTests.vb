@@ -26,4 +26,19 @@ Public Class EditorTests
         End Using
     End Sub
 
+    ' The beam forms' material picker (frmMainMatterSel): a C-steel with its opening upright is
+    ' bent about its width, so its section modulus is I over half the width.
+    <Fact>
+    Public Sub MaterialPickerGivesTheUprightCSteelItsModulusOverTheWidth()
+        Using pick As New frmMainMatterSel
+            pick.matCTubeB.Text = "40"
+            pick.matCTubeH.Text = "80"
+            pick.matCTubeC.Text = "20"
+            pick.matCTubeT.Text = "3"
+            pick.matType.SelectedIndex = 8      ' C型钢U口竖向
+            Assert.Equal("14.31", pick.mat_II.Text)
+            Assert.Equal("7.16", pick.mat_WW.Text)
+        End Using
+    End Sub
+
 End Class

@@ -85,6 +85,10 @@ Public Class RibbonToolTests
                                     End Sub)
         End Using
         Assert.Equal("1500", mdlPublic.gstrReturnVal)
+        ' A range whose lower bound is negative keeps its minus sign.
+        Using tbl As New frmTable
+            Assert.Equal("-5", Invoke(tbl, "GetMidValue", "-5～-3"))
+        End Using
     End Sub
 
     ' 附录 → 钢丝绳参数表 (10035) and 钢结构计算参数表 (10038): the parameter page of the first entry.
