@@ -38,51 +38,51 @@ Partial Public Class frmGeGouPeg
         ' already entered. All cells are typed as String.
         If dt1 Is Nothing Then
             dt1 = New DataTable("纵向钢筋")
-            dt1.Columns.Add("C0", Type.GetType("System.String")) '序号
-            dt1.Columns.Add("C1", Type.GetType("System.String")) '纵向钢筋直径(mm)
-            dt1.Columns.Add("C2", Type.GetType("System.String")) '纵向钢筋根数
+            dt1.Columns.Add("序号", Type.GetType("System.String"))
+            dt1.Columns.Add("纵向钢筋直径(mm)", Type.GetType("System.String"))
+            dt1.Columns.Add("纵向钢筋根数", Type.GetType("System.String"))
         End If
         If dt2 Is Nothing Then
             dt2 = New DataTable("拉筋")
-            dt2.Columns.Add("C0", Type.GetType("System.String")) '序号
-            dt2.Columns.Add("C1", Type.GetType("System.String")) '拉筋直径(mm)
-            dt2.Columns.Add("C2", Type.GetType("System.String")) '梁宽(mm)
-            dt2.Columns.Add("C3", Type.GetType("System.String")) '单位梁长度拉筋根数
+            dt2.Columns.Add("序号", Type.GetType("System.String"))
+            dt2.Columns.Add("拉筋直径(mm)", Type.GetType("System.String"))
+            dt2.Columns.Add("梁宽(mm)", Type.GetType("System.String"))
+            dt2.Columns.Add("单位梁长度拉筋根数", Type.GetType("System.String"))
         End If
         If dt3 Is Nothing Then
             dt3 = New DataTable("吊筋")
-            dt3.Columns.Add("C0", Type.GetType("System.String")) '序号
-            dt3.Columns.Add("C1", Type.GetType("System.String")) '吊筋直径(mm)
-            dt3.Columns.Add("C2", Type.GetType("System.String")) '吊筋根数
-            dt3.Columns.Add("C3", Type.GetType("System.String")) '钢筋长度(mm)
+            dt3.Columns.Add("序号", Type.GetType("System.String"))
+            dt3.Columns.Add("吊筋直径(mm)", Type.GetType("System.String"))
+            dt3.Columns.Add("吊筋根数", Type.GetType("System.String"))
+            dt3.Columns.Add("钢筋长度(mm)", Type.GetType("System.String"))
         End If
         If dt4 Is Nothing Then
             dt4 = New DataTable("箍筋")
-            dt4.Columns.Add("C0", Type.GetType("System.String")) '序号
-            dt4.Columns.Add("C1", Type.GetType("System.String")) '箍筋直径(mm)
-            dt4.Columns.Add("C2", Type.GetType("System.String")) '箍筋宽度b1(mm)
-            dt4.Columns.Add("C3", Type.GetType("System.String")) '箍筋高度h1(mm)
-            dt4.Columns.Add("C4", Type.GetType("System.String")) '箍筋间距(mm)
+            dt4.Columns.Add("序号", Type.GetType("System.String"))
+            dt4.Columns.Add("箍筋直径(mm)", Type.GetType("System.String"))
+            dt4.Columns.Add("箍筋宽度b1(mm)", Type.GetType("System.String"))
+            dt4.Columns.Add("箍筋高度h1(mm)", Type.GetType("System.String"))
+            dt4.Columns.Add("箍筋间距(mm)", Type.GetType("System.String"))
         End If
         If dt5 Is Nothing Then
             dt5 = New DataTable("次梁钢筋")
-            dt5.Columns.Add("C0", Type.GetType("System.String")) '序号
-            dt5.Columns.Add("C1", Type.GetType("System.String")) '次梁钢筋直径(mm)
-            dt5.Columns.Add("C2", Type.GetType("System.String")) '次梁钢筋根数
-            dt5.Columns.Add("C3", Type.GetType("System.String")) '主梁宽(mm)
+            dt5.Columns.Add("序号", Type.GetType("System.String"))
+            dt5.Columns.Add("次梁钢筋直径(mm)", Type.GetType("System.String"))
+            dt5.Columns.Add("次梁钢筋根数", Type.GetType("System.String"))
+            dt5.Columns.Add("主梁宽(mm)", Type.GetType("System.String"))
         End If
         If dt6 Is Nothing Then
             dt6 = New DataTable("板钢筋")
-            dt6.Columns.Add("C0", Type.GetType("System.String")) '序号
-            dt6.Columns.Add("C1", Type.GetType("System.String")) '板钢筋直径(mm)
-            dt6.Columns.Add("C2", Type.GetType("System.String")) '板钢筋间距(mm)
-            dt6.Columns.Add("C3", Type.GetType("System.String")) '主梁宽(mm)
+            dt6.Columns.Add("序号", Type.GetType("System.String"))
+            dt6.Columns.Add("板钢筋直径(mm)", Type.GetType("System.String"))
+            dt6.Columns.Add("板钢筋间距(mm)", Type.GetType("System.String"))
+            dt6.Columns.Add("主梁宽(mm)", Type.GetType("System.String"))
         End If
         If dt7 Is Nothing Then
             dt7 = New DataTable("预埋件")
-            dt7.Columns.Add("C0", Type.GetType("System.String")) '序号
-            dt7.Columns.Add("C1", Type.GetType("System.String")) '埋件重量(kg)
-            dt7.Columns.Add("C2", Type.GetType("System.String")) '埋件数量
+            dt7.Columns.Add("序号", Type.GetType("System.String"))
+            dt7.Columns.Add("埋件重量(kg)", Type.GetType("System.String"))
+            dt7.Columns.Add("埋件数量", Type.GetType("System.String"))
         End If
 
         ' With the default arguments, every table is brought to exactly one row, whatever it held
@@ -95,127 +95,107 @@ Partial Public Class frmGeGouPeg
         ' Field names must be set before the Columns("C0") lookups below, because those lookups
         ' find columns by field name.
         For i = 0 To 2
+            dt1.Columns(i).ColumnName = "C" & i
             GridView1.Columns(i).FieldName = "C" & i
             GridView1.Columns(i).OptionsFilter.AllowFilter = False '关闭过滤
             GridView1.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
-        GridView1.Columns("C0").Caption = "序号"
         GridView1.Columns("C0").Width = 15
         GridView1.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox2
-        GridView1.Columns("C1").Caption = "纵向钢筋直径(mm)"
         GridView1.Columns("C1").Width = 50
         GridView1.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit1
-        GridView1.Columns("C2").Caption = "纵向钢筋根数"
         GridView1.Columns("C2").Width = 40
 
         For i = 0 To 3
+            dt2.Columns(i).ColumnName = "C" & i
             GridView3.Columns(i).FieldName = "C" & i
             GridView3.Columns(i).OptionsFilter.AllowFilter = False '关闭过滤
             GridView3.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
-        GridView3.Columns("C0").Caption = "序号"
         GridView3.Columns("C0").Width = 15
         GridView3.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox4
-        GridView3.Columns("C1").Caption = "拉筋直径(mm)"
         GridView3.Columns("C1").Width = 40
         GridView3.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit2
-        GridView3.Columns("C2").Caption = "梁宽(mm)"
         GridView3.Columns("C2").Width = 30
         GridView3.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit2
-        GridView3.Columns("C3").Caption = "单位梁长度拉筋根数"
         GridView3.Columns("C3").Width = 50
 
 
         For i = 0 To 3
+            dt3.Columns(i).ColumnName = "C" & i
             GridView5.Columns(i).FieldName = "C" & i
             GridView5.Columns(i).OptionsFilter.AllowFilter = False '关闭过滤
             GridView5.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
-        GridView5.Columns("C0").Caption = "序号"
         GridView5.Columns("C0").Width = 15
         GridView5.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox6
-        GridView5.Columns("C1").Caption = "吊筋直径(mm)"
         GridView5.Columns("C1").Width = 40
         GridView5.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit3
-        GridView5.Columns("C2").Caption = "吊筋根数"
         GridView5.Columns("C2").Width = 30
         GridView5.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit3
-        GridView5.Columns("C3").Caption = "钢筋长度(mm)"
         GridView5.Columns("C3").Width = 50
 
         For i = 0 To 4
+            dt4.Columns(i).ColumnName = "C" & i
             GridView7.Columns(i).FieldName = "C" & i
             GridView7.Columns(i).OptionsFilter.AllowFilter = False '关闭过滤
             GridView7.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
-        GridView7.Columns("C0").Caption = "序号"
         GridView7.Columns("C0").Width = 12
         GridView7.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox8
-        GridView7.Columns("C1").Caption = "箍筋直径(mm)"
         GridView7.Columns("C1").Width = 45
         GridView7.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit4
-        GridView7.Columns("C2").Caption = "箍筋宽度b1(mm)"
         GridView7.Columns("C2").Width = 55
         GridView7.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit4
-        GridView7.Columns("C3").Caption = "箍筋高度h1(mm)"
         GridView7.Columns("C3").Width = 45
         GridView7.Columns("C4").ColumnEdit = Me.RepositoryItemTextEdit4
-        GridView7.Columns("C4").Caption = "箍筋间距(mm)"
         GridView7.Columns("C4").Width = 45
 
         For i = 0 To 3
+            dt5.Columns(i).ColumnName = "C" & i
             GridView9.Columns(i).FieldName = "C" & i
             GridView9.Columns(i).OptionsFilter.AllowFilter = False '关闭过滤
             GridView9.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
-        GridView9.Columns("C0").Caption = "序号"
         GridView9.Columns("C0").Width = 15
         GridView9.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox10
-        GridView9.Columns("C1").Caption = "次梁钢筋直径(mm)"
         GridView9.Columns("C1").Width = 60
         GridView9.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit5
-        GridView9.Columns("C2").Caption = "次梁钢筋根数"
         GridView9.Columns("C2").Width = 45
         GridView9.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit5
-        GridView9.Columns("C3").Caption = "主梁宽(mm)"
         GridView9.Columns("C3").Width = 45
 
         For i = 0 To 3
+            dt6.Columns(i).ColumnName = "C" & i
             GridView11.Columns(i).FieldName = "C" & i
             GridView11.Columns(i).OptionsFilter.AllowFilter = False '关闭过滤
             GridView11.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
-        GridView11.Columns("C0").Caption = "序号"
         GridView11.Columns("C0").Width = 15
         GridView11.Columns("C1").ColumnEdit = Me.RepositoryItemComboBox12
-        GridView11.Columns("C1").Caption = "板钢筋直径(mm)"
         GridView11.Columns("C1").Width = 50
         GridView11.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit6
-        GridView11.Columns("C2").Caption = "板钢筋间距(mm)"
         GridView11.Columns("C2").Width = 50
         GridView11.Columns("C3").ColumnEdit = Me.RepositoryItemTextEdit6
-        GridView11.Columns("C3").Caption = "主梁宽(mm)"
         GridView11.Columns("C3").Width = 45
 
         For i = 0 To 2
+            dt7.Columns(i).ColumnName = "C" & i
             GridView13.Columns(i).FieldName = "C" & i
             GridView13.Columns(i).OptionsFilter.AllowFilter = False '关闭过滤
             GridView13.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
         Next
 
-        GridView13.Columns("C0").Caption = "序号"
         GridView13.Columns("C0").Width = 20
         GridView13.Columns("C1").ColumnEdit = Me.RepositoryItemTextEdit7
-        GridView13.Columns("C1").Caption = "埋件重量(kg)"
         GridView13.Columns("C1").Width = 45
         GridView13.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit7
-        GridView13.Columns("C2").Caption = "埋件数量"
         GridView13.Columns("C2").Width = 45
 
     End Sub

@@ -16,29 +16,28 @@ Partial Public Class frmMainBeam
     Public Overrides Sub InitData()
         If dt1 Is Nothing Then
             dt1 = New DataTable("多排架悬挑梁荷载")
-            dt1.Columns.Add("C0", Type.GetType("System.String")) '序号
-            dt1.Columns.Add("C1", Type.GetType("System.String")) '悬挑梁荷载位置与墙支点的距离(mm)
-            dt1.Columns.Add("C2", Type.GetType("System.String")) '悬挑梁荷载大小(kN)
+            dt1.Columns.Add("序号", Type.GetType("System.String"))
+            dt1.Columns.Add("悬挑梁荷载位置与墙支点的距离(mm)", Type.GetType("System.String"))
+            dt1.Columns.Add("悬挑梁荷载大小(kN)", Type.GetType("System.String"))
         End If
 
         ' dt1 must exist before this call because SetGridRowsSteel reads its row count.
         Call SetGridRowsSteel()
         Dim i As Int32
         For i = 0 To 2
-            ' Grid columns are renamed C0 to C2 by position. The width and editor lines below look
-            ' them up by these names, so this loop must run first.
+            ' The table's and the grid's columns are renamed C0 to C2 by position, so the grid stays
+            ' bound. The width and editor lines below look them up by these names, so this loop
+            ' must run first.
+            dt1.Columns(i).ColumnName = "C" & i
             Me.GridView1.Columns(i).FieldName = "C" & i
             Me.GridView1.Columns(i).OptionsFilter.AllowFilter = False
             Me.GridView1.Columns(i).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
             Me.GridView1.Columns(i).DisplayFormat.FormatString = "0.000"
         Next
-        Me.GridView1.Columns("C0").Caption = "序号"
         Me.GridView1.Columns("C0").Width = 15
         Me.GridView1.Columns("C1").ColumnEdit = RepositoryItemTextEdit1
-        Me.GridView1.Columns("C1").Caption = "悬挑梁荷载位置与墙支点的距离(mm)"
         Me.GridView1.Columns("C1").Width = 50
         Me.GridView1.Columns("C2").ColumnEdit = RepositoryItemTextEdit1
-        Me.GridView1.Columns("C2").Caption = "悬挑梁荷载大小(kN)"
         Me.GridView1.Columns("C2").Width = 40
     End Sub
 

@@ -25,28 +25,26 @@ Partial Public Class frmXuanTiaoJSJMore
     Public Overrides Sub InitData()
         If dt1 Is Nothing Then
             dt1 = New DataTable("多排架悬挑梁荷载")
-            dt1.Columns.Add("C0", Type.GetType("System.String")) '序号
-            dt1.Columns.Add("C1", Type.GetType("System.String")) '悬挑梁荷载位置与墙支点的距离(mm)
-            dt1.Columns.Add("C2", Type.GetType("System.String")) '悬挑梁荷载大小(kN)
+            dt1.Columns.Add("序号", Type.GetType("System.String"))
+            dt1.Columns.Add("悬挑梁荷载位置与墙支点的距离(mm)", Type.GetType("System.String"))
+            dt1.Columns.Add("悬挑梁荷载大小(kN)", Type.GetType("System.String"))
         End If
         SetGridRowsSteel()
 
         For I As Integer = 0 To 2
             '悬挑梁荷载位置与墙支点的距离(mm)悬挑梁荷载大小(kN)，
+            dt1.Columns(I).ColumnName = "C" & I
             GridView1.Columns(I).FieldName = "C" & I
             GridView1.Columns(I).OptionsFilter.AllowFilter = False
             GridView1.Columns(I).OptionsColumn.AllowSort = DevExpress.Utils.DefaultBoolean.False
             GridView1.Columns(I).DisplayFormat.FormatString = "0.000"
         Next
-        GridView1.Columns("C0").Caption = "序号"
         GridView1.Columns("C0").Width = 15
 
         GridView1.Columns("C1").ColumnEdit = Me.RepositoryItemTextEdit1
-        GridView1.Columns("C1").Caption = "悬挑梁荷载位置与墙支点的距离(mm)"
         GridView1.Columns("C1").Width = 50
 
         GridView1.Columns("C2").ColumnEdit = Me.RepositoryItemTextEdit1
-        GridView1.Columns("C2").Caption = "悬挑梁荷载大小(kN)"
         GridView1.Columns("C2").Width = 40
 
     End Sub
