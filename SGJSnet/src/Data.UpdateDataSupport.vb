@@ -1260,7 +1260,7 @@ Partial Module Data
                 SetValue("门架规格脚手架的搭设高度", .TextEdit1.Text, "") ' frmDoorManTang's TextEdit1 (gstrJSJdata height)
                 SetValue("门架荷载参数设置活荷载施工荷载均布标准", .TextEdit12.Text, "") ' Label45's field, as in frmDoorManTang
                 SetValue("门架荷载参数设置同时施工层数", .SpinEdit21.Text, "") ' the one count beside the loads
-                ' The first commit declares TextEdit6..3 and TextEdit9..7 as two groups, as the book prints
+                ' frmDoorSpec declares TextEdit6..3 and TextEdit9..7 as two groups, as the book prints
                 ' b, ho, 步距, 跨距 and then h1, h2, b1; TextEdit3 is ho (SetControl), the rest in line order.
                 SetValue("门架规格的几何尺寸b", .TextEdit4.Text, "")
                 SetValue("门架规格的几何尺寸步距", .TextEdit5.Text, "")
