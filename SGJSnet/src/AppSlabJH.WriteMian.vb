@@ -5,7 +5,7 @@ Partial Public Class AppSlabJH
     Private Sub WriteMian_DuoKua(ByVal nMM_WMF As Integer, ByVal nFileNum As Integer, ByVal strWork As String, ByVal strPath As String)
         Dim F As Single, Q As Single, W As Single, I As Single, R As Single
         Dim nWrite As Long, nC As Long, fFp As Long
-        Dim theInOf1 As Long
+        Dim nSupport As Long
         With frmTestMyControl.MyRechTxt1
             .InsertString("面板的截面惯性矩I和截面抵抗矩W分别为:") : .InsertLineString()
             If nMM_WMF = 1 Or nMM_WMF = 2 Then '1,2两种写法
@@ -62,8 +62,8 @@ Partial Public Class AppSlabJH
             ' If nC is 0, no support forces are read or printed, and the next Input is taken as
             ' the maximum moment.
             nWrite = 0 : Input(nFileNum, nC)
-            For theInOf1 = 1 To nC
-                Input(nFileNum, F) : Call WriteSpace(16) : .InsertString("N") : Call WriteDownNote(Format$(theInOf1, "###0")) : .InsertString("=" & Format$(F, "###0.000") & "kN") : .InsertLineString()
+            For nSupport = 1 To nC
+                Input(nFileNum, F) : Call WriteSpace(16) : .InsertString("N") : Call WriteDownNote(Format$(nSupport, "###0")) : .InsertString("=" & Format$(F, "###0.000") & "kN") : .InsertLineString()
                 If F < 0 Then nWrite = 1
             Next
 
