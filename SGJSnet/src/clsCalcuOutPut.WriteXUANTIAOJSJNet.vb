@@ -17,7 +17,7 @@ Partial Public Class clsCalcuOutPut
         Dim onefile As String
         Dim X As WINIF
         Dim num As Short
-        Dim abandon As Object
+        Dim fileIndex As Object
         If 1 = 2 Then
             With WordApp
                 .initDoc("未命名专项方案")
@@ -180,8 +180,8 @@ Partial Public Class clsCalcuOutPut
                 idx = X.GetString(idx, "")
                 ' Each listed node drawing that exists is inserted with no caption of its own. The
                 ' whole group shares the single caption below.
-                For abandon = 1 To getNumStr(idx, ";")
-                    onefile = getWorkPath() + "\" + GetSubStr(idx, abandon, ";") & ".wmf"
+                For fileIndex = 1 To getNumStr(idx, ";")
+                    onefile = getWorkPath() + "\" + GetSubStr(idx, fileIndex, ";") & ".wmf"
                     If File.Exists(onefile) Then
                         .InsertString("　　　　")
                         .InsertBmpFile(onefile, 100, -1, False, False)
@@ -237,7 +237,7 @@ Partial Public Class clsCalcuOutPut
         Dim onefile As String
         Dim X As WINIF
         Dim num As Short
-        Dim abandon As Object
+        Dim fileIndex As Object
         If 1 = 2 Then
             With WordApp
                 .initDoc("未命名专项方案")
@@ -374,8 +374,8 @@ Partial Public Class clsCalcuOutPut
                 idx = X.GetString(idx, "")
                 ' The node drawings from the ini list are inserted without separate captions, the
                 ' same as in the fixed-template version.
-                For abandon = 1 To getNumStr(idx, ";")
-                    onefile = getWorkPath() + "\" + GetSubStr(idx, abandon, ";") & ".wmf"
+                For fileIndex = 1 To getNumStr(idx, ";")
+                    onefile = getWorkPath() + "\" + GetSubStr(idx, fileIndex, ";") & ".wmf"
                     If File.Exists(onefile) Then
                         .InsertString("　　　　")
                         .InsertBmpFile(onefile, 100, -1, False, False)
