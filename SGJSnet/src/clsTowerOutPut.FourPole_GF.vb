@@ -871,12 +871,12 @@ oko1:
 
 
         '推荐承台底部配筋方案---------------------------
-        Dim asrafg As Double, sreend As Integer
-        ' The required area is passed per mm of cap width. On success, sreend returns the spacing
-        ' and asrafg an area per mm. This suggestion is only offered without a dark beam.
-        If Not Te And y_GetSteel_FangAn(As1 / (Lz * 1000), RebarDia, sreend, asrafg) Then
+        Dim fAx As Double, nDist As Integer
+        ' The required area is passed per mm of cap width. On success, nDist returns the spacing
+        ' and fAx an area per mm. This suggestion is only offered without a dark beam.
+        If Not Te And y_GetSteel_FangAn(As1 / (Lz * 1000), RebarDia, nDist, fAx) Then
             WriteS_U_D("", True, False)
-            WriteS_U_D("推荐参考配筋方案为：钢筋直径为" & Format(RebarDia, "0") & "mm，钢筋间距为" & Format(sreend, "0") & "mm，配筋面积为" & Format(asrafg * Lz * 1000, "0") & "mm#2#", True, False)
+            WriteS_U_D("推荐参考配筋方案为：钢筋直径为" & Format(RebarDia, "0") & "mm，钢筋间距为" & Format(nDist, "0") & "mm，配筋面积为" & Format(fAx * Lz * 1000, "0") & "mm#2#", True, False)
             WriteS_U_D("", True, False)
         Else
             If Not Te Then
