@@ -180,18 +180,18 @@ mError:
         Dim Ds, Ag As Double
         Dim XC, YC As Double
         Dim Ig, Ix0, Iy0, Fg, Ng, MX, MY, Wxg, Wyg, Ixg As Double
-        Dim boba, bobb As Double
+        Dim CrA, CrB As Double
 
         ltype = getdata(FindValue("格构柱的主肢类型", ""))
         StModel = getdata(FindValue("格构柱的主肢截面", ""))
         StModelD = getdata(FindValue("格构柱的缀条截面", ""))
         Hg = Hg / 1000
-        boba = c2dbl(getdata(FindValue("格构柱截面尺寸a", "")))
-        bobb = c2dbl(getdata(FindValue("格构柱截面尺寸b", "")))
+        CrA = c2dbl(getdata(FindValue("格构柱截面尺寸a", "")))
+        CrB = c2dbl(getdata(FindValue("格构柱截面尺寸b", "")))
         XC = c2dbl(getdata(FindValue("格构柱的缀板宽", "")))
         YC = c2dbl(getdata(FindValue("格构柱的缀板高", "")))
 
-        ' boba and bobb enter as value*100/2 alongside Iy0, so Iy0 and Ag must use that same
+        ' CrA and CrB enter as value*100/2 alongside Iy0, so Iy0 and Ag must use that same
         ' scaled unit.
         Ag = GetModelSteelA(StModel) / 100
         If ltype = 4 Or ltype = 5 Then
@@ -209,48 +209,48 @@ mError:
         Iy0 = GetModelSteelZhongXin(StModel) / 10
 
         ' Parallel-axis sum over 4 limbs, then slenderness = length / sqrt(Ig/(4*Ag)). Example:
-        ' Ix0=100, Ag=20, bobb=0.4, Iy0=3 gives Ig=4*(100+20*17²)=23520 and i=17.15. With Hg=6000
+        ' Ix0=100, Ag=20, CrB=0.4, Iy0=3 gives Ig=4*(100+20*17²)=23520 and i=17.15. With Hg=6000
         ' mm, Wxg=600/17.15≈35.0. The lacing term is then added in quadrature.
         If ltype = 0 Then  '角钢四肢
             MY = Ix0
-            Ig = 4 * (Ix0 + Ag * (bobb * 100 / 2 - Iy0) ^ 2)
-            Ixg = 4 * (MY + Ag * (boba * 100 / 2 - Iy0) ^ 2)
+            Ig = 4 * (Ix0 + Ag * (CrB * 100 / 2 - Iy0) ^ 2)
+            Ixg = 4 * (MY + Ag * (CrA * 100 / 2 - Iy0) ^ 2)
             Wxg = Hg * 100 / ((Ig / (4 * Ag)) ^ 0.5)
             Wyg = Hg * 100 / ((Ixg / (4 * Ag)) ^ 0.5)
             Ng = (Wxg ^ 2 + 16 * 10 * Ag / (2 * Ds)) ^ 0.5
             MX = (Wyg ^ 2 + 16 * 10 * Ag / (2 * Ds)) ^ 0.5
 
         ElseIf ltype = 1 Then '角钢两肢
-            Ig = 2 * (Ix0 + Ag * (bobb * 100 / 2 - Iy0) ^ 2)
+            Ig = 2 * (Ix0 + Ag * (CrB * 100 / 2 - Iy0) ^ 2)
             Wxg = Hg * 100 / ((Ig / (2 * Ag)) ^ 0.5)
             Ng = (Wxg ^ 2 + 9 * 6 * Ag / (2 * Ds)) ^ 0.5
         ElseIf ltype = 2 Then '方钢四肢
             MY = Ix0
-            Ig = 4 * (Ix0 + Ag * (bobb * 100 / 2 - Iy0) ^ 2)
-            Ixg = 4 * (MY + Ag * (boba * 100 / 2 - Iy0) ^ 2)
+            Ig = 4 * (Ix0 + Ag * (CrB * 100 / 2 - Iy0) ^ 2)
+            Ixg = 4 * (MY + Ag * (CrA * 100 / 2 - Iy0) ^ 2)
             Wxg = Hg * 100 / ((Ig / (4 * Ag)) ^ 0.5)
             Wyg = Hg * 100 / ((Ixg / (4 * Ag)) ^ 0.5)
 
-            Fg = Hg / (((XC ^ 2 + YC ^ 2) / 48 + 5 * boba ^ 2 / 8) ^ 0.5)
+            Fg = Hg / (((XC ^ 2 + YC ^ 2) / 48 + 5 * CrA ^ 2 / 8) ^ 0.5)
             Ng = (Wxg ^ 2 + Fg ^ 2) ^ 0.5
             MX = (Wyg ^ 2 + Fg ^ 2) ^ 0.5
 
         ElseIf ltype = 3 Then '方钢两肢
-            Ig = 2 * (Ix0 + Ag * (bobb * 100 / 2 - Iy0) ^ 2)
+            Ig = 2 * (Ix0 + Ag * (CrB * 100 / 2 - Iy0) ^ 2)
             Wxg = Hg * 100 / ((Ig / (2 * Ag)) ^ 0.5)
-            Fg = Hg / (((YC ^ 2) / 12 + bobb ^ 2 / 4) ^ 0.5)
+            Fg = Hg / (((YC ^ 2) / 12 + CrB ^ 2 / 4) ^ 0.5)
             Ng = (Wxg ^ 2 + Fg ^ 2) ^ 0.5
         ElseIf ltype = 4 Then '圆钢 
             MY = Ix0
-            Ig = 4 * (Ix0 + Ag * (bobb * 100 / 2 - Iy0) ^ 2)
-            Ixg = 4 * (MY + Ag * (boba * 100 / 2 - Iy0) ^ 2)
+            Ig = 4 * (Ix0 + Ag * (CrB * 100 / 2 - Iy0) ^ 2)
+            Ixg = 4 * (MY + Ag * (CrA * 100 / 2 - Iy0) ^ 2)
             Wxg = Hg * 100 / ((Ig / (4 * Ag)) ^ 0.5)
             Wyg = Hg * 100 / ((Ixg / (4 * Ag)) ^ 0.5)
             Ng = (Wxg ^ 2 + 16 * 10 * Ag / (2 * Ds)) ^ 0.5
             MX = (Wyg ^ 2 + 16 * 10 * Ag / (2 * Ds)) ^ 0.5
 
         ElseIf ltype = 5 Then '圆钢
-            Ig = 2 * (Ix0 + Ag * (bobb * 100 / 2 - Iy0) ^ 2)
+            Ig = 2 * (Ix0 + Ag * (CrB * 100 / 2 - Iy0) ^ 2)
             Wxg = Hg * 100 / ((Ig / (2 * Ag)) ^ 0.5)
             Ng = (Wxg ^ 2 + 6 * 9 * Ag / (2 * Ds)) ^ 0.5
         End If
