@@ -1,7 +1,7 @@
 Partial Class frmClingJSJ
 
     ' The inputs of its book's values that none of its pieces declares (Jsj_Cling reads them), and
-    ' its 计算书 buttons, which were in the missing designer.
+    ' OkCancel1, which carries its 计算书 buttons.
     Friend WithEvents TextEdit28 As DevExpress.XtraEditors.TextEdit
     Friend WithEvents SpinEdit7 As DevExpress.XtraEditors.SpinEdit
     Friend WithEvents SpinEdit8 As DevExpress.XtraEditors.SpinEdit
