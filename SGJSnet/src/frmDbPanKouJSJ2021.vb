@@ -110,7 +110,7 @@ Partial Public Class frmDbPanKouJSJ2021
                     ' Only a type-1 request in table mode is refused. In that case no report is
                     ' written, but the files are still cleaned up.
                     If gblnTable Then
-                        MsgBox("该模块暂不提供表格式计算书功能。", 48, "计算书")
+                        MsgBox("该模块暂不提供表格式计算书功能。", MsgBoxStyle.Exclamation, "计算书")
                     Else
                         gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 71, Me, "")
                     End If
@@ -218,7 +218,7 @@ Partial Public Class frmDbPanKouJSJ2021
         path = getCFGPath()
         ' With no CFG path this exits with the default False, so Calc never starts the solver.
         If path = "" Then
-            MsgBox("计算错误，请先安装CFG!", 48, "错误")
+            MsgBox("计算错误，请先安装CFG!", MsgBoxStyle.Exclamation, "错误")
             Exit Function
         End If
 
@@ -271,7 +271,7 @@ Partial Public Class frmDbPanKouJSJ2021
         Return flag
 ' Any write error shows its message, closes the handle and returns False.
 handle:
-        MsgBox(Err.Description, 48, "错误")
+        MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         flag = False
         FileClose(h)
 

@@ -35,7 +35,7 @@ Partial Public Class frmLunKouZCJ
             ' the same report.
             If calType = 1 Then
                 If gblnTable Then
-                    MsgBox("该模块暂不提供表格式计算书功能。", 48, "计算书")
+                    MsgBox("该模块暂不提供表格式计算书功能。", MsgBoxStyle.Exclamation, "计算书")
                 Else
                     gclsOutPut.WriteBook(app.path() & "\bmp\", app.path() & "\", 45, Me, "")
                 End If
