@@ -192,7 +192,7 @@ Partial Public Class frmDbPanKouXT2021
                 ' Shell waits for JS.exe to exit. After a further 500 ms pause, the report is
                 ' written only if CAL_XXXX.DAT exists; otherwise Calc returns with no
                 ' message.
-                Shell(s, 2, True)
+                Shell(s, AppWinStyle.MinimizedFocus, True)
                 Call Sleep(500)
                 If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                     ' A drawing report is produced only when calType is 1 and gblnTable is set.

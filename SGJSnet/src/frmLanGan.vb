@@ -28,7 +28,7 @@ Partial Public Class frmLanGan
             str = app.path & "\JS.exe 12"
             ' Window style 2 starts the engine minimized with focus. Wait = True returns once the
             ' engine has finished.
-            Shell(str, 2, True)
+            Shell(str, AppWinStyle.MinimizedFocus, True)
             ' If the engine has not written CAL_XXXX.DAT, the method ends with no output and no
             ' message.
             System.Threading.Thread.Sleep(500)

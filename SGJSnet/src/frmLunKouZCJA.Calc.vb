@@ -38,7 +38,7 @@ Partial Public Class frmLunKouZCJA
             ' The calculator reads CAL_TLUNKOUZCJA.DAT from the CFG path. Argument 708 is passed
             ' as it stands. Window style 2 starts it minimized with focus.
             strK = app.path & "\JS.exe 708"
-            Shell(strK, 2, True)
+            Shell(strK, AppWinStyle.MinimizedFocus, True)
             ' Shell waits for JS.exe to finish. The report is built only if the result file exists
             ' by then, and nothing is shown if it does not.
             System.Threading.Thread.Sleep(500)
