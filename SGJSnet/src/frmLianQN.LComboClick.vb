@@ -93,16 +93,16 @@ Partial Public Class frmLianQN
                 ' For case 5 the diagram depends on two more combos: LComboBoxEdit12 picks the K
                 ' or P set, and LComboBoxEdit13 picks the variant, with P3 used for any index
                 ' above 1.
-                If CType(LComboBoxEdit12, DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = 0 Then
-                    If CType(LComboBoxEdit13, DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = 0 Then
+                If LComboBoxEdit12.SelectedIndex = 0 Then
+                    If LComboBoxEdit13.SelectedIndex = 0 Then
                         bmp = "Lian_LaChengK1.jpg"
                     Else
                         bmp = "Lian_LaChengK2.jpg"
                     End If
                 Else
-                    If CType(LComboBoxEdit13, DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = 0 Then
+                    If LComboBoxEdit13.SelectedIndex = 0 Then
                         bmp = "Lian_LaChengP1.jpg"
-                    ElseIf CType(LComboBoxEdit13, DevExpress.XtraEditors.ComboBoxEdit).SelectedIndex = 1 Then
+                    ElseIf LComboBoxEdit13.SelectedIndex = 1 Then
                         bmp = "Lian_LaChengP2.jpg"
                     Else
                         bmp = "Lian_LaChengP3.jpg"

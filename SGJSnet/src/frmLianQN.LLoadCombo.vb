@@ -14,7 +14,7 @@ Partial Public Class frmLianQN
     Private Sub LWind_JSJ1_MouseLeave(sender As Object, e As EventArgs)
         ' Val reads blank or non-numeric text as 0, so one empty factor makes the product 0. For
         ' example, 0.35 × 1.2 × 1.0 gives 0.42, which is shown as "0.420".
-        Dim val1 = Val(CType(LWind_JSJ1.PopupContainerEdit3, DevExpress.XtraEditors.TextEdit).Text) * Val(CType(LWind_JSJ1.PopupContainerEdit1, DevExpress.XtraEditors.TextEdit).Text) * Val(CType(LWind_JSJ1.PopupContainerEdit2, DevExpress.XtraEditors.TextEdit).Text)
+        Dim val1 = Val(LWind_JSJ1.PopupContainerEdit3.Text) * Val(LWind_JSJ1.PopupContainerEdit1.Text) * Val(LWind_JSJ1.PopupContainerEdit2.Text)
         ' When the checkbox is ticked, the typed value is kept and is not overwritten.
         If Not LCheckEdit1.Checked Then
             LTextEdit19.Text = Format(val1, "###0.000")

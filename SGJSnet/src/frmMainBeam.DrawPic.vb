@@ -124,7 +124,7 @@ Partial Public Class frmMainBeam
     Private Sub RepositoryItemComboBox2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles RepositoryItemComboBox2.SelectedIndexChanged
         ' This handler needs at least one selected row, because index 0 of an empty selection
         ' throws.
-        Dim row As DataRow = CType(GridView1.GetDataRow(GridView1.GetSelectedRows()(0)), DataRow)
+        Dim row As DataRow = GridView1.GetDataRow(GridView1.GetSelectedRows()(0))
         row(1) = CType(sender, DevExpress.XtraEditors.ComboBoxEdit).SelectedItem
         dt1.AcceptChanges()
     End Sub

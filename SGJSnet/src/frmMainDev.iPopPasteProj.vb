@@ -392,7 +392,7 @@ aaa:
             If Not frms Is Nothing Then
                 ' The window tag is the item key that DelItem and paste compare against.
                 frms.Tag = constr
-                Data.CurSubPro = CStr(constr)
+                Data.CurSubPro = constr
                 Data.UpdateData(False, frms)
                 Data.RunActiveFormFunc(frms)
             End If
