@@ -347,8 +347,7 @@ L0:
             strParam = strParam & ";" & SpinEdit3.Text
 
 
-            Dim mstrDis1 As String = SpinEdit4.Text
-            strParam = strParam & ";" & mstrDis1
+            strParam = strParam & ";" & SpinEdit4.Text
             ' 0 marks automatic spacing and 1 marks manual spacing.
             If ButtonEdit7.Text = "软件自动调整" Then strParam = strParam & ";" & "0" Else strParam = strParam & ";" & "1"
             strParam = strParam & ";" & mstrDis

@@ -219,8 +219,7 @@ Partial Public Class frmMainDev
         Catch ex As Exception
             ' Any exception is reported to the user. The method then returns with whatever was
             ' bound before the failure.
-            Dim errInfo As String = ex.Message
-            MsgBox(errInfo, MsgBoxStyle.Exclamation, AppTitle)
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation, AppTitle)
         End Try
     End Sub
 
