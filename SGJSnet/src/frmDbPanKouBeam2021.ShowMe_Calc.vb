@@ -85,8 +85,8 @@ Partial Public Class frmDbPanKouBeam2021
             ' as a result.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
 
-            Dim v As String = app.path & "\JS.exe PKBEAM"
-            Call Shell(v, AppWinStyle.MinimizedFocus, True)
+            Dim strCmd As String = app.path & "\JS.exe PKBEAM"
+            Call Shell(strCmd, AppWinStyle.MinimizedFocus, True)
             ' The engine is awaited; if CAL_XXXX.DAT is not there once it ends, no report is
             ' written and no message is shown.
             System.Threading.Thread.Sleep(500)

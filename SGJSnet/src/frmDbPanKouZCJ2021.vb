@@ -73,10 +73,10 @@ Partial Public Class frmDbPanKouZCJ2021
         ' The old result file is deleted first, so finding it afterwards means this run of the
         ' calculator wrote it.
         If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() + "CAL_XXXX.DAT")
-        Dim shellReturn As String = app.path + "\JS.exe PKZCJ"
+        Dim strCmd As String = app.path + "\JS.exe PKZCJ"
         ' The calculator is run and waited on until it exits. The report is written only if
         ' CAL_XXXX.DAT exists after that.
-        Shell(shellReturn, vbMinimizedFocus, True)
+        Shell(strCmd, vbMinimizedFocus, True)
         System.Threading.Thread.Sleep(500)
 
         If Dir(getCFGPath() + "CAL_XXXX.DAT") <> "" Then

@@ -169,7 +169,7 @@ Partial Public Class frmGGXuanTiaoJSJ
     Public Overrides Sub Calc(ByVal calType As Integer)
         Dim strPath As String
         Dim PM As String = ""
-        Dim strResult As String
+        Dim strCmd As String
         Dim strTemp As String
         ' At least one of rope or strut must be chosen, otherwise nothing is written or run.
         If Me.CheckEdit1.Checked = False And Me.CheckEdit2.Checked = False Then
@@ -185,10 +185,10 @@ Partial Public Class frmGGXuanTiaoJSJ
         ' run wrote it and not an earlier one.
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
         ''建立数据文件
-        strResult = app.path & "\JS.exe 21"
+        strCmd = app.path & "\JS.exe 21"
         ' Shell waits for the solver to exit, and the fixed 500 ms sleep follows. If the result
         ' file is not there by then, Calc ends with no report and no message.
-        Call Shell(strResult, vbMinimizedFocus, True)
+        Call Shell(strCmd, vbMinimizedFocus, True)
         System.Threading.Thread.Sleep(500)
         If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
             ' calType 1 with gblnTable goes to the table output under "20024". Every other case

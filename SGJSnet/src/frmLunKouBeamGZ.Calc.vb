@@ -62,8 +62,8 @@ Partial Public Class frmLunKouBeamGZ
             ' The old result file is removed first, so finding it after the launch means this run
             ' of JS.exe wrote it.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
-            Dim a As String = app.path() & "\JS.exe 709"
-            Shell(a, AppWinStyle.MinimizedFocus, True)
+            Dim strCmd As String = app.path() & "\JS.exe 709"
+            Shell(strCmd, AppWinStyle.MinimizedFocus, True)
             ' Shell waits for JS.exe; the report is written only if the result file exists after
             ' that.
             Thread.Sleep(500)

@@ -31,11 +31,11 @@ Partial Public Class frmLunKouBeam
             ' Any old result file is deleted before the run, so finding it afterwards means this
             ' run wrote it.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
-            Dim xx As String = app.path & "\JS.exe 33"
+            Dim strCmd As String = app.path & "\JS.exe 33"
 
             ' Shell waits for JS.exe to finish, so if the program has not written CAL_XXXX.DAT by
             ' then, no report or sketch is produced.
-            Shell(xx, vbMinimizedFocus, True)
+            Shell(strCmd, vbMinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
