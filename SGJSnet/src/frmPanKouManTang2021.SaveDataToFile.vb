@@ -131,7 +131,7 @@ ErrHandle:
         With Wind_JSJ1
             ' The wind control's own checkbox is hidden and forced on, so the user cannot switch
             ' it off here.
-            CType(.CheckEdit1, Control).Visible = False
+            .CheckEdit1.Visible = False
             .CheckEdit1.Checked = True
         End With
     End Sub

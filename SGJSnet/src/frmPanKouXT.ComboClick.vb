@@ -40,12 +40,12 @@ Partial Public Class frmPanKouXT
     Private Sub ComboBoxEdit5_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxEdit5.SelectedIndexChanged
         ' Button 1 is hidden on every selection change and shown again only for the custom-load
         ' entry, so it is visible only while index 2 is selected.
-        CType(ComboBoxEdit5.Properties, RepositoryItemButtonEdit).Buttons(1).Visible = False
+        ComboBoxEdit5.Properties.Buttons(1).Visible = False
 
         If ComboBoxEdit5.SelectedIndex = 2 Then '自定义单块脚手板上作用的活荷载标准值及脚手板上的荷载组合
             frmHeZaiParam.ShowMe()
 
-            CType(ComboBoxEdit5.Properties, RepositoryItemButtonEdit).Buttons(1).Visible = True
+            ComboBoxEdit5.Properties.Buttons(1).Visible = True
         End If
     End Sub
 
