@@ -141,9 +141,7 @@ Partial Class frmPanKouXT
                         Me.Picture1.DrawToBitmap(objBmp, Me.Picture1.ClientRectangle)
                         ' The saved drawing is used by the table view that ShowOut builds.
                         objBmp.Save(getCFGPath() & "\bmp\XuanTiao.bmp")
-                        Dim pinfo As String = GetProInfo()
-                        Dim sFileType As String = "20024"
-                        ShowOut(pinfo, sFileType, sError)
+                        ShowOut(GetProInfo(), "20024", sError)
                         objBmp.Dispose()
                     Else
                         gclsOutPut.WriteBook(app.path() & "\bmp\", app.path() & "\", 19, Me, "")

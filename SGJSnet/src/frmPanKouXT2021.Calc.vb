@@ -124,9 +124,7 @@ Partial Public Class frmPanKouXT2021
                         bmp_new = New Bitmap(Me.Picture1.Width, Me.Picture1.Height)
                         Me.Picture1.DrawToBitmap(bmp_new, Me.Picture1.ClientRectangle)
                         bmp_new.Save(getCFGPath() & "\bmp\XuanTiao.bmp")
-                        Dim str1 As String = GetProInfo()
-                        Dim str As String = "20024"
-                        Call ShowOut(str1, str, tableName)
+                        Call ShowOut(GetProInfo(), "20024", tableName)
                         bmp_new.Dispose()
                     Else
                         Call gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 402, Me, "")

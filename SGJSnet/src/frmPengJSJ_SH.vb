@@ -16,8 +16,7 @@ Partial Public Class frmPengJSJ_SH
             If (Dir(getCFGPath() & "CAL_XXXX.DAT") <> "") Then
                 Kill((getCFGPath() & "CAL_XXXX.DAT"))
             End If
-            Dim buffer4 As String = (app.path & "\JS.exe 12")
-            Shell(buffer4, 2, True, -1)
+            Shell(app.path & "\JS.exe 12", 2, True, -1)
             ' Shell waits for the engine. If the engine wrote no result file, no output or message
             ' appears.
             Thread.Sleep(&H1F4)
@@ -26,8 +25,7 @@ Partial Public Class frmPengJSJ_SH
                 ' report book.
                 If (calType = 1) Then
                     If gblnTable Then
-                        Dim strProInfo = GetProInfo()
-                        ShowOut(strProInfo, "20023", strMsg)
+                        ShowOut(GetProInfo(), "20023", strMsg)
                     Else
                         gclsOutPut.WriteBook(app.path() & "\bmp\", app.path() & "\", 18, Me, "")
                     End If

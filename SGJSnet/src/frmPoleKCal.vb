@@ -270,7 +270,7 @@ Partial Public Class frmPoleKCal
     End Sub
 
     Public Overrides Sub Calc(ByVal calType As Integer)
-        Dim strName, strName1 As String, strPrg As String = ""
+        Dim strPrg As String = ""
         Dim strTmp As String = ""
         If Not CheckData() Then
             Exit Sub
@@ -293,9 +293,7 @@ Partial Public Class frmPoleKCal
                 ' case writes the report book.
                 If calType = 1 Then
                     If gblnTable = True Then
-                        strName = GetProInfo()
-                        strName1 = "10016"
-                        ShowOut(strName, strName1, strTmp)
+                        ShowOut(GetProInfo(), "10016", strTmp)
                     Else
                         gclsOutPut.WriteBook(app.path & "\bmp\", app.path + "\", 11, Me, "")
                     End If

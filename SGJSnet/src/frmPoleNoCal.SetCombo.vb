@@ -301,8 +301,6 @@ Partial Public Class frmPoleNoCal
         End If
         UpdateData(True, Me)
 
-        Dim tmpOutPath As String
-        Dim tmpOutBM As String
         If SaveDataToFile() Then
 
             ' The old result file is deleted first, so finding it after the run proves this run
@@ -320,9 +318,7 @@ Partial Public Class frmPoleNoCal
                 ' case writes the book instead.
                 If calType = 1 Then
                     If gblnTable Then
-                        tmpOutPath = GetProInfo()
-                        tmpOutBM = "10016"
-                        ShowOut(tmpOutPath, tmpOutBM, shareMsg)
+                        ShowOut(GetProInfo(), "10016", shareMsg)
                     Else
                         gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 111, Me, "")
                     End If
