@@ -40,7 +40,7 @@ Partial Public Class frmPanKouBeam2018
             strCal = app.Path & "\JS.exe 311"
             ' Shell waits for the program to finish before the 500 ms pause. With no result file,
             ' no report is produced or message shown.
-            Shell(strCal, 2, True)
+            Shell(strCal, AppWinStyle.MinimizedFocus, True)
             Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
                 ' A type-1 run in table mode only shows a message. Every other case writes report

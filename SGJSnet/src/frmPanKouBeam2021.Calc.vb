@@ -87,7 +87,7 @@ Partial Public Class frmPanKouBeam2021
         If Len(Dir(getCFGPath() & "CAL_XXXX.DAT")) Then Kill(getCFGPath() & "CAL_XXXX.DAT")  '删除老的输入文件
         Dim CmdFile = app.path & "\JS.exe PKBEAM"
         ' Style 2 starts the engine minimized and waits for it to exit before the 500 ms sleep.
-        Shell(CmdFile, 2, True)
+        Shell(CmdFile, AppWinStyle.MinimizedFocus, True)
         Threading.Thread.Sleep(500)
         ' A missing result file ends the run silently.
         If Len(Dir(getCFGPath() & "CAL_XXXX.DAT")) = 0 Then Exit Sub

@@ -59,7 +59,7 @@ Partial Public Class frmPanKouBeamGZ2018
             '进行结构计算
             strExe = app.path() & "\JS.exe 312"
             ' Shell waits for the solver to exit; style 2 starts it minimized with focus.
-            Shell(strExe, 2, True)
+            Shell(strExe, AppWinStyle.MinimizedFocus, True)
             '循环等待至其退出
             System.Threading.Thread.Sleep(500)
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then

@@ -111,7 +111,7 @@ Partial Public Class frmPanKouBeamGZ2021
         Select Case ComboBoxEdit2.SelectedIndex
             Case 1
                 If c2dbl(ButtonEdit3.Text) <> c2dbl(ButtonEdit4.Text) Then
-                    MsgBox("立杆梁跨度方向的间距与梁底支撑顶托梁间距要相等!", 0, "提示")
+                    MsgBox("立杆梁跨度方向的间距与梁底支撑顶托梁间距要相等!", MsgBoxStyle.OkOnly, "提示")
                     ButtonEdit4.Focus()
                     CheckData = False
                 End If

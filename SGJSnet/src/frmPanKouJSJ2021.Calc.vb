@@ -80,7 +80,7 @@ Partial Public Class frmPanKouJSJ2021
                 ' report.
                 If calType = 1 Then
                     If gblnTable = True Then
-                        MsgBox("该模块暂不提供表格式计算书功能。", 48, "计算书")
+                        MsgBox("该模块暂不提供表格式计算书功能。", MsgBoxStyle.Exclamation, "计算书")
                     Else
                         gclsOutPut.WriteBook(app.path() & "\bmp\", app.path & "\", 401, Me, "")
                     End If

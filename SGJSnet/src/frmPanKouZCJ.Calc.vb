@@ -59,7 +59,7 @@ Partial Public Class frmPanKouZCJ
             ' would pass the check below.
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then Kill(getCFGPath() & "CAL_XXXX.DAT")
             strfile = app.path & "\JS.exe 32"
-            Shell(strfile, 2, True)
+            Shell(strfile, AppWinStyle.MinimizedFocus, True)
             ' Shell waits for JS.exe to finish, then this fixed 500 ms pause follows. If the engine
             ' wrote no file, the check below finds none and nothing is written, with no message.
             Threading.Thread.Sleep(500)

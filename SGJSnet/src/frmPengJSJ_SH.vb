@@ -16,7 +16,7 @@ Partial Public Class frmPengJSJ_SH
             If (Dir(getCFGPath() & "CAL_XXXX.DAT") <> "") Then
                 Kill((getCFGPath() & "CAL_XXXX.DAT"))
             End If
-            Shell(app.path & "\JS.exe 12", 2, True, -1)
+            Shell(app.path & "\JS.exe 12", AppWinStyle.MinimizedFocus, True, -1)
             ' Shell waits for the engine. If the engine wrote no result file, no output or message
             ' appears.
             Thread.Sleep(&H1F4)

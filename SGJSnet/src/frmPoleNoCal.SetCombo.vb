@@ -310,7 +310,7 @@ Partial Public Class frmPoleNoCal
             tmpFsql = app.path & "\JS.exe 01"
             ' Shell waits for JS.exe to exit, and the result is used only if CAL_XXXX.DAT exists
             ' by then.
-            Shell(tmpFsql, 2, True)
+            Shell(tmpFsql, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500)
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
