@@ -55,8 +55,8 @@ Partial Public Class frmPengJSJ_SH
         PopupContainerEdit1.ClosePopup()
     End Sub
     Private Function SaveDataToFile() As Boolean
-        Dim buffer As Integer
-        Dim str2 As String
+        Dim nFileNum As Integer
+        Dim strLoadParam As String
         On Error GoTo err_
 
         Dim tPath As String
@@ -69,69 +69,69 @@ Partial Public Class frmPengJSJ_SH
         ' The result is set before writing begins. Any error jumps to err_, which reports it,
         ' returns False and closes the file.
         SaveDataToFile = True
-        buffer = FreeFile()
+        nFileNum = FreeFile()
         ' The engine reads fields by line position, so this line order is the file format. Adding,
         ' removing or reordering a line shifts every later field.
-        FileOpen(buffer, (tPath & "CAL_TKOUJIAN.DAT"), OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
-        PrintLine(buffer, New Object() {formatStr("1", 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr("1.0", 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("钢管强度折减系数", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式钢管类型", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式立杆的纵距", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式立杆的横距", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式步距", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式脚手架布置", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式连墙件布置", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式脚手架搭设高度", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式双管的高度", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式小横杆上大横杆根数", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式是否计算风载", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式基本风压", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式地面粗糙度类别", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式脚手架类型", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式风荷载高度变化系数", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式风荷载体型系数", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式脚手板类型", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式脚手板自重标准值", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式栏杆档板类型", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式栏杆脚手板标准值", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式安全网自重标准值", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式脚手板的铺设层数", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式均布荷载标准值", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式同时施工层数", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr("1", 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式脚手架地基承载力调整系数", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式基础底面面积", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式地基承载力标准值", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式横杆布置", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式连墙件类型", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式内排架距离墙体长度", "")), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式双钢管计算方法", "")), 15, "#", True)})
+        FileOpen(nFileNum, (tPath & "CAL_TKOUJIAN.DAT"), OpenMode.Output, OpenAccess.Default, OpenShare.Default, -1)
+        PrintLine(nFileNum, New Object() {formatStr("1", 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr("1.0", 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("钢管强度折减系数", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式钢管类型", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式立杆的纵距", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式立杆的横距", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式步距", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式脚手架布置", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式连墙件布置", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式脚手架搭设高度", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式双管的高度", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式小横杆上大横杆根数", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式是否计算风载", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式基本风压", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式地面粗糙度类别", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式脚手架类型", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式风荷载高度变化系数", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式风荷载体型系数", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式脚手板类型", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式脚手板自重标准值", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式栏杆档板类型", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式栏杆脚手板标准值", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式安全网自重标准值", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式脚手板的铺设层数", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式均布荷载标准值", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式同时施工层数", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr("1", 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式脚手架地基承载力调整系数", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式基础底面面积", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式地基承载力标准值", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式横杆布置", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式连墙件类型", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式内排架距离墙体长度", "")), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式双钢管计算方法", "")), 15, "#", True)})
         ' The engine file takes code 3 where the stored unloading value is 2. Every other value is
         ' written through unchanged.
         If (Val(getdata(FindValue("扣件式钢丝绳卸荷计算", ""))) = 2) Then
-            PrintLine(buffer, New Object() {formatStr(3, 15, "#", True)})
+            PrintLine(nFileNum, New Object() {formatStr(3, 15, "#", True)})
         Else
-            PrintLine(buffer, New Object() {formatStr(getdata(FindValue("扣件式钢丝绳卸荷计算", "")), 15, "#", True)})
+            PrintLine(nFileNum, New Object() {formatStr(getdata(FindValue("扣件式钢丝绳卸荷计算", "")), 15, "#", True)})
         End If
         ' One stored comma-separated string supplies the last nine lines, one part per line, in
         ' order.
-        str2 = getdata(FindValue("扣件式荷载计算相关参数", ""))
-        PrintLine(buffer, New Object() {formatStr(GetSubStr(str2, 1, ","), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(GetSubStr(str2, 2, ","), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(GetSubStr(str2, 3, ","), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(GetSubStr(str2, 4, ","), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(GetSubStr(str2, 5, ","), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(GetSubStr(str2, 6, ","), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(GetSubStr(str2, 7, ","), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(GetSubStr(str2, 8, ","), 15, "#", True)})
-        PrintLine(buffer, New Object() {formatStr(GetSubStr(str2, 9, ","), 15, "#", True)})
-        FileClose(buffer)
+        strLoadParam = getdata(FindValue("扣件式荷载计算相关参数", ""))
+        PrintLine(nFileNum, New Object() {formatStr(GetSubStr(strLoadParam, 1, ","), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(GetSubStr(strLoadParam, 2, ","), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(GetSubStr(strLoadParam, 3, ","), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(GetSubStr(strLoadParam, 4, ","), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(GetSubStr(strLoadParam, 5, ","), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(GetSubStr(strLoadParam, 6, ","), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(GetSubStr(strLoadParam, 7, ","), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(GetSubStr(strLoadParam, 8, ","), 15, "#", True)})
+        PrintLine(nFileNum, New Object() {formatStr(GetSubStr(strLoadParam, 9, ","), 15, "#", True)})
+        FileClose(nFileNum)
         Exit Function
 err_:
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         SaveDataToFile = False
-        FileClose(buffer)
+        FileClose(nFileNum)
 
     End Function
 

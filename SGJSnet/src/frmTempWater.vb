@@ -85,12 +85,12 @@ Partial Public Class frmTempWater
         On Error GoTo Error_Handle
         Dim ret As Boolean
         Dim num As Integer
-        Dim obj As String, i As Integer, cmd As Integer
+        Dim strPath As String, i As Integer, nFileNum As Integer
         Dim strMechineName As String, strMachineTotal As String, strMachineHouct As String, strMachineUnit As String
         Dim strProjectName As String, strProjectTotal As String, strProjectUnit As String
         Dim num1 As Double
-        obj = getCFGPath()
-        If obj = "" Then MsgBox("计算错误，请先安装CFG!", MsgBoxStyle.Exclamation, "错误") : Return False
+        strPath = getCFGPath()
+        If strPath = "" Then MsgBox("计算错误，请先安装CFG!", MsgBoxStyle.Exclamation, "错误") : Return False
         strProjectName = Data.getdata(Data.FindValue("用水名称", ""))
         strProjectTotal = Data.getdata(Data.FindValue("耗水量", ""))
         strProjectUnit = Data.getdata(Data.FindValue("年度工程量", ""))
@@ -103,60 +103,60 @@ Partial Public Class frmTempWater
         num = CInt(getNumStr(strProjectName, ","))
         ret = True
 
-        cmd = FreeFile()
-        FileOpen(cmd, obj + "CAL_TTempWater.DAT", OpenMode.Output)
+        nFileNum = FreeFile()
+        FileOpen(nFileNum, strPath + "CAL_TTempWater.DAT", OpenMode.Output)
         ' The count is padded to width 15 with "#" before the groups that follow it.
-        PrintLine(cmd, formatStr(CStr(num), 15, "#", True))
+        PrintLine(nFileNum, formatStr(CStr(num), 15, "#", True))
 
         For i = 1 To num
-            PrintLine(cmd, Trim(GetSubStr(strProjectName, i, ",")))
-            PrintLine(cmd, Trim(GetSubStr(strProjectTotal, i, ",")))
-            PrintLine(cmd, Trim(GetSubStr(strProjectUnit, i, ",")))
-            PrintLine(cmd, Trim(GetSubStr(strMechineName, i, ",")))
+            PrintLine(nFileNum, Trim(GetSubStr(strProjectName, i, ",")))
+            PrintLine(nFileNum, Trim(GetSubStr(strProjectTotal, i, ",")))
+            PrintLine(nFileNum, Trim(GetSubStr(strProjectUnit, i, ",")))
+            PrintLine(nFileNum, Trim(GetSubStr(strMechineName, i, ",")))
         Next
 
         num1 = c2dbl(Data.getdata(Data.FindValue("年度有效作业日", "")))
         ' A zero is written as 1; the same rule applies to both shift counts.
         If num1 = 0 Then num1 = 1
         ' "####0.00" always gives two decimals, so 2.5 is written as "2.50".
-        PrintLine(cmd, Format(num1, "####0.00"))
+        PrintLine(nFileNum, Format(num1, "####0.00"))
         num1 = c2dbl(Data.getdata(Data.FindValue("每天工作班数", "")))
         If num1 = 0 Then num1 = 1
-        PrintLine(cmd, Format(num1, "####0.00"))
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("未预计的施工用水系数", ""))), "####0.00"))
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("用水不均衡系数", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(num1, "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("未预计的施工用水系数", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("用水不均衡系数", ""))), "####0.00"))
 
         strMechineName = Data.getdata(Data.FindValue("机械名称", ""))
         strMachineTotal = Data.getdata(Data.FindValue("机械耗水量", ""))
         strMachineHouct = Data.getdata(Data.FindValue("机械台数", ""))
         strMachineUnit = Data.getdata(Data.FindValue("机械单位", ""))
         num = CInt(getNumStr(strMechineName, ","))
-        PrintLine(cmd, formatStr(CStr(num), 15, "#", True))
+        PrintLine(nFileNum, formatStr(CStr(num), 15, "#", True))
         For i = 1 To num
-            PrintLine(cmd, Trim(GetSubStr(strMechineName, i, ",")))
-            PrintLine(cmd, Trim(GetSubStr(strMachineTotal, i, ",")))
-            PrintLine(cmd, Trim(GetSubStr(strMachineHouct, i, ",")))
-            PrintLine(cmd, Trim(GetSubStr(strMachineUnit, i, ",")))
+            PrintLine(nFileNum, Trim(GetSubStr(strMechineName, i, ",")))
+            PrintLine(nFileNum, Trim(GetSubStr(strMachineTotal, i, ",")))
+            PrintLine(nFileNum, Trim(GetSubStr(strMachineHouct, i, ",")))
+            PrintLine(nFileNum, Trim(GetSubStr(strMachineUnit, i, ",")))
         Next
 
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("机械未预计的施工用水系数", ""))), "####0.00"))
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("机械用水不均衡系数", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("机械未预计的施工用水系数", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("机械用水不均衡系数", ""))), "####0.00"))
 
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("生活施工工地高峰昼夜人数", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("生活施工工地高峰昼夜人数", ""))), "####0.00"))
         num1 = c2dbl(Data.getdata(Data.FindValue("生活每天工作班数", "")))
         If num1 = 0 Then num1 = 1
-        PrintLine(cmd, Format(num1, "####0.00"))
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("生活施工机械用水不均衡系数", ""))), "####0.00"))
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("生活施工工地生活用水定额", ""))), "####0.00"))
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("生活区居住人数", ""))), "####0.00"))
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("生活区生活用水不均衡系数", ""))), "####0.00"))
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("生活区昼夜全部用水定额", ""))), "####0.00"))
-        PrintLine(cmd, Format(c2dbl(Data.getdata(Data.FindValue("用水量消防用水量", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(num1, "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("生活施工机械用水不均衡系数", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("生活施工工地生活用水定额", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("生活区居住人数", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("生活区生活用水不均衡系数", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("生活区昼夜全部用水定额", ""))), "####0.00"))
+        PrintLine(nFileNum, Format(c2dbl(Data.getdata(Data.FindValue("用水量消防用水量", ""))), "####0.00"))
 
-        FileClose(cmd)
+        FileClose(nFileNum)
         Return ret
 Error_Handle:
-        If cmd <> 0 Then FileClose(cmd)
+        If nFileNum <> 0 Then FileClose(nFileNum)
         MsgBox(Err.Description, MsgBoxStyle.Exclamation, "错误")
         Return False
     End Function
