@@ -176,7 +176,7 @@ Partial Public Class frmTowerFA
     ''' </summary>
     Private Function CheckData(Optional lngT As Long = 1) As Boolean
         CheckData = False
-        Dim lngV As Double
+        Dim dblV As Double
         Select Case lngT
             Case 1
                 ' Each check rejects only when the first value is smaller, so equal values pass.
@@ -193,10 +193,10 @@ Partial Public Class frmTowerFA
                 ' rows, nothing is checked.
                 For i As Integer = 0 To ClingGrid1.dt.Rows.Count - 1
                     If i = 0 Then
-                        lngV = c2dbl(ClingGrid1.dt.Rows(i)(1).ToString())
+                        dblV = c2dbl(ClingGrid1.dt.Rows(i)(1).ToString())
                     Else
-                        If c2dbl(ClingGrid1.dt.Rows(i)(1).ToString()) <= lngV Then MsgBox(ClingGrid1.dt.Rows(i)(0).ToString() & "的附着高度h" & CStr(i) & "必须大于" & ClingGrid1.dt.Rows(i - 1)(0) & "的附着高度h" & CStr(i - 1) & "!") : Exit Function
-                        lngV = c2dbl(ClingGrid1.dt.Rows(i)(1).ToString())
+                        If c2dbl(ClingGrid1.dt.Rows(i)(1).ToString()) <= dblV Then MsgBox(ClingGrid1.dt.Rows(i)(0).ToString() & "的附着高度h" & CStr(i) & "必须大于" & ClingGrid1.dt.Rows(i - 1)(0) & "的附着高度h" & CStr(i - 1) & "!") : Exit Function
+                        dblV = c2dbl(ClingGrid1.dt.Rows(i)(1).ToString())
                     End If
                     If i = ClingGrid1.dt.Rows.Count - 1 Then
                         ' The last, highest attachment must stay below the total tower height

@@ -214,7 +214,7 @@ Partial Public Class frmTowerFA_FourPole
     ''' and 3 focus moves to the offending field.
     ''' </summary>
     Private Function CheckData(Optional ByVal lngT As Long = 1) As Boolean
-        Dim i As Integer, intDH As Double
+        Dim i As Integer, dblDH As Double
         CheckData = False
         Select Case lngT
             Case 1
@@ -253,13 +253,13 @@ Partial Public Class frmTowerFA_FourPole
                 ' An empty table skips the loop entirely, so only CheckAllData decides the result.
                 For i = 0 To ClingGrid1.dt.Rows.Count - 1
                     If i = 0 Then
-                        intDH = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
+                        dblDH = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
                     Else
-                        If c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString) <= intDH Then
+                        If c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString) <= dblDH Then
                             MsgBox(ClingGrid1.dt.Rows(i).Item(0).ToString + "的附着高度h" & i & "必须大于" & ClingGrid1.dt.Rows(i - 1).Item(0) & "的附着高度h" & i - 1 & "!")
                             Exit Function
                         End If
-                        intDH = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
+                        dblDH = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
                     End If
                     ' Only the last row is compared with the total crane height h in TextEdit1,
                     ' and it must be strictly lower.

@@ -204,7 +204,7 @@ Partial Public Class frmTowerFA_Sa
     ''' read control text directly, so they do not depend on UpdateData having run.
     ''' </summary>
     Private Function CheckData(Optional ByVal lngT As Long = 1) As Boolean
-        Dim i As Double
+        Dim dblPrevH As Double
         Dim x As Integer
         CheckData = False
         Select Case lngT
@@ -242,13 +242,13 @@ Partial Public Class frmTowerFA_Sa
                 ' loop and passes.
                 For x = 0 To ClingGrid1.dt.Rows.Count - 1
                     If x = 0 Then
-                        i = c2dbl(ClingGrid1.dt.Rows(x).Item(1).ToString())
+                        dblPrevH = c2dbl(ClingGrid1.dt.Rows(x).Item(1).ToString())
                     Else
-                        If c2dbl(ClingGrid1.dt.Rows(x).Item(1).ToString()) <= i Then
+                        If c2dbl(ClingGrid1.dt.Rows(x).Item(1).ToString()) <= dblPrevH Then
                             MsgBox(ClingGrid1.dt.Rows(x).Item(0).ToString() + "的附着高度h" & CStr(x) & "必须大于" & ClingGrid1.dt.Rows(x - 1).Item(0) & "的附着高度h" & (x - 1) & "!")
                             Exit Function
                         End If
-                        i = c2dbl(ClingGrid1.dt.Rows(x).Item(1).ToString())
+                        dblPrevH = c2dbl(ClingGrid1.dt.Rows(x).Item(1).ToString())
                     End If
                     ' Only the last row is compared with the total height in TextEdit1. Because
                     ' the heights rise, that row bounds all the others. With H = 40, the heights

@@ -229,7 +229,7 @@ Partial Public Class frmTowerFA_SinglePole
     ''' involved. Code 1 checks widths, 2 checks attachment heights and 3 checks the two diameters.
     ''' </summary>
     Private Function CheckData(Optional ByVal lngT As Long = 1) As Boolean
-        Dim i As Integer, lngTemp As Double
+        Dim i As Integer, dblTemp As Double
         CheckData = False
         Select Case lngT
             Case 1
@@ -269,13 +269,13 @@ Partial Public Class frmTowerFA_SinglePole
                 For i = 0 To ClingGrid1.dt.Rows.Count - 1
 
                     If i = 0 Then
-                        lngTemp = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
+                        dblTemp = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
                     Else
-                        If c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString) <= lngTemp Then
+                        If c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString) <= dblTemp Then
                             MsgBox((ClingGrid1.dt.Rows(i).Item(0).ToString & "的附着高度h" & i & "必须大于" & ClingGrid1.dt.Rows(i - 1).Item(0) & "的附着高度h" & (i - 1) & "!"))
                             Exit Function
                         End If
-                        lngTemp = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
+                        dblTemp = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
                     End If
                     If i = ClingGrid1.dt.Rows.Count - 1 Then
                         ' Only the last row is compared with the total height. Since the rows rise

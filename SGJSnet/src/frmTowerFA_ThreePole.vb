@@ -266,7 +266,7 @@ Partial Public Class frmTowerFA_ThreePole
     ''' </summary>
     Private Function CheckData(Optional ByVal lngT As Long = 1) As Boolean
         Dim i As Integer
-        Dim intBeiKongH As Double
+        Dim dblBeiKongH As Double
 
         CheckData = False
 
@@ -315,12 +315,12 @@ Partial Public Class frmTowerFA_ThreePole
                 ' An empty grid skips this loop, so group 2 then passes once CheckAllData does.
                 For i = 0 To ClingGrid1.dt.Rows.Count - 1
                     If (i = 0) Then
-                        intBeiKongH = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
-                    ElseIf (c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString) <= intBeiKongH) Then
+                        dblBeiKongH = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
+                    ElseIf (c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString) <= dblBeiKongH) Then
                         MsgBox(ClingGrid1.dt.Rows(i).Item(0).ToString & "的附着高度h" & CStr(i) & "必须大于" & ClingGrid1.dt.Rows(i - 1).Item(0) & "的附着高度h" & (i - 1) & "!")
                         Exit Function
                     End If
-                    intBeiKongH = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
+                    dblBeiKongH = c2dbl(ClingGrid1.dt.Rows(i).Item(1).ToString)
 
                     ' Only the last row is compared with the tower's total height h, so the rule
                     ' holds only when the rows are in ascending order. For example, with h = 40 a
