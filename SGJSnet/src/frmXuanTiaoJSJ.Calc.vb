@@ -56,7 +56,7 @@ Partial Public Class frmXuanTiaoJSJ
             glngSign = m_glngSign
             ' Shell waits for the engine to finish, and if CAL_XXXX.DAT is not there by then, no
             ' output is written.
-            Shell(mMsg, 2, True)
+            Shell(mMsg, AppWinStyle.MinimizedFocus, True)
             System.Threading.Thread.Sleep(500) '休眠0.5秒 释放资源
 
             If Dir(getCFGPath() & "CAL_XXXX.DAT") <> "" Then
