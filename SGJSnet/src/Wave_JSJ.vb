@@ -1,5 +1,5 @@
 ''' <summary>
-''' 波浪力 inputs of the cofferdam forms (frmSingleBanPeg and the others Data.10 serves); Data
+''' 波浪力 inputs of the cofferdam forms (frmSingleBanPeg and the others Data.UpdateDataWY serves); Data
 ''' stores the values. The inputs are used only while 考虑波浪力 is ticked.
 ''' </summary>
 Partial Public Class Wave_JSJ
