@@ -7,14 +7,14 @@ Partial Public Class Jsj_SMB_Jia
     Private ComMB_Fun As New AppSlabJH()
     Private SMB_ONE As New Jsj_SMB_High()
 
-    Private Value As Single
+    Private DeadValue As Single
     Private LiveValue As Single
     Public Property fDeadL_XiShu() As Single
         Get
-            Return Value
+            Return DeadValue
         End Get
         Set(ByVal Value As Single)
-            Me.Value = Value
+            DeadValue = Value
         End Set
     End Property
 
