@@ -13,15 +13,15 @@ Partial Public Class Jsj_XuanT_More
         Dim dblMo As Double, dblCa As Double
 
         intDh = 1
-        Dim My As MyRechTxt2
-        My = frmTestMyControl.MyRechTxt1
+        Dim MyRech As MyRechTxt2
+        MyRech = frmTestMyControl.MyRechTxt1
         ' Any other type leaves every input at zero, skips the heading and keeps the
         ' simultaneous-layer count at 1.
         Select Case lngT
             Case 1
                 Call SetHead_2()
-                My.InsertLineString("附：脚手架配件数量匡算:")
-                My.InsertLineString("")
+                MyRech.InsertLineString("附：脚手架配件数量匡算:")
+                MyRech.InsertLineString("")
                 dblScf = getdata(FindValue("扣件式脚手架纵向长度", ""))
                 dblCj = getdata(FindValue("扣件式立杆的纵距", ""))
                 dblScgh = getdata(FindValue("扣件式步距", ""))
@@ -35,9 +35,9 @@ Partial Public Class Jsj_XuanT_More
                 dblCjyg = getdata(FindValue("扣件式长杆的平均长度", ""))
             Case 2
                 Call SetHead_2()
-                My.InsertLineString("")
-                My.InsertLineString("附：脚手架配件数量匡算:")
-                My.InsertLineString("")
+                MyRech.InsertLineString("")
+                MyRech.InsertLineString("附：脚手架配件数量匡算:")
+                MyRech.InsertLineString("")
                 dblScf = getdata(FindValue("悬挑式脚手架纵向长度", ""))
                 dblCj = getdata(FindValue("悬挑式立杆的纵距", ""))
                 dblScgh = getdata(FindValue("悬挑式步距", ""))
@@ -49,9 +49,9 @@ Partial Public Class Jsj_XuanT_More
                 dblCjyg = getdata(FindValue("悬挑式长杆的平均长度", ""))
             Case 3
                 Call SetHead_2()
-                My.InsertLineString("")
-                My.InsertLineString("附：脚手架配件数量匡算:")
-                My.InsertLineString("")
+                MyRech.InsertLineString("")
+                MyRech.InsertLineString("附：脚手架配件数量匡算:")
+                MyRech.InsertLineString("")
                 dblScf = getdata(FindValue("钢管悬挑式脚手架纵向长度", ""))
                 dblCj = getdata(FindValue("钢管悬挑式立杆的纵距", ""))
                 dblScgh = getdata(FindValue("钢管悬挑式步距", ""))
@@ -124,8 +124,8 @@ Partial Public Class Jsj_XuanT_More
         dblSgdfmjhzb = dblKqjd * (dblSgj - dblV) * dblCj * dblCjlg
 
         Call SetDefault()
-        My.InsertLineString("        扣件式钢管脚手架的杆件配备数量需要一定的富余量，以适应构架时变化需要，因此按匡算方式来计算；")
-        My.InsertLineString("          根据脚手架立杆数量按以下公式进行计算：")
+        MyRech.InsertLineString("        扣件式钢管脚手架的杆件配备数量需要一定的富余量，以适应构架时变化需要，因此按匡算方式来计算；")
+        MyRech.InsertLineString("          根据脚手架立杆数量按以下公式进行计算：")
         Call WriteSpace(16)
         ' Each formula picture is chosen by the same row-count and layer-count tests as the
         ' coefficients, so the two must be changed together.
@@ -136,7 +136,7 @@ Partial Public Class Jsj_XuanT_More
         End If
         ' Steps the insertion point back two characters so the next picture lands on the same row
         ' as the one just inserted.
-        My.SelStart = CType(My.SelStart, Double) - 2
+        MyRech.SelStart = CType(MyRech.SelStart, Double) - 2
         Call WriteSpace(16)
         If intDh = 2 Then
             If dblS = 1 Then
@@ -159,13 +159,13 @@ Partial Public Class Jsj_XuanT_More
             PowerBmp.Pow_InsertBmpFile(strPath & "\BMP\12.0.11.BMP", 100, 100, True, False)
         End If
 
-        My.SelStart = CType(My.SelStart, Double) - 2
+        MyRech.SelStart = CType(MyRech.SelStart, Double) - 2
         Call WriteSpace(37)
         PowerBmp.Pow_InsertBmpFile(strPath & "\BMP\12.0.4.BMP", 100, 100, True, False)
         Call WriteSpace(16)
         PowerBmp.Pow_InsertBmpFile(strPath & "\BMP\12.0.6.BMP", 100, 100, True, False)
 
-        My.SelStart = CType(My.SelStart, Double) - 2
+        MyRech.SelStart = CType(MyRech.SelStart, Double) - 2
         Call WriteSpace(63)
         If intDh = 2 Then
             If dblS = 1 Then
@@ -180,50 +180,50 @@ Partial Public Class Jsj_XuanT_More
                 PowerBmp.Pow_InsertBmpFile(strPath & "\BMP\12.0.14.BMP", 100, 100, True, False)
             End If
         End If
-        My.InsertLineString("")
+        MyRech.InsertLineString("")
         Call SetDefault()
-        My.InsertLineString("        L --长杆总长度(m)；               N1 --小横杆数(根)； ")
+        MyRech.InsertLineString("        L --长杆总长度(m)；               N1 --小横杆数(根)； ")
         Call SetDefault()
-        My.InsertLineString("        N2 --直角扣件数(个)；             N3 --对接扣件数(个)；")
+        MyRech.InsertLineString("        N2 --直角扣件数(个)；             N3 --对接扣件数(个)；")
         Call SetDefault()
-        My.InsertLineString("        N4 --旋转扣件数(个)；             S --脚手板面积(m2)； ")
+        MyRech.InsertLineString("        N4 --旋转扣件数(个)；             S --脚手板面积(m2)； ")
         Call SetDefault()
-        My.InsertLineString("        n --立杆总数(根) n=" & dblSgj)
+        MyRech.InsertLineString("        n --立杆总数(根) n=" & dblSgj)
         ' Pulls the caret back so the following text joins this legend line and forms a two-column
         ' row.
-        My.SelStart = CType(My.SelStart, Double) - 2
+        MyRech.SelStart = CType(MyRech.SelStart, Double) - 2
         Call SetDefault()
-        My.InsertLineString("；           H --搭设高度(m) H=" & dblScgd & "； ")
+        MyRech.InsertLineString("；           H --搭设高度(m) H=" & dblScgd & "； ")
         Call SetDefault()
-        My.InsertLineString("        h --步距(m) h=" & dblScgh)
-        My.SelStart = CType(My.SelStart, Double) - 2
+        MyRech.InsertLineString("        h --步距(m) h=" & dblScgh)
+        MyRech.SelStart = CType(MyRech.SelStart, Double) - 2
         Call SetDefault()
-        My.InsertLineString("；               la--立杆纵距(m) la=" & dblCj & "； ")
+        MyRech.InsertLineString("；               la--立杆纵距(m) la=" & dblCj & "； ")
         Call SetDefault()
-        My.InsertLineString("        lb --立杆横距(m) lb=" & dblCjlg & "； ")
+        MyRech.InsertLineString("        lb --立杆横距(m) lb=" & dblCjlg & "； ")
         Call SetDefault()
-        My.InsertLineString("")
+        MyRech.InsertLineString("")
 
 
         ' The text rebuilds each formula from the same variables, so any coefficient change must
         ' be mirrored in these lines.
-        My.InsertLineString("        长杆总长度(m)    L =1.1×" & dblScgd & "×(" & dblSgj & "+" & dblCj & "×" & dblSgj & "/" & dblScgh & "-" & dblS & "×" & dblCj & "/" & dblScgh & ")=" & Format(dblSgdhjzc, "0.00"))
+        MyRech.InsertLineString("        长杆总长度(m)    L =1.1×" & dblScgd & "×(" & dblSgj & "+" & dblCj & "×" & dblSgj & "/" & dblScgh & "-" & dblS & "×" & dblCj & "/" & dblScgh & ")=" & Format(dblSgdhjzc, "0.00"))
         ' Only the shown results are rounded by the formats; the stored values keep their
         ' fractions.
-        My.InsertLineString("        小横杆数(根)     N1=1.1×(" & dblScgd & "/" & dblMo * dblScgh & "+" & dblCa & ")×" & dblSgj & "=" & Format(dblSgdhjzb, "0"))
+        MyRech.InsertLineString("        小横杆数(根)     N1=1.1×(" & dblScgd & "/" & dblMo * dblScgh & "+" & dblCa & ")×" & dblSgj & "=" & Format(dblSgdhjzb, "0"))
         If intDh = 2 Then
-            My.InsertLineString("        直角扣件数(个)   N2=2.2×(" & dblScgd & "/" & dblScgh & "+ 1)×" & dblSgj & "=" & Format(dblSgdhjgjxc, "0"))
+            MyRech.InsertLineString("        直角扣件数(个)   N2=2.2×(" & dblScgd & "/" & dblScgh & "+ 1)×" & dblSgj & "=" & Format(dblSgdhjgjxc, "0"))
         Else
-            My.InsertLineString("        直角扣件数(个)   N2=2.2×(" & dblScgd & "/" & dblScgh & "+ 1.5)×" & dblSgj & "=" & Format(dblSgdhjgjxc, "0"))
+            MyRech.InsertLineString("        直角扣件数(个)   N2=2.2×(" & dblScgd & "/" & dblScgh & "+ 1.5)×" & dblSgj & "=" & Format(dblSgdhjgjxc, "0"))
         End If
-        My.InsertLineString("        对接扣件数(个)   N3=" & Format(dblSgdhjzc, "0.00") & "/" & dblCjyg & "=" & dblSgdszmgs)
-        My.InsertLineString("        旋转扣件数(个)   N4=0.3×" & Format(dblSgdhjzc, "0.00") & "/" & dblCjyg & "=" & dblSgdfmjh)
-        My.InsertLineString("        脚手板面积(m2)   S=" & dblKqjd & "×(" & dblSgj & "-" & dblV & ")×" & dblCj & "×" & dblCjlg & "=" & Format(dblSgdfmjhzb, "0.00"))
-        My.InsertLineString("")
+        MyRech.InsertLineString("        对接扣件数(个)   N3=" & Format(dblSgdhjzc, "0.00") & "/" & dblCjyg & "=" & dblSgdszmgs)
+        MyRech.InsertLineString("        旋转扣件数(个)   N4=0.3×" & Format(dblSgdhjzc, "0.00") & "/" & dblCjyg & "=" & dblSgdfmjh)
+        MyRech.InsertLineString("        脚手板面积(m2)   S=" & dblKqjd & "×(" & dblSgj & "-" & dblV & ")×" & dblCj & "×" & dblCjlg & "=" & Format(dblSgdfmjhzb, "0.00"))
+        MyRech.InsertLineString("")
 
-        My.InsertLineString("            根据以上公式计算得长杆总长" & Format(dblSgdhjzc, "0.00") & "；小横杆" & Format(dblSgdhjzb, "0") & "根；直角扣件" & Format(dblSgdhjgjxc, "0") & "个；对接扣件" & dblSgdszmgs & "个；")
-        My.InsertLineString("        旋转扣件" & dblSgdfmjh & "个；脚手板" & Format(dblSgdfmjhzb, "0.00") & "m2。")
-        My = Nothing
+        MyRech.InsertLineString("            根据以上公式计算得长杆总长" & Format(dblSgdhjzc, "0.00") & "；小横杆" & Format(dblSgdhjzb, "0") & "根；直角扣件" & Format(dblSgdhjgjxc, "0") & "个；对接扣件" & dblSgdszmgs & "个；")
+        MyRech.InsertLineString("        旋转扣件" & dblSgdfmjh & "个；脚手板" & Format(dblSgdfmjhzb, "0.00") & "m2。")
+        MyRech = Nothing
     End Sub
 
 End Class
