@@ -94,7 +94,7 @@ Partial Public Class Jsj_SMB_High_SP
         Dim fN As Single ''相应荷载组合下的立杆轴向力设计值
         Dim fN1 As Single
         Dim fN2 As Single
-        Dim fA As Single
+        Dim fRadius As Single
         Dim fW As Single, fWd As Single, i As Integer
         Dim fS00 As Single, fU1 As Single, fU2 As Single, fK As Single, fLenA As Single
         Dim Uf As Single, fNMax As Single, fM As Single, fW1 As Single, fW2 As Single
@@ -192,11 +192,11 @@ Partial Public Class Jsj_SMB_High_SP
         MyRich2.InsertLineString("", False)
 
         '回转半径
-        Input(nFileNum, fA)
+        Input(nFileNum, fRadius)
 
-        ' fA holds the radius of gyration in cm, whatever its name says; the slenderness lines
-        ' print it ×10 so it reads in mm.
-        MyRich2.InsertString("      i —— 计算立杆的截面回转半径 (cm)；i = " & Format(fA, "###0.00"), False)
+        ' fRadius holds the radius of gyration in cm; the slenderness lines print it ×10 so it reads
+        ' in mm.
+        MyRich2.InsertString("      i —— 计算立杆的截面回转半径 (cm)；i = " & Format(fRadius, "###0.00"), False)
         MyRich2.InsertLineString("", False)
 
         '立杆净截面面积
@@ -292,7 +292,7 @@ Partial Public Class Jsj_SMB_High_SP
             ' Both lengths are put in mm for the ratio: l0 in m ×1000 and i in cm ×10. For
             ' example, l0 = 1.8 m and i = 1.59 cm print as 1800/15.9 = 113.208.
             MyRich2.InsertString("=" & Format(fTmp2 * 1000, "###0"), False)
-            MyRich2.InsertString("/" & Format(fA * 10, "###0.0"), False)
+            MyRich2.InsertString("/" & Format(fRadius * 10, "###0.0"), False)
             MyRich2.InsertLineString("=" & Format(fTmp1, "###0.000"), False)
 
             ' λ in the file already includes k, so dividing by k gives the ratio with k taken as 1
@@ -403,7 +403,7 @@ Partial Public Class Jsj_SMB_High_SP
             MyRich2.InsertString("     ", False)
             PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & Format(fTmp1 * 1000, "###0") & _
-                       "/" & Format(fA * 10, "###0.0") & _
+                       "/" & Format(fRadius * 10, "###0.0") & _
                        "=" & Format(fTmp2, "###0.000"), True, False)
 
             ' The top/non-top layout checks slenderness against 210 instead of 250.
@@ -450,7 +450,7 @@ Partial Public Class Jsj_SMB_High_SP
             MyRich2.InsertString("     ", False)
             PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & Format(fTmp1 * 1000, "###0") & _
-                       "/" & Format(fA * 10, "###0.0") & _
+                       "/" & Format(fRadius * 10, "###0.0") & _
                        "=" & Format(fTmp2, "###0.000"), True, False)
             Uf = fTmp2 / fK
             If Uf < 210 Then
@@ -526,7 +526,7 @@ Partial Public Class Jsj_SMB_High_SP
             MyRich2.InsertString("     ", False)
             PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & Format(fTmp1 * 1000, "###0") & _
-                       "/" & Format(fA * 10, "###0.0") & _
+                       "/" & Format(fRadius * 10, "###0.0") & _
                        "=" & Format(fTmp2, "###0.000"), True, False)
 
             Uf = fTmp2 / fK
@@ -726,7 +726,7 @@ Partial Public Class Jsj_SMB_High_SP
             MyRich2.InsertString("     ", False)
             PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & Format(fTmp1 * 1000, "###0") & _
-                       "/" & Format(fA * 10, "###0.0") & _
+                       "/" & Format(fRadius * 10, "###0.0") & _
                        "=" & Format(fTmp2, "###0.000"), True, False)
 
             Uf = fTmp2 / fK
@@ -774,7 +774,7 @@ Partial Public Class Jsj_SMB_High_SP
             MyRich2.InsertString("     ", False)
             PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & Format(fTmp1 * 1000, "###0") & _
-                       "/" & Format(fA * 10, "###0.0") & _
+                       "/" & Format(fRadius * 10, "###0.0") & _
                        "=" & Format(fTmp2, "###0.000"), True, False)
             Uf = fTmp2 / fK
             If Uf < 210 Then
@@ -837,7 +837,7 @@ Partial Public Class Jsj_SMB_High_SP
             MyRich2.InsertString("     ", False)
             PowerBmp.InsertLaDing(strPath, 7, False)
             WriteS_U_D("=" & Format(fTmp1 * 1000, "###0") & _
-                       "/" & Format(fA * 10, "###0.0") & _
+                       "/" & Format(fRadius * 10, "###0.0") & _
                        "=" & Format(fTmp2, "###0.000"), True, False)
 
             Uf = fTmp2 / fK
