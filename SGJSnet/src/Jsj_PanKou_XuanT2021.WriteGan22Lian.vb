@@ -16,21 +16,20 @@ Partial Public Class Jsj_PanKou_XuanT2021 : Inherits ClsBK
         Dim rtb As MyRechTxt2 = frmTestMyControl.MyRechTxt1
 
         Dim i As Integer, nparaNum As Single
-        Dim myString As Integer
+        Dim nStrut As Integer
         Dim nTmp As Integer
         Dim nCheck As Integer
         Dim j As Integer
 
-        ' The first flag (nTmp) turns on the rope terms and the second (myString, an Integer
-        ' despite its name) turns on the strut terms. If both are 0, no branch runs and no count
-        ' or force list is read before nCheck.
+        ' The first flag (nTmp) turns on the rope terms and the second (nStrut) turns on the strut
+        ' terms. If both are 0, no branch runs and no count or force list is read before nCheck.
         Input(nFileNum, nTmp)
-        Input(nFileNum, myString)
+        Input(nFileNum, nStrut)
 
 
         ' With both ropes and struts, the count j is followed by j rope forces and then j strut
         ' forces, listed from left to right.
-        If nTmp = 1 And myString = 1 Then
+        If nTmp = 1 And nStrut = 1 Then
             rtb.InsertString("水平钢梁的轴力R", False)
             WriteDownNote("AH", False)
             rtb.InsertString("和拉钢绳的轴力R", False)
@@ -153,7 +152,7 @@ Partial Public Class Jsj_PanKou_XuanT2021 : Inherits ClsBK
                 rtb.InsertLineString("", False)
             Next
 
-        ElseIf nTmp = 1 And myString = 0 Then
+        ElseIf nTmp = 1 And nStrut = 0 Then
 
             rtb.InsertString("水平钢梁的轴力R", False)
             WriteDownNote("AH", False)
@@ -208,7 +207,7 @@ Partial Public Class Jsj_PanKou_XuanT2021 : Inherits ClsBK
             Next
 
 
-        ElseIf nTmp = 0 And myString = 1 Then
+        ElseIf nTmp = 0 And nStrut = 1 Then
 
             rtb.InsertString("水平钢梁的轴力R", False)
             WriteDownNote("AH", False)
