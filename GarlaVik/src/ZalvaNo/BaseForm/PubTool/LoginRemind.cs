@@ -184,12 +184,12 @@ namespace ZalvaNo.BaseForm.PubTool
                     {
                         // A missing URL, Name or MD attribute throws here, and the catch below
                         // ends the whole read. Entries read so far stay.
-                        string str1 = URLNode.Attributes["URL"].Value;
+                        string url = URLNode.Attributes["URL"].Value;
                         // Empty URLs are skipped. For repeated URLs, the first occurrence wins
                         // (exact, case-sensitive match).
-                        if (!UrlArray.Contains(str1) && !string.IsNullOrEmpty(str1))
+                        if (!UrlArray.Contains(url) && !string.IsNullOrEmpty(url))
                         {
-                            UrlArray.Add(str1);
+                            UrlArray.Add(url);
 
                             Hashtable Namehash = new Hashtable();
                             foreach (XmlNode loginNameNode in URLNode.ChildNodes)
@@ -197,14 +197,14 @@ namespace ZalvaNo.BaseForm.PubTool
 
                                 if (loginNameNode.Name == "Edit_LOGINNAME")
                                 {
-                                    string str2 = loginNameNode.Attributes["Name"].Value;
-                                    string str3 = loginNameNode.Attributes["MD"].Value;
+                                    string loginName = loginNameNode.Attributes["Name"].Value;
+                                    string md = loginNameNode.Attributes["MD"].Value;
                                     // A repeated name under one URL throws on Add and ends the
                                     // read the same way.
-                                    Namehash.Add(str2, str3);
+                                    Namehash.Add(loginName, md);
                                 }
                             }
-                            NameList[str1] = Namehash;
+                            NameList[url] = Namehash;
 
                         }
                     }
