@@ -133,11 +133,11 @@ Module mduWriteBookNew
             Call InsertString("(3) 根据施工现场用电设备布置情况，")
             For i = 0 To ZPX.Count - 1
                 Call InsertString(ZPX(i).Name & "进线采用")
-                If ZPX(i).WireType = 1 Then  '当前所选的是导线
-                    If ZPX(i).WireFS_Type = 1 Then
+                If ZPX(i).WireType = WIRETYPE_LOW Then  '当前所选的是导线
+                    If ZPX(i).WireFS_Type = WIRE_FS_AIR Then
                         '导线架空敷设
                         Call InsertString("导线架空敷设，")
-                    ElseIf ZPX(i).WireFS_Type = 2 Then
+                    ElseIf ZPX(i).WireFS_Type = WIRE_FS_PIPE_STEEL Then
                         '导线埋地敷设
                         Call InsertString("导线穿钢管埋地敷设，")
                     Else
@@ -145,8 +145,8 @@ Module mduWriteBookNew
                         Call InsertString("导线穿硬塑料管埋地敷设，")
                     End If
 
-                ElseIf ZPX(i).WireType = 2 Then  '当前所选的是电缆
-                    If ZPX(i).CableFS_Type = 1 Then
+                ElseIf ZPX(i).WireType = WIRETYPE_CABLE Then  '当前所选的是电缆
+                    If ZPX(i).CableFS_Type = CABLE_FS_AIR Then
                         '电缆线空气明敷
                         Call InsertString("电缆线空气明敷，")
                     Else
@@ -166,19 +166,19 @@ Module mduWriteBookNew
                 Else
                     Call InsertString("" & GX(i).Name & "采用")
                 End If
-                If GX(i).WireType = 1 Then  '当前所选的是导线
-                    If GX(i).WireFS_Type = 1 Then
+                If GX(i).WireType = WIRETYPE_LOW Then  '当前所选的是导线
+                    If GX(i).WireFS_Type = WIRE_FS_AIR Then
                         '导线架空敷设
                         Call InsertString("导线架空敷设")
-                    ElseIf GX(i).WireFS_Type = 2 Then
+                    ElseIf GX(i).WireFS_Type = WIRE_FS_PIPE_STEEL Then
                         '导线埋地敷设
                         Call InsertString("导线穿钢管埋地敷设")
                     Else
                         '导线穿硬塑料管埋地敷设
                         Call InsertString("导线穿硬塑料管埋地敷设")
                     End If
-                ElseIf GX(i).WireType = 2 Then  '当前所选的是电缆
-                    If GX(i).CableFS_Type = 1 Then
+                ElseIf GX(i).WireType = WIRETYPE_CABLE Then  '当前所选的是电缆
+                    If GX(i).CableFS_Type = CABLE_FS_AIR Then
                         '电缆线空气明敷
                         Call InsertString("电缆线空气明敷")
                     Else
@@ -192,12 +192,12 @@ Module mduWriteBookNew
 
             For i = 0 To iCur_Num_FPX - 1
                 Call InsertString("，" & FPX(i).Name & "采用")
-                If FPX(i).WireType = 1 Then
+                If FPX(i).WireType = WIRETYPE_LOW Then
                     '当前所选的是导线
-                    If FPX(i).WireFS_Type = 1 Then
+                    If FPX(i).WireFS_Type = WIRE_FS_AIR Then
                         '导线架空敷设
                         Call InsertString("导线架空敷设")
-                    ElseIf FPX(i).WireFS_Type = 2 Then
+                    ElseIf FPX(i).WireFS_Type = WIRE_FS_PIPE_STEEL Then
                         '导线穿管敷设
                         Call InsertString("导线穿钢管埋地敷设")
                     Else
@@ -205,9 +205,9 @@ Module mduWriteBookNew
                         Call InsertString("导线穿硬塑料管埋地敷设")
                     End If
 
-                ElseIf FPX(i).WireType = 2 Then
+                ElseIf FPX(i).WireType = WIRETYPE_CABLE Then
                     '当前所选的是电缆
-                    If FPX(i).CableFS_Type = 1 Then
+                    If FPX(i).CableFS_Type = CABLE_FS_AIR Then
                         '电缆线空气明敷
                         Call InsertString("电缆线空气明敷")
                     Else
@@ -648,7 +648,7 @@ Module mduWriteBookNew
                 Call InsertString(1.1 & " ×" & MyFloatToStr(ZPX(i).Kx) & "×" & MyFloatToStr(ZPX(i).PL) & "/(")
                 ' The C constant is Ct3 for a copper core and Cl3 otherwise, whether the conductor
                 ' is a wire or a cable.
-                If (ZPX(i).WireType = 1 And ZPX(i).WireCore_Type = 1) Or (ZPX(i).WireType = 2 And ZPX(i).WireCore_Type = 1) Then
+                If (ZPX(i).WireType = WIRETYPE_LOW And ZPX(i).WireCore_Type = WIRE_CORE_COPPER) Or (ZPX(i).WireType = WIRETYPE_CABLE And ZPX(i).WireCore_Type = WIRE_CORE_COPPER) Then
                     Call InsertString(MyFloatToStr(Ct3))
                 Else
                     Call InsertString(MyFloatToStr(Cl3))
@@ -659,49 +659,49 @@ Module mduWriteBookNew
 
                 Call InsertLineString("    iii) 根据前面两条：")
                 Call InsertString("       ")
-                If ZPX(i).WireType = 1 Then
-                    If ZPX(i).WireFS_Type = 1 Then
+                If ZPX(i).WireType = WIRETYPE_LOW Then
+                    If ZPX(i).WireFS_Type = WIRE_FS_AIR Then
                         Call InsertString("导线架空敷设，")
-                    ElseIf ZPX(i).WireFS_Type = 2 Then
+                    ElseIf ZPX(i).WireFS_Type = WIRE_FS_PIPE_STEEL Then
                         Call InsertString("导线穿钢管埋地敷设，")
                     Else
                         Call InsertString("导线穿硬塑料管埋地敷设，")
                     End If
 
-                ElseIf ZPX(i).WireType = 2 Then
-                    If ZPX(i).CableFS_Type = 1 Then
+                ElseIf ZPX(i).WireType = WIRETYPE_CABLE Then
+                    If ZPX(i).CableFS_Type = CABLE_FS_AIR Then
                         Call InsertString("电缆线空气明敷，")
                     Else
                         Call InsertString("电缆线埋地敷设，")
                     End If
                 End If
-                If ZPX(i).WireType = 1 Then
-                    If ZPX(i).WireCore_Type = 1 Then
+                If ZPX(i).WireType = WIRETYPE_LOW Then
+                    If ZPX(i).WireCore_Type = WIRE_CORE_COPPER Then
                         Call InsertString("铜芯")
                     Else
                         Call InsertString("铝芯")
                     End If
 
-                    If ZPX(i).WireInsuType = 1 Then
+                    If ZPX(i).WireInsuType = WIRE_INSU_RUBBER Then
                         '绝缘导线
                         Call InsertString("橡皮绝缘导线")
 
 
-                    ElseIf ZPX(i).WireInsuType = 2 Then
+                    ElseIf ZPX(i).WireInsuType = WIRE_INSU_PLASTIC Then
                         Call InsertString("塑料绝缘导线")
 
                     End If
-                ElseIf ZPX(i).WireType = 2 Then
-                    If ZPX(i).WireCore_Type = 1 Then
+                ElseIf ZPX(i).WireType = WIRETYPE_CABLE Then
+                    If ZPX(i).WireCore_Type = WIRE_CORE_COPPER Then
                         Call InsertString("铜芯")
                     Else
                         Call InsertString("铝芯")
                     End If
-                    If ZPX(i).CableInsuType = 1 Then
+                    If ZPX(i).CableInsuType = CABLE_INSU_PVC Then
                         Call InsertString("聚氯乙烯绝缘电缆线")
-                    ElseIf ZPX(i).CableInsuType = 2 Then
+                    ElseIf ZPX(i).CableInsuType = CABLE_INSU_ARMORED_PVC Then
                         Call InsertString("聚氯乙烯(铠装)绝缘电缆线")
-                    ElseIf ZPX(i).CableInsuType = 3 Then
+                    ElseIf ZPX(i).CableInsuType = CABLE_INSU_XLPE Then
                         Call InsertString("交联聚乙烯绝缘电缆线")
                     Else
                         Call InsertString("交联聚乙烯(铠装)绝缘电缆线")
@@ -725,9 +725,9 @@ Module mduWriteBookNew
 
                     ' Overhead wire and open-air cable must also meet the mechanical minimum
                     ' section. Buried or conduit runs go straight to "meets requirements".
-                    If (ZPX(i).WireType = 1 And ZPX(i).WireFS_Type = 1) Or (ZPX(i).WireType = 2 And ZPX(i).CableFS_Type = 1) Then
+                    If (ZPX(i).WireType = WIRETYPE_LOW And ZPX(i).WireFS_Type = WIRE_FS_AIR) Or (ZPX(i).WireType = WIRETYPE_CABLE And ZPX(i).CableFS_Type = CABLE_FS_AIR) Then
                         barrangeshu = True
-                        If ZPX(i).WireCore_Type = 1 Then
+                        If ZPX(i).WireCore_Type = WIRE_CORE_COPPER Then
                             '铜芯
                             Call InsertString("。室外架空铜芯导线按机械强度的最小截面为" & fmin_Wire_Ac & "mm")
                             barrangeshu = gCableAreaX >= fmin_Wire_Ac
@@ -793,42 +793,42 @@ Module mduWriteBookNew
                 For p = 0 To iCur_Num_FPX - 1
                     If FPX(p).GXID = i Then
                         Call InsertString(FPX(p).Name & "至开关箱，开关箱至用电设备采用")
-                        If FPX(p).WireType = 1 Then
-                            If FPX(p).WireCore_Type = 1 Then
+                        If FPX(p).WireType = WIRETYPE_LOW Then
+                            If FPX(p).WireCore_Type = WIRE_CORE_COPPER Then
                                 Call InsertString("铜芯")
                             Else
                                 Call InsertString("铝芯")
                             End If
-                            If FPX(p).WireInsuType = 1 Then
+                            If FPX(p).WireInsuType = WIRE_INSU_RUBBER Then
                                 '绝缘导线
                                 Call InsertString("橡皮绝缘导线")
-                            ElseIf FPX(p).WireInsuType = 2 Then
+                            ElseIf FPX(p).WireInsuType = WIRE_INSU_PLASTIC Then
                                 Call InsertString("塑料绝缘导线")
                             End If
-                            If FPX(p).WireFS_Type = 1 Then
+                            If FPX(p).WireFS_Type = WIRE_FS_AIR Then
                                 Call InsertString("架空敷设。")
-                            ElseIf FPX(p).WireFS_Type = 2 Then
+                            ElseIf FPX(p).WireFS_Type = WIRE_FS_PIPE_STEEL Then
                                 Call InsertString("穿钢管埋地敷设。")
                             Else
                                 Call InsertString("穿硬塑料管埋地敷设。")
                             End If
 
-                        ElseIf FPX(p).WireType = 2 Then
-                            If FPX(p).WireCore_Type = 1 Then
+                        ElseIf FPX(p).WireType = WIRETYPE_CABLE Then
+                            If FPX(p).WireCore_Type = WIRE_CORE_COPPER Then
                                 Call InsertString("铜芯")
                             Else
                                 Call InsertString("铝芯")
                             End If
-                            If FPX(p).CableInsuType = 1 Then
+                            If FPX(p).CableInsuType = CABLE_INSU_PVC Then
                                 Call InsertString("聚氯乙烯绝缘电缆线")
-                            ElseIf FPX(p).CableInsuType = 2 Then
+                            ElseIf FPX(p).CableInsuType = CABLE_INSU_ARMORED_PVC Then
                                 Call InsertString("聚氯乙烯(铠装)绝缘电缆线")
-                            ElseIf FPX(p).CableInsuType = 3 Then
+                            ElseIf FPX(p).CableInsuType = CABLE_INSU_XLPE Then
                                 Call InsertString("交联聚乙烯绝缘电缆线")
                             Else
                                 Call InsertString("交联聚乙烯(铠装)绝缘电缆线")
                             End If
-                            If FPX(p).CableFS_Type = 1 Then
+                            If FPX(p).CableFS_Type = CABLE_FS_AIR Then
                                 Call InsertString("空气明敷。")
                             Else
                                 Call InsertString("埋地敷设。")
@@ -882,7 +882,7 @@ Module mduWriteBookNew
                         Call InsertString("1.0×" & MyFloatToStr(EG(m).PL) & "/(")
 
 
-                        If EG(m).WireCore_Type = 1 Then
+                        If EG(m).WireCore_Type = WIRE_CORE_COPPER Then
                             Call InsertString(MyFloatToStr(Ct3))
                         Else
                             Call InsertString(MyFloatToStr(Cl3))
@@ -980,13 +980,13 @@ Module mduWriteBookNew
                         Call InsertString("选择" & EG(m).sFWire)
 
 
-                        If FPX(EG(m).FPXID).WireType = 1 Then
+                        If FPX(EG(m).FPXID).WireType = WIRETYPE_LOW Then
 
-                            If FPX(EG(m).FPXID).WireFS_Type = 1 Then
+                            If FPX(EG(m).FPXID).WireFS_Type = WIRE_FS_AIR Then
                                 Call InsertString("，空气明敷时其安全载流量为" & CInt(c2dbl(c2dbl(EG(m).fFWireI) / Kt * 100)) / 100 & "A。")
                                 Call InsertString("室外架空")
                                 barrangeshu = True
-                                If FPX(EG(m).FPXID).WireCore_Type = 1 Then
+                                If FPX(EG(m).FPXID).WireCore_Type = WIRE_CORE_COPPER Then
                                     '铜芯导线
                                     Call InsertString("铜芯导线按机械强度的最小截面为" & fmin_Wire_Ac & "mm")
                                     barrangeshu = EG(m).FWire.Area >= fmin_Wire_Ac
@@ -1001,7 +1001,7 @@ Module mduWriteBookNew
                                 Else
                                     Call InsertLineString("，不能够满足使用要求。")
                                 End If
-                            ElseIf FPX(EG(m).FPXID).WireFS_Type = 2 Then
+                            ElseIf FPX(EG(m).FPXID).WireFS_Type = WIRE_FS_PIPE_STEEL Then
                                 Call InsertString("，穿管直径为" & FPX(EG(m).FPXID).TaoDia & "mm")
                                 Call InsertLineString("，穿焊接钢管时其安全载流量为" & CInt(c2dbl(EG(m).fFWireI) / Kt * 100) / 100 & "A。")
 
@@ -1011,13 +1011,13 @@ Module mduWriteBookNew
 
 
                             End If
-                        ElseIf FPX(EG(m).FPXID).WireType = 2 Then
+                        ElseIf FPX(EG(m).FPXID).WireType = WIRETYPE_CABLE Then
 
-                            If FPX(EG(m).FPXID).CableFS_Type = 1 Then
+                            If FPX(EG(m).FPXID).CableFS_Type = CABLE_FS_AIR Then
                                 Call InsertString("，空气明敷时其安全载流量为" & CInt(c2dbl(EG(m).fFWireI) / Kt * 100) / 100 & "A。")
                                 Call InsertString("室外架空")
                                 barrangeshu = True
-                                If FPX(EG(m).FPXID).WireCore_Type = 1 Then
+                                If FPX(EG(m).FPXID).WireCore_Type = WIRE_CORE_COPPER Then
                                     '铜芯导线
                                     Call InsertString("铜芯电缆线按机械强度的最小截面为" & fmin_Wire_Ac & "mm")
                                     barrangeshu = EG(m).FCable.AreaX >= fmin_Wire_Ac
@@ -1117,7 +1117,7 @@ Module mduWriteBookNew
                         Call InsertString("×Σ(PL)")
                         Call InsertString("/C△U = ")
                         Call InsertString(1.1 & "×" & MyFloatToStr(FPX(m).Kx) & "×" & MyFloatToStr(FPX(m).PL) & "/(")
-                        If FPX(m).WireCore_Type = 1 Then
+                        If FPX(m).WireCore_Type = WIRE_CORE_COPPER Then
                             Call InsertString(MyFloatToStr(Ct3))
                         Else
                             Call InsertString(MyFloatToStr(Cl3))
@@ -1128,13 +1128,13 @@ Module mduWriteBookNew
                         Call InsertLineString("")
 
                         Call InsertString("选择" & FPX(m).sWire)
-                        If FPX(m).WireType = 1 Then
+                        If FPX(m).WireType = WIRETYPE_LOW Then
 
-                            If FPX(m).WireFS_Type = 1 Then
+                            If FPX(m).WireFS_Type = WIRE_FS_AIR Then
                                 Call InsertString("，空气明敷时其安全载流量为" & CInt(FPX(m).fWireI / Kt * 100) / 100 & "A。")
                                 Call InsertString("室外架空")
                                 barrangeshu = True
-                                If FPX(m).WireCore_Type = 1 Then
+                                If FPX(m).WireCore_Type = WIRE_CORE_COPPER Then
                                     '铜芯导线
                                     Call InsertString("铜芯导线按机械强度的最小截面为" & fmin_Wire_Ac & "mm")
                                     barrangeshu = FPX(m).Wire.Area >= fmin_Wire_Ac
@@ -1148,19 +1148,19 @@ Module mduWriteBookNew
                                 Else
                                     Call InsertLineString("，不能够满足使用要求。")
                                 End If
-                            ElseIf FPX(m).WireFS_Type = 2 Then
+                            ElseIf FPX(m).WireFS_Type = WIRE_FS_PIPE_STEEL Then
                                 Call InsertString("，穿管直径为" & FPX(m).TaoDia & "mm")
                                 Call InsertLineString("，穿焊接钢管时其安全载流量为" & CInt(FPX(m).fWireI / Kt * 100) / 100 & "A。")
                             Else
                                 Call InsertString("，穿管直径为" & FPX(m).TaoDia & "mm")
                                 Call InsertLineString("，穿硬塑料管时其安全载流量为" & CInt(FPX(m).fWireI / Kt * 100) / 100 & "A。")
                             End If
-                        ElseIf FPX(m).WireType = 2 Then
-                            If FPX(m).CableFS_Type = 1 Then
+                        ElseIf FPX(m).WireType = WIRETYPE_CABLE Then
+                            If FPX(m).CableFS_Type = CABLE_FS_AIR Then
                                 Call InsertString("，空气明敷时其安全载流量为" & CInt(FPX(m).fWireI / Kt * 100) / 100 & "A。")
                                 Call InsertString("室外架空")
                                 barrangeshu = True
-                                If FPX(m).WireCore_Type = 1 Then
+                                If FPX(m).WireCore_Type = WIRE_CORE_COPPER Then
                                     '铜芯导线
                                     Call InsertString("铜芯电缆线按机械强度的最小截面为" & fmin_Wire_Ac & "mm")
                                     barrangeshu = FPX(m).Cable.AreaX >= fmin_Wire_Ac
@@ -1236,7 +1236,7 @@ Module mduWriteBookNew
                 Call InsertString("/C△U = ")
                 Call InsertString(1.1 & "×" & MyFloatToStr(GX(i).Kx) & "×" & MyFloatToStr(GX(i).PL) & "/(")
 
-                If GX(i).WireCore_Type = 1 Then
+                If GX(i).WireCore_Type = WIRE_CORE_COPPER Then
                     Call InsertString(MyFloatToStr(Ct3))
                 Else
                     Call InsertString(MyFloatToStr(Cl3))
@@ -1251,13 +1251,13 @@ Module mduWriteBookNew
                 Else
                     Call InsertString("选择" & GX(i).sWire)
                 End If
-                If GX(i).WireType = 1 Then
+                If GX(i).WireType = WIRETYPE_LOW Then
 
-                    If GX(i).WireFS_Type = 1 Then
+                    If GX(i).WireFS_Type = WIRE_FS_AIR Then
                         Call InsertString("，空气明敷时其安全载流量为" & CInt(GX(i).fWireI / Kt * 100) / 100 & "A。")
                         Call InsertString("室外架空")
 
-                        If GX(i).WireCore_Type = 1 Then
+                        If GX(i).WireCore_Type = WIRE_CORE_COPPER Then
                             '铜芯导线
                             Call InsertString("铜芯导线按机械强度的最小截面为" & fmin_Wire_Ac & "mm")
                             barrangeshu = GX(i).Wire.Area >= fmin_Wire_Ac
@@ -1272,18 +1272,18 @@ Module mduWriteBookNew
                             Call InsertLineString("，不能够满足使用要求。")
                         End If
 
-                    ElseIf GX(i).WireFS_Type = 2 Then
+                    ElseIf GX(i).WireFS_Type = WIRE_FS_PIPE_STEEL Then
                         Call InsertLineString("，穿焊接钢管时其安全载流量为" & CInt(GX(i).fWireI / Kt * 100) / 100 & "A。")
                     Else
                         Call InsertLineString("，穿硬塑料管时其安全载流量为" & CInt(GX(i).fWireI / Kt * 100) / 100 & "A。")
                     End If
 
-                ElseIf GX(i).WireType = 2 Then
+                ElseIf GX(i).WireType = WIRETYPE_CABLE Then
 
-                    If GX(i).CableFS_Type = 1 Then
+                    If GX(i).CableFS_Type = CABLE_FS_AIR Then
                         Call InsertString("，空气明敷时其安全载流量为" & CInt(GX(i).fWireI / Kt * 100) / 100 & "A。")
                         Call InsertString("室外架空")
-                        If GX(i).WireCore_Type = 1 Then
+                        If GX(i).WireCore_Type = WIRE_CORE_COPPER Then
                             '铜芯导线
                             Call InsertString("铜芯电缆线按机械强度的最小截面为" & fmin_Wire_Ac & "mm")
                             barrangeshu = GX(i).Cable.AreaX >= fmin_Wire_Ac
