@@ -958,7 +958,7 @@ Partial Module mduDraw
                                 iPointY_Start = iCRowB - iCharSpace * 2
                                 ' Pe is joined to the unit text as a string, so its formatting
                                 ' follows the current culture.
-                                sText = CStr(mduData.EG(iGrp).Device.Pe & "kW")
+                                sText = mduData.EG(iGrp).Device.Pe & "kW"
 
                                 iFontStyle = (Encoding.Default.GetByteCount(sText))
                                 WriteLine(iBlmax, iFile)
@@ -1361,7 +1361,7 @@ Partial Module mduDraw
                         iFile = 9
                         iPointX_Start = iPointX_Return_Rec + iKXWidth * 3.5 + 50
                         iPointY_Start = iCRowB - iCharSpace * 2
-                        sText = CStr(mduData.EG(iGrp).Device.Pe & "kW")
+                        sText = mduData.EG(iGrp).Device.Pe & "kW"
 
                         iFontStyle = (Encoding.Default.GetByteCount(sText))
                         WriteLine(iBlmax, iFile)

@@ -1024,7 +1024,7 @@ Module mduWriteBook
 
                     If FPX(EG(j).FPXID).WireType = WIRETYPE_LOW Then '1, -- 导线
                         If FPX(EG(j).FPXID).WireFS_Type = WIRE_FS_AIR Then '架空敷设
-                            fWordApp.InsertString("，空气明敷时其安全载流量为" & CInt(c2dbl(c2dbl(EG(j).fFWireI) / Kt * 100)) / 100 & "A。")
+                            fWordApp.InsertString("，空气明敷时其安全载流量为" & CInt(c2dbl(EG(j).fFWireI) / Kt * 100) / 100 & "A。")
                             fWordApp.InsertString("室外架空")
                             IsSame = True
                             If FPX(EG(j).FPXID).WireCore_Type = WIRE_CORE_COPPER Then '铜芯

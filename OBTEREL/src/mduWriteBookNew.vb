@@ -983,7 +983,7 @@ Module mduWriteBookNew
                         If FPX(EG(m).FPXID).WireType = WIRETYPE_LOW Then
 
                             If FPX(EG(m).FPXID).WireFS_Type = WIRE_FS_AIR Then
-                                Call InsertString("，空气明敷时其安全载流量为" & CInt(c2dbl(c2dbl(EG(m).fFWireI) / Kt * 100)) / 100 & "A。")
+                                Call InsertString("，空气明敷时其安全载流量为" & CInt(c2dbl(EG(m).fFWireI) / Kt * 100) / 100 & "A。")
                                 Call InsertString("室外架空")
                                 barrangeshu = True
                                 If FPX(EG(m).FPXID).WireCore_Type = WIRE_CORE_COPPER Then
