@@ -79,22 +79,22 @@ Module mduCaculate
 
         For l As Short = 0 To ZPX.Count - 1
 
-            If ZPX(l).WireType = 1 Then
+            If ZPX(l).WireType = WIRETYPE_LOW Then
                 SortWireByI(aWire, ZPX(l).WireFS_Type)
 
-                If ZPX(l).WireCore_Type = 1 Then
+                If ZPX(l).WireCore_Type = WIRE_CORE_COPPER Then
                     Luogj = Ct3
                 End If
-                If ZPX(l).WireCore_Type = 2 Then
+                If ZPX(l).WireCore_Type = WIRE_CORE_ALUMINIUM Then
                     Luogj = Cl3
                 End If
             Else
                 SortCableByI(aCable, ZPX(l).CableFS_Type)
 
-                If ZPX(l).WireCore_Type = 1 Then
+                If ZPX(l).WireCore_Type = WIRE_CORE_COPPER Then
                     Luogj = Ct3
                 End If
-                If ZPX(l).WireCore_Type = 2 Then
+                If ZPX(l).WireCore_Type = WIRE_CORE_ALUMINIUM Then
                     Luogj = Cl3
                 End If
             End If
@@ -147,7 +147,7 @@ Module mduCaculate
 
             J = 0
             gCableAreaX = 0
-            If ZPX(l).WireType = 1 Then
+            If ZPX(l).WireType = WIRETYPE_LOW Then
                 SortWireByI(aWire, ZPX(l).WireFS_Type)
 
                 Do While Not NeedDuan And J < iCur_Num_Wir
@@ -161,11 +161,11 @@ Module mduCaculate
                         Select Case ZPX(l).WireFS_Type
                             Case 1
                                 If Wire(aWire(J)).Ia >= ZPX(l).Ijs * Kt And Wire(aWire(J)).Area >= ZPX(l).S1 Then
-                                    If ZPX(l).WireCore_Type = 1 And Wire(aWire(J)).Area >= fmin_Wire_Ac Then
+                                    If ZPX(l).WireCore_Type = WIRE_CORE_COPPER And Wire(aWire(J)).Area >= fmin_Wire_Ac Then
                                         ZPX(l).Wire = Wire(aWire(J)).Clone
                                         gCableAreaX = Wire(aWire(J)).Area
                                         NeedDuan = True
-                                    ElseIf ZPX(l).WireCore_Type = 2 And Wire(aWire(J)).Area >= fmin_Wire_Aa Then
+                                    ElseIf ZPX(l).WireCore_Type = WIRE_CORE_ALUMINIUM And Wire(aWire(J)).Area >= fmin_Wire_Aa Then
                                         ZPX(l).Wire = Wire(aWire(J)).Clone
                                         gCableAreaX = Wire(aWire(J)).Area
                                         NeedDuan = True
@@ -201,11 +201,11 @@ Module mduCaculate
                         Select Case ZPX(l).CableFS_Type
                             Case 1
                                 If Cable(aCable(J)).Ia >= ZPX(l).Ijs * Kt And Cable(aCable(J)).AreaX >= ZPX(l).S1 Then
-                                    If ZPX(l).WireCore_Type = 1 And Cable(aCable(J)).AreaX >= fmin_Wire_Ac Then
+                                    If ZPX(l).WireCore_Type = WIRE_CORE_COPPER And Cable(aCable(J)).AreaX >= fmin_Wire_Ac Then
                                         ZPX(l).Cable = Cable(aCable(J)).Clone
                                         NeedDuan = True
                                         gCableAreaX = Cable(aCable(J)).AreaX
-                                    ElseIf ZPX(l).WireCore_Type = 2 And Cable(aCable(J)).AreaX >= fmin_Wire_Aa Then
+                                    ElseIf ZPX(l).WireCore_Type = WIRE_CORE_ALUMINIUM And Cable(aCable(J)).AreaX >= fmin_Wire_Aa Then
                                         ZPX(l).Cable = Cable(aCable(J)).Clone
                                         NeedDuan = True
                                         gCableAreaX = Cable(aCable(J)).AreaX
@@ -290,16 +290,16 @@ Module mduCaculate
         Itemp = 1.1
         For z = 0 To iCur_Num_GX - 1
 
-            If GX(z).WireType = 1 Then
+            If GX(z).WireType = WIRETYPE_LOW Then
                 SortWireByI(aWire, GX(z).WireFS_Type)
             Else
                 SortCableByI(aCable, GX(z).CableFS_Type)
             End If
 
-            If GX(z).WireCore_Type = 1 Then
+            If GX(z).WireCore_Type = WIRE_CORE_COPPER Then
                 Luogj = Ct3
             End If
-            If GX(z).WireCore_Type = 2 Then
+            If GX(z).WireCore_Type = WIRE_CORE_ALUMINIUM Then
                 Luogj = Cl3
             End If
 
@@ -331,16 +331,16 @@ Module mduCaculate
             '选择线缆
             NeedDuan = False
             f = 0
-            If GX(z).WireType = 1 Then
+            If GX(z).WireType = WIRETYPE_LOW Then
                 Do While Not NeedDuan And f < iCur_Num_Wir
                     If Wire(aWire(f)).WireType = GX(z).WireCore_Type And Wire(aWire(f)).InsuType = GX(z).WireInsuType Then
                         Select Case GX(z).WireFS_Type
                             Case 1
                                 If Wire(aWire(f)).Ia >= GX(z).Ijs * Kt And Wire(aWire(f)).Area >= GX(z).S1 Then
-                                    If GX(z).WireCore_Type = 1 And Wire(aWire(f)).Area >= fmin_Wire_Ac Then
+                                    If GX(z).WireCore_Type = WIRE_CORE_COPPER And Wire(aWire(f)).Area >= fmin_Wire_Ac Then
                                         GX(z).Wire = Wire(aWire(f)).Clone
                                         NeedDuan = True
-                                    ElseIf GX(z).WireCore_Type = 2 And Wire(aWire(f)).Area >= fmin_Wire_Aa Then
+                                    ElseIf GX(z).WireCore_Type = WIRE_CORE_ALUMINIUM And Wire(aWire(f)).Area >= fmin_Wire_Aa Then
                                         GX(z).Wire = Wire(aWire(f)).Clone
                                         NeedDuan = True
                                     End If
@@ -368,10 +368,10 @@ Module mduCaculate
                         Select Case GX(z).CableFS_Type
                             Case 1
                                 If Cable(aCable(f)).Ia > GX(z).Ijs * Kt And Cable(aCable(f)).AreaX >= GX(z).S1 Then
-                                    If GX(z).WireCore_Type = 1 And Cable(aCable(f)).AreaX >= fmin_Wire_Ac Then
+                                    If GX(z).WireCore_Type = WIRE_CORE_COPPER And Cable(aCable(f)).AreaX >= fmin_Wire_Ac Then
                                         GX(z).Cable = Cable(aCable(f)).Clone
                                         NeedDuan = True
-                                    ElseIf GX(z).WireCore_Type = 2 And Cable(aCable(f)).AreaX >= fmin_Wire_Aa Then
+                                    ElseIf GX(z).WireCore_Type = WIRE_CORE_ALUMINIUM And Cable(aCable(f)).AreaX >= fmin_Wire_Aa Then
                                         GX(z).Cable = Cable(aCable(f)).Clone
                                         NeedDuan = True
                                     End If
@@ -427,16 +427,16 @@ Module mduCaculate
         Itemp = 1.1
         For z = 0 To iCur_Num_FPX - 1
 
-            If FPX(z).WireType = 1 Then
+            If FPX(z).WireType = WIRETYPE_LOW Then
                 SortWireByI(aWire, FPX(z).WireFS_Type)
             Else
                 SortCableByI(aCable, FPX(z).CableFS_Type)
             End If
 
-            If FPX(z).WireCore_Type = 1 Then
+            If FPX(z).WireCore_Type = WIRE_CORE_COPPER Then
                 Luogj = Ct3
             End If
-            If FPX(z).WireCore_Type = 2 Then
+            If FPX(z).WireCore_Type = WIRE_CORE_ALUMINIUM Then
                 Luogj = Cl3
             End If
 
@@ -476,7 +476,7 @@ Module mduCaculate
             '选择线缆
             NeedDuan = False
             f = 0
-            If FPX(z).WireType = 1 Then
+            If FPX(z).WireType = WIRETYPE_LOW Then
                 '先找出同分配线下用电设备的最大线缆面积
                 Dim TArea As Double, kk As Short
                 ' TArea stays 0 when no device is on this branch, which removes the area floor.
@@ -495,10 +495,10 @@ Module mduCaculate
                         Select Case FPX(z).WireFS_Type
                             Case 1  '按允许载流量选择
                                 If Wire(aWire(f)).Ia >= FPX(z).Ijs * Kt And Wire(aWire(f)).Area >= FPX(z).S1 And Wire(aWire(f)).Area >= TArea Then
-                                    If FPX(z).WireCore_Type = 1 And Wire(aWire(f)).Area >= fmin_Wire_Ac Then
+                                    If FPX(z).WireCore_Type = WIRE_CORE_COPPER And Wire(aWire(f)).Area >= fmin_Wire_Ac Then
                                         FPX(z).Wire = Wire(aWire(f)).Clone
                                         NeedDuan = True
-                                    ElseIf FPX(z).WireCore_Type = 2 And Wire(aWire(f)).Area >= fmin_Wire_Aa Then
+                                    ElseIf FPX(z).WireCore_Type = WIRE_CORE_ALUMINIUM And Wire(aWire(f)).Area >= fmin_Wire_Aa Then
                                         FPX(z).Wire = Wire(aWire(f)).Clone
                                         NeedDuan = True
                                     End If
@@ -538,10 +538,10 @@ Module mduCaculate
                         Select Case FPX(z).CableFS_Type
                             Case 1
                                 If Cable(aCable(f)).Ia >= FPX(z).Ijs * Kt And Cable(aCable(f)).AreaX >= FPX(z).S1 And Cable(aCable(f)).AreaX >= TArea Then
-                                    If FPX(z).WireCore_Type = 1 And Cable(aCable(f)).AreaX >= fmin_Wire_Ac Then
+                                    If FPX(z).WireCore_Type = WIRE_CORE_COPPER And Cable(aCable(f)).AreaX >= fmin_Wire_Ac Then
                                         FPX(z).Cable = Cable(aCable(f)).Clone
                                         NeedDuan = True
-                                    ElseIf FPX(z).WireCore_Type = 2 And Cable(aCable(f)).AreaX >= fmin_Wire_Aa Then
+                                    ElseIf FPX(z).WireCore_Type = WIRE_CORE_ALUMINIUM And Cable(aCable(f)).AreaX >= fmin_Wire_Aa Then
                                         FPX(z).Cable = Cable(aCable(f)).Clone
                                         NeedDuan = True
                                     End If
@@ -633,10 +633,10 @@ Module mduCaculate
 
             SortCableByI(aCable, EG(z).CableFS_Type)
 
-            If EG(z).WireCore_Type = 1 Then
+            If EG(z).WireCore_Type = WIRE_CORE_COPPER Then
                 Luogj = Ct3 '掌握可站系数也有用电设备中计算的量要放在相应子程序中
             End If
-            If EG(z).WireCore_Type = 2 Then
+            If EG(z).WireCore_Type = WIRE_CORE_ALUMINIUM Then
                 Luogj = Cl3 '掌握可站系数也有用电设备中计算的量要放在相应子程序中
             End If
             ' Pjs always applies the sqrt(Jc / Jc1) factor, together with Kx and Num. A Jc1 of 0
@@ -651,7 +651,7 @@ Module mduCaculate
             EG(z).S1 = 1 * EG(z).PL / Luogj / fDef_GX_deltaU / 100
             NeedDuan = False
             K = 0
-            If EG(z).WireType = 1 Then
+            If EG(z).WireType = WIRETYPE_LOW Then
                 Do While Not NeedDuan And K < iCur_Num_Wir
                     If Wire(aWire(K)).WireType = EG(z).WireCore_Type And Wire(aWire(K)).InsuType = EG(z).WireInsuType Then
                         If Wire(aWire(K)).Ia >= EG(z).Ijs * Kt And Wire(aWire(K)).Area >= EG(z).S1 Then
@@ -779,13 +779,13 @@ Module mduCaculate
             '选择分配线电缆
             NeedDuan = False
             K = 0
-            If FPX(EG(z).FPXID).WireType = 1 Then
+            If FPX(EG(z).FPXID).WireType = WIRETYPE_LOW Then
                 Do While Not NeedDuan And K < iCur_Num_Wir
                     If Wire(aWire(K)).WireType = FPX(EG(z).FPXID).WireCore_Type And Wire(aWire(K)).InsuType = FPX(EG(z).FPXID).WireInsuType Then
                         Select Case FPX(EG(z).FPXID).WireFS_Type
                             Case 1
                                 If Wire(aWire(K)).Ia >= Pjs_Tongxs * Kt Then
-                                    If FPX(EG(z).FPXID).WireCore_Type = 1 Then
+                                    If FPX(EG(z).FPXID).WireCore_Type = WIRE_CORE_COPPER Then
                                         If Wire(aWire(K)).Area >= fmin_Wire_Ac Then
                                             EG(z).FWire = Wire(aWire(K)).Clone
                                             NeedDuan = True
@@ -832,7 +832,7 @@ Module mduCaculate
                         Select Case FPX(EG(z).FPXID).CableFS_Type
                             Case 1
                                 If Cable(aCable(K)).Ia > Pjs_Tongxs * Kt Then
-                                    If FPX(EG(z).FPXID).WireCore_Type = 1 Then
+                                    If FPX(EG(z).FPXID).WireCore_Type = WIRE_CORE_COPPER Then
                                         If Cable(aCable(K)).AreaX >= fmin_Wire_Ac Then
                                             EG(z).FCable = Cable(aCable(K)).Clone
                                             NeedDuan = True
