@@ -670,19 +670,19 @@ Public Class PKPMFPX
                         ' Ordinary wire (1) reads the WireFS and WireInsu codes, and cable (2)
                         ' reads the CableFS and CableInsu codes. Each code is meaningful only with
                         ' its wire type.
-                        If EG(i).WireType = 1 Then
+                        If EG(i).WireType = WIRETYPE_LOW Then
                             tblEG.Rows(tblEG.Rows.Count - 1).Item("WireType") = "普通导线"
                             tblEG.Rows(tblEG.Rows.Count - 1).Item("FSTypeEG") = GetFSTypeName(EG(i).WireType, EG(i).WireFS_Type)
                             tblEG.Rows(tblEG.Rows.Count - 1).Item("InsuTypeEG") = GetInsuTypeName(EG(i).WireType, EG(i).WireInsuType)
-                        ElseIf EG(i).WireType = 2 Then
+                        ElseIf EG(i).WireType = WIRETYPE_CABLE Then
                             tblEG.Rows(tblEG.Rows.Count - 1).Item("WireType") = "成套电缆"
                             tblEG.Rows(tblEG.Rows.Count - 1).Item("FSTypeEG") = GetFSTypeName(EG(i).WireType, EG(i).CableFS_Type)
                             tblEG.Rows(tblEG.Rows.Count - 1).Item("InsuTypeEG") = GetInsuTypeName(EG(i).WireType, EG(i).CableInsuType)
                         End If
 
-                        If EG(i).WireCore_Type = 1 Then
+                        If EG(i).WireCore_Type = WIRE_CORE_COPPER Then
                             tblEG.Rows(tblEG.Rows.Count - 1).Item("CoreType") = "铜"
-                        ElseIf EG(i).WireCore_Type = 2 Then
+                        ElseIf EG(i).WireCore_Type = WIRE_CORE_ALUMINIUM Then
                             tblEG.Rows(tblEG.Rows.Count - 1).Item("CoreType") = "铝"
                         End If
                         '套管直径
@@ -984,18 +984,18 @@ Public Class PKPMFPX
                         ' Only the laying and insulation fields for the chosen wire type are
                         ' filled; the other pair keeps its defaults.
                         If .Rows(j).Item("WireType").ToString = "普通导线" Then
-                            tEG.WireType = 1
+                            tEG.WireType = WIRETYPE_LOW
                             tEG.WireFS_Type = Val(GetFSTypeID(.Rows(j).Item("FSTypeEG").ToString))
                             tEG.WireInsuType = Val(GetInsuTypeID(.Rows(j).Item("InsuTypeEG").ToString))
                         ElseIf .Rows(j).Item("WireType").ToString = "成套电缆" Then
-                            tEG.WireType = 2
+                            tEG.WireType = WIRETYPE_CABLE
                             tEG.CableFS_Type = Val(GetFSTypeID(.Rows(j).Item("FSTypeEG").ToString))
                             tEG.CableInsuType = Val(GetInsuTypeID(.Rows(j).Item("InsuTypeEG").ToString))
                         End If
                         If .Rows(j).Item("CoreType").ToString = "铜" Then
-                            tEG.WireCore_Type = 1
+                            tEG.WireCore_Type = WIRE_CORE_COPPER
                         ElseIf .Rows(j).Item("CoreType").ToString = "铝" Then
-                            tEG.WireCore_Type = 2
+                            tEG.WireCore_Type = WIRE_CORE_ALUMINIUM
                         End If
                         '套管直径（电缆）
                         tEG.TaoDia = Val(.Rows(j).Item("TaoDiaoEG").ToString)
@@ -1071,18 +1071,18 @@ Public Class PKPMFPX
                         End If
                         tEG.Device.Type = Val(.Rows(j).Item("Type").ToString)
                         If .Rows(j).Item("WireType").ToString = "普通导线" Then
-                            tEG.WireType = 1
+                            tEG.WireType = WIRETYPE_LOW
                             tEG.WireFS_Type = Val(GetFSTypeID(.Rows(j).Item("FSTypeEG").ToString))
                             tEG.WireInsuType = Val(GetInsuTypeID(.Rows(j).Item("InsuTypeEG").ToString))
                         ElseIf .Rows(j).Item("WireType").ToString = "成套电缆" Then
-                            tEG.WireType = 2
+                            tEG.WireType = WIRETYPE_CABLE
                             tEG.CableFS_Type = Val(GetFSTypeID(.Rows(j).Item("FSTypeEG").ToString))
                             tEG.CableInsuType = Val(GetInsuTypeID(.Rows(j).Item("InsuTypeEG").ToString))
                         End If
                         If .Rows(j).Item("CoreType").ToString = "铜" Then
-                            tEG.WireCore_Type = 1
+                            tEG.WireCore_Type = WIRE_CORE_COPPER
                         ElseIf .Rows(j).Item("CoreType").ToString = "铝" Then
-                            tEG.WireCore_Type = 2
+                            tEG.WireCore_Type = WIRE_CORE_ALUMINIUM
                         End If
                         '套管直径（电缆）
                         tEG.TaoDia = Val(.Rows(j).Item("TaoDiaoEG").ToString)

@@ -439,7 +439,7 @@ Public Class PKPMGX
             ' CInt rounds half to even, so 7.125 becomes 712.5, then 712, then 7.12, while 12.3456
             ' becomes 1235 and then 12.35.
             electricTemp = MyFloatToStr(CInt(GX(m_GXID).Ijs * 100) / 100)
-            If GX(m_GXID).WireType = 1 Then
+            If GX(m_GXID).WireType = WIRETYPE_LOW Then
                 wireTemp = GX(m_GXID).Wire.Name
                 fwireArea1Temp = GX(m_GXID).NArea
                 fwireArea2Temp = GX(m_GXID).PEArea
@@ -469,7 +469,7 @@ Public Class PKPMGX
                 If FPX(i).GXID = m_GXID Then
                     projectNameTemp = FPX(i).Name
                     electricTemp = MyFloatToStr(CInt(FPX(i).Ijs * 100) / 100)
-                    If FPX(i).WireType = 1 Then
+                    If FPX(i).WireType = WIRETYPE_LOW Then
                         wireTemp = FPX(i).Wire.Name
                         fwireArea1Temp = FPX(i).NArea
                         fwireArea2Temp = FPX(i).PEArea
@@ -529,7 +529,7 @@ Public Class PKPMGX
                                     If sum = 0 Then
                                         m = l
                                         electricTemp = MyFloatToStr((CInt(EG(l).Ijs_Group * 100) / 100))
-                                        If FPX(i).WireType = 1 Then
+                                        If FPX(i).WireType = WIRETYPE_LOW Then
                                             wireTemp = EG(l).FWire.Name
                                             fwireArea1Temp = EG(l).FNArea
                                             fwireArea2Temp = EG(l).FPEArea
@@ -574,7 +574,7 @@ Public Class PKPMGX
                                     electricTemp = MyFloatToStr((CInt(EG(n).Ijs * 100) / 100))
                                     wireTypeTemp = EG(n).WireType
 
-                                    If EG(n).WireType = 1 Then
+                                    If EG(n).WireType = WIRETYPE_LOW Then
                                         wireTemp = EG(n).Wire.Name
                                         fwireArea1Temp = EG(n).NArea
                                         fwireArea2Temp = EG(n).PEArea

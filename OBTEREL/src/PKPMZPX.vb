@@ -570,7 +570,7 @@ Public Class PKPMZPX
          transformerTemp = mduData.ZPX(m_ZPXID).Trans.Name
          ' WireType 1 is ordinary wire and carries neutral and PE areas. A cable shows its name
          ' joined to its section and leaves both area cells blank.
-         If mduData.ZPX.Item(m_ZPXID).WireType = 1 Then
+         If mduData.ZPX.Item(m_ZPXID).WireType = WIRETYPE_LOW Then
             wireTemp = mduData.ZPX.Item(m_ZPXID).Wire.Name
             fwireArea1Temp = mduData.ZPX.Item(m_ZPXID).NArea
             fwireArea2Temp = mduData.ZPX.Item(m_ZPXID).PEArea
@@ -604,7 +604,7 @@ Public Class PKPMZPX
                InitVariable()
                projectNameTemp = mduData.GX.Item(iGXIndex).Name
                electricTemp = MyFloatToStr(CInt(mduData.GX.Item(iGXIndex).Ijs * 100) / 100)
-               If mduData.GX.Item(iGXIndex).WireType = 1 Then
+               If mduData.GX.Item(iGXIndex).WireType = WIRETYPE_LOW Then
                   wireTemp = mduData.GX.Item(iGXIndex).Wire.Name
                   fwireArea1Temp = mduData.GX.Item(iGXIndex).NArea
                   fwireArea2Temp = mduData.GX.Item(iGXIndex).PEArea
@@ -623,7 +623,7 @@ Public Class PKPMZPX
                   If mduData.FPX.Item(j).GXID = iGXIndex Then
                      projectNameTemp = mduData.FPX.Item(j).Name
                      electricTemp = MyFloatToStr(CInt(mduData.FPX.Item(j).Ijs * 100) / 100)
-                     If mduData.FPX.Item(j).WireType = 1 Then
+                     If mduData.FPX.Item(j).WireType = WIRETYPE_LOW Then
                         wireTemp = mduData.FPX.Item(j).Wire.Name
                         fwireArea1Temp = mduData.FPX.Item(j).NArea
                         fwireArea2Temp = mduData.FPX.Item(j).PEArea
@@ -671,7 +671,7 @@ Public Class PKPMZPX
                                  ' matching unit and records that unit's index.
                                  n = m
                                  electricTemp = MyFloatToStr(CInt(mduData.EG.Item(m).Ijs_Group * 100) / 100)
-                                 If mduData.FPX.Item(j).WireType = 1 Then
+                                 If mduData.FPX.Item(j).WireType = WIRETYPE_LOW Then
                                     wireTemp = mduData.EG.Item(m).FWire.Name
                                     fwireArea1Temp = mduData.EG.Item(m).FNArea
                                     fwireArea2Temp = mduData.EG.Item(m).FPEArea
@@ -699,7 +699,7 @@ Public Class PKPMZPX
                               projectNameTemp = mduData.EG.Item(m).Device.Name
                               electricTemp = MyFloatToStr(CInt(mduData.EG.Item(m).Ijs * 100) / 100)
                               wireTypeTemp = mduData.EG.Item(m).WireType
-                              If mduData.EG.Item(m).WireType = 1 Then
+                              If mduData.EG.Item(m).WireType = WIRETYPE_LOW Then
                                  wireTemp = mduData.EG.Item(m).Wire.Name
                                  fwireArea1Temp = mduData.EG.Item(m).NArea
                                  fwireArea2Temp = mduData.EG.Item(m).PEArea

@@ -73,7 +73,7 @@ Partial Public Class frmSelect
 
             transformerTemp = ZPX(i).Trans.Name
 
-            If ZPX(i).WireType = 1 Then
+            If ZPX(i).WireType = WIRETYPE_LOW Then
                 wireTemp = ZPX(i).Wire.Name
                 fwireArea1Temp = ZPX(i).NArea
                 fwireArea2Temp = ZPX(i).PEArea
@@ -106,7 +106,7 @@ Partial Public Class frmSelect
                     projectNameTemp = GX(j).Name
 
                     electricTemp = MyFloatToStr(CInt(GX(j).Ijs * 100) / 100)
-                    If GX(j).WireType = 1 Then
+                    If GX(j).WireType = WIRETYPE_LOW Then
                         wireTemp = GX(j).Wire.Name
 
                         fwireArea1Temp = GX(j).NArea
@@ -131,7 +131,7 @@ Partial Public Class frmSelect
 
                             projectNameTemp = FPX(k).Name
                             electricTemp = MyFloatToStr(CInt(FPX(k).Ijs * 100) / 100)
-                            If FPX(k).WireType = 1 Then
+                            If FPX(k).WireType = WIRETYPE_LOW Then
                                 wireTemp = FPX(k).Wire.Name
 
                                 fwireArea1Temp = FPX(k).NArea
@@ -181,7 +181,7 @@ Partial Public Class frmSelect
 
                             ' Whether the group's feeder is a wire or a cable follows the
                             ' sub-box's WireType. The motor's own WireType is not used here.
-                            If FPX(EG(k).FPXID).WireType = 1 Then
+                            If FPX(EG(k).FPXID).WireType = WIRETYPE_LOW Then
                                 wireTemp = EG(k).FWire.Name
 
                                 fwireArea1Temp = EG(k).FNArea
@@ -218,7 +218,7 @@ Partial Public Class frmSelect
 
                             wireTypeTemp = CStr(EG(k).WireType)
 
-                            If EG(k).WireType = 1 Then
+                            If EG(k).WireType = WIRETYPE_LOW Then
                                 wireTemp = EG(k).Wire.Name
 
                                 fwireArea1Temp = EG(k).NArea
@@ -303,7 +303,7 @@ Partial Public Class frmSelect
 
             transformerTemp = ZPX(i).Trans.Name
 
-            If ZPX(i).WireType = 1 Then
+            If ZPX(i).WireType = WIRETYPE_LOW Then
                 wireTemp = ZPX(i).Wire.Name
                 fwireArea1Temp = ZPX(i).NArea
                 fwireArea2Temp = ZPX(i).PEArea
@@ -332,7 +332,7 @@ Partial Public Class frmSelect
                     projectNameTemp = GX(j).Name
 
                     electricTemp = MyFloatToStr(CInt(GX(j).Ijs * 100) / 100)
-                    If GX(j).WireType = 1 Then
+                    If GX(j).WireType = WIRETYPE_LOW Then
                         wireTemp = GX(j).Wire.Name
 
                         fwireArea1Temp = GX(j).NArea
@@ -363,7 +363,7 @@ Partial Public Class frmSelect
                             projectNameTemp = FPX(k).Name
 
                             electricTemp = MyFloatToStr(CInt(FPX(k).Ijs * 100) / 100)
-                            If FPX(k).WireType = 1 Then
+                            If FPX(k).WireType = WIRETYPE_LOW Then
                                 wireTemp = FPX(k).Wire.Name
 
                                 fwireArea1Temp = FPX(k).NArea
@@ -422,7 +422,7 @@ Partial Public Class frmSelect
                                                 egIndex = ii
 
                                                 electricTemp = MyFloatToStr(CInt(EG(ii).Ijs_Group * 100) / 100)
-                                                If FPX(k).WireType = 1 Then
+                                                If FPX(k).WireType = WIRETYPE_LOW Then
                                                     wireTemp = EG(ii).FWire.Name
 
                                                     fwireArea1Temp = EG(ii).FNArea
@@ -463,7 +463,7 @@ Partial Public Class frmSelect
 
                                             wireTypeTemp = CStr(EG(tt).WireType)
 
-                                            If EG(tt).WireType = 1 Then
+                                            If EG(tt).WireType = WIRETYPE_LOW Then
                                                 wireTemp = EG(tt).Wire.Name
 
                                                 fwireArea1Temp = EG(tt).NArea

@@ -144,7 +144,7 @@ Partial Public Class frmSelect
                             '判断之前的导线/电缆和当前编辑的的导线/电缆
                             Dim oldWire$
                             '之前的
-                            If ZPX(zpxID0%).WireType = 1 Then
+                            If ZPX(zpxID0%).WireType = WIRETYPE_LOW Then
 
                                 oldWire = ZPX(zpxID0%).Wire.Name
                             Else
@@ -192,7 +192,7 @@ Partial Public Class frmSelect
                             '判断之前的导线/电缆和当前编辑的的导线/电缆
                             Dim oldWire$
                             '之前的
-                            If ZPX(zpxID0%).WireType = 1 Then
+                            If ZPX(zpxID0%).WireType = WIRETYPE_LOW Then
 
                                 oldWire = ZPX(zpxID0%).Wire.Name
                             Else
@@ -232,7 +232,7 @@ Partial Public Class frmSelect
                             '判断之前的导线/电缆和当前编辑的的导线/电缆
                             Dim oldWire$
                             '之前的
-                            If ZPX(zpxID0%).WireType = 1 Then
+                            If ZPX(zpxID0%).WireType = WIRETYPE_LOW Then
 
                                 oldWire = ZPX(zpxID0%).Wire.Name
                             Else
@@ -285,7 +285,7 @@ Partial Public Class frmSelect
                             '判断之前的导线/电缆和当前编辑的的导线/电缆
                             Dim oldWire$
                             '之前的
-                            If ZPX(zpxID0%).WireType = 1 Then
+                            If ZPX(zpxID0%).WireType = WIRETYPE_LOW Then
 
                                 oldWire = ZPX(zpxID0%).Wire.Name
                             Else
@@ -335,7 +335,7 @@ Partial Public Class frmSelect
                             '判断之前的导线/电缆和当前编辑的的导线/电缆
                             Dim oldWire$
                             '之前的
-                            If ZPX(zpxID0%).WireType = 1 Then
+                            If ZPX(zpxID0%).WireType = WIRETYPE_LOW Then
 
                                 oldWire = ZPX(zpxID0%).Wire.Name
                             Else
@@ -369,7 +369,7 @@ Partial Public Class frmSelect
                             '判断之前的导线/电缆和当前编辑的的导线/电缆
                             Dim oldWire$
                             '之前的
-                            If ZPX(zpxID0%).WireType = 1 Then
+                            If ZPX(zpxID0%).WireType = WIRETYPE_LOW Then
 
                                 oldWire = ZPX(zpxID0%).Wire.Name
                             Else
@@ -403,7 +403,7 @@ Partial Public Class frmSelect
                             '判断之前的导线/电缆和当前编辑的的导线/电缆
                             Dim oldWire$
                             '之前的
-                            If ZPX(zpxID0%).WireType = 1 Then
+                            If ZPX(zpxID0%).WireType = WIRETYPE_LOW Then
 
                                 oldWire = ZPX(zpxID0%).Wire.Name
                             Else
@@ -449,7 +449,7 @@ Partial Public Class frmSelect
                             '判断之前的导线/电缆和当前编辑的的导线/电缆
                             Dim oldWire$
                             '之前的
-                            If ZPX(zpxID0%).WireType = 1 Then
+                            If ZPX(zpxID0%).WireType = WIRETYPE_LOW Then
 
                                 oldWire = ZPX(zpxID0%).Wire.Name
                             Else
@@ -488,26 +488,26 @@ Partial Public Class frmSelect
                     selId = WireAreaFindID(selectArea)
                     Select Case type
                         Case 1 '供线
-                            If ZPX(index).WireType = 1 Then
+                            If ZPX(index).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(1, 1, ZPX(index).Wire.Area, vp, ve)
                             End If
                         Case 2 '供电分段线路
-                            If GX(index).WireType = 1 Then
+                            If GX(index).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(GX(index).VType, GX(index).VType, GX(index).Wire.Area, vp, ve)
                             End If
                         Case 3 '分配线
-                            If FPX(index).WireType = 1 Then
+                            If FPX(index).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(FPX(index).VType, FPX(index).VType, FPX(index).Wire.Area, vp, ve)
                             End If
                         Case 4 '工作零线
                             ' The working neutral follows the wire type of its distribution line,
                             ' not its own. It is checked with types 2 and 2, the same as when its
                             ' wire is chosen.
-                            If FPX(EG(index).FPXID).WireType = 1 Then
+                            If FPX(EG(index).FPXID).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(2, 2, EG(index).FWire.Area, vp, ve)
                             End If
                         Case 5 '设备连接线
-                            If EG(index).WireType = 1 Then
+                            If EG(index).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(EG(index).Device.Type, EG(index).Device.VType, EG(index).Wire.Area, vp, ve)
                             End If
                     End Select
@@ -536,23 +536,23 @@ Partial Public Class frmSelect
                     selId = WireAreaFindID(selectArea)
                     Select Case type
                         Case 1 '供线
-                            If ZPX(index).WireType = 1 Then
+                            If ZPX(index).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(1, 1, ZPX(index).Wire.Area, vp, ve)
                             End If
                         Case 2 '供电分段线路
-                            If GX(index).WireType = 1 Then
+                            If GX(index).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(GX(index).VType, GX(index).VType, GX(index).Wire.Area, vp, ve)
                             End If
                         Case 3 '分配线
-                            If FPX(index).WireType = 1 Then
+                            If FPX(index).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(FPX(index).VType, FPX(index).VType, FPX(index).Wire.Area, vp, ve)
                             End If
                         Case 4 '工作零线
-                            If FPX(EG(index).FPXID).WireType = 1 Then
+                            If FPX(EG(index).FPXID).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(2, 2, EG(index).FWire.Area, vp, ve)
                             End If
                         Case 5 '设备连接线
-                            If EG(index).WireType = 1 Then
+                            If EG(index).WireType = WIRETYPE_LOW Then
                                 ChooseNPE(EG(index).Device.Type, EG(index).Device.VType, EG(index).Wire.Area, vp, ve)
                             End If
                     End Select

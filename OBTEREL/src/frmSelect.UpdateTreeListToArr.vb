@@ -55,7 +55,7 @@ Partial Public Class frmSelect
                             Dim strWireName As String
                             ' The trunk's name is built the same way IsWiderThanZPX compares it:
                             ' Name for a wire, trimmed Name plus Section for a cable.
-                            If ZPX(lFZPX).WireType = 1 Then
+                            If ZPX(lFZPX).WireType = WIRETYPE_LOW Then
                                 strWireName = ZPX(lFZPX).Wire.Name
                             Else
                                 strWireName = Trim(ZPX(lFZPX).Cable.Name) & ZPX(lFZPX).Cable.Section
@@ -77,7 +77,7 @@ Partial Public Class frmSelect
                         Case 3
                             lFZPX = GX(FPX(lBeTransID).GXID).ZPXID
                             Dim strWireName As String
-                            If ZPX(lFZPX).WireType = 1 Then
+                            If ZPX(lFZPX).WireType = WIRETYPE_LOW Then
                                 strWireName = ZPX(lFZPX).Wire.Name
                             Else
                                 strWireName = Trim(ZPX(lFZPX).Cable.Name) & ZPX(lFZPX).Cable.Section
@@ -96,7 +96,7 @@ Partial Public Class frmSelect
                             ' An EG reaches its trunk through FPX, then GX, then ZPX.
                             lFZPX = GX(FPX(EG(lBeTransID).FPXID).GXID).ZPXID
                             Dim strWireName As String
-                            If ZPX(lFZPX).WireType = 1 Then
+                            If ZPX(lFZPX).WireType = WIRETYPE_LOW Then
                                 strWireName = ZPX(lFZPX).Wire.Name
                             Else
                                 strWireName = Trim(ZPX(lFZPX).Cable.Name) & ZPX(lFZPX).Cable.Section
@@ -125,7 +125,7 @@ Partial Public Class frmSelect
 
                             lFZPX = GX(FPX(EG(lBeTransID).FPXID).GXID).ZPXID
                             Dim strWireName As String
-                            If ZPX(lFZPX).WireType = 1 Then
+                            If ZPX(lFZPX).WireType = WIRETYPE_LOW Then
                                 strWireName = ZPX(lFZPX).Wire.Name
                             Else
                                 strWireName = Trim(ZPX(lFZPX).Cable.Name) & ZPX(lFZPX).Cable.Section
@@ -149,7 +149,7 @@ Partial Public Class frmSelect
                         Case 2
                             lFZPX = GX(lBeTransID).ZPXID
                             Dim strWireName As String
-                            If ZPX(lFZPX).WireType = 1 Then
+                            If ZPX(lFZPX).WireType = WIRETYPE_LOW Then
                                 strWireName = ZPX(lFZPX).Wire.Name
                             Else
                                 strWireName = Trim(ZPX(lFZPX).Cable.Name) & ZPX(lFZPX).Cable.Section
@@ -164,7 +164,7 @@ Partial Public Class frmSelect
 
                             lFZPX = GX(FPX(lBeTransID).GXID).ZPXID
                             Dim strWireName As String
-                            If ZPX(lFZPX).WireType = 1 Then
+                            If ZPX(lFZPX).WireType = WIRETYPE_LOW Then
                                 strWireName = ZPX(lFZPX).Wire.Name
                             Else
                                 strWireName = Trim(ZPX(lFZPX).Cable.Name) & ZPX(lFZPX).Cable.Section
@@ -178,7 +178,7 @@ Partial Public Class frmSelect
                         Case 4
                             lFZPX = GX(FPX(EG(lBeTransID).FPXID).GXID).ZPXID
                             Dim strWireName As String
-                            If ZPX(lFZPX).WireType = 1 Then
+                            If ZPX(lFZPX).WireType = WIRETYPE_LOW Then
                                 strWireName = ZPX(lFZPX).Wire.Name
                             Else
                                 strWireName = Trim(ZPX(lFZPX).Cable.Name) & ZPX(lFZPX).Cable.Section
@@ -200,7 +200,7 @@ Partial Public Class frmSelect
                         Case 5
                             lFZPX = GX(FPX(EG(lBeTransID).FPXID).GXID).ZPXID
                             Dim strWireName As String
-                            If ZPX(lFZPX).WireType = 1 Then
+                            If ZPX(lFZPX).WireType = WIRETYPE_LOW Then
                                 strWireName = ZPX(lFZPX).Wire.Name
                             Else
                                 strWireName = Trim(ZPX(lFZPX).Cable.Name) & ZPX(lFZPX).Cable.Section
@@ -229,24 +229,24 @@ Partial Public Class frmSelect
                     tmpID = WireAreaFindID(x) '判断输入的截面是否规范
                     Select Case ID
                         Case 1
-                            If ZPX(lBeTransID).WireType = 1 Then
+                            If ZPX(lBeTransID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(1, 1, ZPX(lBeTransID).Wire.Area, X1, x2)
                             End If
                         Case 2
-                            If GX(lBeTransID).WireType = 1 Then
+                            If GX(lBeTransID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(GX(lBeTransID).VType, GX(lBeTransID).VType, GX(lBeTransID).Wire.Area, X1, x2)
                             End If
                         Case 3
-                            If FPX(lBeTransID).WireType = 1 Then
+                            If FPX(lBeTransID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(FPX(lBeTransID).VType, FPX(lBeTransID).VType, FPX(lBeTransID).Wire.Area, X1, x2)
                             End If
                         Case 4
 
-                            If FPX(EG(lBeTransID).FPXID).WireType = 1 Then
+                            If FPX(EG(lBeTransID).FPXID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(2, 2, EG(lBeTransID).FWire.Area, X1, x2)
                             End If
                         Case 5
-                            If EG(lBeTransID).WireType = 1 Then
+                            If EG(lBeTransID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(EG(lBeTransID).Device.Type, EG(lBeTransID).Device.VType, EG(lBeTransID).Wire.Area, X1, x2)
                             End If
                     End Select
@@ -277,23 +277,23 @@ Partial Public Class frmSelect
                     tmpID = WireAreaFindID(X1)
                     Select Case ID
                         Case 1
-                            If ZPX(lBeTransID).WireType = 1 Then
+                            If ZPX(lBeTransID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(1, 1, ZPX(lBeTransID).Wire.Area, x, x2)
                             End If
                         Case 2
-                            If GX(lBeTransID).WireType = 1 Then
+                            If GX(lBeTransID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(GX(lBeTransID).VType, GX(lBeTransID).VType, GX(lBeTransID).Wire.Area, x, x2)
                             End If
                         Case 3
-                            If FPX(lBeTransID).WireType = 1 Then
+                            If FPX(lBeTransID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(FPX(lBeTransID).VType, FPX(lBeTransID).VType, FPX(lBeTransID).Wire.Area, x, x2)
                             End If
                         Case 4
-                            If FPX(EG(lBeTransID).FPXID).WireType = 1 Then
+                            If FPX(EG(lBeTransID).FPXID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(2, 2, EG(lBeTransID).FWire.Area, x, x2)
                             End If
                         Case 5
-                            If EG(lBeTransID).WireType = 1 Then
+                            If EG(lBeTransID).WireType = WIRETYPE_LOW Then
                                 Call ChooseNPE(EG(lBeTransID).Device.Type, EG(lBeTransID).Device.VType, EG(lBeTransID).Wire.Area, x, x2)
                             End If
                     End Select

@@ -87,7 +87,7 @@ Partial Public Class frmSelect
                                 .SetRowCellValue(e.RowHandle, "fWireArea2", ZPX(lindex).PEArea)
                             Case 2
                                 IDv = GX(lindex).ZPXID
-                                If ZPX(IDv).WireType = 1 Then
+                                If ZPX(IDv).WireType = WIRETYPE_LOW Then
                                     sName = ZPX(IDv).Wire.Name
                                 Else
                                     sName = Trim(ZPX(IDv).Cable.Name) & ZPX(IDv).Cable.Section
@@ -115,7 +115,7 @@ Partial Public Class frmSelect
                                 .SetRowCellValue(e.RowHandle, "fWireArea2", GX(lindex).PEArea)
                             Case 3
                                 IDv = GX(FPX(lindex).GXID).ZPXID
-                                If ZPX(IDv).WireType = 1 Then
+                                If ZPX(IDv).WireType = WIRETYPE_LOW Then
                                     sName = ZPX(IDv).Wire.Name
                                 Else
                                     sName = Trim(ZPX(IDv).Cable.Name) & ZPX(IDv).Cable.Section
@@ -134,7 +134,7 @@ Partial Public Class frmSelect
                                 ' FPX to GX to ZPX, so every ID along that chain must be a valid
                                 ' index.
                                 IDv = GX(FPX(EG(lindex).FPXID).GXID).ZPXID
-                                If ZPX(IDv).WireType = 1 Then
+                                If ZPX(IDv).WireType = WIRETYPE_LOW Then
                                     sName = ZPX(IDv).Wire.Name
                                 Else
                                     sName = Trim(ZPX(IDv).Cable.Name) & ZPX(IDv).Cable.Section
@@ -161,7 +161,7 @@ Partial Public Class frmSelect
                                 .SetRowCellValue(e.RowHandle, "fWireArea2", EG(lindex).FPEArea)
                             Case 5
                                 IDv = GX(FPX(EG(lindex).FPXID).GXID).ZPXID
-                                If ZPX(IDv).WireType = 1 Then
+                                If ZPX(IDv).WireType = WIRETYPE_LOW Then
                                     sName = ZPX(IDv).Wire.Name
                                 Else
                                     sName = Trim(ZPX(IDv).Cable.Name) & ZPX(IDv).Cable.Section
@@ -183,7 +183,7 @@ Partial Public Class frmSelect
                                 ZPX(lindex).Cable = CableFind(strAuto)
                             Case 2
                                 IDv = GX(lindex).ZPXID
-                                If ZPX(IDv).WireType = 1 Then
+                                If ZPX(IDv).WireType = WIRETYPE_LOW Then
                                     sName = ZPX(IDv).Wire.Name
                                 Else
                                     sName = Trim(ZPX(IDv).Cable.Name) & ZPX(IDv).Cable.Section
@@ -197,7 +197,7 @@ Partial Public Class frmSelect
 
                             Case 3
                                 IDv = GX(FPX(lindex).GXID).ZPXID
-                                If ZPX(IDv).WireType = 1 Then
+                                If ZPX(IDv).WireType = WIRETYPE_LOW Then
                                     sName = ZPX(IDv).Wire.Name
                                 Else
                                     sName = Trim(ZPX(IDv).Cable.Name) & ZPX(IDv).Cable.Section
@@ -211,7 +211,7 @@ Partial Public Class frmSelect
 
                             Case 4
                                 IDv = GX(FPX(EG(lindex).FPXID).GXID).ZPXID
-                                If ZPX(IDv).WireType = 1 Then
+                                If ZPX(IDv).WireType = WIRETYPE_LOW Then
                                     sName = ZPX(IDv).Wire.Name
                                 Else
                                     sName = Trim(ZPX(IDv).Cable.Name) & ZPX(IDv).Cable.Section
@@ -230,7 +230,7 @@ Partial Public Class frmSelect
                                 End If
                             Case 5
                                 IDv = GX(FPX(EG(lindex).FPXID).GXID).ZPXID
-                                If ZPX(IDv).WireType = 1 Then
+                                If ZPX(IDv).WireType = WIRETYPE_LOW Then
                                     sName = ZPX(IDv).Wire.Name
                                 Else
                                     sName = Trim(ZPX(IDv).Cable.Name) & ZPX(IDv).Cable.Section
@@ -263,23 +263,23 @@ Partial Public Class frmSelect
                             ' earth) only for wire circuits. Otherwise both stay 0 and the check
                             ' below never warns.
                             Case 1
-                                If ZPX(lindex).WireType = 1 Then
+                                If ZPX(lindex).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(1, 1, ZPX(lindex).Wire.Area, tempA1, tempA2)
                                 End If
                             Case 2
-                                If GX(lindex).WireType = 1 Then
+                                If GX(lindex).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(GX(lindex).VType, GX(lindex).VType, GX(lindex).Wire.Area, tempA1, tempA2)
                                 End If
                             Case 3
-                                If FPX(lindex).WireType = 1 Then
+                                If FPX(lindex).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(FPX(lindex).VType, FPX(lindex).VType, FPX(lindex).Wire.Area, tempA1, tempA2)
                                 End If
                             Case 4
-                                If FPX(EG(lindex).FPXID).WireType = 1 Then
+                                If FPX(EG(lindex).FPXID).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(2, 2, EG(lindex).FWire.Area, tempA1, tempA2)
                                 End If
                             Case 5
-                                If EG(lindex).WireType = 1 Then
+                                If EG(lindex).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(EG(lindex).Device.Type, EG(lindex).Device.VType, EG(lindex).Wire.Area, tempA1, tempA2)
                                 End If
                         End Select
@@ -307,23 +307,23 @@ Partial Public Class frmSelect
                         Dim areaID As Short = WireAreaFindID(dblArea)
                         Select Case lType
                             Case 1
-                                If ZPX(lindex).WireType = 1 Then
+                                If ZPX(lindex).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(1, 1, ZPX(lindex).Wire.Area, tempA1, tempA2)
                                 End If
                             Case 2
-                                If GX(lindex).WireType = 1 Then
+                                If GX(lindex).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(GX(lindex).VType, GX(lindex).VType, GX(lindex).Wire.Area, tempA1, tempA2)
                                 End If
                             Case 3
-                                If FPX(lindex).WireType = 1 Then
+                                If FPX(lindex).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(FPX(lindex).VType, FPX(lindex).VType, FPX(lindex).Wire.Area, tempA1, tempA2)
                                 End If
                             Case 4
-                                If FPX(EG(lindex).FPXID).WireType = 1 Then
+                                If FPX(EG(lindex).FPXID).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(2, 2, EG(lindex).FWire.Area, tempA1, tempA2)
                                 End If
                             Case 5
-                                If EG(lindex).WireType = 1 Then
+                                If EG(lindex).WireType = WIRETYPE_LOW Then
                                     Call ChooseNPE(EG(lindex).Device.Type, EG(lindex).Device.VType, EG(lindex).Wire.Area, tempA1, tempA2)
                                 End If
                         End Select
