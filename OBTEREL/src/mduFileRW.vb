@@ -356,7 +356,7 @@ Module mduFileRW
             zpx1.TaoDia = iDef_Tao_Dia
             zpx1.SwiType = iDef_Swi_Type
             zpx1.CreClass = iDef_Cre_Class
-            If zpx1.WireType = 1 Then zpx1.WireCore_Type = iDef_Wire_Type Else zpx1.WireCore_Type = iDef_Cable_Type
+            If zpx1.WireType = WIRETYPE_LOW Then zpx1.WireCore_Type = iDef_Wire_Type Else zpx1.WireCore_Type = iDef_Cable_Type
             zpx1.CrePos = 1
 
             ZPX.Add(zpx1)
