@@ -172,7 +172,7 @@ Public Class PileFoundationReport
             WriteZW(mystr, False)
             ' Each header is padded to a fixed width. Text longer than its width gets no
             ' padding, so later columns shift right instead of being cut.
-            If LL - mystrlen > 0 Then WriteSpace(CShort(LL - mystrlen))
+            If LL - mystrlen > 0 Then WriteSpace(LL - mystrlen)
 
         Next J
         WriteZWL("", True)
@@ -219,7 +219,7 @@ Public Class PileFoundationReport
                 End If
                 LL = mystr.Length
                 WriteZW(mystr, False)
-                If mystrlen - LL > 0 Then WriteSpace(CShort(mystrlen - LL))
+                If mystrlen - LL > 0 Then WriteSpace(mystrlen - LL)
 
             Next nRowLie
             WriteZWL("", True)
@@ -272,7 +272,7 @@ Public Class PileFoundationReport
 
             mystrlen = mystr.Length
             WriteZW(mystr, False)
-            If LL - mystrlen > 0 Then WriteSpace(CShort(LL - mystrlen))
+            If LL - mystrlen > 0 Then WriteSpace(LL - mystrlen)
 
         Next J
         WriteZWL("", True)
@@ -321,7 +321,7 @@ Public Class PileFoundationReport
 
                 LL = mystr.Length
                 WriteZW(mystr, False)
-                If mystrlen - LL > 0 Then WriteSpace(CShort(mystrlen - LL))
+                If mystrlen - LL > 0 Then WriteSpace(mystrlen - LL)
 
             Next nRowLie
 
