@@ -90,7 +90,7 @@ namespace TXTextControl
         public RulerBar VerticalRulerBar { get; set; }
         public new BorderStyle BorderStyle
         {
-            get => (BorderStyle)(int)base.BorderStyle;
+            get => (BorderStyle)base.BorderStyle;
             set => base.BorderStyle = value == BorderStyle.None ? System.Windows.Forms.BorderStyle.None
                 : value == BorderStyle.Fixed3D ? System.Windows.Forms.BorderStyle.Fixed3D : System.Windows.Forms.BorderStyle.FixedSingle;
         }
