@@ -189,7 +189,7 @@ namespace WordAutomation
 
         public void Paste()
         {
-            bool empty = mode == Mode.Whole || (Doc().Body.Blocks.Count == 1 && ((object)doc.Body.Blocks[0] as Para)?.Length == 0);
+            bool empty = mode == Mode.Whole || (Doc().Body.Blocks.Count == 1 && (doc.Body.Blocks[0] as Para)?.Length == 0);
             if (mode == Mode.Whole) TypeText("");
             InsertBlocks(DocBody.CopyBlocks(Application.ClipBlocks), null);
             if (empty && Application.ClipRtf != null) doc.SourceRtf = Application.ClipRtf;
