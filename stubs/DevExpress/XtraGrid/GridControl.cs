@@ -62,7 +62,7 @@ namespace DevExpress.XtraGrid
                 BoundView = value is DataTable t ? new DataView(t)
                     : value is DataView dv ? new DataView(dv.Table, dv.RowFilter, dv.Sort, dv.RowStateFilter) : null;
                 view?.BeforeDataSourceChange(value);
-                base.DataSource = (object)BoundView ?? value;
+                base.DataSource = BoundView ?? value;
                 view?.AfterDataSourceChange();
             }
         }
