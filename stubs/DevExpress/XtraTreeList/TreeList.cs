@@ -540,8 +540,7 @@ namespace DevExpress.XtraTreeList
             // Only a node takes the focus: the grid's own rebinding (as when its form is disposed) passes
             // through no current row, which is no focus change of the tree.
             if (node == null || node == lastFocused) return;
-            var old = lastFocused;
-            BeforeFocusNode?.Invoke(this, new BeforeFocusNodeEventArgs(old, node));
+            BeforeFocusNode?.Invoke(this, new BeforeFocusNodeEventArgs(lastFocused, node));
             lastFocused = node;
             Invalidate();
             AfterFocusNode?.Invoke(this, new NodeEventArgs(node));
