@@ -30,11 +30,11 @@ Public Class SystemDatabaseTests
             Assert.Equal("+22", frm.LabValue(8).Text)
             Dim click = GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
             click.Invoke(frm.LabValue(8), {EventArgs.Empty})
-            Assert.Equal("+22", CStr(gstrReturnVal))
+            Assert.Equal("+22", gstrReturnVal)
         End Using
         Using frm As New frmParamTable11
             GetType(System.Windows.Forms.Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(frm.LabValue(68), {EventArgs.Empty})
-            Assert.Equal("9", CStr(gstrReturnVal))
+            Assert.Equal("9", gstrReturnVal)
         End Using
     End Sub
 
