@@ -79,7 +79,7 @@ Public Class RetainingWallFormulaWriter
         Call WriteZWL("", True)
         Call WriteZWL("", True)
         Call WriteSpace(16)
-        Call PowerBmp.Pow_InsertBmpFile(strPath + "bmp\JGJ2012_3.4.2-1.bmp", 100, 100, True, False)
+        Call PowerBmp.Pow_InsertBmpFile(strPath + "bmp\JGJ2012_3.4.2-3.bmp", 100, 100, True, False)
 
         Call SetDefault()
         Call WriteSpace(8)
@@ -275,7 +275,7 @@ Public Class RetainingWallFormulaWriter
         Call WriteZWL("", True)
         Call WriteSpace(16)
 
-        Call PowerBmp.Pow_InsertBmpFile(strPath + "bmp\JGJ2012_3.4.2-1.bmp", 100, 100, True, False)
+        Call PowerBmp.Pow_InsertBmpFile(strPath + "bmp\JGJ2012_3.4.2-3.bmp", 100, 100, True, False)
         Call SetDefault()
         Call WriteSpace(34)
         Call WriteZW("(公式2)", False)

@@ -134,5 +134,15 @@ Public Class BookTests
     Public Sub FormulaWriters()
         AssertBook(ShowBook(2), "水泥土墙规范计算公式")
         AssertBook(ShowBook(12), "挡土桩(墙)支撑规范计算公式")
+        ' 12 with only the active-pressure picture present: the two passive formulas still miss theirs
+        Dim n0, n1 As Integer
+        Dim strBmp As String = Path.Combine(Path.GetTempPath(), "vbtests002_12", "bmp")
+        If Directory.Exists(strBmp) Then Directory.Delete(strBmp, True)
+        ShowBook(12, nMsg:=n0)
+        Directory.CreateDirectory(strBmp)
+        Using b As New System.Drawing.Bitmap(4, 4) : b.Save(Path.Combine(strBmp, "JGJ2012_3.4.2-1.bmp")) : End Using
+        ShowBook(12, nMsg:=n1)
+        Directory.Delete(strBmp, True)
+        Assert.Equal(n0 - 2, n1)
     End Sub
 End Class
