@@ -556,7 +556,7 @@ Public Class Jsj_DoorJia
             Input(nFileNum, nMbrs)
             Input(nFileNum, fLength)
             .InsertString("每跨内的直角扣件" & Format(nMbrSpace, "###0") & "个，", False)
-            .InsertString("旋转扣件" & Format(nMbrSpace, "###0") & "个，", False)
+            .InsertString("旋转扣件" & Format(nMbrStep, "###0") & "个，", False)
             .InsertString("每米高的钢管重为" & Format(fLength, "###0.000") & "kN/m；", False)
             .InsertLineString("", False)
             WriteSpace(12, False)

@@ -216,6 +216,35 @@ Public Class BookTests
         frmBk.Close()
     End Sub
 
+    ' Gives the text of the book that the writer's Write_Jing_Book writes into a new book window
+    ' from a CAL_XXXX.DAT holding strValues, one a line, in a folder of its own.
+    Private Shared Function WriteJingBook(writer As Object, strValues As IEnumerable(Of String)) As String
+        Dim strWork As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N")) & Path.DirectorySeparatorChar
+        Directory.CreateDirectory(strWork)
+        File.WriteAllLines(strWork & "CAL_XXXX.DAT", strValues)
+        app = New App1
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        frmBk = New frmBook
+        frmBk.InitFormat()
+        writer.Write_Jing_Book(app.path & "\", strWork)
+        Dim strBook As String = frmBk.frmBookOut.Text
+        frmBk.Dispose()
+        Directory.Delete(strWork, True)
+        Return strBook
+    End Function
+
+    ' After its 16 parameters and 59 load values, the door-frame book reads 4 right-angle and 2
+    ' swivel fasteners a span, their weights, the height and the result, and prints each count.
+    <Fact>
+    Public Sub DoorFrameBookPrintsTheSwivelFastenerCount()
+        PlaceRunTimePictures()
+        Dim strBook As String = WriteJingBook(New Jsj_DoorJia, Enumerable.Repeat("1", 16 + 59).
+            Concat({"4", "2", "0.0135", "0.0145", "1.95", "0.043"}).Concat(Enumerable.Repeat("1", 500)))
+        Assert.Contains("每跨内的直角扣件4个，旋转扣件2个，", strBook)
+        Assert.Contains("(4×0.014+2×0.015)/1.950=0.043kN/m", strBook)
+    End Sub
+
     ' A 2 m × 2 m footing is four 1 m × 1 m corner rectangles: at z = 1 m the corner
     ' coefficient is read at z/b = 1 (0.2252), and the layered sum stops at 4 m with 36.36 mm.
     <Fact>
