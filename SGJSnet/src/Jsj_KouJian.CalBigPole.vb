@@ -372,13 +372,13 @@ Partial Public Class Jsj_KouJian
                             & Format(fV1, "###0.000") & "/" _
                             & Format(nLine + 1, "###0") & "=" _
                             & Format(fP2, "###0.000") & "kN/m", True, False)
+
+                WriteZWL_U_D("动力荷载为" & Format(m_dynamicLoad, "###0.00") & "kN/m#2#，动力系数为" & Format(m_dynamicCoeff, "###0.00") & "。", True, False)
             Else
                 WriteZWL_U_D("      活荷载标准值  Q=" & Format(fP1, "###0.000") & "×" _
                             & Format(fV1, "###0.000") & "/" _
                             & Format(nLine + 1, "###0") & "=" _
                             & Format(fP2, "###0.000") & "kN/m", True, False)
-
-                WriteZWL_U_D("动力荷载为" & Format(m_dynamicLoad, "###0.00") & "kN/m#2#，动力系数为" & Format(m_dynamicLoad, "###0.00") & "。", True, False)
             End If
 
             Input(nFileNum, fP1)

@@ -245,6 +245,24 @@ Public Class BookTests
         Assert.Contains("(4×0.014+2×0.015)/1.950=0.043kN/m", strBook)
     End Sub
 
+    ' Under the railway code (2) with a dynamic load, the fastener scaffold's big-bar section notes
+    ' the dynamic load and its coefficient, as its parameter section does.
+    <Fact>
+    Public Sub FastenerScaffoldBookNotesTheDynamicLoadOfTheRailwayCode()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "20023&1&P1&工程一"
+        Data.SetValue("扣件式动力荷载", "5", "")
+        Data.SetValue("扣件式动力荷载系数", "1.2", "")
+        ' the wall-tie section's choices, which it reads as whole numbers
+        For Each strKey As String In {"连墙件与架体扣件连接类型", "连墙件与结构扣件连接类型", "连墙件既拉又撑类型", "连墙件材料类型",
+                "连墙件自定义风荷载标准值", "连墙件螺栓数量", "连墙件连接方式", "连墙件预埋件锚筋个数", "连墙件风荷是否考虑"}
+            Data.SetValue(strKey, "0", "")
+        Next
+        Dim strBook As String = WriteJingBook(New Jsj_KouJian, {"1", "2"}.Concat(Enumerable.Repeat("1", 500)))
+        Assert.Contains("动力荷载为5.00kN/m2，动力系数为1.20。", strBook.Substring(strBook.IndexOf("一、大横杆的计算:")))
+    End Sub
+
     ' A 2 m × 2 m footing is four 1 m × 1 m corner rectangles: at z = 1 m the corner
     ' coefficient is read at z/b = 1 (0.2252), and the layered sum stops at 4 m with 36.36 mm.
     <Fact>
