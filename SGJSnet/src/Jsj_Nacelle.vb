@@ -123,7 +123,7 @@ Public Class Jsj_Nacelle
 
         ' Wk = W0·μs·μz.
         Wk1 = w1m * J_Us * M0Z '风荷载标准值
-        J_ws = Wk1 * L1 * Jsjg '吊篮风荷载
+        If Jsjfcf = 1 Then J_ws = Wk1 * L1 * Jsjg '吊篮风荷载
         J_Pp = j_q1 * L1 * Jsjk '竖向荷载值 
         ' Self weight plus live load is split evenly between the two hoist ropes.
         J_Ps = (Jsjz + Jsjg_g + J_Pp) / 2 '吊篮动力钢丝绳竖向荷载标准值
@@ -427,9 +427,11 @@ Public Class Jsj_Nacelle
         WriteZWL(String.Format("动荷载冲击系数为{0:f}。", (jsjqgz)))
         '
         WriteT2("二、 荷载计算")
-        WriteZWL(String.Format("风荷载标准值为 Wk=W0×Us×Uz ={0:f}×{1:f}×{2:f}={3:f}kN/m2。", w1m, J_Us, M0Z, Wk1))
-        WriteZWL(String.Format("吊篮风荷载为 Qwk=Wk×F={0:f}×{1:f}×{2:f}={3:f}kN。", Wk1, L1, Jsjg, J_ws))
-        WriteZWL(String.Format("　　其中F为吊篮受风面积。"))
+        If Jsjfcf = 1 Then
+            WriteZWL(String.Format("风荷载标准值为 Wk=W0×Us×Uz ={0:f}×{1:f}×{2:f}={3:f}kN/m2。", w1m, J_Us, M0Z, Wk1))
+            WriteZWL(String.Format("吊篮风荷载为 Qwk=Wk×F={0:f}×{1:f}×{2:f}={3:f}kN。", Wk1, L1, Jsjg, J_ws))
+            WriteZWL(String.Format("　　其中F为吊篮受风面积。"))
+        End If
         WriteZWL(String.Format("施工活荷载标准值为 Qk=q×l×b={0:f}×{1:f}×{2:f}={3:f}kN。", j_q1, L1, Jsjk, J_Pp))
         WriteZWL(String.Format("竖向荷载标准值为 Q1=(Gk+Qk)/2=({0:f}+{1:f}+{2:f})/2={3:f}kN。", Jsjz, Jsjg_g, J_Pp, J_Ps))
         WriteZWL(String.Format("　　其中Q1 - 吊篮动力钢丝绳竖向荷载标准值(kN)"))

@@ -157,8 +157,8 @@ Partial Public Class clsCalcuOutPut
         Swr = Pm
         ' Wk = W0 × μs × μz, e.g. 0.45 × 1.3 × 1.0 = 0.585 kN/m².
         GSwyWk = GSwy * Gh0 * Gh20
-        ' Wind acts on the length × height face, e.g. 0.585 × 6 × 1.2 = 4.212 kN.
-        Mhw = GSwyWk * ZH * Gtph
+        ' Wind, when 吊篮是否计算风载 is 1, acts on the length × height face, e.g. 0.585 × 6 × 1.2 = 4.212 kN.
+        If iWind = 1 Then Mhw = GSwyWk * ZH * Gtph
         ' Live load is spread over the plan area, length × width.
         Mks = GSW0 * ZH * GTB
         ' The vertical load is shared by the two hoist ropes, hence the halving; the wind load is
@@ -860,9 +860,11 @@ Partial Public Class clsCalcuOutPut
         wp.InsertLineString($"风荷载体型系数为{Gh0:f}，风荷载高度变化系数为{Gh20:f}。")
         wp.InsertLineString($"动荷载冲击系数为{Ng1:f}。")
         wp.WriteT2("二、 荷载计算")
-        wp.InsertLineString($"风荷载标准值为 Wk=W0×Us×Uz ={GSwy:f}×{Gh0:f}×{Gh20:f}={GSwyWk:f}kN/m2。")
-        wp.InsertLineString($"吊篮风荷载为 Qwk=Wk×F={GSwyWk:f}×{ZH:f}×{Gtph:f}={Mhw:f}kN。")
-        wp.InsertLineString($"　　其中F为吊篮受风面积。")
+        If iWind = 1 Then
+            wp.InsertLineString($"风荷载标准值为 Wk=W0×Us×Uz ={GSwy:f}×{Gh0:f}×{Gh20:f}={GSwyWk:f}kN/m2。")
+            wp.InsertLineString($"吊篮风荷载为 Qwk=Wk×F={GSwyWk:f}×{ZH:f}×{Gtph:f}={Mhw:f}kN。")
+            wp.InsertLineString($"　　其中F为吊篮受风面积。")
+        End If
         wp.InsertLineString($"施工活荷载标准值为 Qk=q×l×b={GSW0:f}×{ZH:f}×{GTB:f}={Mks:f}kN。")
         wp.InsertLineString($"竖向荷载标准值为 Q1=(Gk+Qk)/2=({Mw0:f}+{Mw:f}+{Mks:f})/2={Q1:f}kN。")
         wp.InsertLineString($"　　其中Q1 - 吊篮动力钢丝绳竖向荷载标准值(kN)")

@@ -263,6 +263,37 @@ Public Class BookTests
         Assert.Contains("动力荷载为5.00kN/m2，动力系数为1.20。", strBook.Substring(strBook.IndexOf("一、大横杆的计算:")))
     End Sub
 
+    ' A suspended platform 6 m long and 1.2 m high under 0.45 kN/m2 (μs 1.3, μz 1) takes 4.21 kN of
+    ' wind, which its ropes carry only when 吊篮是否计算风载 is 1.
+    <Fact>
+    Public Sub SuspendedPlatformBookLeavesTheWindOutWhenNotComputed()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "14003&1&P1&工程一"
+        For Each kv As String() In {({"吊篮计算形式", "0"}), ({"横梁前端拉结形式", "0"}), ({"动荷载冲击系数", "2"}), ({"吊篮计算吊篮长", "6"}),
+                ({"吊篮计算吊篮宽", "0.7"}), ({"吊篮计算吊篮高", "1.2"}), ({"吊篮前支架长度", "1.3"}), ({"吊篮后支架长度", "4.7"}), ({"吊篮锚固类型", "0"}),
+                ({"吊篮配重重量", "10"}), ({"吊篮悬挂横梁型钢类型", "3"}), ({"吊篮方钢管截面长", "100"}), ({"吊篮方钢管截面宽", "50"}),
+                ({"吊篮方钢管截面厚", "4"}), ({"吊篮钢丝绳直径s", "8.3"}), ({"吊篮公称抗拉强度s", "1670"}), ({"吊篮不均匀系数", "0.8"}),
+                ({"吊篮单榀挑架钢丝绳数量", "2"}), ({"吊篮自重", "5"}), ({"吊篮钢丝绳自重", "1"}), ({"吊篮悬挑梁自重", "0.5"}),
+                ({"吊篮均布荷载", "1"}), ({"吊篮基本风压", "0.45"}), ({"吊篮是否计算风载", "0"}), ({"吊篮风荷载高度变化系数", "1"}),
+                ({"吊篮风荷载体型系数", "1.3"})}
+            Data.SetValue(kv(0), kv(1), "")
+        Next
+        app = New App1
+        MdiMain.frmM = Nothing
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        blnWordBook = True
+        gclsOutPut = New clsOutPut
+        Using frm As New Form
+            frm.Name = "frmNacelle"
+            gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 392, frm)
+        End Using
+
+        Assert.Contains("水平荷载标准值为 Q2=Qwk/2=0.00/2=0.00kN。", frmBk.frmBookOut.Text)
+        frmBk.Close()
+    End Sub
+
     ' A 2 m × 2 m footing is four 1 m × 1 m corner rectangles: at z = 1 m the corner
     ' coefficient is read at z/b = 1 (0.2252), and the layered sum stops at 4 m with 36.36 mm.
     <Fact>
