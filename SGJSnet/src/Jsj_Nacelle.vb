@@ -620,7 +620,7 @@ Public Class Jsj_Nacelle
                 End If
                 WriteZWL("悬挂机构横梁轴心抗压强度验算：")
                 WriteZWL_U_D(String.Format("    横梁受轴向压力为 "))
-                WriteZWL_U_D(String.Format("        N=T×(cosα&1&+cosα&2&)={0:f}×({1:f}+{2:f}) = {3:f}kN", J_Pk, J_N4, J_N3, J_N1))
+                WriteZWL_U_D(String.Format("        N=T×(cosα&1&+cosα&2&)={0:f}×({1:f}+{2:f}) = {3:f}kN", J_N2, J_N4, J_N3, J_N1))
                 WriteZWL_U_D(String.Format("    长细比 λ=L/i = {0:f}×1000/({1:f}×10) = {2:f}", L2, Jm10, Jm5))
                 WriteZWL_U_D(String.Format("    查表得 φ= {0:f}", J_Fai3))
                 WriteZWL_U_D(String.Format("    压杆抗压强度 σ= N/φA = {0:f}×10#3#/({1:f}×{2:f}×10#2#) = {3:f}N/mm#2#", J_N1, J_Fai3, Jm11, J_SGQ))

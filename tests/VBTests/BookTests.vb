@@ -264,13 +264,15 @@ Public Class BookTests
     End Sub
 
     ' A suspended platform 6 m long and 1.2 m high under 0.45 kN/m2 (μs 1.3, μz 1) takes 4.21 kN of
-    ' wind, which its ropes carry only when 吊篮是否计算风载 is 1.
+    ' wind, which its ropes carry only when 吊篮是否计算风载 is 1. On an outrigger frame tied at two
+    ' points, both tie ropes carry T = Q0/(sinα1+sinα2) = 10.2/(0.76+0.92) = 6.10 kN.
     <Fact>
     Public Sub SuspendedPlatformBookLeavesTheWindOutWhenNotComputed()
         PlaceRunTimePictures()
         ReDim Data.mstrdata(0)
         Data.CurSubPro = "14003&1&P1&工程一"
-        For Each kv As String() In {({"吊篮计算形式", "0"}), ({"横梁前端拉结形式", "0"}), ({"动荷载冲击系数", "2"}), ({"吊篮计算吊篮长", "6"}),
+        For Each kv As String() In {({"吊篮计算形式", "1"}), ({"横梁前端拉结形式", "1"}), ({"横梁至前支架上支点的高度", "1.5"}),
+                ({"吊篮前支架至第二拉结点距离", "0.65"}), ({"动荷载冲击系数", "2"}), ({"吊篮计算吊篮长", "6"}),
                 ({"吊篮计算吊篮宽", "0.7"}), ({"吊篮计算吊篮高", "1.2"}), ({"吊篮前支架长度", "1.3"}), ({"吊篮后支架长度", "4.7"}), ({"吊篮锚固类型", "0"}),
                 ({"吊篮配重重量", "10"}), ({"吊篮悬挂横梁型钢类型", "3"}), ({"吊篮方钢管截面长", "100"}), ({"吊篮方钢管截面宽", "50"}),
                 ({"吊篮方钢管截面厚", "4"}), ({"吊篮钢丝绳直径s", "8.3"}), ({"吊篮公称抗拉强度s", "1670"}), ({"吊篮不均匀系数", "0.8"}),
@@ -291,6 +293,7 @@ Public Class BookTests
         End Using
 
         Assert.Contains("水平荷载标准值为 Q2=Qwk/2=0.00/2=0.00kN。", frmBk.frmBookOut.Text)
+        Assert.Contains("N=T×(cosα1+cosα2)=6.10×(", frmBk.frmBookOut.Text)
         frmBk.Close()
     End Sub
 
