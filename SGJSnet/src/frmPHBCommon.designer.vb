@@ -63,42 +63,42 @@ Partial Class frmPHBCommon
     Friend WithEvents PanelControl8 As DevExpress.XtraEditors.PanelControl
     Friend WithEvents Label32 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ComboBoxEdit2 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ComboBoxEdit3 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ComboBoxEdit4 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents CheckEdit1 As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents CheckEdit2 As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents CheckEdit3 As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents CheckEdit4 As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents ComboBoxEdit5 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ComboBoxEdit8 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ComboBoxEdit7 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ComboBoxEdit6 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ComboBoxEdit9 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ComboBoxEdit10 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents TextEdit4 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TextEdit3 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TextEdit2 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TextEdit1 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TextEdit5 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TextEdit7 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TextEdit6 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TextEdit8 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents ComboBoxEdit11 As DevExpress.XtraEditors.ComboBoxEdit
-    Friend WithEvents ButtonEdit1 As DevExpress.XtraEditors.ButtonEdit
-    Friend WithEvents ButtonEdit2 As DevExpress.XtraEditors.ButtonEdit
-    Friend WithEvents ButtonEdit4 As DevExpress.XtraEditors.ButtonEdit
-    Friend WithEvents ButtonEdit3 As DevExpress.XtraEditors.ButtonEdit
-    Friend WithEvents ButtonEdit7 As DevExpress.XtraEditors.ButtonEdit
-    Friend WithEvents RadioGroup1 As DevExpress.XtraEditors.RadioGroup
-    Friend WithEvents TextEdit11 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TextEdit10 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents TextEdit9 As DevExpress.XtraEditors.TextEdit
-    Friend WithEvents CheckEdit8 As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents CheckEdit7 As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents CheckEdit6 As DevExpress.XtraEditors.CheckEdit
-    Friend WithEvents CheckEdit5 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents ComboBoxEdit1 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit2 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit3 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit4 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents CheckEdit1 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents CheckEdit2 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents CheckEdit3 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents CheckEdit4 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents ComboBoxEdit5 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit8 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit7 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit6 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit9 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ComboBoxEdit10 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents TextEdit4 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit3 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit2 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit1 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit5 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit7 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit6 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit8 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents ComboBoxEdit11 As DevExpress.XtraEditors.ComboBoxEdit
+    Public WithEvents ButtonEdit1 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents ButtonEdit2 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents ButtonEdit4 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents ButtonEdit3 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents ButtonEdit7 As DevExpress.XtraEditors.ButtonEdit
+    Public WithEvents RadioGroup1 As DevExpress.XtraEditors.RadioGroup
+    Public WithEvents TextEdit11 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit10 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit9 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents CheckEdit8 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents CheckEdit7 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents CheckEdit6 As DevExpress.XtraEditors.CheckEdit
+    Public WithEvents CheckEdit5 As DevExpress.XtraEditors.CheckEdit
     Friend WithEvents PopupContainerEdit1 As DevExpress.XtraEditors.PopupContainerEdit
     Friend WithEvents PopupContainerControl1 As DevExpress.XtraEditors.PopupContainerControl
     Friend WithEvents Label33 As System.Windows.Forms.Label
@@ -108,9 +108,9 @@ Partial Class frmPHBCommon
     Friend WithEvents PopupContainerControl3 As DevExpress.XtraEditors.PopupContainerControl
     Friend WithEvents Label35 As System.Windows.Forms.Label
     Friend WithEvents PictureEdit1 As DevExpress.XtraEditors.PictureEdit
-    Friend WithEvents PopupContainerEdit3 As DevExpress.XtraEditors.PopupContainerEdit
-    Friend WithEvents PopupContainerEdit4 As DevExpress.XtraEditors.PopupContainerEdit
+    Public WithEvents PopupContainerEdit3 As DevExpress.XtraEditors.PopupContainerEdit
+    Public WithEvents PopupContainerEdit4 As DevExpress.XtraEditors.PopupContainerEdit
     Friend WithEvents PopupContainerControl4 As DevExpress.XtraEditors.PopupContainerControl
     Friend WithEvents Label36 As System.Windows.Forms.Label
-    Friend WithEvents TextEdit12 As DevExpress.XtraEditors.TextEdit
+    Public WithEvents TextEdit12 As DevExpress.XtraEditors.TextEdit
 End Class

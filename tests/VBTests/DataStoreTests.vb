@@ -55,4 +55,20 @@ Public Class DataStoreTests
         End Using
     End Sub
 
+    ' The mix-design form is saved (Data reaches its controls late-bound, so they are Public), the
+    ' stone type from its stone combo and the sand type from its sand combo.
+    <Fact>
+    Public Sub MixDesignFormSavesItsStoneType()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = ItemA
+        Using frm As New frmPHBCommon
+            frm.ComboBoxEdit3.Text = "中砂"
+            frm.ComboBoxEdit4.Text = "碎石"
+            frm.TextEdit7.Text = "0"
+            Data.UpdateData(True, frm)
+            Assert.Equal("碎石", Data.getdata(Data.FindValue("石子类型", "")))
+            Assert.Equal("中砂", Data.getdata(Data.FindValue("砂类型", "")))
+        End Using
+    End Sub
+
 End Class
