@@ -25,6 +25,7 @@ Module mduCaculate
         For lModIndex = 0 To iCur_Num_GX - 1
             With GX(lModIndex)
                 .Switch = New dSwitch
+                .Creep_Prot = New dCreep_Prot
                 .Wire = New dWire
                 .Cable = New dCable
                 .PEArea = 0

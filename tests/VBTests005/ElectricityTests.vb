@@ -87,6 +87,19 @@ Public Class ElectricityTests
         Dbcon.Close()
     End Sub
 
+    ' Protection class 2 gives the trunk line a leakage protector; back at class 1 a new run drops it.
+    <Fact>
+    Public Sub RerunAfterClassChangeDropsTheTrunkProtector()
+        NewSite(1)
+        ZPX(0).CreClass = 2
+        InitCal()
+        Assert.NotEqual("未选择", GX(0).Creep_Prot.Name)
+        ZPX(0).CreClass = 1
+        InitCal()
+        Assert.Equal("未选择", GX(0).Creep_Prot.Name)
+        Dbcon.Close()
+    End Sub
+
     <Fact>
     Public Sub ReportCarriesCurrentBreakerAndCable()
         Dim strDir As String = NewSite(1)
