@@ -383,6 +383,27 @@ Public Class ElectricityJobsTests
         Dbcon.Close()
     End Sub
 
+    ' 复制节点 on the second main box, 粘贴节点 on the first: the copy goes between them, and it
+    ' carries the second box's line, not the first's.
+    <Fact>
+    Public Sub PastingAMainBoxBeforeItsSourceCopiesItsLines()
+        ElectricityTests.NewSite(2)
+        ZPX.Add(New dZPX With {.Name = "总配箱2", .Num_GX = 1, .Kx = 0.7, .Len_Renamed = 20, .WireType = 2, .WireCore_Type = 1, .CableFS_Type = 1,
+                                .WireFS_Type = 1, .WireInsuType = 1, .CableInsuType = 1, .TaoDia = 50, .SwiType = 2, .CreClass = 1, .CrePos = 1})
+        ZPX(0).Num_GX = 1
+        GX(1).ZPXID = 1
+        TreeNode_Refresh()
+        Main.sCopyKey = "ZPX1"
+        GetType(MDIMain).GetField("curNode", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Main, Main.trnNode.Nodes.Find("ZPX0", True).Single())
+        RunAnswering(Sub() Invoke(Main, "ContextPasteNode_Click", EventArgs.Empty), Press(DialogResult.Yes))
+
+        Assert.Equal({"总配箱1", "总配箱3", "总配箱2"}, ZPX.Select(Function(z) z.Name))
+        Assert.Equal({0, 2, 1}, GX.Select(Function(g) CInt(g.ZPXID)))
+        Assert.Equal(2, FPX(2).GXID)
+        Assert.Equal("干线3", Main.trnNode.Nodes.Find("ZPX1", True).Single().Nodes("GX2").Text)
+        Dbcon.Close()
+    End Sub
+
     ' 粘贴节点 selects the pasted line, and 删除【干线2】 right after deletes that line alone.
     <Fact>
     Public Sub DeletingRightAfterAPasteDeletesThePastedLine()
