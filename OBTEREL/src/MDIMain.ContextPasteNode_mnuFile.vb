@@ -112,6 +112,7 @@ Partial Public Class MDIMain
             tmpZPX.TaoDia = mduData.ZPX(sID).TaoDia
             tmpZPX.SwiType = mduData.ZPX(sID).SwiType
             tmpZPX.CreClass = mduData.ZPX(sID).CreClass
+            tmpZPX.CrePos = mduData.ZPX(sID).CrePos
 
 
             If ccNod.Name.StartsWith("ZPX") Then

@@ -384,7 +384,7 @@ Public Class ElectricityJobsTests
     End Sub
 
     ' 复制节点 on the second main box, 粘贴节点 on the first: the copy goes between them, and it
-    ' carries the second box's line, not the first's.
+    ' carries the second box's line, not the first's, and its protector position.
     <Fact>
     Public Sub PastingAMainBoxBeforeItsSourceCopiesItsLines()
         ElectricityTests.NewSite(2)
@@ -398,6 +398,7 @@ Public Class ElectricityJobsTests
         RunAnswering(Sub() Invoke(Main, "ContextPasteNode_Click", EventArgs.Empty), Press(DialogResult.Yes))
 
         Assert.Equal({"总配箱1", "总配箱3", "总配箱2"}, ZPX.Select(Function(z) z.Name))
+        Assert.Equal(1, ZPX(1).CrePos)
         Assert.Equal({0, 2, 1}, GX.Select(Function(g) CInt(g.ZPXID)))
         Assert.Equal(2, FPX(2).GXID)
         Assert.Equal("干线3", Main.trnNode.Nodes.Find("ZPX1", True).Single().Nodes("GX2").Text)
