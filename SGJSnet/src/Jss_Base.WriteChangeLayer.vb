@@ -42,32 +42,32 @@ Partial Public Class Jss_Base
         Dim gammaw As Double
         Dim zsc As Double
         Dim bqd2 As Boolean
-        Pb1 = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法上部结构传至基础顶面的竖向力", "")).strValue)
-        fai = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基底以上填土的平均重度", "")).strValue)
-        fab = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础与填土的平均重度", "")).strValue)
-        lb = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础截面长度", "")).strValue)
-        b = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础截面宽度", "")).strValue)
-        d1 = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础埋深", "")).strValue)
-        dd2 = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基底以下的下水标高", "")).strValue)
-        fak1 = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法垫层土的承载力特征值", "")).strValue)
-        pck = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法垫层底面处地基承载力特征值", "")).strValue)
+        Pb1 = c2dbl(Data.getdata(Data.FindValue("换填垫层法上部结构传至基础顶面的竖向力", "")))
+        fai = c2dbl(Data.getdata(Data.FindValue("换填垫层法基底以上填土的平均重度", "")))
+        fab = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础与填土的平均重度", "")))
+        lb = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础截面长度", "")))
+        b = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础截面宽度", "")))
+        d1 = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础埋深", "")))
+        dd2 = c2dbl(Data.getdata(Data.FindValue("换填垫层法基底以下的下水标高", "")))
+        fak1 = c2dbl(Data.getdata(Data.FindValue("换填垫层法垫层土的承载力特征值", "")))
+        pck = c2dbl(Data.getdata(Data.FindValue("换填垫层法垫层底面处地基承载力特征值", "")))
         ' CInt on the stored text throws if the field is empty or not numeric.
-        pdtype = CInt(Data.mstrdata(Data.FindValue("换填垫层法基础类型", "")).strValue) '0--- 代表条形，1---矩形
-        pztype = CInt(Data.mstrdata(Data.FindValue("换填垫层法垫层材料类型", "")).strValue) '0--砂石、粉质、灰土 1--粉煤灰 2---矿渣
-        hs1 = Data.mstrdata(Data.FindValue("土层参数表土层的厚度", "")).strValue
-        fab1 = Data.mstrdata(Data.FindValue("土层参数表土层的重度", "")).strValue
-        Es1 = Data.mstrdata(Data.FindValue("土层参数表土层的压缩模量", "")).strValue
+        pdtype = CInt(Data.getdata(Data.FindValue("换填垫层法基础类型", ""))) '0--- 代表条形，1---矩形
+        pztype = CInt(Data.getdata(Data.FindValue("换填垫层法垫层材料类型", ""))) '0--砂石、粉质、灰土 1--粉煤灰 2---矿渣
+        hs1 = Data.getdata(Data.FindValue("土层参数表土层的厚度", ""))
+        fab1 = Data.getdata(Data.FindValue("土层参数表土层的重度", ""))
+        Es1 = Data.getdata(Data.FindValue("土层参数表土层的压缩模量", ""))
 
-        eata_0 = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础埋深对地基承载力的修正系数", "")).strValue)
-        eata_b = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础宽度对地基承载力的修正系数", "")).strValue)
-        slz = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法沉降垫层厚度", "")).strValue)
-        Esz = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法垫层压的缩模量", "")).strValue)
-        gammaz = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法垫层重度", "")).strValue)
+        eata_0 = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础埋深对地基承载力的修正系数", "")))
+        eata_b = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础宽度对地基承载力的修正系数", "")))
+        slz = c2dbl(Data.getdata(Data.FindValue("换填垫层法沉降垫层厚度", "")))
+        Esz = c2dbl(Data.getdata(Data.FindValue("换填垫层法垫层压的缩模量", "")))
+        gammaz = c2dbl(Data.getdata(Data.FindValue("换填垫层法垫层重度", "")))
 
         ' Implicit string-to-Boolean conversion: text that is neither True/False nor numeric
         ' throws InvalidCastException. D is only printed when this is set.
-        bxlj = Data.mstrdata(Data.FindValue("换填垫层法是否考虑相邻基础影响", "")).strValue
-        D = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法相邻基础的距离", "")).strValue)
+        bxlj = Data.getdata(Data.FindValue("换填垫层法是否考虑相邻基础影响", ""))
+        D = c2dbl(Data.getdata(Data.FindValue("换填垫层法相邻基础的距离", "")))
 
         '算第几层垫层
         Dim Cn As Double
