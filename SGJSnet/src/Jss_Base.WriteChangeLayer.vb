@@ -359,7 +359,7 @@ Partial Public Class Jss_Base
         For I As Integer = 1 To getNumStr(hs1, ",")
             Cn += GetSubStr(hs1, I, ",")
             If (Cn < slz) Then
-                zysj = zysj + GetSubStr(hs1, I, ",") + "×" + GetSubStr(fab1, I, ",")
+                zysj = zysj + If(zysj = "", "", "+") + GetSubStr(hs1, I, ",") + "×" + GetSubStr(fab1, I, ",")
             Else
                 If (zysj <> "") Then
                     zysj = CStr(fai) & "×" & CStr(d1) & "+" & zysj & "+" & CStr(slz - (Cn - c2dbl(GetSubStr(hs1, I, ",")))) & "×" & CStr(c2dbl(GetSubStr(fab1, I, ",")))
