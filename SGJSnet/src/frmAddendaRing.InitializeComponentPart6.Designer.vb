@@ -801,7 +801,7 @@ Partial Class frmAddendaRing
         Me._LabValue1_369.Size = New System.Drawing.Size(40, 12)
         Me._LabValue1_369.TabIndex = 431
         Me._LabValue1_369.Tag = "1"
-        Me._LabValue1_369.Text = "156.0"
+        Me._LabValue1_369.Text = "197.5"
         Me._LabValue1_368.AutoSize = True
         Me._LabValue1_368.BackColor = System.Drawing.SystemColors.Control
         Me._LabValue1_368.Cursor = System.Windows.Forms.Cursors.Default
@@ -812,7 +812,7 @@ Partial Class frmAddendaRing
         Me._LabValue1_368.Size = New System.Drawing.Size(40, 12)
         Me._LabValue1_368.TabIndex = 430
         Me._LabValue1_368.Tag = "1"
-        Me._LabValue1_368.Text = "104.8"
+        Me._LabValue1_368.Text = "132.7"
         Me._LabValue1_367.AutoSize = True
         Me._LabValue1_367.BackColor = System.Drawing.SystemColors.Control
         Me._LabValue1_367.Cursor = System.Windows.Forms.Cursors.Default
@@ -823,7 +823,7 @@ Partial Class frmAddendaRing
         Me._LabValue1_367.Size = New System.Drawing.Size(47, 12)
         Me._LabValue1_367.TabIndex = 429
         Me._LabValue1_367.Tag = "1"
-        Me._LabValue1_367.Text = "111.53"
+        Me._LabValue1_367.Text = "141.16"
         Me._LabValue1_366.AutoSize = True
         Me._LabValue1_366.BackColor = System.Drawing.SystemColors.Control
         Me._LabValue1_366.Cursor = System.Windows.Forms.Cursors.Default

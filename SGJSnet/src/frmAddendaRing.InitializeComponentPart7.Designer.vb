@@ -37,7 +37,7 @@ Partial Class frmAddendaRing
         _LabValue1_364.Size = New System.Drawing.Size(33, 12)
         _LabValue1_364.TabIndex = 426
         _LabValue1_364.Tag = "1"
-        _LabValue1_364.Text = "12.8"
+        _LabValue1_364.Text = "16.2"
         '
         '_LabValue1_363
         '
@@ -51,7 +51,7 @@ Partial Class frmAddendaRing
         _LabValue1_363.Size = New System.Drawing.Size(33, 12)
         _LabValue1_363.TabIndex = 425
         _LabValue1_363.Tag = "1"
-        _LabValue1_363.Text = "16.0"
+        _LabValue1_363.Text = "20.2"
         '
         '_LabValue1_362
         '
@@ -65,7 +65,7 @@ Partial Class frmAddendaRing
         _LabValue1_362.Size = New System.Drawing.Size(33, 12)
         _LabValue1_362.TabIndex = 424
         _LabValue1_362.Tag = "1"
-        _LabValue1_362.Text = "25.6"
+        _LabValue1_362.Text = "32.4"
         '
         '_LabValue1_361
         '
@@ -79,7 +79,7 @@ Partial Class frmAddendaRing
         _LabValue1_361.Size = New System.Drawing.Size(33, 12)
         _LabValue1_361.TabIndex = 423
         _LabValue1_361.Tag = "1"
-        _LabValue1_361.Text = "36.6"
+        _LabValue1_361.Text = "46.3"
         '
         '_LabValue1_360
         '
@@ -93,7 +93,7 @@ Partial Class frmAddendaRing
         _LabValue1_360.Size = New System.Drawing.Size(40, 12)
         _LabValue1_360.TabIndex = 422
         _LabValue1_360.Tag = "1"
-        _LabValue1_360.Text = "127.9"
+        _LabValue1_360.Text = "162.0"
         '
         '_LabValue1_359
         '

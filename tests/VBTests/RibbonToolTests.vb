@@ -101,6 +101,9 @@ Public Class RibbonToolTests
                                           Application.DoEvents()
                                           Assert.Equal("钢丝绳容许拉力及安全系数", dlg.Text)
                                           Assert.Contains("缆风绳 K=3.5", dlg.refBook.Text)
+                                          ' 6×37+1, the 19.5mm rope of 0.9mm wires (K=8: 20.2kN, as in the page's own example).
+                                          Assert.Equal({"141.16", "132.7", "197.5", "162.0", "46.3", "32.4", "20.2", "16.2"},
+                                                       {dlg._LabValue1_367, dlg._LabValue1_368, dlg._LabValue1_369, dlg._LabValue1_360, dlg._LabValue1_361, dlg._LabValue1_362, dlg._LabValue1_363, dlg._LabValue1_364}.Select(Function(l) l.Text).ToArray())
                                       End Sub)
         WhileShown(Of frmAddendaRing)(Sub() MenuInterface.mnuInterface("10038"),
                                       Sub(dlg)
