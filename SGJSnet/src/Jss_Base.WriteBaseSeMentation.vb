@@ -85,20 +85,20 @@ Partial Public Class Jss_Base
                 IntChoose = CInt(Data.getdata(Data.FindValue("天然基础沉降是否考虑相邻基础影响", "")))
 
             Case 2
-                Db_Vk = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法上部结构传至基础顶面的竖向力", "")).strValue)
-                Db_Wqjkzl = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基底以上填土的平均重度", "")).strValue)
-                Db_zz = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础与填土的平均重度", "")).strValue)
-                Db_Ftzg = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础截面长度", "")).strValue)
-                Db_S = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础截面宽度", "")).strValue)
-                dblDcx = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基础埋深", "")).strValue)
-                dblDcy = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法相邻基础的距离", "")).strValue)
-                Db_Zxx = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法基底以下的下水标高", "")).strValue)
-                dblAk = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法垫层土的承载力特征值", "")).strValue)
-                dblZn = c2dbl(Data.mstrdata(Data.FindValue("换填垫层法沉降计算土层厚度", "")).strValue)
-                strZsxx = Data.mstrdata(Data.FindValue("换后土层参数表土层的厚度", "")).strValue
-                strZmj = Data.mstrdata(Data.FindValue("换后土层参数表土层的重度", "")).strValue
-                strTimehz = Data.mstrdata(Data.FindValue("换后土层参数表土层的压缩模量", "")).strValue
-                IntChoose = CInt(Data.mstrdata(Data.FindValue("换填垫层法是否考虑相邻基础影响", "")).strValue)
+                Db_Vk = c2dbl(Data.getdata(Data.FindValue("换填垫层法上部结构传至基础顶面的竖向力", "")))
+                Db_Wqjkzl = c2dbl(Data.getdata(Data.FindValue("换填垫层法基底以上填土的平均重度", "")))
+                Db_zz = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础与填土的平均重度", "")))
+                Db_Ftzg = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础截面长度", "")))
+                Db_S = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础截面宽度", "")))
+                dblDcx = c2dbl(Data.getdata(Data.FindValue("换填垫层法基础埋深", "")))
+                dblDcy = c2dbl(Data.getdata(Data.FindValue("换填垫层法相邻基础的距离", "")))
+                Db_Zxx = c2dbl(Data.getdata(Data.FindValue("换填垫层法基底以下的下水标高", "")))
+                dblAk = c2dbl(Data.getdata(Data.FindValue("换填垫层法垫层土的承载力特征值", "")))
+                dblZn = c2dbl(Data.getdata(Data.FindValue("换填垫层法沉降计算土层厚度", "")))
+                strZsxx = Data.getdata(Data.FindValue("换后土层参数表土层的厚度", ""))
+                strZmj = Data.getdata(Data.FindValue("换后土层参数表土层的重度", ""))
+                strTimehz = Data.getdata(Data.FindValue("换后土层参数表土层的压缩模量", ""))
+                IntChoose = CInt(Data.getdata(Data.FindValue("换填垫层法是否考虑相邻基础影响", "")))
         End Select
 
 

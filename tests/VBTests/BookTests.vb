@@ -328,6 +328,37 @@ Public Class BookTests
         frmBk.Close()
     End Sub
 
+    ' A 2.5 m cushion under layers of 1 m, 1 m and 3 m: the soil pressure at its base sums both
+    ' whole layers and half a metre of the third, 18×1.5+17+18+9.5 = 71.5 kPa.
+    <Fact>
+    Public Sub ReplacementCushionBookAddsEachLayerAboveItsBase()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "20101&1&P1&工程一"
+        For Each kv As String() In {({"换填垫层法上部结构传至基础顶面的竖向力", "200"}), ({"换填垫层法基底以上填土的平均重度", "18"}),
+                ({"换填垫层法基础与填土的平均重度", "20"}), ({"换填垫层法基础截面长度", "2"}), ({"换填垫层法基础截面宽度", "2"}),
+                ({"换填垫层法基础埋深", "1.5"}), ({"换填垫层法垫层土的承载力特征值", "150"}), ({"换填垫层法垫层底面处地基承载力特征值", "100"}),
+                ({"换填垫层法基础类型", "0"}), ({"换填垫层法垫层材料类型", "0"}), ({"换填垫层法沉降垫层厚度", "2.5"}),
+                ({"换填垫层法垫层压的缩模量", "20"}), ({"换填垫层法垫层重度", "19"}), ({"换填垫层法是否考虑相邻基础影响", "0"}),
+                ({"换填垫层法相邻基础的距离", "0"}), ({"换填垫层法沉降计算土层厚度", "1"}), ({"换填垫层法基底以下的下水标高", "0"}),
+                ({"换填垫层法基础埋深对地基承载力的修正系数", "1"}), ({"换填垫层法基础宽度对地基承载力的修正系数", "0"}),
+                ({"土层参数表土层的厚度", "1,1,3"}), ({"土层参数表土层的重度", "17,18,19"}), ({"土层参数表土层的压缩模量", "5,6,7"})}
+            Data.SetValue(kv(0), kv(1), "")
+        Next
+        app = New App1
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        frmBk = New frmBook
+        frmBk.InitFormat()
+        Using frm As New Form
+            frm.Name = "frmChangeLayerMethod"
+            Call New Jss_Base().WriteBook(app.path & "\", app.path & "\", frm)
+        End Using
+
+        Assert.Contains("=18×1.5+1×17+1×18+0.5×19=71.50kPa。", frmBk.frmBookOut.Text)
+        frmBk.Dispose()
+    End Sub
+
     <Fact>
     Public Sub SchemeDocxHoldsTheWritersHeadingsAndFigures()
         Dim w As New clsWordNewApp
