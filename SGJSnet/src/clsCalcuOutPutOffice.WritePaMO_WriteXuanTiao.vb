@@ -676,8 +676,8 @@ Partial Public Class clsCalcuOutPutOffice
         WordApp.InsertTemplateFile("501悬挑卸料平台.docx")
         WordApp.InsertTemplateFile("601.docx")
         WordApp.InsertTemplateFile("701.docx")
-        WordApp.InsertTemplateFile("801.doc")
-        WordApp.InsertTemplateFile("901.doc")
+        WordApp.InsertTemplateFile("801.docx")
+        WordApp.InsertTemplateFile("901.docx")
 
         WordApp.SetTitle3()
         WordApp.InsertLineString("施工详图：")
