@@ -1039,12 +1039,12 @@ Partial Public Class clsConcreteOutPut
             Call WriteT2("七. 混凝土配合比结论:", False)
 
             WriteSpaceEx(8, False)
-            Call WriteW("混凝土的基准配合比为: 水泥:砂:石子:水:粉煤灰=" & Format(c2dbl(GetSubStr(in_str, 10, ",")), "0") & ":" & Format(c2dbl(GetSubStr(in_str, 14, ",")), "0") & ":" & Format(c2dbl(GetSubStr(in_str, 13, ",")), "0") & ":" & Format(c2dbl(GetSubStr(in_str, 4, ",")), "0") & ":" & Format(c2dbl(GetSubStr(in_str, 9, ",")), "0"), True, True, True)
+            Call WriteW("混凝土的基准配合比为: 水泥:砂:石子:水:粉煤灰=" & Format(c2dbl(GetSubStr(in_str, 6, ",")), "0") & ":" & Format(c2dbl(GetSubStr(in_str, 8, ",")), "0") & ":" & Format(c2dbl(GetSubStr(in_str, 7, ",")), "0") & ":" & Format(c2dbl(GetSubStr(in_str, 4, ",")), "0") & ":" & Format(c2dbl(GetSubStr(in_str, 9, ",")), "0"), True, True, True)
 
             WriteSpaceEx(8, False)
             ' Each term is divided by the cement in field 6, the cement left after fly-ash
             ' replacement.
-            Call WriteW("或重量比为: 水泥:砂:石子:水:粉煤灰=" & Format(c2dbl(GetSubStr(in_str, 10, ",") / GetSubStr(in_str, 6, ",")), "0.00") & ":" & Format(c2dbl(GetSubStr(in_str, 14, ",") / GetSubStr(in_str, 6, ",")), "0.00") & ":" & Format(c2dbl(GetSubStr(in_str, 7, ",") / GetSubStr(in_str, 6, ",")), "0.00") & ":" & Format(c2dbl(GetSubStr(in_str, 4, ",") / GetSubStr(in_str, 6, ",")), "0.00") & ":" & Format(c2dbl(GetSubStr(in_str, 9, ",") / GetSubStr(in_str, 6, ",")), "0.00") & "。", True, True, True)
+            Call WriteW("或重量比为: 水泥:砂:石子:水:粉煤灰=" & Format(c2dbl(GetSubStr(in_str, 6, ",") / GetSubStr(in_str, 6, ",")), "0.00") & ":" & Format(c2dbl(GetSubStr(in_str, 8, ",") / GetSubStr(in_str, 6, ",")), "0.00") & ":" & Format(c2dbl(GetSubStr(in_str, 7, ",") / GetSubStr(in_str, 6, ",")), "0.00") & ":" & Format(c2dbl(GetSubStr(in_str, 4, ",") / GetSubStr(in_str, 6, ",")), "0.00") & ":" & Format(c2dbl(GetSubStr(in_str, 9, ",") / GetSubStr(in_str, 6, ",")), "0.00") & "。", True, True, True)
 
         Else
             Call WriteT2("六. 混凝土配合比结论:", False)
