@@ -232,8 +232,9 @@ Partial Public Class clsTowerOutPut
             CosA = B1 / Math.Sqrt(B1 ^ 2 + dL1 ^ 2)
             N0 = V / CosA / 2
             L0 = Math.Sqrt(B1 ^ 2 + dL1 ^ 2)
-            RZ = yTable.GetModelSteelHuiZhuan(Type2)
-            AT = yTable.GetModelSteelA(Type2)
+            ' The round bar is in no section table: i = d/4 in mm and A = AZ in mm².
+            RZ = CDbl(Replace(Type2, "Ф", "")) / 4
+            AT = AZ * 100
             LamT = L0 * 1000 / RZ
             PhiT = yTable.GetSteelφ(1, LamT)
             Sigma = N0 / (PhiT * AT)
@@ -243,8 +244,8 @@ Partial Public Class clsTowerOutPut
             CosA = B1 / Math.Sqrt(B1 ^ 2 + dL1 ^ 2)
             N0 = V / CosA / 2
             L0 = Math.Sqrt(B1 ^ 2 + dL1 ^ 2)
-            RZ = yTable.GetModelSteelHuiZhuan(Type2)
-            AT = yTable.GetModelSteelA(Type2)
+            RZ = CDbl(Replace(Type2, "Ф", "")) / 4
+            AT = AZ * 100
             LamT = L0 * 1000 / RZ
             PhiT = yTable.GetSteelφ(1, LamT)
             Sigma = N0 / (PhiT * AT)

@@ -216,6 +216,35 @@ Public Class BookTests
         frmBk.Close()
     End Sub
 
+    ' A column of four angle limbs laced with Ф12 bars (form 4), 0.4 m square with 0.3 m bays: the
+    ' diagonal, N0 = 3055.1 N, checks with the bar's own i = 12/4 = 3 mm and A = π×12²/4 = 113.097 mm².
+    <Fact>
+    Public Sub LatticeColumnBookChecksARoundBarDiagonalWithTheBarsSection()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "10010&1&P1&工程一"
+        For Each kv As String() In {({"格构柱强度设计", "300"}), ({"格构柱的主肢类型", "4"}), ({"格构柱的主肢类型s", ""}),
+                ({"格构柱的主肢截面", "5号角钢b×d×r=50×5×5.5mm"}), ({"格构柱的缀条截面", "Ф12"}), ({"格构柱格构柱高", "5"}),
+                ({"格构柱截面尺寸a", "0.4"}), ({"格构柱截面尺寸b", "0.4"}), ({"格构柱的缀板宽", "0"}), ({"格构柱的缀板高", "0"}), ({"格构柱缀板间距", "0.3"})}
+            Data.SetValue(kv(0), kv(1), "")
+        Next
+        app = New App1
+        MdiMain.frmM = Nothing
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        blnWordBook = True
+        gclsOutPut = New clsOutPut
+        Using frm As New Form
+            frm.Name = "frmGeGou"
+            gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 5, frm)
+        End Using
+
+        Dim strBook As String = frmBk.frmBookOut.Text
+        Assert.Contains("查表得 i = 3.000mm，A=113.097mm2", strBook)
+        Assert.Contains("σ=N0/φA = 3055.100/(0.256×113.097) = 105.520N/mm2", strBook)
+        frmBk.Close()
+    End Sub
+
     ' Gives the text of the book that the writer's Write_Jing_Book writes into a new book window
     ' from a CAL_XXXX.DAT holding strValues, one a line, in a folder of its own.
     Private Shared Function WriteJingBook(writer As Object, strValues As IEnumerable(Of String)) As String
