@@ -295,6 +295,7 @@ Partial Public Class clsTowerOutPut
         WriteS_U_D("    σ=M/W=" & Format(Max(Abs(rm2), rm1), "0.00") & "×10#6#/" & Format(pt, "0.00") & "=" & Format(reb0, "0.00") & "N/mm#2#", True, False)
         If reb0 > 205 Then
             WriteW("纵向杆的计算强度大于205.0N/mm#2#,不满足要求!", False, True, True)
+            gblnOpt = False
         Else
             WriteW("纵向杆的计算强度小于205.0N/mm#2#,满足要求!", True, True, True)
         End If
@@ -315,6 +316,7 @@ Partial Public Class clsTowerOutPut
             WriteW("纵向杆件的最大挠度" & Format(rv0, "0.00") & "小于" & P * 1000 & "/150与10mm，满足要求!", True, True, True)
         Else
             WriteW("纵向杆件的最大挠度" & Format(rv0, "0.00") & "大于" & P * 1000 & "/150与10mm，不满足要求!", False, True, True)
+            gblnOpt = False
         End If
 
         x = x + 1
@@ -335,6 +337,7 @@ Partial Public Class clsTowerOutPut
             WriteW("单扣件抗滑承载力的设计计算满足要求!", True, True, True)
         Else
             WriteW("单扣件抗滑承载力的设计计算不满足要求!", False, True, True)
+            gblnOpt = False
         End If
         InsertLineStringEx("当直角扣件的拧紧力矩达40--65N.m时,试验表明:单扣件在12kN的荷载下会滑动,其抗滑承载力可取8.0kN；", False)
         InsertLineStringEx("双扣件在20kN的荷载下会滑动,其抗滑承载力可取12.0kN。", False)
@@ -403,6 +406,7 @@ Partial Public Class clsTowerOutPut
             WriteW("不考虑风荷载时，立杆的稳定性计算满足要求!", True, True, False)
         Else
             WriteW("不考虑风荷载时，立杆的稳定性计算不满足要求!", False, True, False)
+            gblnOpt = False
         End If
 
         InsertLineStringEx("     2.考虑风荷载时,立杆的稳定性计算", False)
@@ -423,6 +427,7 @@ Partial Public Class clsTowerOutPut
             WriteW("考虑风荷载时，立杆的稳定性计算满足要求!", True, True, True)
         Else
             WriteW("考虑风荷载时，立杆的稳定性计算不满足要求!", False, True, True)
+            gblnOpt = False
         End If
 
         x = x + 1
@@ -439,6 +444,7 @@ Partial Public Class clsTowerOutPut
             frmTestMyControl.MyRechTxt1.SelFontSize = 12
             frmTestMyControl.MyRechTxt1.SelColor = RGB(0, 225, 0)
             WriteW("不满足要求", False, True, True)
+            gblnOpt = False
         Else
             InsertStringEx("≤210，", False)
             frmTestMyControl.MyRechTxt1.SelFontSize = 12

@@ -245,6 +245,39 @@ Public Class BookTests
         frmBk.Close()
     End Sub
 
+    ' A climbing frame under 10 kN/m2 of live load: its single fastener takes the live load's
+    ' 10×0.9×1.5/2×1.4 = 9.45 kN and more, over 8 kN, so the book does not end with the pass line.
+    <Fact>
+    Public Sub ClimbingFrameBookEndsWithoutThePassLineAfterAFailedCheck()
+        PlaceRunTimePictures()
+        ReDim Data.mstrdata(0)
+        Data.CurSubPro = "10020&1&P1&工程一"
+        For Each kv As String() In {({"爬架高度", "15"}), ({"爬架跨度", "6"}), ({"爬架宽度", "0.9"}), ({"爬架立杆的间距", "1.5"}), ({"爬架步距", "1.8"}),
+                ({"爬架小横杆间距", "1"}), ({"爬架剪刀撑道数", "2"}), ({"爬架剪刀撑杆件长度", "6"}), ({"爬架横缀条数", "5"}), ({"爬架斜缀条数", "5"}),
+                ({"爬架钢管类型", "0"}), ({"爬架钢管类型1", "Φ48×3.5"}), ({"爬架边柱材料", "0"}), ({"爬架边柱截面", "0"}), ({"爬架边柱截面1", "[10槽钢"}),
+                ({"爬架脚手板重", "0.35"}), ({"爬架栏杆重", "0.14"}), ({"爬架安全网", "0.005"}), ({"爬架铺设层数", "3"}), ({"爬架同时施工层数", "2"}),
+                ({"爬架活荷载", "10"}), ({"爬架基本风压", "0.4"}), ({"爬架风荷载高度变化系数", "1.25"}), ({"爬架风荷载体型系数", "1.3"}),
+                ({"爬架脚手板类别1", "竹笆片脚手板"}), ({"爬架栏杆类型1", "栏杆"})}
+            Data.SetValue(kv(0), kv(1), "")
+        Next
+        app = New App1
+        MdiMain.frmM = Nothing
+        frmTestMyControl = New frmTestMyControl1
+        gblnSigleCalc = False
+        blnWordBook = True
+        gblnOpt = True
+        gclsOutPut = New clsOutPut
+        Using frm As New Form
+            frm.Name = "frmPajia"
+            gclsOutPut.WriteBook(app.path & "\bmp\", app.path & "\", 5, frm)
+        End Using
+
+        Dim strBook As String = frmBk.frmBookOut.Text
+        Assert.Contains("单扣件抗滑承载力的设计计算不满足要求!", strBook)
+        Assert.DoesNotContain("塔吊计算满足要求！", strBook)
+        frmBk.Close()
+    End Sub
+
     ' Gives the text of the book that the writer's Write_Jing_Book writes into a new book window
     ' from a CAL_XXXX.DAT holding strValues, one a line, in a folder of its own.
     Private Shared Function WriteJingBook(writer As Object, strValues As IEnumerable(Of String)) As String
