@@ -649,11 +649,11 @@ Partial Public Class clsConcreteOutPut
             InsertStringEx(",粒径:" & Data.getdata(Data.FindValue("石子最大粒径", "")) & "(mm),", False)
             InsertStringEx("所以查表取 m", False)
             Call WriteDownNote("w0", False)
-            If Not (Data.getdata(Data.FindValue("外加剂的减水率", "")) = 0) Then
+            If Not (c2dbl(GetSubStr(in_str, 20, ",")) = 0) Then
                 ' Shows the table water before reduction by dividing the stored water by (1 −
-                ' rate). Example: 164 / (1 − 0.2) = 205 kg. This reads the stored rate key
-                ' directly, not reduce_R.
-                InsertLineStringEx("=" & Format(c2dbl(GetSubStr(in_str, 4, ",")), "0.00") / (1 - Data.getdata(Data.FindValue("外加剂的减水率", ""))) & "kg。", False)
+                ' rate). Example: 164 / (1 − 0.2) = 205 kg. The rate is field 20, reduce_R, which
+                ' is 0 when no admixture is selected.
+                InsertLineStringEx("=" & Format(c2dbl(GetSubStr(in_str, 4, ",")), "0.00") / (1 - c2dbl(GetSubStr(in_str, 20, ","))) & "kg。", False)
                 WriteSpaceEx(8, False)
                 InsertStringEx("考虑外加剂的减水率：实际的所取m", False)
                 Call WriteDownNote("w0", False)

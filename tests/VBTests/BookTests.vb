@@ -423,7 +423,8 @@ Public Class BookTests
 
     ' A C30 mix with 15% of its 351.23 kg cement replaced by grade II fly ash: its conclusion gives
     ' the fly-ash mix (298.55 kg cement left, 654.25 kg corrected sand, stone, water, 63.22 kg fly
-    ' ash) and its ratio to the cement left.
+    ' ash) and its ratio to the cement left. No admixture is chosen, so the 0.2 water reduction
+    ' left in its box changes neither the table water nor how it is shown.
     <Fact>
     Public Sub FlyAshConcreteBookConcludesWithTheFlyAshMix()
         PlaceRunTimePictures()
@@ -433,10 +434,10 @@ Public Class BookTests
                 ({"石子类型", "碎石"}), ({"标准差取值", "5"}), ({"石子最大粒径", "20"}), ({"混凝土干朔性", "朔性混凝土"}), ({"坍落度", "40"}),
                 ({"水泥密度", "3100"}), ({"混凝土含气率", "1"}), ({"粗骨料表观密度", "2700"}), ({"细骨料表观密度", "2650"}), ({"粉煤灰密度", "2200"}),
                 ({"粉煤灰类型", "Ⅱ"}), ({"是否掺粉煤灰", "1"}), ({"混凝土粉煤灰取代率", "15"}), ({"粉煤灰取代率方式", "1"}), ({"水泥28d抗压强度实测值", "48"}),
-                ({"混凝土最大水灰比", "1"}), ({"混凝土表观密度实测值", "2400"})}
+                ({"混凝土最大水灰比", "1"}), ({"混凝土表观密度实测值", "2400"}), ({"外加剂的减水率", "0.2"})}
             Data.SetValue(kv(0), kv(1), "")
         Next
-        For Each strKey As String In {"混凝土抗冻等级", "掺引气剂", "外加剂的减水率", "粗细骨料计算方式", "混凝土拌和物假定密度", "混凝土最小水泥用量",
+        For Each strKey As String In {"混凝土抗冻等级", "掺引气剂", "粗细骨料计算方式", "混凝土拌和物假定密度", "混凝土最小水泥用量",
                 "用户控制砂率", "用户控制用水量", "用户控制水泥用量", "用户控制水灰比", "混凝土外加剂", "抗渗混凝土配合比", "抗冻混凝土",
                 "轻骨料混凝土配合比", "混凝土粗骨料含水率", "混凝土细骨料含水率"}
             Data.SetValue(strKey, "0", "")
@@ -453,6 +454,7 @@ Public Class BookTests
         End Using
 
         Dim strBook As String = frmBk.frmBookOut.Text
+        Assert.Contains("所以查表取 mw0=195.00kg。", strBook)
         Assert.Contains("混凝土的基准配合比为: 水泥:砂:石子:水:粉煤灰=299:654:1142:195:63", strBook)
         Assert.Contains("或重量比为: 水泥:砂:石子:水:粉煤灰=1.00:2.19:3.83:0.65:0.21。", strBook)
         frmBk.Close()
