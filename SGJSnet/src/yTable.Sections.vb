@@ -2,9 +2,14 @@ Partial Module yTable
 
     ''' <summary>
     ''' Section area in mm² of the rolled section SteelName (cm² × 100, as the callers divide by
-    ''' 100 for cm²). It follows from the module's own y-axis tables: A = Iy / iy².
+    ''' 100 for cm²). It follows from the module's own y-axis tables: A = Iy / iy². A steel tube
+    ''' "ΦD×t" (mm), which no table holds, takes its ring area π(D² − (D − 2t)²)/4.
     ''' </summary>
     Public Function GetModelSteelA(ByVal SteelName As String) As Double
+        If SteelName Like "Φ*×*" Then
+            Dim D As Double = Val(Mid(SteelName, 2)), t As Double = Val(Mid(SteelName, InStr(SteelName, "×") + 1))
+            Return Math.PI * (D * D - (D - 2 * t) ^ 2) / 4
+        End If
         Dim iy As Double = GetModelSteelHuiZhuanY(SteelName)
         If iy <= 0 Then Return 0
         Return GetModelSteelGuanXinJuY(SteelName) / (iy * iy)

@@ -275,6 +275,7 @@ Public Class BookTests
         Dim strBook As String = frmBk.frmBookOut.Text
         Assert.Contains("单扣件抗滑承载力的设计计算不满足要求!", strBook)
         Assert.DoesNotContain("塔吊计算满足要求！", strBook)
+        Assert.Contains("=0.0384kN/m", strBook) ' the Φ48×3.5 tube's 3.84 kg/m
         frmBk.Close()
     End Sub
 
