@@ -39,6 +39,7 @@ Public Class CloudLoginTests
             FileUpDown.Logout()
             MdiMain.frmM = Nothing
             MdiMain.BlnLogin = False
+            MdiMain.blnTestAccount = False
             frmMain.Dispose()
             server.Dispose()
             Directory.Delete(strDir, True)
