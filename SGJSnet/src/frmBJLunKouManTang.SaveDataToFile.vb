@@ -48,7 +48,7 @@ Partial Public Class frmBJLunKouManTang
         ' When wind is not calculated, three fixed values are written in place of the three wind
         ' entries. This keeps the line count the same, so the foundation and slab values below
         ' stay at the same positions.
-        If g_frmBJLunKouManTang.FindValue("盘扣式是否计算风载") = 0 Then
+        If Val(g_frmBJLunKouManTang.getdata(g_frmBJLunKouManTang.FindValue("盘扣式是否计算风载"))) = 0 Then
             PrintLine(filGuest, formatStr("0.3", 15, "#", True))
             PrintLine(filGuest, formatStr("0.24", 15, "#", True))
             PrintLine(filGuest, formatStr("1.2", 15, "#", True))

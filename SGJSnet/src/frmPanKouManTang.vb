@@ -191,7 +191,7 @@ Partial Public Class frmPanKouManTang
         PrintLine(h, formatStr(Data.getdata(Data.FindValue("盘扣式是否计算风载")), 15))
         ' When wind is not calculated, three fixed values are written in place of the wind inputs.
         ' This keeps every later value on the same line of the file.
-        If Data.FindValue("盘扣式是否计算风载") = 0 Then
+        If Val(Data.getdata(Data.FindValue("盘扣式是否计算风载"))) = 0 Then
             PrintLine(h, formatStr("0.3", 15))
             PrintLine(h, formatStr("0.24", 15))
             PrintLine(h, formatStr("1.2", 15))
