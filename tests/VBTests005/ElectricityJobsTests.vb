@@ -284,15 +284,24 @@ Public Class ElectricityJobsTests
             dlg.Show()
             RunAnswering(Sub() dlg.Command1.PerformClick(),
                          Sub(f) f.BeginInvoke(New Action(Sub() CType(f, dlgK).Command1.PerformClick())),
-                         Sub(f)
-                             Dim lbl As Label = FindLabel(f, "1.09")
-                             GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(lbl, {EventArgs.Empty})
-                         End Sub)
+                         Sub(f) ClickWhenActive(f, FindLabel(f, "1.09")))
             Assert.Equal("1.09", dlg.txtWorkTem.Text)
             dlg.cmdOK.PerformClick()
         End Using
         Assert.Equal(1.09F, Kt)
         Assert.True(IsProjDirty)
+    End Sub
+
+    ' Mono's Close does nothing while another modal window is the active one, and the window
+    ' manager takes a moment to make a new dialog active, so the click waits for that, as a user's
+    ' click on the dialog would.
+    Private Shared Sub ClickWhenActive(ByVal f As Form, ByVal c As Control)
+        Dim act As Form = Form.ActiveForm
+        If act Is Nothing OrElse act Is f OrElse Not act.Modal Then
+            GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        ElseIf f.Visible Then
+            f.BeginInvoke(New Action(Sub() ClickWhenActive(f, c)))
+        End If
     End Sub
 
     Private Shared Function FindLabel(ByVal parent As Control, ByVal strText As String) As Label
