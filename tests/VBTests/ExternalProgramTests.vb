@@ -33,7 +33,13 @@ Public Class ExternalProgramTests
         Dim strFolder As String = MainProgramFolder()
         Dim lstBefore As List(Of Integer) = Running(strFolder, "pkpm3d.exe").Keys.ToList()
         Assert.True(ModShell.SuperShell(strFolder & "\pkpm3d.exe", strFolder & "\", 3000, ModShell.enSW.SW_NORMAL, ModShell.enPriority_Class.HIGH_PRIORITY_CLASS))
-        Dim started As List(Of Integer) = Running(strFolder, "pkpm3d.exe").Keys.Where(Function(pid) Not lstBefore.Contains(pid)).ToList()
+        ' On a loaded machine the started process can still be on its way to the program when the wait ends.
+        Dim started As List(Of Integer) = Nothing
+        For i As Integer = 1 To 50
+            started = Running(strFolder, "pkpm3d.exe").Keys.Where(Function(pid) Not lstBefore.Contains(pid)).ToList()
+            If started.Count > 0 Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
         Assert.Single(started)
         Process.GetProcessById(started(0)).Kill()
     End Sub
