@@ -33,15 +33,9 @@ Public Class ExternalProgramTests
         Dim strFolder As String = MainProgramFolder()
         Dim lstBefore As List(Of Integer) = Running(strFolder, "pkpm3d.exe").Keys.ToList()
         Assert.True(ModShell.SuperShell(strFolder & "\pkpm3d.exe", strFolder & "\", 3000, ModShell.enSW.SW_NORMAL, ModShell.enPriority_Class.HIGH_PRIORITY_CLASS))
-        ' On a loaded machine the started process can still be on its way to the program when the wait ends.
-        Dim started As List(Of Integer) = Nothing
-        For i As Integer = 1 To 50
-            started = Running(strFolder, "pkpm3d.exe").Keys.Where(Function(pid) Not lstBefore.Contains(pid)).ToList()
-            If started.Count > 0 Then Exit For
-            Threading.Thread.Sleep(200)
-        Next
+        Dim started As List(Of KeyValuePair(Of Integer, String())) = NewlyRunning(strFolder, "pkpm3d.exe", lstBefore)
         Assert.Single(started)
-        Process.GetProcessById(started(0)).Kill()
+        Process.GetProcessById(started(0).Key).Kill()
     End Sub
 
     ' Run in the child process: the main window's ribbon item with this caption is clicked.
@@ -80,16 +74,10 @@ Public Class ExternalProgramTests
                 If Not p.WaitForExit(120000) Then p.Kill()
                 Assert.Equal(0, p.ExitCode)
             End Using
-            For i As Integer = 1 To 50
-                For Each kv As KeyValuePair(Of Integer, String()) In Running(strFolder, strProgram)
-                    If Not lstBefore.Contains(kv.Key) Then
-                        Process.GetProcessById(kv.Key).Kill()
-                        Return kv.Value
-                    End If
-                Next
-                Threading.Thread.Sleep(200)
-            Next
-            Throw New Xunit.Sdk.XunitException(strProgram & " was not started")
+            Dim lstStarted As List(Of KeyValuePair(Of Integer, String())) = NewlyRunning(strFolder, strProgram, lstBefore)
+            If lstStarted.Count = 0 Then Throw New Xunit.Sdk.XunitException(strProgram & " was not started")
+            Process.GetProcessById(lstStarted(0).Key).Kill()
+            Return lstStarted(0).Value
         Finally
             File.Delete(strDriver)
         End Try
@@ -109,6 +97,19 @@ Public Class ExternalProgramTests
         asm.SetEntryPoint(main, PEFileKinds.WindowApplication)
         asm.Save(Path.GetFileName(strFile))
     End Sub
+
+    ' The processes of strProgram under strFolder that are not in lstBefore, looked for every 200 ms
+    ' for up to 10 s until one is there: on a loaded machine a started process can still be on its
+    ' way to the program when its starter's wait ends.
+    Private Shared Function NewlyRunning(ByVal strFolder As String, ByVal strProgram As String, ByVal lstBefore As List(Of Integer)) As List(Of KeyValuePair(Of Integer, String()))
+        Dim found As List(Of KeyValuePair(Of Integer, String())) = Nothing
+        For i As Integer = 1 To 50
+            found = Running(strFolder, strProgram).Where(Function(kv) Not lstBefore.Contains(kv.Key)).ToList()
+            If found.Count > 0 Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Return found
+    End Function
 
     ' Processes whose program (the runtime's first argument) is strProgram under strFolder:
     ' process id → command line, read from /proc.
